@@ -1,0 +1,48 @@
+Option Strict On
+
+Partial Public Class frmMain
+    Inherits System.Windows.Forms.Form
+
+#Region " Variables "
+    Private _ignoreComboChange As Boolean = False
+    Private _isAutoComplete As Boolean = True
+    Private _isFiltering As Boolean = True
+    Private _hasLoaded As Boolean = False
+    Private _nicknameMap As New Dictionary(Of String, String)
+    Private _autoCompleteItems As New AutoCompleteStringCollection
+    Private _addSource As New AutoCompleteStringCollection
+    Private _autoCompleteHistory As New AutoCompleteStringCollection
+    Private _currentTab As Byte = 0
+    Private _currentId As Integer = 0
+    Private _currentId2 As Integer = 0
+    Private _currentName As String = String.Empty
+    Private _wordTable As New DataTable
+    Private _isEditing As Boolean = False
+    Private _historyPosition As Integer = 0
+    Private _briefTable As New DataTable
+#End Region
+
+#Region " Constructor "
+    Public Sub New()
+        InitializeComponent()
+    End Sub
+#End Region
+
+#Region " Dispose "
+    <System.Diagnostics.DebuggerNonUserCode()>
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            ' Components are released only when disposing is true, not on the finalizer path.
+            ' _components stays Nothing unless a container was assigned.
+            If (disposing AndAlso _components IsNot Nothing) Then
+                _components.Dispose()
+            End If
+        Finally
+            ' This sits in Finally so base form cleanup still runs even when disposing a component
+            ' throws.
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+#End Region
+
+End Class ' frmMain

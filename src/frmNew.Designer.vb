@@ -1,0 +1,57 @@
+Partial Class frmNew
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents tabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tabPage1 As System.Windows.Forms.TabPage
+    Friend WithEvents tabPage2 As System.Windows.Forms.TabPage
+    Friend WithEvents imageList1 As System.Windows.Forms.ImageList
+    Friend WithEvents spltCont As System.Windows.Forms.SplitContainer
+    Friend WithEvents lblRec As System.Windows.Forms.Label
+    Friend WithEvents txtAddr As System.Windows.Forms.TextBox
+    Friend WithEvents dgv As System.Windows.Forms.DataGridView
+    Friend WithEvents dtp2 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnOpn As System.Windows.Forms.Button
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents btnExit As System.Windows.Forms.Button
+    Friend WithEvents dtp1 As System.Windows.Forms.DateTimePicker
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtOpNam As System.Windows.Forms.TextBox
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents txtID As System.Windows.Forms.TextBox
+    Friend WithEvents Label8 As System.Windows.Forms.Label
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents dtpVisit As System.Windows.Forms.DateTimePicker
+    Friend WithEvents btnNVisit As System.Windows.Forms.Button
+    Friend WithEvents btnFVisit As System.Windows.Forms.Button
+    Friend WithEvents btnDel As System.Windows.Forms.Button
+    Friend WithEvents tabPage3 As System.Windows.Forms.TabPage
+    Friend WithEvents txtCO As System.Windows.Forms.TextBox
+    Friend WithEvents Label1 As System.Windows.Forms.Label
+    Friend WithEvents cmbSex As System.Windows.Forms.ComboBox
+    Friend WithEvents txtNam As System.Windows.Forms.TextBox
+    Friend WithEvents Label10 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents cmbAge As System.Windows.Forms.ComboBox
+    Friend WithEvents txtMobile As System.Windows.Forms.TextBox
+    Friend WithEvents txtAge As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress As System.Windows.Forms.TextBox
+    Friend WithEvents Label29 As System.Windows.Forms.Label
+    Friend WithEvents Label11 As System.Windows.Forms.Label
+    Friend WithEvents lblSex As System.Windows.Forms.Label
+    Friend WithEvents btnDFind As System.Windows.Forms.Button
+    Friend WithEvents dtpVDt As System.Windows.Forms.DateTimePicker
+    Friend WithEvents dgvAppn As System.Windows.Forms.DataGridView
+    Friend WithEvents Label12 As System.Windows.Forms.Label
+    Friend WithEvents btnNAVisit As System.Windows.Forms.Button
+    Friend WithEvents btnFAVisit As System.Windows.Forms.Button
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents btnDelAp As System.Windows.Forms.Button
+    Friend WithEvents dataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmnApNam As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents dataGridViewTextBoxColumn3 As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmnvDt As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmnSex As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmnvTyp As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents clmnpID As System.Windows.Forms.DataGridViewTextBoxColumn
+End Class

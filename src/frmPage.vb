@@ -1,0 +1,173 @@
+Partial Public Class frmPage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents DefaultCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents LastCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents DescriptionTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents PaperGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents WidthLabel As System.Windows.Forms.Label
+    Friend WithEvents WidthTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents HeightLabel As System.Windows.Forms.Label
+    Friend WithEvents HeightTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents TopValueEditor As RichTextEditor
+    Friend WithEvents LeftValueEditor As RichTextEditor
+    Friend WithEvents RightValueEditor As RichTextEditor
+    Friend WithEvents MarginLabelA As System.Windows.Forms.Label
+    Friend WithEvents ColorLabelA As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelB As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelC As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelD As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelE As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelF As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelG As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelH As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelI As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelJ As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelK As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelL As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelM As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelN As System.Windows.Forms.Label
+    Friend WithEvents MarginLabelO As System.Windows.Forms.Label
+    Friend WithEvents UnitComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents OrientationComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents MarginLabelP As System.Windows.Forms.Label
+    Friend WithEvents MarginGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents MarginLabelQ As System.Windows.Forms.Label
+    Friend WithEvents OptionsGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents OptionLabelA As System.Windows.Forms.Label
+    Friend WithEvents OptionComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents PaperSizeList As ImageComboBox
+    Friend WithEvents OrientationList As ImageComboBox
+    Friend WithEvents ColorPicker As System.Windows.Forms.ColorDialog
+    Friend WithEvents ForeColorLabel As System.Windows.Forms.Label
+    Friend WithEvents BackColorLabel As System.Windows.Forms.Label
+    Friend WithEvents TextColorLabel As System.Windows.Forms.Label
+    Friend WithEvents HintToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents ColorGroupBox As System.Windows.Forms.GroupBox
+
+    Private Sub LoadPageSettings(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+
+        Dim SystemCodes As New System.Drawing.Printing.PrintDocument
+
+        For AppHelpers.PassIndex = 0 To SystemCodes.PrinterSettings.PaperSizes.Count - 1
+            Dim aps As Printing.PaperSize = SystemCodes.PrinterSettings.PaperSizes(AppHelpers.PassIndex)
+
+            ' PaperSize values are in hundredths of an inch, so 850 by 1100 shows as 8.5 and 11.
+            ' Height comes before width in the text. RawKind is stored with the item.
+            Me.GetComboBox1.Items.Add(New ComboItem(aps.RawKind, aps.PaperName & StringTable.GetString(609286443) & aps.Height / 100 & StringTable.GetString(609286450) _
+            & aps.Width / 100 & StringTable.GetString(609286405)))
+
+        Next
+
+
+        PaperSizeList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
+        PaperSizeList.SetScrollAlwaysVisible(True)
+        Me.Controls.Add(PaperSizeList)
+        ' Setting Parent moves the list into the group box, so Left and Top below are relative to
+        ' the group box.
+        PaperSizeList.Parent = Me.MarginGroupBox
+        PaperSizeList.Left = 11
+        PaperSizeList.Top = 17
+        PaperSizeList.Width = 212
+
+        OrientationList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
+        OrientationList.SetScrollAlwaysVisible(False)
+        Me.Controls.Add(OrientationList)
+        OrientationList.Parent = Me.OptionsGroupBox
+        OrientationList.Left = 11
+        OrientationList.Top = 17
+        OrientationList.Width = 212
+
+        ' This needs at least one paper size in the list. It runs before errors are suppressed, so
+        ' with an empty list the load stops here.
+        GetComboBox1.SelectedIndex = 0
+
+
+        AppHelpers.ReportData = AppHelpers.ReadConfigEntry(StringTable.GetString(609251043), StringTable.GetString(609251048))
+
+        Dim afPage As String = AppHelpers.ReportData
+
+
+        ' Fields are matched by position, so the save side must write the same order. Index 17 is
+        ' not read here.
+        AppHelpers.ReportFields = afPage.Split("|"c)
+
+        ' From here on, any statement that fails is skipped and the next one runs. A saved string
+        ' with too few fields, or a field that does not parse, leaves that control at its designer
+        ' value without stopping the load.
+        On Error Resume Next
+
+        GetTextBox1.Text = AppHelpers.ReportFields(0)
+        GetTextBox2.Text = AppHelpers.ReportFields(1)
+        GetTextBox3.Text = AppHelpers.ReportFields(2)
+        GetTextBox4.Text = AppHelpers.ReportFields(3)
+
+        GetTextBox6.Text = AppHelpers.ReportFields(4)
+        GetTextBox5.Text = AppHelpers.ReportFields(5)
+        GetTextBox8.Text = AppHelpers.ReportFields(6)
+        GetTextBox7.Text = AppHelpers.ReportFields(7)
+        GetTextBox10.Text = AppHelpers.ReportFields(8)
+        GetTextBox9.Text = AppHelpers.ReportFields(9)
+        GetTextBox14.Text = AppHelpers.ReportFields(10)
+
+        GetTextBox11.Text = AppHelpers.ReportFields(11)
+        GetTextBox12.Text = AppHelpers.ReportFields(12)
+        GetTextBox13.Text = AppHelpers.ReportFields(13)
+        WidthTextBox.Text = AppHelpers.ReportFields(14)
+        HeightTextBox.Text = AppHelpers.ReportFields(15)
+
+        ' Val reads the leading number, so "3abc" selects index 3. An index beyond the list is
+        ' skipped, which keeps the first paper size selected.
+        GetComboBox1.SelectedIndex = CInt(Val(AppHelpers.ReportFields(16)))
+
+
+        ' Any nonzero number checks the box. "0", an empty field or non-numeric text leaves it
+        ' unchecked.
+        GetCheckBox1.Checked = Not Val(AppHelpers.ReportFields(18)) = 0
+        GetCheckBox2.Checked = Not Val(AppHelpers.ReportFields(19)) = 0
+        GetCheckBox10.Checked = Not Val(AppHelpers.ReportFields(20)) = 0
+        GetCheckBox3.Checked = Not Val(AppHelpers.ReportFields(21)) = 0
+        GetCheckBox4.Checked = Not Val(AppHelpers.ReportFields(22)) = 0
+        GetCheckBox6.Checked = Not Val(AppHelpers.ReportFields(23)) = 0
+        GetCheckBox5.Checked = Not Val(AppHelpers.ReportFields(24)) = 0
+        GetCheckBox7.Checked = Not Val(AppHelpers.ReportFields(25)) = 0
+        GetCheckBox9.Checked = Not Val(AppHelpers.ReportFields(26)) = 0
+        GetCheckBox8.Checked = Not Val(AppHelpers.ReportFields(27)) = 0
+        GetCheckBox11.Checked = Not Val(AppHelpers.ReportFields(28)) = 0
+        GetCheckBox12.Checked = Not Val(AppHelpers.ReportFields(29)) = 0
+        LastCheckBox.Checked = Not Val(AppHelpers.ReportFields(30)) = 0
+
+        PaperSizeList.Text = AppHelpers.ReportFields(31)
+        OrientationList.Text = AppHelpers.ReportFields(32)
+        OrientationComboBox.Text = AppHelpers.ReportFields(33)
+        UnitComboBox.Text = AppHelpers.ReportFields(34)
+        OptionComboBox.Text = AppHelpers.ReportFields(35)
+
+        ' Colours are stored as signed ARGB integers. For example, -1 gives opaque white.
+        ForeColorLabel.BackColor = Color.FromArgb(CInt(AppHelpers.ReportFields(36)))
+        BackColorLabel.BackColor = Color.FromArgb(CInt(AppHelpers.ReportFields(37)))
+        TextColorLabel.BackColor = Color.FromArgb(CInt(AppHelpers.ReportFields(38)))
+
+        ' The margin editors are shown without their toolbars on this screen.
+        RightValueEditor.EditorToolbar.Visible = False
+        LeftValueEditor.EditorToolbar.Visible = False
+        TopValueEditor.EditorToolbar.Visible = False
+
+        AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609286410))
+
+        ' Only the first row is used. If there is no row, the reads below are skipped.
+        AppHelpers.Reader.Read()
+
+        ' Concatenating with String.Empty passes the field to SetRtfText as a String.
+        LeftValueEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285880)))
+        TopValueEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285836)))
+        RightValueEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285840)))
+        Me.DescriptionTextBox.Text = String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609287121))
+
+        ' The reader is closed once the four fields have been read.
+        AppHelpers.Reader.Close()
+
+    End Sub
+
+End Class

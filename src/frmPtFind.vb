@@ -1,0 +1,73 @@
+Imports System.Data.OleDb
+Public Class frmPtFind
+    ''' <summary>
+    ''' Stays True until Load finishes, so the filter handler ignores the ValueChanged events raised
+    ''' by setting the date pickers.
+    ''' </summary>
+    Dim ThisRecords As Boolean = True
+    Private Sub frmPtFind_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Default range is the last 1095 days, three 365-day years, ending today.
+        DTP1.Value = Today.AddDays(-1095)
+        DTP2.Value = Today
+        Dim QQ As String = "SELECT ptmaster.*, ptjanch.LastViewed FROM ptmaster LEFT JOIN ptjanch ON ptmaster.ID = ptjanch.ptID WHERE ptjanch.LastViewed BETWEEN #" & Format(DTP1.Value, "dd-MMM-yyyy") & "# AND #" & Format(DTP2.Value, "dd-MMM-yyyy") & "# GROUP BY ptmaster.ID"
+        Dim DA As New OleDb.OleDbDataAdapter(QQ, AppHelpers.ConnectionString)
+        Dim DT As New DataTable
+        DA.Fill(DT)
+        DGV.DataSource = DT
+        lblRec.Text = "कुल रिकॉर्ड्स = " & (DGV.Rows.Count - 1)
+        ThisRecords = False
+    End Sub
+    Private Sub btnOpn_Click(sender As Object, e As EventArgs) Handles btnExit.Click, _
+btnOpn.Click
+        If sender Is btnOpn AndAlso DGV.CurrentRow IsNot Nothing Then
+            AppHelpers.ReportSequence = CInt(DGV.Item(0, DGV.CurrentRow.Index).Value)
+        Else
+            ' Exit, or no selected row, returns 0.
+            AppHelpers.ReportSequence = CInt("0")
+        End If
+        Me.Close()
+    End Sub
+    Private Sub txtNam_TextChanged(sender As Object, e As EventArgs) Handles _
+txtAddr.TextChanged, txtMob.TextChanged, txtNam.TextChanged, DTP1.ValueChanged, _
+DTP2.ValueChanged
+        If ThisRecords = True Then
+            Exit Sub
+        End If
+        Dim ss As String = "SELECT ptmaster.*, ptjanch.LastViewed FROM ptmaster LEFT JOIN ptjanch ON ptmaster.ID = ptjanch.ptID WHERE ptjanch.LastViewed BETWEEN #" & Format(DTP1.Value, "dd-MMM-yyyy") & "# AND #" & Format(DTP2.Value, "dd-MMM-yyyy") & "#"
+        ' Slot 0 is never set, so each clause is added only when its box has text.
+        Dim msg(3) As String
+        If txtNam.Text.Length > 0 Then
+            msg(1) = " AND Name LIKE ?"
+        End If
+        If txtMob.Text.Length > 0 Then
+            msg(2) = " AND Mobile LIKE ?"
+        End If
+        If txtAddr.Text.Length > 0 Then
+            msg(3) = " AND Address LIKE ?"
+        End If
+
+        Dim ThisQ As String = ss & msg(0) & msg(1) & msg(2) & msg(3) & " GROUP BY ID ORDER BY Name;"
+        Dim DA As New OleDb.OleDbDataAdapter(ThisQ, AppHelpers.ConnectionString)
+        ' OLE DB binds ? markers by position, not name, so parameters must be added in the same
+        ' Name, Mobile, Address order as the clauses.
+        If txtNam.Text.Length > 0 Then
+            DA.SelectCommand.Parameters.AddWithValue("Name", "%" & txtNam.Text & "%")
+        End If
+        If txtMob.Text.Length > 0 Then
+            DA.SelectCommand.Parameters.AddWithValue("Mobile", "%" & txtMob.Text & "%")
+        End If
+        If txtAddr.Text.Length > 0 Then
+            DA.SelectCommand.Parameters.AddWithValue("Address", "%" & txtAddr.Text & "%")
+        End If
+        Dim DT As New DataTable
+        DT.Rows.Clear()
+        DA.Fill(DT)
+        DGV.DataSource = DT
+        lblRec.Text = "कुल रिकॉर्ड्स = " & DGV.Rows.Count
+    End Sub
+
+    Private Sub DGV_CellMouseDoubleClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs) Handles DGV.CellMouseDoubleClick
+        ' Going through btnOpn makes sender btnOpn, so a double-click opens the record.
+        Me.btnOpn.PerformClick()
+    End Sub
+End Class
