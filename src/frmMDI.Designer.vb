@@ -1,0 +1,72 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class frmMDI
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.mnuMain = New System.Windows.Forms.MenuStrip
+        Me.mnuForms = New System.Windows.Forms.ToolStripMenuItem
+        Me.tool_Windows = New System.Windows.Forms.ToolStrip
+        Me.mnuMain.SuspendLayout()
+        Me.SuspendLayout()
+        '
+        'mnuMain
+        '
+        Me.mnuMain.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuForms})
+        Me.mnuMain.Location = New System.Drawing.Point(0, 0)
+        Me.mnuMain.Name = "mnuMain"
+        Me.mnuMain.Size = New System.Drawing.Size(1000, 24)
+        Me.mnuMain.TabIndex = 0
+        '
+        'mnuForms
+        '
+        Me.mnuForms.Name = "mnuForms"
+        Me.mnuForms.Size = New System.Drawing.Size(60, 20)
+        Me.mnuForms.Text = "&Forms"
+        '
+        'tool_Windows
+        '
+        Me.tool_Windows.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.tool_Windows.Location = New System.Drawing.Point(0, 675)
+        Me.tool_Windows.Name = "tool_Windows"
+        Me.tool_Windows.Size = New System.Drawing.Size(1000, 25)
+        Me.tool_Windows.TabIndex = 1
+        '
+        'frmMDI
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.ClientSize = New System.Drawing.Size(1000, 700)
+        Me.Controls.Add(Me.tool_Windows)
+        Me.Controls.Add(Me.mnuMain)
+        Me.IsMdiContainer = True
+        Me.MainMenuStrip = Me.mnuMain
+        Me.Name = "frmMDI"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
+        Me.Text = "Jelly"
+        Me.WindowState = System.Windows.Forms.FormWindowState.Maximized
+        Me.mnuMain.ResumeLayout(False)
+        Me.mnuMain.PerformLayout()
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuForms As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents tool_Windows As System.Windows.Forms.ToolStrip
+End Class

@@ -1,0 +1,20 @@
+Public Class frmMDI
+
+    Private Sub frmMDI_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
+        ' Each child shown here gets a window button keyed by the prefix plus its caption, the key
+        ' frmMain checks and removes its own button by.
+        Dim child As Form = ActiveMdiChild
+        If child Is Nothing Then Exit Sub
+        Dim key As String = StringTable.GetString(609230974) & child.Text
+        If Not tool_Windows.Items.ContainsKey(key) Then
+            Dim btn As New ToolStripButton(child.Text)
+            btn.Name = key
+            AddHandler btn.Click, Sub() child.Activate()
+            AddHandler child.FormClosed, Sub() tool_Windows.Items.RemoveByKey(key)
+            tool_Windows.Items.Add(btn)
+        End If
+        For Each item As ToolStripItem In tool_Windows.Items
+            CType(item, ToolStripButton).Checked = (item.Name = key)
+        Next
+    End Sub
+End Class
