@@ -1,0 +1,51 @@
+''' <summary>
+''' A RichTextBox under a tool strip and a format bar. RichTextEditorForm is the same control
+''' under its second name.
+''' </summary>
+Public Class RichTextEditor
+
+    Public Sub SetEditorText(ByVal text As String)
+        RichTextBox1.Text = text
+    End Sub
+
+    Public Function GetEditorText() As String
+        Return RichTextBox1.Text
+    End Function
+
+    ''' <summary>
+    ''' Writes text in the named font, bold or regular, after newLines line breaks. Position 0
+    ''' appends at the end; a position above 0 writes the text over as many characters from that
+    ''' index (a marker found there is replaced).
+    ''' </summary>
+    Public Sub AppendFormattedText(ByVal text As String, ByVal newLines As Integer, ByVal bold As Boolean, ByVal fontName As String, ByVal position As Integer)
+        If position > 0 Then
+            RichTextBox1.Select(position, text.Length)
+        Else
+            RichTextBox1.Select(RichTextBox1.TextLength, 0)
+        End If
+        For index As Integer = 1 To newLines
+            text = Environment.NewLine & text
+        Next
+        position = RichTextBox1.SelectionStart
+        RichTextBox1.SelectedText = text
+        RichTextBox1.Select(position, RichTextBox1.SelectionStart - position)
+        RichTextBox1.SelectionFont = New Font(fontName, RichTextBox1.Font.Size, If(bold, FontStyle.Bold, FontStyle.Regular))
+    End Sub
+
+    ''' <summary>Sets the RTF of the selection (selectionOnly) or of the whole text.</summary>
+    Public Sub SetRtfText(ByVal selectionOnly As Boolean, ByVal rtf As String)
+        If selectionOnly Then
+            RichTextBox1.SelectedRtf = rtf
+        Else
+            RichTextBox1.Rtf = rtf
+        End If
+    End Sub
+
+    ''' <summary>Returns the RTF of the selection (selectionOnly) or of the whole text.</summary>
+    Public Function GetRtfText(ByVal selectionOnly As Boolean) As String
+        If selectionOnly Then Return RichTextBox1.SelectedRtf
+        Return RichTextBox1.Rtf
+    End Function
+End Class
+
+Public Class RichTextEditorForm : Inherits RichTextEditor : End Class
