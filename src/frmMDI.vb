@@ -1,5 +1,11 @@
 Public Class frmMDI
 
+    Private Sub frmMDI_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' ExecuteCommand and ExecuteReader run on the shared connection and command.
+        AppHelpers.Connection.Open()
+        AppHelpers.Command.Connection = AppHelpers.Connection
+    End Sub
+
     Private Sub frmMDI_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         ' Each child shown here gets a window button keyed by the prefix plus its caption, the key
         ' frmMain checks and removes its own button by.
