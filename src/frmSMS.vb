@@ -26,7 +26,7 @@ Public Class frmSMS
     Private Sub PopGrid()
         Dim da As OleDbDataAdapter
         Dim dtb As DataTable
-        da = New OleDbDataAdapter("select * from [message] where id = 0", AppHelpers.ConnectionString)
+        da = New OleDbDataAdapter("select * from [message] where id > 0", AppHelpers.ConnectionString)
         dtb = New DataTable
         dtb.Rows.Clear()
         da.Fill(dtb)
