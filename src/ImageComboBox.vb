@@ -122,6 +122,13 @@ Public NotInheritable Class ImageComboBox
     End Sub
 
     ''' <summary>
+    ''' Shows maxText after each item (the mode OnMeasureItem and OnDrawItem call Pfont).
+    ''' </summary>
+    Public Sub SetScrollAlwaysVisible(ByVal value As Boolean)
+        Pfont = value
+    End Sub
+
+    ''' <summary>
     ''' Widen the list to the widest measured item plus a 30-pixel margin.
     ''' </summary>
     Protected Overrides Sub OnDropDown(ByVal e As System.EventArgs)

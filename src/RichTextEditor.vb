@@ -4,12 +4,52 @@
 ''' </summary>
 Public Class RichTextEditor
 
+    ''' <summary>The editor's plain text.</summary>
+    Public Overrides Property Text As String
+        Get
+            Return RichTextBox1.Text
+        End Get
+        Set(ByVal value As String)
+            RichTextBox1.Text = value
+        End Set
+    End Property
+
     Public Sub SetEditorText(ByVal text As String)
-        RichTextBox1.Text = text
+        Me.Text = text
     End Sub
 
     Public Function GetEditorText() As String
-        Return RichTextBox1.Text
+        Return Me.Text
+    End Function
+
+    ''' <summary>The tool strip above the editor.</summary>
+    Public ReadOnly Property EditorToolbar As ToolStrip
+        Get
+            Return ToolStrip1
+        End Get
+    End Property
+
+    Public Sub SetEditorFont(ByVal font As Font)
+        RichTextBox1.Font = font
+    End Sub
+
+    Public Sub ApplyFontToSelection(ByVal font As Font)
+        RichTextBox1.SelectionFont = font
+    End Sub
+
+    Public Sub SetSelectionBold(ByVal bold As Boolean)
+        Dim font As Font = If(RichTextBox1.SelectionFont, RichTextBox1.Font)
+        RichTextBox1.SelectionFont = New Font(font, If(bold, font.Style Or FontStyle.Bold, font.Style And Not FontStyle.Bold))
+    End Sub
+
+    Public Sub SetSelectedText(ByVal text As String)
+        RichTextBox1.SelectedText = text
+    End Sub
+
+    ''' <summary>The whole text as RTF (asRtf) or as plain text.</summary>
+    Public Function GetValue(ByVal asRtf As Boolean) As String
+        If asRtf Then Return RichTextBox1.Rtf
+        Return Me.Text
     End Function
 
     ''' <summary>

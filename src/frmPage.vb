@@ -109,10 +109,10 @@ Partial Public Class frmPage
         GetTextBox7.Text = AppHelpers.ReportFields(7)
         GetTextBox10.Text = AppHelpers.ReportFields(8)
         GetTextBox9.Text = AppHelpers.ReportFields(9)
-        GetTextBox14.Text = AppHelpers.ReportFields(10)
+        SetTextBox12.Text = AppHelpers.ReportFields(10)
 
         GetTextBox11.Text = AppHelpers.ReportFields(11)
-        GetTextBox12.Text = AppHelpers.ReportFields(12)
+        SetTextBox14.Text = AppHelpers.ReportFields(12)
         GetTextBox13.Text = AppHelpers.ReportFields(13)
         WidthTextBox.Text = AppHelpers.ReportFields(14)
         HeightTextBox.Text = AppHelpers.ReportFields(15)
@@ -129,13 +129,13 @@ Partial Public Class frmPage
         GetCheckBox10.Checked = Not Val(AppHelpers.ReportFields(20)) = 0
         GetCheckBox3.Checked = Not Val(AppHelpers.ReportFields(21)) = 0
         GetCheckBox4.Checked = Not Val(AppHelpers.ReportFields(22)) = 0
-        GetCheckBox6.Checked = Not Val(AppHelpers.ReportFields(23)) = 0
+        SetCheckBox6.Checked = Not Val(AppHelpers.ReportFields(23)) = 0
         GetCheckBox5.Checked = Not Val(AppHelpers.ReportFields(24)) = 0
         GetCheckBox7.Checked = Not Val(AppHelpers.ReportFields(25)) = 0
         GetCheckBox9.Checked = Not Val(AppHelpers.ReportFields(26)) = 0
         GetCheckBox8.Checked = Not Val(AppHelpers.ReportFields(27)) = 0
-        GetCheckBox11.Checked = Not Val(AppHelpers.ReportFields(28)) = 0
-        GetCheckBox12.Checked = Not Val(AppHelpers.ReportFields(29)) = 0
+        SetCheckBox11.Checked = Not Val(AppHelpers.ReportFields(28)) = 0
+        DefaultCheckBox.Checked = Not Val(AppHelpers.ReportFields(29)) = 0
         LastCheckBox.Checked = Not Val(AppHelpers.ReportFields(30)) = 0
 
         PaperSizeList.Text = AppHelpers.ReportFields(31)

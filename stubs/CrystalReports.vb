@@ -180,3 +180,33 @@ Namespace Global.CrystalDecisions.ReportSource
         Public Shared ReadOnly DEFAULT_TIMEOUT As TimeSpan = TimeSpan.FromMinutes(10)
     End Class
 End Namespace
+
+Namespace Global.CrystalDecisions.Windows.Forms
+
+    ' A plain viewer: it lists the parameter values of the report it is given.
+    Public Class CrystalReportViewer
+        Inherits System.Windows.Forms.Control
+
+        Private _reportSource As Object
+
+        Public Property ReportSource As Object
+            Get
+                Return _reportSource
+            End Get
+            Set(ByVal value As Object)
+                _reportSource = value
+                Invalidate()
+            End Set
+        End Property
+
+        Protected Overrides Sub OnPaint(ByVal e As System.Windows.Forms.PaintEventArgs)
+            Dim report = TryCast(_reportSource, Global.CrystalDecisions.CrystalReports.Engine.ReportDocument)
+            If report Is Nothing Then Exit Sub
+            Dim top As Single = 0
+            For Each parameter In report.DataDefinition.ParameterFields
+                e.Graphics.DrawString(parameter.Name & ": " & Convert.ToString(parameter.CurrentValue), Font, System.Drawing.Brushes.Black, 0, top)
+                top += Font.Height
+            Next
+        End Sub
+    End Class
+End Namespace

@@ -1,0 +1,9 @@
+''' <summary>
+''' The print preview: the report BuildReport makes of the chosen visit.
+''' </summary>
+Public Class frmPreview
+
+    Private Sub frmPreview_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
+        ReportViewer.ReportSource = AppHelpers.BuildReport(AppHelpers.ReportSequence, AppHelpers.LastSequence, AppHelpers.TempLabel)
+    End Sub
+End Class
