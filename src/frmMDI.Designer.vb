@@ -21,6 +21,13 @@ Partial Class frmMDI
     Private Sub InitializeComponent()
         Me.mnuMain = New System.Windows.Forms.MenuStrip
         Me.mnuForms = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPage = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuDrugBask = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPtStat = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuMQAdd = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPass = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSMS = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuMailSnd = New System.Windows.Forms.ToolStripMenuItem
         Me.tool_Windows = New System.Windows.Forms.ToolStrip
         Me.mnuMain.SuspendLayout()
         Me.SuspendLayout()
@@ -35,9 +42,45 @@ Partial Class frmMDI
         '
         'mnuForms
         '
+        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd})
         Me.mnuForms.Name = "mnuForms"
         Me.mnuForms.Size = New System.Drawing.Size(60, 20)
         Me.mnuForms.Text = "&Forms"
+        '
+        'mnuPage
+        '
+        Me.mnuPage.Name = "mnuPage"
+        Me.mnuPage.Text = "Page setup"
+        '
+        'mnuDrugBask
+        '
+        Me.mnuDrugBask.Name = "mnuDrugBask"
+        Me.mnuDrugBask.Text = "Drug search"
+        '
+        'mnuPtStat
+        '
+        Me.mnuPtStat.Name = "mnuPtStat"
+        Me.mnuPtStat.Text = "Statistics"
+        '
+        'mnuMQAdd
+        '
+        Me.mnuMQAdd.Name = "mnuMQAdd"
+        Me.mnuMQAdd.Text = "Generic name coding"
+        '
+        'mnuPass
+        '
+        Me.mnuPass.Name = "mnuPass"
+        Me.mnuPass.Text = "Users and passwords"
+        '
+        'mnuSMS
+        '
+        Me.mnuSMS.Name = "mnuSMS"
+        Me.mnuSMS.Text = "SMS messages"
+        '
+        'mnuMailSnd
+        '
+        Me.mnuMailSnd.Name = "mnuMailSnd"
+        Me.mnuMailSnd.Text = "Send e-mail"
         '
         'tool_Windows
         '
@@ -68,5 +111,12 @@ Partial Class frmMDI
     End Sub
     Friend WithEvents mnuMain As System.Windows.Forms.MenuStrip
     Friend WithEvents mnuForms As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPage As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDrugBask As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPtStat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMQAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPass As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSMS As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMailSnd As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tool_Windows As System.Windows.Forms.ToolStrip
 End Class

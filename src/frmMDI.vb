@@ -6,6 +6,13 @@ Public Class frmMDI
         AppHelpers.Command.Connection = AppHelpers.Connection
     End Sub
 
+    ' Shows a form inside this window.
+    Private Sub ShowChild(ByVal child As Form)
+        child.MdiParent = Me
+        child.Show()
+        child.Activate()
+    End Sub
+
     Private Sub frmMDI_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         ' Each child shown here gets a window button keyed by the prefix plus its caption, the key
         ' frmMain checks and removes its own button by.
@@ -22,5 +29,33 @@ Public Class frmMDI
         For Each item As ToolStripItem In tool_Windows.Items
             CType(item, ToolStripButton).Checked = (item.Name = key)
         Next
+    End Sub
+
+    Private Sub mnuPage_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPage.Click
+        frmPage.ShowDialog()
+    End Sub
+
+    Private Sub mnuDrugBask_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDrugBask.Click
+        ShowChild(frmDrugBask)
+    End Sub
+
+    Private Sub mnuPtStat_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPtStat.Click
+        ShowChild(frmPtStat)
+    End Sub
+
+    Private Sub mnuMQAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMQAdd.Click
+        frmMQAdd.ShowDialog()
+    End Sub
+
+    Private Sub mnuPass_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPass.Click
+        frmPass.ShowDialog()
+    End Sub
+
+    Private Sub mnuSMS_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSMS.Click
+        frmSMS.ShowDialog()
+    End Sub
+
+    Private Sub mnuMailSnd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMailSnd.Click
+        frmMailSnd.ShowDialog()
     End Sub
 End Class
