@@ -524,7 +524,7 @@ chl:
         AppHelpers.CleanTextBoxText(CType(sender, TextBox))
     End Sub
     Private Sub cRwt(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles GenreLinkLabel.LinkClicked
-        frmQA.MdiParent = MDIMAIN
+        frmQA.MdiParent = frmMDI
         frmQA.Show()
         ' Restores the window if it was minimized, then brings it in front of the other MDI
         ' children.
@@ -532,7 +532,7 @@ chl:
         frmQA.BringToFront()
     End Sub
     Private Sub clink(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles TitleNameLinkLabel.LinkClicked
-        frmQC.MdiParent = MDIMAIN
+        frmQC.MdiParent = frmMDI
         frmQC.Show()
         frmQC.WindowState = FormWindowState.Normal
         frmQC.BringToFront()
