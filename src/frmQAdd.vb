@@ -502,19 +502,19 @@ chl:
             FormLinkLabel.Top = Field1Panel.Top + Field1Panel.Height + 3
             counter = 0
         End If
-        If Field2Panel.Visible = False Then
-            counter = 0
-        End If
-
-        If Field3Panel.Visible = False Then
-            counter = 1
+        If Field5Panel.Visible = False Then
+            counter = 3
         End If
 
         If Field4Panel.Visible = False Then
             counter = 2
         End If
-        If Field5Panel.Visible = False Then
-            counter = 3
+
+        If Field3Panel.Visible = False Then
+            counter = 1
+        End If
+        If Field2Panel.Visible = False Then
+            counter = 0
         End If
     End Sub
 
