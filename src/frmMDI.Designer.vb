@@ -28,6 +28,9 @@ Partial Class frmMDI
         Me.mnuPass = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSMS = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMailSnd = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuQAdd = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuQA = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuQC = New System.Windows.Forms.ToolStripMenuItem
         Me.tool_Windows = New System.Windows.Forms.ToolStrip
         Me.mnuMain.SuspendLayout()
         Me.SuspendLayout()
@@ -42,7 +45,7 @@ Partial Class frmMDI
         '
         'mnuForms
         '
-        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd})
+        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd, Me.mnuQAdd, Me.mnuQA, Me.mnuQC})
         Me.mnuForms.Name = "mnuForms"
         Me.mnuForms.Size = New System.Drawing.Size(60, 20)
         Me.mnuForms.Text = "&Forms"
@@ -82,6 +85,21 @@ Partial Class frmMDI
         Me.mnuMailSnd.Name = "mnuMailSnd"
         Me.mnuMailSnd.Text = "Send e-mail"
         '
+        'mnuQAdd
+        '
+        Me.mnuQAdd.Name = "mnuQAdd"
+        Me.mnuQAdd.Text = "New question"
+        '
+        'mnuQA
+        '
+        Me.mnuQA.Name = "mnuQA"
+        Me.mnuQA.Text = "Question search"
+        '
+        'mnuQC
+        '
+        Me.mnuQC.Name = "mnuQC"
+        Me.mnuQC.Text = "Question categories"
+        '
         'tool_Windows
         '
         Me.tool_Windows.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -118,5 +136,8 @@ Partial Class frmMDI
     Friend WithEvents mnuPass As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSMS As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMailSnd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuQAdd As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuQA As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuQC As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tool_Windows As System.Windows.Forms.ToolStrip
 End Class

@@ -58,4 +58,16 @@ Public Class frmMDI
     Private Sub mnuMailSnd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMailSnd.Click
         frmMailSnd.ShowDialog()
     End Sub
+
+    Private Sub mnuQAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuQAdd.Click
+        ShowChild(frmQAdd)
+    End Sub
+
+    Private Sub mnuQA_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuQA.Click
+        ShowChild(frmQA)
+    End Sub
+
+    Private Sub mnuQC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuQC.Click
+        ShowChild(frmQC)
+    End Sub
 End Class

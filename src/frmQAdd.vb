@@ -502,19 +502,19 @@ chl:
             FormLinkLabel.Top = Field1Panel.Top + Field1Panel.Height + 3
             counter = 0
         End If
-        If Field2Panel.Visible = False Then
-            counter = 0
-        End If
-
-        If Field3Panel.Visible = False Then
-            counter = 1
+        If Field5Panel.Visible = False Then
+            counter = 3
         End If
 
         If Field4Panel.Visible = False Then
             counter = 2
         End If
-        If Field5Panel.Visible = False Then
-            counter = 3
+
+        If Field3Panel.Visible = False Then
+            counter = 1
+        End If
+        If Field2Panel.Visible = False Then
+            counter = 0
         End If
     End Sub
 
@@ -524,7 +524,7 @@ chl:
         AppHelpers.CleanTextBoxText(CType(sender, TextBox))
     End Sub
     Private Sub cRwt(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles GenreLinkLabel.LinkClicked
-        frmQA.MdiParent = MDIMAIN
+        frmQA.MdiParent = frmMDI
         frmQA.Show()
         ' Restores the window if it was minimized, then brings it in front of the other MDI
         ' children.
@@ -532,7 +532,7 @@ chl:
         frmQA.BringToFront()
     End Sub
     Private Sub clink(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles TitleNameLinkLabel.LinkClicked
-        frmQC.MdiParent = MDIMAIN
+        frmQC.MdiParent = frmMDI
         frmQC.Show()
         frmQC.WindowState = FormWindowState.Normal
         frmQC.BringToFront()
