@@ -1,5 +1,8 @@
 Public Class frmAbout
 
+    ' The format of the last login date kept in the config entry "LAST", which CDate reads back.
+    Const FORMAT_DATE As String = "yyyy-MM-dd"
+
     Private Sub frmAbout_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         If PendingText = "TAMU" Then Exit Sub
