@@ -41,7 +41,7 @@ Public Class frmUpdate
             Dim data As String = DownloadPageToText(GTable, String.Empty, True, String.Empty, True, True)
             If data.IndexOf("133008180392") <> -1 Then Throw New Exception("ONLINE SERVER IS BUSY" & LineBreak & "PLEASE CHECK AGAIN LATER")
 
-            If data.IndexOf(PrgKey) = -1 Then Throw New Exception("FILE ERROR" & LineBreak & "Try again later")
+            If data.IndexOf(ClientKey) = -1 Then Throw New Exception("FILE ERROR" & LineBreak & "Try again later")
 
             Dim DrugV As String = ExtractBetween(data, 0, _
             "Success|S|0", "Finished|F|True", String.Empty, False, False, False)
