@@ -31,6 +31,8 @@ Partial Class frmMDI
         Me.mnuQAdd = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuQA = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuQC = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuMaintain = New System.Windows.Forms.ToolStripMenuItem
         Me.tool_Windows = New System.Windows.Forms.ToolStrip
         Me.mnuMain.SuspendLayout()
         Me.SuspendLayout()
@@ -45,7 +47,7 @@ Partial Class frmMDI
         '
         'mnuForms
         '
-        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd, Me.mnuQAdd, Me.mnuQA, Me.mnuQC})
+        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd, Me.mnuQAdd, Me.mnuQA, Me.mnuQC, Me.mnuUpdate, Me.mnuMaintain})
         Me.mnuForms.Name = "mnuForms"
         Me.mnuForms.Size = New System.Drawing.Size(60, 20)
         Me.mnuForms.Text = "&Forms"
@@ -100,6 +102,16 @@ Partial Class frmMDI
         Me.mnuQC.Name = "mnuQC"
         Me.mnuQC.Text = "Question categories"
         '
+        'mnuUpdate
+        '
+        Me.mnuUpdate.Name = "mnuUpdate"
+        Me.mnuUpdate.Text = "Update"
+        '
+        'mnuMaintain
+        '
+        Me.mnuMaintain.Name = "mnuMaintain"
+        Me.mnuMaintain.Text = "File maintenance"
+        '
         'tool_Windows
         '
         Me.tool_Windows.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -139,5 +151,7 @@ Partial Class frmMDI
     Friend WithEvents mnuQAdd As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuQA As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuQC As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMaintain As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tool_Windows As System.Windows.Forms.ToolStrip
 End Class

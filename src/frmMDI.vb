@@ -70,4 +70,12 @@ Public Class frmMDI
     Private Sub mnuQC_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuQC.Click
         ShowChild(frmQC)
     End Sub
+
+    Private Sub mnuUpdate_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuUpdate.Click
+        frmUpdate.ShowDialog()
+    End Sub
+
+    Private Sub mnuMaintain_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMaintain.Click
+        frmMaintain.ShowDialog()
+    End Sub
 End Class
