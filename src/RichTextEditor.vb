@@ -46,6 +46,18 @@ Public Class RichTextEditor
         If selectionOnly Then Return RichTextBox1.SelectedRtf
         Return RichTextBox1.Rtf
     End Function
+
+    Public Function GetMainToolStrip() As ToolStrip
+        Return ToolStrip1
+    End Function
+
+    Public Function GetFormatBar() As ToolStrip
+        Return ToolStrip2
+    End Function
+
+    Public Function GetEditor() As RichTextBox
+        Return RichTextBox1
+    End Function
 End Class
 
 Public Class RichTextEditorForm : Inherits RichTextEditor : End Class
