@@ -80,7 +80,7 @@ Partial Public Class frmMain
             ' Offers to save the open record before the dialog can replace it.
             ConfirmSaveChanges()
 
-            frmShellA.ShowDialog()
+            frmNew.ShowDialog()
 
             ' A ReportSequence of 0 means nothing was chosen, so the current record stays loaded.
             If ReportSequence <> 0 Then

@@ -1,27 +1,21 @@
 Partial Public Class frmNew
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents ColumnFour As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents AgeGroupColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents AgeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents AgeUnitColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents HintTooltip As System.Windows.Forms.ToolTip
     Friend WithEvents FilterTextBox As System.Windows.Forms.TextBox
     Friend WithEvents RightPanInput As RichTextEditorForm
     Friend WithEvents LeftPanInput As RichTextEditorForm
-    Friend WithEvents Age1Column As System.Windows.Forms.DataGridViewTextBoxColumn
 
-    Dim r1 As AutoCompleteStringCollection
+    Dim r1 As New AutoCompleteStringCollection
 
     Private Sub ResetForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         TextBox5.Text = String.Empty
         ComboBox1.SelectedIndex = 0
         cmbComp.SelectedIndex = 0
-        dtpDOB.Value = Today.AddDays(-365)
-        DateTimePicker1.Value = Today
-        DateTimePicker2.Value = Today
-        DateTimePicker3.Value = Today
+        dtp1.Value = Today.AddDays(-365)
+        dtp2.Value = Today
+        dtpVisit.Value = Today
+        dtpVDt.Value = Today
         cmbPresPoint.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
         FilterTextBox.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
         _isInitialized = False

@@ -33,11 +33,8 @@ Partial Public Class frmNew
     Friend WithEvents clmnOccu As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
     Friend WithEvents cmbPresPoint As System.Windows.Forms.ComboBox
-    Friend WithEvents txtFilter As System.Windows.Forms.TextBox
     Friend WithEvents Label4 As System.Windows.Forms.Label
     Friend WithEvents btnFilter As System.Windows.Forms.Button
-    Friend WithEvents txtRPan As RichTextEditor
-    Friend WithEvents txtLPan As RichTextEditor
     Friend WithEvents btnShowAll As System.Windows.Forms.Button
     Friend WithEvents clpID As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents clmnNam As System.Windows.Forms.DataGridViewTextBoxColumn
