@@ -88,7 +88,7 @@ Public Class RichTextEditor
     End Function
 
     Public Function GetMainToolStrip() As ToolStrip
-        Return ToolStrip1
+        Return EditorToolbar
     End Function
 
     Public Function GetFormatBar() As ToolStrip
