@@ -20,7 +20,7 @@ Public Class frmAppn
         Close()
     End Sub
     Private Sub FindButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindButton.Click
-        frmcam.ShowDialog() : newrec = True
+        frmPtFind.ShowDialog() : newrec = True
         If AppHelpers.ReportSequence = 0 Then Exit Sub
         PidCombo.Text = AppHelpers.ReportSequence : newrec = False : fall(PidCombo.Text)
     End Sub

@@ -291,14 +291,14 @@ Public Class frmDrug2
   Private Sub CompanyBrowseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyBrowseButton.Click
     AppHelpers.Retries = 4
     Dim frm As New frmSingle
-    frm.MdiParent = Form1
+    frm.MdiParent = frmMDI
     frm.Show()
-    ' This form closes once the other form has been opened under Form1.
+    ' This form closes once the other form has been opened under frmMDI.
     Me.Close()
   End Sub
 
   Private Sub GenericBrowseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenericBrowseButton.Click
-    frmGenericConnect.MdiParent = Form1
+    frmGenericConnect.MdiParent = frmMDI
     frmGenericConnect.Show()
     Me.Close()
 
