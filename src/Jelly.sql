@@ -2,7 +2,8 @@
 -- It holds the tables and views that the program's own literal SQL and column names use.
 -- Tables named only in hidden strings (StringTable.GetString) are not known and are left out.
 
--- frmAppn.vb (patient and camp register; grid columns of frmAppn.Designer.vb)
+-- frmAppn.vb (patient and camp register; grid columns of frmAppn.Designer.vb; its list adds a
+-- column computed from Rowindex)
 CREATE TABLE Patient (
     ID INTEGER PRIMARY KEY AUTOINCREMENT,
     DateLog DATETIME,
@@ -17,7 +18,8 @@ CREATE TABLE Patient (
     Occupation TEXT,
     EntryType TEXT,
     PatientID INT,
-    CampOffice TEXT
+    CampOffice TEXT,
+    Rowindex INT
 );
 
 -- frmDrug2.vb (drug list; drug_name must be unique, the form reads "duplicate value").

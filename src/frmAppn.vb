@@ -6,15 +6,15 @@ Public Class frmAppn
         AgeCombo.SelectedIndex = 0 : SexCombo.SelectedIndex = 0 : OccupationCombo.SelectedIndex = 0 : VisitTypeCombo.SelectedIndex = 0
         newrec = True
         EntryDatePicker.Value = Today : VisitDatePicker.Value = Today
-        AppHelpers.PopulateListItems(PidCombo, "PatientID from Patient order by ID Desc limit 1", String.Empty, False, False, Nothing)
+        AppHelpers.PopulateListItems(PidCombo, "SELECT PatientID from Patient order by ID Desc limit 1", String.Empty, False, False, Nothing)
         newrec = False
         AppHelpers.CreateBorderedPictureBox(Me, VisitTypeCombo, 3) : AppHelpers.CreateBorderedPictureBox(Me, SexCombo, 3)
         AppHelpers.CreateBorderedPictureBox(Me, AgeCombo, 3) : AppHelpers.CreateBorderedPictureBox(Me, OccupationCombo, 3)
         AppHelpers.CreateBorderedPictureBox(Me, VisitDatePicker, 3) : AppHelpers.CreateBorderedPictureBox(Me, PidCombo, 3)
         opg()
-        AppHelpers.SetupAutoComplete(AddressTextBox, "Address from Patient order by Address", "Address", pnam)
-        AppHelpers.SetupAutoComplete(NameTextBox, "Name from Patient order by Name", "Name", padd)
-        AppHelpers.SetupAutoComplete(CoTextBox, "CampOffice from Patient order by CampOffice", "CampOffice", padd)
+        AppHelpers.SetupAutoComplete(AddressTextBox, "SELECT Address from Patient order by Address", "Address", pnam)
+        AppHelpers.SetupAutoComplete(NameTextBox, "SELECT Name from Patient order by Name", "Name", padd)
+        AppHelpers.SetupAutoComplete(CoTextBox, "SELECT CampOffice from Patient order by CampOffice", "CampOffice", padd)
     End Sub
     Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         Close()
@@ -150,7 +150,7 @@ Public Class frmAppn
         fall(PidCombo.Text)
     End Sub
     Private Sub fall(ByVal id As String)
-        AppHelpers.Reader = AppHelpers.ExecuteReader("Name, CampOffice, Mobile, Email, Sex, Occupation, Address, Age, AgeUnit, EntryType from Patient where PatientID = " & id)
+        AppHelpers.Reader = AppHelpers.ExecuteReader("SELECT Name, CampOffice, Mobile, Email, Sex, Occupation, Address, Age, AgeUnit, EntryType from Patient where PatientID = " & id)
         If AppHelpers.Reader.HasRows Then
             AppHelpers.Reader.Read() : NameTextBox.Text = AppHelpers.Reader.Item("Name") : CoTextBox.Text = String.Empty & AppHelpers.Reader.Item("CampOffice") : AddressTextBox.Text = String.Empty & AppHelpers.Reader.Item("Address") : MobileTextBox.Text = String.Empty & AppHelpers.Reader.Item("Mobile") : MailTextBox.Text = String.Empty & AppHelpers.Reader.Item("Email") : SexCombo.Text = String.Empty & AppHelpers.Reader.Item("Sex") : AgeTextBox.Text = String.Empty & AppHelpers.Reader.Item("Age") : AgeCombo.Text = String.Empty & AppHelpers.Reader.Item("AgeUnit") : OccupationCombo.Text = String.Empty & AppHelpers.Reader.Item("Occupation")
         End If
