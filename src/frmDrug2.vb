@@ -115,7 +115,7 @@ Public Class frmDrug2
       Exit Sub
     End If
     Try
-      AppHelpers.PassIndex = CInt(AppHelpers.ExecuteInsertAndGetId("INSERT INTO drug_name (drug_name, drug_name_ar, drug_company_name_ar, drug_generic_name_ar) VALUES ('" & TradeNameTextBox.Text.Replace("'", "''") & "', '" & CType(GenericNameCombo.SelectedItem, ComboItem).Id & "', '" & CType(CompanyCombo.SelectedItem, ComboItem).Id & "')"))
+      AppHelpers.PassIndex = CInt(AppHelpers.ExecuteInsertAndGetId("INSERT INTO drug_name (drug_name, drug_generic_name_ar, drug_company_name_ar) VALUES ('" & TradeNameTextBox.Text.Replace("'", "''") & "', '" & CType(GenericNameCombo.SelectedItem, ComboItem).Id & "', '" & CType(CompanyCombo.SelectedItem, ComboItem).Id & "')"))
       ' A PassIndex of -1 means no row was inserted, so it is handled as an error.
       If AppHelpers.PassIndex = -1 Then Throw New Exception("لم يتم إدخال الدواء لقاعدة البيانات")
       ' The new row is added only to the local table without reloading. It lands after the query's
