@@ -115,7 +115,7 @@ Public Class frmDrug2
       Exit Sub
     End If
     Try
-      AppHelpers.PassIndex = CInt(AppHelpers.ExecuteInsertAndGetId("INSERT INTO drug_name (drug_name, drug_name_ar, drug_company_name_ar, drug_generic_name_ar) VALUES ('" & TradeNameTextBox.Text.Replace("'", "''") & "', '" & CType(GenericNameCombo.SelectedItem, ComboItem).Id & "', '" & CType(CompanyCombo.SelectedItem, ComboItem).Id & "')"))
+      AppHelpers.PassIndex = CInt(AppHelpers.ExecuteInsertAndGetId("INSERT INTO drug_name (drug_name, drug_generic_name_ar, drug_company_name_ar) VALUES ('" & TradeNameTextBox.Text.Replace("'", "''") & "', '" & CType(GenericNameCombo.SelectedItem, ComboItem).Id & "', '" & CType(CompanyCombo.SelectedItem, ComboItem).Id & "')"))
       ' A PassIndex of -1 means no row was inserted, so it is handled as an error.
       If AppHelpers.PassIndex = -1 Then Throw New Exception("لم يتم إدخال الدواء لقاعدة البيانات")
       ' The new row is added only to the local table without reloading. It lands after the query's
@@ -291,14 +291,14 @@ Public Class frmDrug2
   Private Sub CompanyBrowseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyBrowseButton.Click
     AppHelpers.Retries = 4
     Dim frm As New frmSingle
-    frm.MdiParent = Form1
+    frm.MdiParent = frmMDI
     frm.Show()
-    ' This form closes once the other form has been opened under Form1.
+    ' This form closes once the other form has been opened under frmMDI.
     Me.Close()
   End Sub
 
   Private Sub GenericBrowseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenericBrowseButton.Click
-    frmGenericConnect.MdiParent = Form1
+    frmGenericConnect.MdiParent = frmMDI
     frmGenericConnect.Show()
     Me.Close()
 

@@ -33,6 +33,14 @@ Partial Class frmMDI
         Me.mnuQC = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuUpdate = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuMaintain = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuAppn = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPtFind = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuDrug2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuGenericConnect = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSingle2 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSingle3 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSingle4 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSingle5 = New System.Windows.Forms.ToolStripMenuItem
         Me.tool_Windows = New System.Windows.Forms.ToolStrip
         Me.mnuMain.SuspendLayout()
         Me.SuspendLayout()
@@ -47,7 +55,7 @@ Partial Class frmMDI
         '
         'mnuForms
         '
-        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd, Me.mnuQAdd, Me.mnuQA, Me.mnuQC, Me.mnuUpdate, Me.mnuMaintain})
+        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd, Me.mnuQAdd, Me.mnuQA, Me.mnuQC, Me.mnuUpdate, Me.mnuMaintain, Me.mnuAppn, Me.mnuPtFind, Me.mnuDrug2, Me.mnuGenericConnect, Me.mnuSingle2, Me.mnuSingle3, Me.mnuSingle4, Me.mnuSingle5})
         Me.mnuForms.Name = "mnuForms"
         Me.mnuForms.Size = New System.Drawing.Size(60, 20)
         Me.mnuForms.Text = "&Forms"
@@ -112,6 +120,46 @@ Partial Class frmMDI
         Me.mnuMaintain.Name = "mnuMaintain"
         Me.mnuMaintain.Text = "File maintenance"
         '
+        'mnuAppn
+        '
+        Me.mnuAppn.Name = "mnuAppn"
+        Me.mnuAppn.Text = "Camp register"
+        '
+        'mnuPtFind
+        '
+        Me.mnuPtFind.Name = "mnuPtFind"
+        Me.mnuPtFind.Text = "Patient search"
+        '
+        'mnuDrug2
+        '
+        Me.mnuDrug2.Name = "mnuDrug2"
+        Me.mnuDrug2.Text = "Trade names"
+        '
+        'mnuGenericConnect
+        '
+        Me.mnuGenericConnect.Name = "mnuGenericConnect"
+        Me.mnuGenericConnect.Text = "Generic names"
+        '
+        'mnuSingle2
+        '
+        Me.mnuSingle2.Name = "mnuSingle2"
+        Me.mnuSingle2.Text = "Lookup list: soaps"
+        '
+        'mnuSingle3
+        '
+        Me.mnuSingle3.Name = "mnuSingle3"
+        Me.mnuSingle3.Text = "Lookup list: brand categories"
+        '
+        'mnuSingle4
+        '
+        Me.mnuSingle4.Name = "mnuSingle4"
+        Me.mnuSingle4.Text = "Lookup list: item groups"
+        '
+        'mnuSingle5
+        '
+        Me.mnuSingle5.Name = "mnuSingle5"
+        Me.mnuSingle5.Text = "Lookup list: offers"
+        '
         'tool_Windows
         '
         Me.tool_Windows.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -153,5 +201,13 @@ Partial Class frmMDI
     Friend WithEvents mnuQC As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuUpdate As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuMaintain As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAppn As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPtFind As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDrug2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuGenericConnect As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSingle2 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSingle3 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSingle4 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSingle5 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tool_Windows As System.Windows.Forms.ToolStrip
 End Class

@@ -13,6 +13,12 @@ Public Class frmMDI
         child.Activate()
     End Sub
 
+    ' frmSingle shows the lookup table that AppHelpers.Retries names, as frmDrug2 opens it.
+    Private Sub OpenLookupList(ByVal table As Integer)
+        AppHelpers.Retries = table
+        ShowChild(New frmSingle)
+    End Sub
+
     Private Sub frmMDI_MdiChildActivate(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.MdiChildActivate
         ' Each child shown here gets a window button keyed by the prefix plus its caption, the key
         ' frmMain checks and removes its own button by.
@@ -77,5 +83,37 @@ Public Class frmMDI
 
     Private Sub mnuMaintain_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuMaintain.Click
         frmMaintain.ShowDialog()
+    End Sub
+
+    Private Sub mnuAppn_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAppn.Click
+        ShowChild(frmAppn)
+    End Sub
+
+    Private Sub mnuPtFind_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPtFind.Click
+        frmPtFind.ShowDialog()
+    End Sub
+
+    Private Sub mnuDrug2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuDrug2.Click
+        ShowChild(frmDrug2)
+    End Sub
+
+    Private Sub mnuGenericConnect_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuGenericConnect.Click
+        ShowChild(frmGenericConnect)
+    End Sub
+
+    Private Sub mnuSingle2_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSingle2.Click
+        OpenLookupList(2)
+    End Sub
+
+    Private Sub mnuSingle3_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSingle3.Click
+        OpenLookupList(3)
+    End Sub
+
+    Private Sub mnuSingle4_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSingle4.Click
+        OpenLookupList(4)
+    End Sub
+
+    Private Sub mnuSingle5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSingle5.Click
+        OpenLookupList(5)
     End Sub
 End Class
