@@ -63,7 +63,7 @@ Public Class frmNickDList
         If AppHelpers.RecordExists("SELECT * FROM [" + AppHelpers.PendingText + "];") Then
             MsgBox("Esiste già un nickname con questo nome.", MsgBoxStyle.Information) : Exit Sub
         Else
-            AppHelpers.ExecuteCommand("ALTER TABLE [" + AppHelpers.PendingText + "]/ RENAME TO " + NickList.Text + ";")
+            AppHelpers.ExecuteCommand("ALTER TABLE [" + NickList.Text + "] RENAME TO " + AppHelpers.PendingText + ";")
             MsgBox("Il Nickname è stato rinominato con successo.", MsgBoxStyle.Information)
             AppHelpers.PauseMilliseconds(1000)
             AppHelpers.PopulateListItems(NickList, StringTable.GetString(609282883), String.Empty, False, False, Nothing)
@@ -80,7 +80,7 @@ Public Class frmNickDList
             adenik.Fill(dtbnik)
             If dtbnik.Rows.Count = 0 Then Throw New Exception("Nessun Nicknama da esportare.")
             For Each drw As DataRow In dtbnik.Rows
-                For i = 1 To 4
+                For i = 0 To 3
                     dNik = dNik & drw.Item(i) & "|"
                 Next
             Next : dNik = Mid(dNik, 1, dNik.Length - 1)
@@ -89,7 +89,7 @@ Public Class frmNickDList
             Dim dtbfrm As New DataTable : Dim dFrm As String = String.Empty
             adfrm.Fill(dtbfrm)
             For Each drw As DataRow In dtbfrm.Rows
-                For i = 1 To 7
+                For i = 0 To 6
                     dFrm = dFrm & drw.Item(i) & "|"
                 Next
             Next : dFrm = Mid(dFrm, 1, dFrm.Length - 1)
@@ -98,7 +98,7 @@ Public Class frmNickDList
             Dim dtbri As New DataTable : Dim dri As String = String.Empty
             adpRi.Fill(dtbri)
             For Each drw As DataRow In dtbri.Rows
-                For i = 1 To 3
+                For i = 0 To 2
                     dri = dri & drw.Item(i) & "|"
                 Next
             Next : dri = Mid(dri, 1, dri.Length - 1)
@@ -107,12 +107,12 @@ Public Class frmNickDList
             Dim dtbpp As New DataTable : Dim dpp As String = String.Empty
             adPp.Fill(dtbpp)
             For Each drw As DataRow In dtbpp.Rows
-                For i = 1 To 3
+                For i = 0 To 2
                     dpp = dpp & drw.Item(i) & "|"
                 Next
             Next : dpp = Mid(dpp, 1, dpp.Length - 1)
 
-            File.WriteAllText(dp + "JELLY.DAT", "JELLY.DAT|" + CStr(AppHelpers.ClientVersion) + "|" + dNik + "|" + dFrm + "|" + dri + "|" + dpp + "|#")
+            File.WriteAllText(dp + "JELLY.DAT", "JELLY.DAT|" + CStr(AppHelpers.ClientVersion) + "|[001]|" + dNik + "|[002]|" + dFrm + "|[005]|" + dri + "|[006]|" + dpp + "|#")
             MsgBox(vbNewLine + "  Nickname Esportati in " + dp + "jelly.dat   " + vbNewLine, MsgBoxStyle.OkOnly)
             adenik.Dispose() : adpRi.Dispose() : adfrm.Dispose() : adPp.Dispose()
             dtbnik.Dispose() : dtbri.Dispose() : dtbfrm.Dispose() : dtbpp.Dispose()
