@@ -27,7 +27,7 @@ Public Class frmNickEdit
         cmbPoint.Items.Insert(0, New ComboItem(0, "Ստանդարտ մենյու"))
 
         ' Inner joins mean an entry is listed only if its file row and its part row both exist.
-        dads = New OleDbDataAdapter("Select nn.[ID], nn.[Թարգմանություն], nn.[Թարգմանչող],fl.[Թարգմանություն] as [Թարգմ․], nn.[ֆ․ID] as [Ֆայլային ID] FROM (([ԲԱՌԱՐԱՆ ԳԸՆԴ Տեքստ] AS nn INNER JOIN [ԲԱՌԱՐԱՆ ԳԸՆԴ Ֆայլեր] AS f ON nn.[ֆ․ID] = f.ID) INNER JOIN [ԽՄԲ Ծրագրի բաղադրիչներ] AS pk ON nn.Թարգմանչող = pk.ID) LEFT JOIN [ԲԱՌԱՐԱՆ ԳԸՆԴ Ֆայլեր] AS fl ON pk.Ֆայլ = fl.ID Order By nn.[կարգ], nn.[Տեքստ]", AppHelpers.ConnectionString)
+        dads = New OleDbDataAdapter("Select nn.[ID], nn.[Տեքստ], nn.[Թարգմանություն], nn.[Թարգմանչող],fl.[Թարգմանություն] as [Թարգմ․], nn.[ֆ․ID] as [Ֆայլային ID] FROM (([ԲԱՌԱՐԱՆ ԳԸՆԴ Տեքստ] AS nn INNER JOIN [ԲԱՌԱՐԱՆ ԳԸՆԴ Ֆայլեր] AS f ON nn.[ֆ․ID] = f.ID) INNER JOIN [ԽՄԲ Ծրագրի բաղադրիչներ] AS pk ON nn.Թարգմանչող = pk.ID) LEFT JOIN [ԲԱՌԱՐԱՆ ԳԸՆԴ Ֆայլեր] AS fl ON pk.Ֆայլ = fl.ID Order By nn.[կարգ], nn.[Տեքստ]", AppHelpers.ConnectionString)
         dta = New DataTable
         dads.Fill(dta)
         ' Rows in the two built-in categories get the same labels as the combo items, so
@@ -351,8 +351,8 @@ Public Class frmNickEdit
             Dim Turcpts As New Dictionary(Of String, String)
             Dim Tpts As New Dictionary(Of String, String)
 
-            AppHelpers.LoadDictionaryPairs(Turcpts, "Ֆայլային ID")
-            AppHelpers.LoadKeyedDictionary(Tpts, "Տեքստ")
+            AppHelpers.LoadDictionaryPairs(Turcpts, "Select ID, [Թարգմանություն] From [ԲԱՌԱՐԱՆ ԳԸՆԴ Ֆայլեր]")
+            AppHelpers.LoadKeyedDictionary(Tpts, "Select [Տեքստ] From [ԲԱՌԱՐԱՆ ԳԸՆԴ Տեքստ]")
 
             Dim tmp As String = IO.File.ReadAllText(f)
             ' The markers must match the ones written by btnExport.
@@ -411,7 +411,7 @@ Public Class frmNickEdit
             Turcpts.Clear()
             ' Tpts is reloaded keyed on ID. File rows below are inserted only when their first
             ' field is not already a key, and rows already present are left as they are.
-            AppHelpers.LoadKeyedDictionary(Tpts, "ID")
+            AppHelpers.LoadKeyedDictionary(Tpts, "Select ID From [ԲԱՌԱՐԱՆ ԳԸՆԴ Ֆայլեր]")
 
             lastIndex = fTarg.Length - 1
             ' Six fields per file row, matching the six columns the export writes for each file
@@ -426,7 +426,7 @@ Public Class frmNickEdit
             Next
 
 
-            AppHelpers.LoadKeyedDictionary(Tpts, "Տեքստ")
+            AppHelpers.LoadKeyedDictionary(Tpts, "Select ID From [ԲԱՌԱՐԱՆ ԳԸՆԴ Մաս․]")
 
             lastIndex = fParts.Length - 1
             ' Twenty-three fields per part row, matching columns 1 to 23 written by the export.
