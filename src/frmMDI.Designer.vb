@@ -41,6 +41,10 @@ Partial Class frmMDI
         Me.mnuSingle3 = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSingle4 = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSingle5 = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuNickDList = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuNickEdit = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuSOpt = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuNew = New System.Windows.Forms.ToolStripMenuItem
         Me.tool_Windows = New System.Windows.Forms.ToolStrip
         Me.mnuMain.SuspendLayout()
         Me.SuspendLayout()
@@ -55,7 +59,7 @@ Partial Class frmMDI
         '
         'mnuForms
         '
-        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd, Me.mnuQAdd, Me.mnuQA, Me.mnuQC, Me.mnuUpdate, Me.mnuMaintain, Me.mnuAppn, Me.mnuPtFind, Me.mnuDrug2, Me.mnuGenericConnect, Me.mnuSingle2, Me.mnuSingle3, Me.mnuSingle4, Me.mnuSingle5})
+        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd, Me.mnuQAdd, Me.mnuQA, Me.mnuQC, Me.mnuUpdate, Me.mnuMaintain, Me.mnuAppn, Me.mnuPtFind, Me.mnuDrug2, Me.mnuGenericConnect, Me.mnuSingle2, Me.mnuSingle3, Me.mnuSingle4, Me.mnuSingle5, Me.mnuNickDList, Me.mnuNickEdit, Me.mnuSOpt, Me.mnuNew})
         Me.mnuForms.Name = "mnuForms"
         Me.mnuForms.Size = New System.Drawing.Size(60, 20)
         Me.mnuForms.Text = "&Forms"
@@ -160,6 +164,26 @@ Partial Class frmMDI
         Me.mnuSingle5.Name = "mnuSingle5"
         Me.mnuSingle5.Text = "Lookup list: offers"
         '
+        'mnuNickDList
+        '
+        Me.mnuNickDList.Name = "mnuNickDList"
+        Me.mnuNickDList.Text = "Nickname lists"
+        '
+        'mnuNickEdit
+        '
+        Me.mnuNickEdit.Name = "mnuNickEdit"
+        Me.mnuNickEdit.Text = "Text entries"
+        '
+        'mnuSOpt
+        '
+        Me.mnuSOpt.Name = "mnuSOpt"
+        Me.mnuSOpt.Text = "Saved queries"
+        '
+        'mnuNew
+        '
+        Me.mnuNew.Name = "mnuNew"
+        Me.mnuNew.Text = "Visits and appointments"
+        '
         'tool_Windows
         '
         Me.tool_Windows.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -209,5 +233,9 @@ Partial Class frmMDI
     Friend WithEvents mnuSingle3 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSingle4 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSingle5 As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNickDList As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNickEdit As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSOpt As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuNew As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tool_Windows As System.Windows.Forms.ToolStrip
 End Class

@@ -116,4 +116,20 @@ Public Class frmMDI
     Private Sub mnuSingle5_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSingle5.Click
         OpenLookupList(5)
     End Sub
+
+    Private Sub mnuNickDList_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNickDList.Click
+        frmNickDList.ShowDialog()
+    End Sub
+
+    Private Sub mnuNickEdit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNickEdit.Click
+        frmNickEdit.ShowDialog()
+    End Sub
+
+    Private Sub mnuSOpt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuSOpt.Click
+        frmSOpt.ShowDialog()
+    End Sub
+
+    Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNew.Click
+        frmNew.ShowDialog()
+    End Sub
 End Class
