@@ -4,50 +4,19 @@ Partial Public Class frmMain
     Friend WithEvents Label22 As System.Windows.Forms.Label
     Friend WithEvents DGVForm As System.Windows.Forms.DataGridView
     Friend WithEvents DGVNick2 As System.Windows.Forms.DataGridView
-    Friend WithEvents _tabHist As System.Windows.Forms.TabPage
-    Friend WithEvents _txtFSet As System.Windows.Forms.TextBox
-    Friend WithEvents _txtPnt5 As System.Windows.Forms.TextBox
-    Friend WithEvents _txtPnt3 As System.Windows.Forms.TextBox
-    Friend WithEvents _txtPnt1 As System.Windows.Forms.TextBox
-    Friend WithEvents _txtPnt4 As System.Windows.Forms.TextBox
-    Friend WithEvents _txtTemp As System.Windows.Forms.TextBox
-    Friend WithEvents _txtBP As System.Windows.Forms.TextBox
-    Friend WithEvents _txtWt As System.Windows.Forms.TextBox
     Friend WithEvents Label17 As System.Windows.Forms.Label
     Friend WithEvents Label16 As System.Windows.Forms.Label
     Friend WithEvents Label8 As System.Windows.Forms.Label
     Friend WithEvents Label9 As System.Windows.Forms.Label
     Friend WithEvents Label7 As System.Windows.Forms.Label
-    Friend WithEvents _dgvNick As System.Windows.Forms.DataGridView
     Friend WithEvents TabControl12 As System.Windows.Forms.TabControl
     Friend WithEvents TabPage6 As System.Windows.Forms.TabPage
-    Friend WithEvents _txtNam As System.Windows.Forms.TextBox
     Friend WithEvents Label33 As System.Windows.Forms.Label
-    Friend WithEvents _lblID As System.Windows.Forms.Label
-    Friend WithEvents _txtTk As System.Windows.Forms.TextBox
     Friend WithEvents Label13 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents _cmbAge As System.Windows.Forms.ComboBox
-    Friend WithEvents _txtMob As System.Windows.Forms.TextBox
-    Friend WithEvents _txtAge As System.Windows.Forms.TextBox
-    Friend WithEvents _txtAddress As System.Windows.Forms.TextBox
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents Label21 As System.Windows.Forms.Label
-    Friend WithEvents _txtMail As System.Windows.Forms.TextBox
     Friend WithEvents Label12 As System.Windows.Forms.Label
-    Friend WithEvents _cmbOccu As System.Windows.Forms.ComboBox
-    Friend WithEvents _lblSex As System.Windows.Forms.Label
     Friend WithEvents Label122 As System.Windows.Forms.Label
-    Friend WithEvents _lblVTyp As System.Windows.Forms.Label
     Friend WithEvents Label27 As System.Windows.Forms.Label
-    Friend WithEvents _btnDocRem As System.Windows.Forms.Button
-    Friend WithEvents _btnDocAdd As System.Windows.Forms.Button
-    Friend WithEvents _lstDocs As System.Windows.Forms.ListBox
-    Friend WithEvents _lblTst As System.Windows.Forms.Label
-    Friend WithEvents _dlgOpen As System.Windows.Forms.OpenFileDialog
-    Friend WithEvents _optPnt5Lt As System.Windows.Forms.RadioButton
-    Friend WithEvents _optPnt5Rt As System.Windows.Forms.RadioButton
-    Friend WithEvents _btnDocShow As System.Windows.Forms.Button
-    Friend WithEvents _txtPnt2 As System.Windows.Forms.TextBox
-    Friend WithEvents _cmbPntS5 As System.Windows.Forms.ComboBox
 End Class

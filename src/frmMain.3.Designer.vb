@@ -1,35 +1,9 @@
 Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents _cmbPntS4 As System.Windows.Forms.ComboBox
-    Friend WithEvents _cmbPntS3 As System.Windows.Forms.ComboBox
-    Friend WithEvents _cmbPntS2 As System.Windows.Forms.ComboBox
-    Friend WithEvents _cmbPntS1 As System.Windows.Forms.ComboBox
-    Friend WithEvents _cmbSex As System.Windows.Forms.ComboBox
     Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents _cmbPnt5 As System.Windows.Forms.TextBox
-    Friend WithEvents _cmbPnt4 As System.Windows.Forms.TextBox
-    Friend WithEvents _cmbPnt3 As System.Windows.Forms.TextBox
-    Friend WithEvents _cmbPnt2 As System.Windows.Forms.TextBox
-    Friend WithEvents _cmbPnt1 As System.Windows.Forms.TextBox
     Friend WithEvents Label42 As System.Windows.Forms.Label
-    Friend WithEvents _cmbVisit As System.Windows.Forms.ComboBox
     Friend WithEvents Label11 As System.Windows.Forms.Label
-    Friend WithEvents _txtCO As System.Windows.Forms.TextBox
-    Friend WithEvents _txtNote As RichTextEditor
-    Friend WithEvents _btnEdit As System.Windows.Forms.Button
-    Friend WithEvents _btnDel As System.Windows.Forms.Button
-    Friend WithEvents _btnAdd As System.Windows.Forms.Button
-    Friend WithEvents _btnClear As System.Windows.Forms.Button
-    Friend WithEvents _btnChng As System.Windows.Forms.Button
-    Friend WithEvents _clmnDid As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _clmnvID As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _clmnForm As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _clmnTNam As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _clmnDose As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _clmnAdv As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _btnHelp As System.Windows.Forms.Button
-    Friend WithEvents _mnHelp As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents AddSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents RemoveSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents InsertSetToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -44,7 +18,6 @@ Partial Class frmMain
     Friend WithEvents HowToAddHeadingsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents GotoMainMenuToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripMenuItem2 As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _btnHelp2 As System.Windows.Forms.Button
     Friend WithEvents SameAppliesForDrugAdviceToolStripMenuItem1 As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents HowToAddDrugAdviceToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DoubleClickOnDosageAdviceSetInGridToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -52,8 +25,4 @@ Partial Class frmMain
     Friend WithEvents DoubleClickOnFormulationInGridToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Panel1 As System.Windows.Forms.Panel
-    Friend WithEvents _cmbDx As System.Windows.Forms.ComboBox
-    Friend WithEvents _btnDxRem As System.Windows.Forms.Button
-    Friend WithEvents _btnDxAdd As System.Windows.Forms.Button
-    Friend WithEvents _lstDx As System.Windows.Forms.ListBox
 End Class

@@ -2,49 +2,20 @@ Partial Class frmMain
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents Label15 As System.Windows.Forms.Label
-    Friend WithEvents _chkDx As System.Windows.Forms.CheckBox
-    Friend WithEvents _cmbDD As System.Windows.Forms.ComboBox
-    Friend WithEvents _btnDDRem As System.Windows.Forms.Button
-    Friend WithEvents _btnDDAdd As System.Windows.Forms.Button
-    Friend WithEvents _lstDD As System.Windows.Forms.ListBox
     Friend WithEvents Label25 As System.Windows.Forms.Label
-    Friend WithEvents _chkDD As System.Windows.Forms.CheckBox
     Friend WithEvents TabPage7 As System.Windows.Forms.TabPage
-    Friend WithEvents _btnGen As System.Windows.Forms.Button
-    Friend WithEvents _btnPrevFinal As System.Windows.Forms.Button
     Friend WithEvents Label26 As System.Windows.Forms.Label
     Friend WithEvents HintLabel As System.Windows.Forms.Label
-    Friend WithEvents _txtRPan As RichTextEditor
-    Friend WithEvents _txtLPan As RichTextEditor
     Friend WithEvents Label30 As System.Windows.Forms.Label
-    Friend WithEvents _btnSet1 As System.Windows.Forms.Button
-    Friend WithEvents _btnSet4 As System.Windows.Forms.Button
-    Friend WithEvents _btnSet3 As System.Windows.Forms.Button
-    Friend WithEvents _btnSet2 As System.Windows.Forms.Button
-    Friend WithEvents _btnSet5 As System.Windows.Forms.Button
     Friend WithEvents DataGridViewTextBoxColumn5 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn15 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn7 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn9 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn2 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn4 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _btnEdSet As System.Windows.Forms.Button
     Friend WithEvents ClickOnEditSetButtonToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _btnEdSet2 As System.Windows.Forms.Button
-    Friend WithEvents _panAuto As System.Windows.Forms.Panel
     Friend WithEvents Label18 As System.Windows.Forms.Label
-    Friend WithEvents _lstWord As System.Windows.Forms.ListBox
-    Friend WithEvents _txtWord As System.Windows.Forms.TextBox
-    Friend WithEvents _tmrAuto As System.Windows.Forms.Timer
-    Friend WithEvents _btnRefSet As System.Windows.Forms.Button
-    Friend WithEvents _btnUpload As System.Windows.Forms.Button
-    Friend WithEvents _btnCancel As System.Windows.Forms.Button
-    Friend WithEvents _lblGNam As System.Windows.Forms.Label
-    Friend WithEvents _tmrBtoE As System.Windows.Forms.Timer
-    Friend WithEvents _tmrEtoB As System.Windows.Forms.Timer
-    Friend WithEvents _txtFSet2 As System.Windows.Forms.TextBox
     Friend WithEvents NickNameCtrlSpaceMenuItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents _picPrev As System.Windows.Forms.PictureBox
     Friend WithEvents SymbolsToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents IncreasedArrowTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DecreasedArrowTypeToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
@@ -54,6 +25,5 @@ Partial Class frmMain
     Friend WithEvents EgMenuItemOne As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents DataGridViewTextBoxColumn1 As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn6 As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents _clmnNickDet2 As System.Windows.Forms.DataGridViewTextBoxColumn
 
 End Class
