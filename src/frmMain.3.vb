@@ -58,11 +58,11 @@ Partial Public Class frmMain
         GetProgressGauge.Body.Visible = False
 
         ' Reparents the close button from its container onto the form itself.
-        btnClose.Parent = Me
+        btnExit.Parent = Me
 
         ToolTip1.SetToolTip(DataGridView5, StringTable.GetString(609238436))
         ToolTip1.SetToolTip(DataGridView3, StringTable.GetString(609238436))
-        ToolTip1.SetToolTip(DGVview, StringTable.GetString(609238421))
+        ToolTip1.SetToolTip(GetGrid2, StringTable.GetString(609238421))
 
     End Sub
 
@@ -80,14 +80,14 @@ Partial Public Class frmMain
             ' Offers to save the open record before the dialog can replace it.
             ConfirmSaveChanges()
 
-            frmShellA.ShowDialog()
+            frmNew.ShowDialog()
 
             ' A ReportSequence of 0 means nothing was chosen, so the current record stays loaded.
             If ReportSequence <> 0 Then
                 _currentId = ReportSequence
                 _currentId2 = LastSequence
                 _currentName = TempLabel
-                LoadRecord()
+                LoadRecord(sender, e)
             Else
                 Exit Sub
             End If
@@ -179,13 +179,13 @@ Partial Public Class frmMain
         GetThirdTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
         GetFifthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
         GetSecondTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        DetailsBox.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbIsbnClipboard.Font = New Font(ReportSubtitle, LargeFontSize)
 
         ' The filter list uses a fixed size of 10, not LargeFontSize.
         GetFilterListBox.Font = New Font(ReportSubtitle, 10)
         ' Columns are looked up by name. An unknown name throws and stops the rest of the load.
         GetThirdGrid.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFourthGrid.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
+        GetSuggestionGrid.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
         DataGridView2.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
         GetFirstGrid.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
         PreviewControl.DropDownList.Font = New Font(ReportSubtitle, LargeFontSize)
@@ -229,11 +229,11 @@ Partial Public Class frmMain
         End If
 
         If e.Control = True And e.KeyCode = Keys.O Then
-            Button6.PerformClick()
+            btnOpen.PerformClick()
         End If
 
         If e.Control = True And e.KeyCode = Keys.P Then
-            Button5.PerformClick()
+            btnPreview.PerformClick()
         End If
 
     End Sub

@@ -121,19 +121,19 @@ Partial Public Class frmMain
 
     Private Sub HandleSearchButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim box As TextBox
-        If sender Is GetHelpButton Then
+        If sender Is btnSet1 Then
             AppHelpers.PassIndex = LookupId(CommentTextBox.Text, True)
             box = GetFourthTextBox
-        ElseIf sender Is GetOpenButton Then
+        ElseIf sender Is btnSet2 Then
             AppHelpers.PassIndex = LookupId(PathTextBox.Text, True)
             box = GetFifteenthTextBox
-        ElseIf sender Is GetSaveButton Then
+        ElseIf sender Is btnSet3 Then
             AppHelpers.PassIndex = LookupId(DescriptionTextBox.Text, True)
             box = GetThirdTextBox
-        ElseIf sender Is GetResetButton Then
+        ElseIf sender Is btnSet4 Then
             AppHelpers.PassIndex = LookupId(ValueTextBox.Text, True)
             box = GetFifthTextBox
-        ElseIf sender Is GetFifthButton Then
+        ElseIf sender Is btnSet5 Then
             AppHelpers.PassIndex = LookupId(NameTextBox.Text, True)
             box = GetSecondTextBox
         End If
@@ -146,10 +146,10 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub HandleSearchTextClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If GetSuggestionTextBox.SelectionLength > 2 Then
-            RunSearch(GetSuggestionTextBox.SelectedText, -1)
+        If cmbIsbnClipboard.SelectionLength > 2 Then
+            RunSearch(cmbIsbnClipboard.SelectedText, -1)
         Else
-            RunSearch(GetSuggestionTextBox.Text, -1)
+            RunSearch(cmbIsbnClipboard.Text, -1)
         End If
     End Sub
 
@@ -159,7 +159,7 @@ Partial Public Class frmMain
 
     Private Sub HandleCellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         _isEditing = True
-        GetSuggestionTextBox.SelectedText = String.Empty & GetSuggestionGrid.Item(2, e.RowIndex).Value
+        cmbIsbnClipboard.SelectedText = String.Empty & GetSuggestionGrid.Item(2, e.RowIndex).Value
         _isEditing = False
         _hasLoaded = True
     End Sub
@@ -195,26 +195,26 @@ Partial Public Class frmMain
 
 
             AppHelpers.ExecuteCommand(StringTable.GetString(609236723) & GetNinthTextBox.Text & StringTable.GetString(609236695) & Val(GetNumberTextBox.Text) _
-                & StringTable.GetString(609247738) & GetFirstComboBox.Text & StringTable.GetString(609247716) & GetTitleTextBox.Text _
+                & StringTable.GetString(609247738) & GetFirstComboBox.Text & StringTable.GetString(609247716) & cmbSex.Text _
                 & StringTable.GetString(609236697) & SearchTextBox.Text _
                 & StringTable.GetString(609247691) & GetThirteenthTextBox.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609242828), String.Empty) _
-                & StringTable.GetString(609247707) & GetSixthTextBox.Text & StringTable.GetString(609236651) & GetFourteenthTextBox.Text _
+                & StringTable.GetString(609247707) & txtMob.Text & StringTable.GetString(609236651) & txtMail.Text _
                 & StringTable.GetString(609247679) & GetSecondComboBox.Text & StringTable.GetString(609236667) & PreviewControl.GetDisplayText(True) _
                 & StringTable.GetString(609236618) & _currentId)
 
-            AppHelpers.ExecuteCommand(StringTable.GetString(609236583) & Val(GetTenthTextBox.Text) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236603) & GetSeventhTextBox.Text & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236544) & Val(GetEleventhTextBox.Text) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236564) & Val(GetEighthTextBox.Text) & StringTable.GetString(609254666) _
+            AppHelpers.ExecuteCommand(StringTable.GetString(609236583) & Val(txtTk.Text) & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236603) & txtBP.Text & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236544) & Val(txtTemp.Text) & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236564) & Val(txtWt.Text) & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236570) & CommentTextBox.Text & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236525) & PathTextBox.Text & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236528) & DescriptionTextBox.Text & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236483) & ValueTextBox.Text & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236502) & NameTextBox.Text & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236505) & SortComboBox.SelectedIndex & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236972) & GetFourthComboBox.SelectedIndex & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236972) & cmbPntS2.SelectedIndex & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236991) & TargetComboBox.SelectedIndex & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236930) & GetFifthComboBox.SelectedIndex & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236930) & cmbPntS4.SelectedIndex & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236949) & GetThirdComboBox.SelectedIndex & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236952) & GetFourthTextBox.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236913) & GetFifteenthTextBox.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _

@@ -38,10 +38,10 @@ Partial Public Class frmMain
         If ComboBox5.SelectedIndex < 0 And ComboBox5.Text.Trim.Length > 1 Then
 
             Me.Cursor = Cursors.WaitCursor
-            AppServices.Forms.NewBoardForm.txtBoardNumber.Text = ComboBox5.Text
-            AppServices.Forms.NewBoardForm.cmbNumer.Text = ComboBox4.Text
-            AppServices.Forms.NewBoardForm.cmbISbn.Text = TextBox2.Text
-            AppServices.Forms.NewBoardForm.cmbSubject.Text = cmbIsbnClipboard.Text
+            AppServices.Forms.NewBoardForm.txtDNam.Text = ComboBox5.Text
+            AppServices.Forms.NewBoardForm.txtForm.Text = ComboBox4.Text
+            AppServices.Forms.NewBoardForm.txtDose.Text = TextBox2.Text
+            AppServices.Forms.NewBoardForm.txtAdv.Text = cmbIsbnClipboard.Text
 
             AppServices.Forms.NewBoardForm.ShowDialog()
             ' The value left in AppHelpers.ErrorCount after the dialog closes is used as the board
@@ -197,10 +197,10 @@ SKIPBILINSERT:
         If ComboBox5.SelectedIndex < 0 And ComboBox5.Text.Trim.Length > 1 Then
 
             Me.Cursor = Cursors.WaitCursor
-            AppServices.Forms.NewBoardForm.txtBoardNumber.Text = ComboBox5.Text
-            AppServices.Forms.NewBoardForm.cmbNumer.Text = ComboBox4.Text
-            AppServices.Forms.NewBoardForm.cmbISbn.Text = TextBox2.Text
-            AppServices.Forms.NewBoardForm.cmbSubject.Text = cmbIsbnClipboard.Text
+            AppServices.Forms.NewBoardForm.txtDNam.Text = ComboBox5.Text
+            AppServices.Forms.NewBoardForm.txtForm.Text = ComboBox4.Text
+            AppServices.Forms.NewBoardForm.txtDose.Text = TextBox2.Text
+            AppServices.Forms.NewBoardForm.txtAdv.Text = cmbIsbnClipboard.Text
 
             AppServices.Forms.NewBoardForm.ShowDialog()
             value = AppHelpers.ErrorCount

@@ -90,9 +90,9 @@ Partial Public Class frmMain
             ValueTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
             NameTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247347) &
             CStr(SortComboBox.SelectedIndex) & StringTable.GetString(609254666) &
-            CStr(ComboBox2.SelectedIndex) & StringTable.GetString(609254666) &
+            CStr(cmbPntS2.SelectedIndex) & StringTable.GetString(609254666) &
             CStr(TargetComboBox.SelectedIndex) & StringTable.GetString(609254666) &
-            CStr(ComboBox3.SelectedIndex) & StringTable.GetString(609254666) &
+            CStr(cmbPntS4.SelectedIndex) & StringTable.GetString(609254666) &
             CStr(GetThirdComboBox.SelectedIndex) & StringTable.GetString(609247353) &
             GetFourthTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
             GetFifteenthTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
@@ -137,12 +137,12 @@ Partial Public Class frmMain
             GetFifthTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237571))
             GetSecondTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237591))
             SortComboBox.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237595))))
-            ComboBox2.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237551))))
+            cmbPntS2.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237551))))
             TargetComboBox.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237555))))
-            ComboBox3.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237511))))
+            cmbPntS4.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237511))))
             GetThirdComboBox.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237515))))
             GetFirstRadioButton.Checked = True
-            If AppHelpers.Reader(StringTable.GetString(609237964)) = 1 Then GetSecondRadioButton.Checked = True
+            If AppHelpers.Reader(StringTable.GetString(609237964)) = 1 Then optPnt5Rt.Checked = True
             GetEnableCheckBox.Checked = False
             If AppHelpers.Reader(StringTable.GetString(609237982)) = 1 Then GetEnableCheckBox.Checked = True
             GetOptionCheckBox.Checked = False
@@ -278,10 +278,10 @@ Partial Public Class frmMain
         ComboBox4.Text = "" & GetFirstGrid(StringTable.GetString(609244787), e.RowIndex).Value
         TextBox2.Text = "" & GetFirstGrid(StringTable.GetString(609244743), e.RowIndex).Value
         _isEditing = True
-        TextBox3.Text = "" & GetFirstGrid(StringTable.GetString(609244746), e.RowIndex).Value
+        cmbIsbnClipboard.Text = "" & GetFirstGrid(StringTable.GetString(609244746), e.RowIndex).Value
         _isEditing = False
         GetPanel1.Visible = False
-        ResetButton.Focus()
+        BrowseButton.Focus()
     End Sub
 
     Private Sub SearchAndShow(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -112,15 +112,15 @@ Partial Public Class frmMain
             ' sender, still shows the progress bar. OnBrowserDocumentCompleted hides it again.
             If sender Is GetGoButton() Then
                 WebBrowser1().Navigate(_url)
-            ElseIf sender Is Button11() Then
+            ElseIf sender Is btnGoog() Then
                 WebBrowser1().Navigate(StringTable.GetString(609253065) & _url)
-            ElseIf sender Is Button15() Then
+            ElseIf sender Is btnBack() Then
                 WebBrowser1().GoBack()
-            ElseIf sender Is Button16() Then
+            ElseIf sender Is btnFwd() Then
                 WebBrowser1().GoForward()
-            ElseIf sender Is GetRefreshButton() Then
+            ElseIf sender Is btnFresh() Then
                 WebBrowser1().Refresh()
-            ElseIf sender Is Button13() Then
+            ElseIf sender Is btnStp() Then
                 WebBrowser1().Stop()
             End If
             GetBrowserProgressBar().Visible = True
@@ -196,7 +196,7 @@ Partial Public Class frmMain
         Dim _dta As OleDbDataAdapter
         Dim _dt As New DataTable
         _da.Fill(_dt)
-        DataGridView4().DataSource = _dt
+        DGVGNam().DataSource = _dt
 
         _dta = New OleDbDataAdapter(StringTable.GetString(609226114) & CType(ComboBox1().SelectedItem, ComboItem).Id & StringTable.GetString(609225447), AppHelpers.ConnectionString)
         Dim _dtt As New DataTable
@@ -256,7 +256,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub FilterQueryGrid(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim _dt As DataTable = CType(GetQueryGrid().DataSource, DataTable)
+        Dim _dt As DataTable = CType(GetSuggestionGrid().DataSource, DataTable)
         If GetPathTextBox().Text = String.Empty Then
             _dt.DefaultView.RowFilter = String.Empty
         Else
@@ -269,7 +269,7 @@ Partial Public Class frmMain
         ' The clear button reloads the table list without a dialog. Every other sender shows the
         ' import dialog first, and after it the close button reloads the table list while the exit
         ' button reloads the query grid.
-        If sender Is GetClearButton() Then
+        If sender Is btnRefSet() Then
             AppHelpers.PendingText = StringTable.GetString(609237158)
             Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
             Dim _dt As New DataTable
@@ -279,7 +279,7 @@ Partial Public Class frmMain
             GetThirdGrid().Columns(StringTable.GetString(609246701)).Visible = True
         Else
             AppServices.Forms().TableImportForm().ShowDialog()
-            If sender Is GetCloseButton() Then
+            If sender Is btnEdSet() Then
                 AppHelpers.PendingText = StringTable.GetString(609237158)
                 Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
                 Dim _dt As New DataTable
@@ -287,13 +287,13 @@ Partial Public Class frmMain
                 _da.Fill(_dt)
                 GetThirdGrid().DataSource = _dt
                 GetThirdGrid().Columns(StringTable.GetString(609246701)).Visible = True
-            ElseIf sender Is GetExitButton() Then
+            ElseIf sender Is btnEdSet2() Then
                 AppHelpers.PendingText = StringTable.GetString(609225467)
                 Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
                 Dim _dt As New DataTable
                 _dt.Rows.Clear()
                 _da.Fill(_dt)
-                GetQueryGrid().DataSource = _dt
+                GetSuggestionGrid().DataSource = _dt
 
             End If
         End If
@@ -363,8 +363,8 @@ Partial Public Class frmMain
 
     Private Sub OnImageListKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         ' Enter opens the selected file and Delete removes it, both through their buttons.
-        If e.KeyCode = Keys.Enter Then GetThirdButton().PerformClick()
-        If e.KeyCode = Keys.Delete Then GetFirstButton().PerformClick()
+        If e.KeyCode = Keys.Enter Then btnDocShow().PerformClick()
+        If e.KeyCode = Keys.Delete Then btnDocRem().PerformClick()
     End Sub
 
     Private Sub OnImageListDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
@@ -399,7 +399,7 @@ Partial Public Class frmMain
 
         ' Each add button feeds its own list from its own combo. The list is updated before the
         ' insert, and a failed insert is ignored.
-        If sender Is GetAddButton() Then
+        If sender Is btnDxAdd() Then
             AppHelpers.UpdateListBoxSelection(ItemListBox(), ThemeComboBox().Text, 0, -1, True)
             _hasLoaded = True
             Try
@@ -409,7 +409,7 @@ Partial Public Class frmMain
             End Try
 
             ThemeComboBox().Text = String.Empty
-        ElseIf sender Is GetStopButton() Then
+        ElseIf sender Is btnDDAdd() Then
             AppHelpers.UpdateListBoxSelection(GetItemsListBox(), GetModeComboBox().Text, 0, -1, True)
             _hasLoaded = True
             Try
@@ -426,9 +426,9 @@ Partial Public Class frmMain
     Private Sub OnRemoveItemClick(ByVal sender As Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Exit Sub
         ' Removal only changes the list; no database command is sent here.
-        If sender Is StartButton() Then
+        If sender Is btnDxRem() Then
             AppHelpers.UpdateListBoxSelection(ItemListBox(), String.Empty, 0, ItemListBox().SelectedIndex, False)
-        ElseIf sender Is GetRemoveButton() Then
+        ElseIf sender Is btnDDRem() Then
             AppHelpers.UpdateListBoxSelection(GetItemsListBox(), String.Empty, 0, GetItemsListBox().SelectedIndex, False)
         End If
 
@@ -440,7 +440,7 @@ Partial Public Class frmMain
         ' a third sender property plus 1, so the menu opens one unit past that sum.
         AppHelpers.RecordIndex = CInt(GetFirstTabControl().Left + GetFirstTabPage().Left + CallByName(sender, StringTable.GetString(609237191), CallType.Get))
         AppHelpers.LastRecordIndex = CInt(GetFirstTabControl().Top + GetFirstTabPage().Top + CallByName(sender, StringTable.GetString(609237196), CallType.Get) + CallByName(sender, StringTable.GetString(609225650), CallType.Get) + 1)
-        GridContextMenu().Show(Me, New Point(AppHelpers.RecordIndex, AppHelpers.LastRecordIndex))
+        mnHelp().Show(Me, New Point(AppHelpers.RecordIndex, AppHelpers.LastRecordIndex))
     End Sub
 
     Private Sub OnPasteClick(ByVal sender As Object, ByVal e As System.EventArgs)

@@ -151,7 +151,7 @@ Partial Public Class frmMain
             Case 11
                 htb = GetSecondTextBox()
             Case 100
-                htb = GetOtherTextBox()
+                htb = cmbIsbnClipboard()
         End Select
 
         Try
@@ -178,7 +178,7 @@ Partial Public Class frmMain
         _historyPosition = 0
 
         ''リスト表示 ON
-        GetSuggestionList().Visible = True
+        Panel7().Visible = True
 
         ''テキストボックス 編集
         GetSearchTextBox().Text = GetCurrentLine(e)
@@ -210,7 +210,7 @@ Partial Public Class frmMain
             GetLabel1().Visible = False
 
             ''リスト 非表示
-            GetSuggestionList().Visible = False
+            Panel7().Visible = False
 
         End If
 
@@ -259,7 +259,7 @@ Partial Public Class frmMain
                 Case 11
                     htb = GetSecondTextBox()
                 Case 100
-                    htb = GetOtherTextBox()
+                    htb = cmbIsbnClipboard()
             End Select
 
             Try
@@ -285,10 +285,10 @@ Partial Public Class frmMain
         _historyPosition = 0
 
         ''リスト表示 ON
-        GetSuggestionList().Visible = True
+        Panel7().Visible = True
 
         ''テキストボックス 編集
-        GetSearchTextBox().Text = GetCurrentLine(GetOtherTextBox())
+        GetSearchTextBox().Text = GetCurrentLine(cmbIsbnClipboard())
 
         ''ENTER除去
         If GetSearchTextBox().Text.IndexOf(ControlChars.Cr) >= 0 Then
@@ -435,11 +435,11 @@ Partial Public Class frmMain
     Private Sub OnButtonKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If e.KeyCode = Keys.Delete Then
-            LoadButton.PerformClick()
+            btnDel.PerformClick()
         End If
 
         If e.KeyCode = Keys.Enter Then
-            SaveButton.PerformClick()
+            btnEdit.PerformClick()
         End If
 
     End Sub
@@ -454,7 +454,7 @@ Partial Public Class frmMain
     Private Sub OnStopClick(ByVal e As System.Object, ByVal s As System.EventArgs)
 
         NativeMethods.StopMonitor()
-        GetPollTimer().Enabled = False
+        tmrEtoB().Enabled = False
 
     End Sub
 
