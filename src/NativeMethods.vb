@@ -24,5 +24,29 @@ Public NotInheritable Class NativeMethods
         <MarshalAs(UnmanagedType.LPStr)> Dim Text As String
     End Structure
 
+    Private Const WM_COPYDATA As Integer = &H4A
+    ' The keyboard program's window, found by its title.
+    Private Const KeyboardWindow As String = "Keyboard"
+
+    ''' <summary>
+    ''' The keyboard switch: StartMonitor tells the keyboard program to type English, StopMonitor
+    ''' to type its own script (the mode goes in ExtraData of a WM_COPYDATA message). Where
+    ''' User32.dll is absent (as here) the calls fail and nothing is switched.
+    ''' </summary>
+    Public Shared Sub StartMonitor()
+        SwitchKeyboard(1)
+    End Sub
+
+    Public Shared Sub StopMonitor()
+        SwitchKeyboard(0)
+    End Sub
+
+    Private Shared Sub SwitchKeyboard(ByVal mode As Integer)
+        On Error Resume Next
+        Dim data As CopyDataStruct
+        data.ExtraData = New IntPtr(mode)
+        SendMessage(FindWindow(Nothing, KeyboardWindow), WM_COPYDATA, 0, data)
+    End Sub
+
 End Class
 #End Region

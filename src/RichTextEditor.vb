@@ -46,6 +46,49 @@ Public Class RichTextEditor
         If selectionOnly Then Return RichTextBox1.SelectedRtf
         Return RichTextBox1.Rtf
     End Function
+
+    ''' <summary>
+    ''' The whole content as RTF (asRtf) or as plain text. GetDisplayText and ExportContent are
+    ''' the same.
+    ''' </summary>
+    Public Function ValueText(ByVal asRtf As Boolean) As String
+        Return If(asRtf, GetRtfText(False), GetEditorText())
+    End Function
+
+    ''' <summary>Replaces the whole content with RTF (asRtf) or plain text.</summary>
+    Public Sub ValueText(ByVal asRtf As Boolean, ByVal value As String)
+        If asRtf Then SetRtfText(False, value) Else SetEditorText(value)
+    End Sub
+
+    Public Function GetDisplayText(ByVal asRtf As Boolean) As String
+        Return ValueText(asRtf)
+    End Function
+
+    Public Function ExportContent(ByVal asRtf As Boolean) As String
+        Return ValueText(asRtf)
+    End Function
+
+    Public Function GetContent() As String
+        Return GetEditorText()
+    End Function
+
+    Public Sub SetContent(ByVal text As String)
+        SetEditorText(text)
+    End Sub
+
+    ''' <summary>The tool strip above the format bar.</summary>
+    Public ReadOnly Property Body As ToolStrip
+        Get
+            Return ToolStrip1
+        End Get
+    End Property
+
+    ''' <summary>The text box itself.</summary>
+    Public ReadOnly Property DropDownList As RichTextBox
+        Get
+            Return RichTextBox1
+        End Get
+    End Property
 End Class
 
 Public Class RichTextEditorForm : Inherits RichTextEditor : End Class
