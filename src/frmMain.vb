@@ -158,4 +158,38 @@ Partial Public Class frmMain
     Friend WithEvents clAdv As DataGridViewTextBoxColumn
 #End Region
 
+    ''' <summary>
+    ''' Fills _dataTable with the open visit's drug list and shows it in DataGridView2, with the
+    ''' statement AppHelpers.FillReportSectionsWithFlag reads the same rows with.
+    ''' </summary>
+    Private Sub LoadGrid()
+        _dataAdapter = New OleDbDataAdapter(StringTable.GetString(609237897) & _currentId2 & StringTable.GetString(609237876), ConnectionString)
+        _dataTable = New DataTable
+        _dataAdapter.Fill(_dataTable)
+        DataGridView2.DataSource = _dataTable
+    End Sub
+
+    ''' <summary>
+    ''' The inverse of JoinListItems: splits at its separator, after giving back the first
+    ''' character of the leading separator that JoinListItems cuts off.
+    ''' </summary>
+    Private Sub FillListBox(ByVal text As String, ByVal list As ListBox)
+        Dim separator As String = StringTable.GetString(609236179)
+        list.Items.Clear()
+        If text = String.Empty Then Exit Sub
+        list.Items.AddRange((separator.Substring(0, 1) & text).Split({separator}, StringSplitOptions.None).Skip(1).ToArray())
+    End Sub
+
+    ''' <summary>
+    ''' The id of a point heading, from the heading list frmNickEdit lists them by. A heading not
+    ''' there yet is added first (create) with SaveRecord's heading statement.
+    ''' </summary>
+    Private Function LookupId(ByVal heading As String, ByVal create As Boolean) As Integer
+        Dim ids As New Dictionary(Of String, String)
+        AppHelpers.LoadDictionaryPairs(ids, StringTable.GetString(609280560))
+        If ids.ContainsKey(heading) Then Return CInt(ids(heading))
+        If create Then Return CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609237779) & heading & StringTable.GetString(609247311)))
+        Return 0
+    End Function
+
 End Class
