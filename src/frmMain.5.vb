@@ -318,9 +318,9 @@ SKIPBILINSERT:
 
         'Sets the content of each cell if not null else empty
         ComboBox5.Text = String.Empty & DataGridView2("School", e).Value
-        ComboBox4.Text = String.Empty & DataGridView2("ISBN", e).Value
+        ComboBox4.Text = String.Empty & DataGridView2("Board", e).Value
         TextBox2.Text = String.Empty & DataGridView2("Subject", e).Value
-        cmbIsbnClipboard.Text = String.Empty & DataGridView2("Board", e).Value
+        cmbIsbnClipboard.Text = String.Empty & DataGridView2("ISBN", e).Value
 
         'Enable the editing controls
         ApplyButton.Enabled = True
