@@ -43,7 +43,7 @@ Public NotInheritable Class NativeMethods
 
     Private Shared Sub SwitchKeyboard(ByVal mode As Integer)
         On Error Resume Next
-        Dim data As CopyDataStruct
+        Dim data As New CopyDataStruct
         data.ExtraData = New IntPtr(mode)
         SendMessage(FindWindow(Nothing, KeyboardWindow), WM_COPYDATA, 0, data)
     End Sub
