@@ -25,6 +25,10 @@ Partial Public Class frmMain
 #Region " Constructor "
     Public Sub New()
         InitializeComponent()
+        ' Under Mono a form that first takes its MdiParent in its own Load leaves a window behind
+        ' that raises ObjectDisposedException without end once the form is closed. Taken here,
+        ' before any window exists, the same assignment in Load changes nothing.
+        MdiParent = frmMDI
     End Sub
 #End Region
 
