@@ -1000,14 +1000,14 @@ Partial Class frmMain
         AddHandler Me.DescriptionTextBox.TextChanged, AddressOf OnMarkLoaded
         AddHandler Me.ValueTextBox.TextChanged, AddressOf OnMarkLoaded
         AddHandler Me.NameTextBox.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.GetFirstComboBox.SelectedIndexChanged, AddressOf OnMarkLoaded
-        AddHandler Me.cmbSex.SelectedIndexChanged, AddressOf OnMarkLoaded
-        AddHandler Me.GetSecondComboBox.SelectedIndexChanged, AddressOf OnMarkLoaded
-        AddHandler Me.SortComboBox.SelectedIndexChanged, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPntS2.SelectedIndexChanged, AddressOf OnMarkLoaded
-        AddHandler Me.TargetComboBox.SelectedIndexChanged, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPntS4.SelectedIndexChanged, AddressOf OnMarkLoaded
-        AddHandler Me.GetThirdComboBox.SelectedIndexChanged, AddressOf OnMarkLoaded
+        AddHandler Me.GetFirstComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.cmbSex.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.GetSecondComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.SortComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPntS2.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.TargetComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPntS4.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.GetThirdComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
         AddHandler Me.GetFirstRadioButton.CheckedChanged, AddressOf OnMarkLoaded
         AddHandler Me.GetEnableCheckBox.CheckedChanged, AddressOf OnMarkLoaded
         AddHandler Me.GetOptionCheckBox.CheckedChanged, AddressOf OnMarkLoaded
