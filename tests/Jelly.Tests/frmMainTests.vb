@@ -1,0 +1,192 @@
+Imports System.ComponentModel
+Imports System.Reflection
+Imports System.Runtime.CompilerServices
+
+' frmMain, the prescription window, created as frmAbout opens it, on the tests' connection. Its
+' Load stops at a hidden string, so the jobs run on the created form; the open visit (_currentId)
+' is set as opening one sets it.
+Public Class frmMainTests
+    Implements IDisposable
+
+    Private ReadOnly form As New frmMain
+
+    Public Sub New()
+        TestDb.Open()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        form.Dispose()
+    End Sub
+
+    Private Function Member(ByVal name As String) As FieldInfo
+        Return GetType(frmMain).GetField(name, BindingFlags.Instance Or BindingFlags.NonPublic)
+    End Function
+
+    Private Function Run(ByVal name As String, ParamArray args() As Object) As Object
+        Return GetType(frmMain).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, args)
+    End Function
+
+    ' The visit's drug list as frmMain.5 names its columns, bound to the grid.
+    Private Function DrugList(ParamArray drugs() As String) As DataTable
+        Dim table As New DataTable
+        For Each column As String In {"CertificateID", "CountRow", "Board", "School", "Subject", "ISBN"}
+            table.Columns.Add(column)
+        Next
+        For index As Integer = 0 To drugs.Length - 1
+            table.Rows.Add(index + 1, 70, "Tab", drugs(index), "1+0+1", "after meal " & index)
+        Next
+        Member("_dataTable").SetValue(form, table)
+        form.DataGridView2.DataSource = table
+        Return table
+    End Function
+
+    <Fact>
+    Public Sub EveryDeclaredControlIsPlacedAndEveryButtonClickReachesItsHandler()
+        Dim clickKey As Object = GetType(Control).GetField("ClickEvent", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim clickOf = Function(button As Object) CType(GetType(Component).GetProperty("Events", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(button), EventHandlerList)(clickKey)
+        For Each field As FieldInfo In GetType(frmMain).GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.IsDefined(GetType(AccessedThroughPropertyAttribute), False))
+            Dim value As Object = field.GetValue(form)
+            Assert.True(value IsNot Nothing, field.Name)
+            If TypeOf value Is Control AndAlso Not TypeOf value Is ContextMenuStrip Then Assert.True(CType(value, Control).Parent IsNot Nothing, field.Name)
+            If TypeOf value Is Button Then Assert.True(clickOf(value) IsNot Nothing AndAlso clickOf(value).Target Is form, field.Name)
+        Next
+        Assert.True(form.KeyPreview)
+        Assert.Equal({"SaveRecord", "OnFormLoadOpenSettings", "OpenEditor", "AddEntry", "CopyRecords", "SaveRecord2", "LoadRecord"},
+                     {form.Button1, form.btnOpen, form.btnPreview, form.btnSvList, form.btnOpList, form.btnSvProf, form.btnOpProf}.Select(Function(b) clickOf(b).Method.Name))
+    End Sub
+
+    <Fact>
+    Public Sub EditFillsTheInputsFromTheRowAndCancelLeavesEditMode()
+        DrugList("Napa", "Seclo")
+        Events.Raise(form.DataGridView2, "CellDoubleClick", New DataGridViewCellEventArgs(3, 1))
+        Assert.Equal({"Seclo", "Tab", "1+0+1", "after meal 1"}, {form.ComboBox5.Text, form.ComboBox4.Text, form.TextBox2.Text, form.cmbIsbnClipboard.Text})
+        Assert.True(form.ApplyButton.Enabled)
+        Assert.False(form.TabControl1.Enabled)
+
+        Events.Raise(form.GetPreviousButton, "Click")
+        Dim none As String = StringTable.GetString(609250638)
+        Assert.Equal({none, none, "", ""}, {form.ComboBox5.Text, form.ComboBox4.Text, form.TextBox2.Text, form.cmbIsbnClipboard.Text})
+        Assert.False(form.ApplyButton.Enabled)
+        Assert.True(form.TabControl1.Enabled)
+    End Sub
+
+    <Fact>
+    Public Sub MoveStopsAtTheEndsOfTheList()
+        Dim table As DataTable = DrugList("Napa", "Seclo")
+        Dim said = Dialogs.Answering(DialogResult.OK, Sub()
+                                                          form.DataGridView2.CurrentCell = form.DataGridView2(3, 1)
+                                                          Events.Raise(form.Button8, "Click")
+                                                          form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
+                                                          Events.Raise(form.Button9, "Click")
+                                                      End Sub)
+        Assert.Empty(said)
+        Assert.Equal({"Napa", "Seclo"}, table.Rows.Cast(Of DataRow).Select(Function(row) row("School")))
+    End Sub
+
+    <Fact>
+    Public Sub AddAsksForADrugAndSendsANewOneToFrmMQAdd()
+        Member("_currentId").SetValue(form, 5)
+        Assert.Equal({"Zgjidhni shkollen dhe dërgueseun."}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.BrowseButton, "Click")))
+
+        form.ComboBox5.Text = "Napa Extra"
+        form.ComboBox4.Text = "Tab"
+        form.TextBox2.Text = "1+0+1"
+        form.cmbIsbnClipboard.Text = "after meal"
+        AppHelpers.ErrorCount = 0
+        Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.BrowseButton, "Click"))
+        Dim board = AppServices.Forms.NewBoardForm
+        Assert.Equal({"Napa Extra", "Tab", "1+0+1", "after meal"}, {board.txtDNam.Text, board.txtForm.Text, board.txtDose.Text, board.txtAdv.Text})
+        Assert.Equal({2, "Diçka shkoi keq."}, {said.Count, said.Last()})
+    End Sub
+
+    <Fact>
+    Public Sub FillListBoxGivesBackWhatJoinListItemsJoined()
+        Dim list As New ListBox
+        Dim back As New ListBox
+        For Each items As String() In New String()() {New String() {}, New String() {"Fever"}, New String() {"Fever", "Dry cough", "Head ache"}}
+            list.Items.Clear()
+            list.Items.AddRange(items)
+            back.Items.Add("left over")
+            Run("FillListBox", Run("JoinListItems", list), back)
+            Assert.Equal(items, back.Items.Cast(Of String)())
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub DxAndDDRemoveTheirSelectedItem()
+        Member("_currentId").SetValue(form, 5)
+        form.ItemListBox.Items.AddRange({"Typhoid", "Malaria"})
+        form.ItemListBox.SelectedIndex = 0
+        form.GetItemsListBox.Items.AddRange({"Dengue", "Flu"})
+        form.GetItemsListBox.SelectedIndex = 1
+        Events.Raise(form.btnDxRem, "Click")
+        Events.Raise(form.btnDDRem, "Click")
+        Assert.Equal({"Malaria"}, form.ItemListBox.Items.Cast(Of String)())
+        Assert.Equal({"Dengue"}, form.GetItemsListBox.Items.Cast(Of String)())
+    End Sub
+
+    <Fact>
+    Public Sub TypingInAPointListsItsLineAndCtrlSpaceWritesTheChosenWordThere()
+        Member("_currentId").SetValue(form, 5)
+        form.GetFilterListBox.Items.AddRange({"Paracetamol", "Pantoprazole"})
+        Dim box As TextBox = form.GetFourthTextBox
+        box.Text = "Fever" & vbLf & "Pan"
+        box.SelectionStart = box.TextLength
+        Events.Raise(box, "TextChanged")
+        Assert.Equal("Pan", form.GetSearchTextBox.Text)
+
+        Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Right))
+        Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Right))
+        Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Control Or Keys.Space))
+        Assert.Equal({"Fever", "Pantoprazole"}, box.Lines)
+    End Sub
+
+    <Fact>
+    Public Sub SaveAsksForTheAgeAndTheName()
+        Member("_currentId").SetValue(form, 5)
+        Assert.Equal({StringTable.GetString(609248144)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.Button1, "Click")))
+        form.GetNumberTextBox.Text = "40"
+        Assert.Equal({StringTable.GetString(609248104)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.Button1, "Click")))
+    End Sub
+
+    <Fact>
+    Public Sub ClosingAsksToSaveOnlyAChangedOpenVisit()
+        Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
+        Member("_currentId").SetValue(form, 5)
+        Assert.Empty(Dialogs.Answering(DialogResult.No, Sub() Events.Raise(form, "FormClosing", closing)))
+        form.GetNinthTextBox.Text = "Rahim"
+        Assert.Equal({StringTable.GetString(609230993)}, Dialogs.Answering(DialogResult.No, Sub() Events.Raise(form, "FormClosing", closing)))
+    End Sub
+
+    <Fact>
+    Public Sub OpenShowsFrmNewAndTakesTheVisitChosenThere()
+        AppHelpers.ReportSequence = 7
+        AppHelpers.LastSequence = 70
+        AppHelpers.TempLabel = "14/12/2026"
+        ' frmNew, then the profile list LoadRecord opens for the visit (frmSOpt).
+        Assert.Equal(2, Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnOpen, "Click")).Count)
+        Assert.Equal({7, 70}, {Member("_currentId").GetValue(form), Member("_currentId2").GetValue(form)})
+    End Sub
+
+    <Fact>
+    Public Sub SetAndProfileOpenTheirLists()
+        Member("_currentId").SetValue(form, 7)
+        Assert.Equal(2, Dialogs.Answering(DialogResult.Cancel, Sub()
+                                                                   Events.Raise(form.btnOpList, "Click")
+                                                                   Events.Raise(form.btnOpProf, "Click")
+                                                               End Sub).Count)
+    End Sub
+
+    <Fact>
+    Public Sub PreviewHandsTheVisitToThePrintPreview()
+        Member("_currentId").SetValue(form, 7)
+        Member("_currentId2").SetValue(form, 70)
+        Member("_currentName").SetValue(form, "14/12/2026")
+        Events.Raise(form.btnPreview, "Click")
+        Dim preview As Form = AppServices.Forms.ExportItems
+        Assert.True(preview.Visible)
+        preview.Close()
+        Assert.Equal({7, 70}, {AppHelpers.ReportSequence, AppHelpers.LastSequence})
+        Assert.Equal("14/12/2026", AppHelpers.TempLabel)
+    End Sub
+End Class
