@@ -77,8 +77,9 @@ Partial Class frmMain
         Me.btnGen = New System.Windows.Forms.Button()
         Me.btnPrevFinal = New System.Windows.Forms.Button()
         Me.Label20 = New System.Windows.Forms.Label()
-        Me.GetProgressGauge = New RichTextEditor()
-        Me.GetLevelGauge = New RichTextEditor()
+        ' The panes go to AppHelpers.FillReportSectionsWithFlag, which takes RichTextEditorForm.
+        Me.GetProgressGauge = New RichTextEditorForm()
+        Me.GetLevelGauge = New RichTextEditorForm()
         Me.btnSet1 = New System.Windows.Forms.Button()
         Me.btnSet4 = New System.Windows.Forms.Button()
         Me.btnSet3 = New System.Windows.Forms.Button()
