@@ -42,7 +42,8 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub EveryDeclaredControlIsPlacedAndEveryButtonClickReachesItsHandler()
-        Dim clickKey As Object = GetType(Control).GetField("ClickEvent", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        ' The key Control keeps its Click handlers under (Mono's name, then .NET's).
+        Dim clickKey As Object = If(GetType(Control).GetField("ClickEvent", BindingFlags.NonPublic Or BindingFlags.Static), GetType(Control).GetField("EventClick", BindingFlags.NonPublic Or BindingFlags.Static)).GetValue(Nothing)
         Dim clickOf = Function(button As Object) CType(GetType(Component).GetProperty("Events", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(button), EventHandlerList)(clickKey)
         For Each field As FieldInfo In GetType(frmMain).GetFields(BindingFlags.Instance Or BindingFlags.NonPublic).Where(Function(f) f.IsDefined(GetType(AccessedThroughPropertyAttribute), False))
             Dim value As Object = field.GetValue(form)
