@@ -45,6 +45,8 @@ Partial Class frmMDI
         Me.mnuNickEdit = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuSOpt = New System.Windows.Forms.ToolStripMenuItem
         Me.mnuNew = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuPrescription = New System.Windows.Forms.ToolStripMenuItem
+        Me.mnuAbout = New System.Windows.Forms.ToolStripMenuItem
         Me.tool_Windows = New System.Windows.Forms.ToolStrip
         Me.mnuMain.SuspendLayout()
         Me.SuspendLayout()
@@ -59,7 +61,7 @@ Partial Class frmMDI
         '
         'mnuForms
         '
-        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd, Me.mnuQAdd, Me.mnuQA, Me.mnuQC, Me.mnuUpdate, Me.mnuMaintain, Me.mnuAppn, Me.mnuPtFind, Me.mnuDrug2, Me.mnuGenericConnect, Me.mnuSingle2, Me.mnuSingle3, Me.mnuSingle4, Me.mnuSingle5, Me.mnuNickDList, Me.mnuNickEdit, Me.mnuSOpt, Me.mnuNew})
+        Me.mnuForms.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuPage, Me.mnuDrugBask, Me.mnuPtStat, Me.mnuMQAdd, Me.mnuPass, Me.mnuSMS, Me.mnuMailSnd, Me.mnuQAdd, Me.mnuQA, Me.mnuQC, Me.mnuUpdate, Me.mnuMaintain, Me.mnuAppn, Me.mnuPtFind, Me.mnuDrug2, Me.mnuGenericConnect, Me.mnuSingle2, Me.mnuSingle3, Me.mnuSingle4, Me.mnuSingle5, Me.mnuNickDList, Me.mnuNickEdit, Me.mnuSOpt, Me.mnuNew, Me.mnuPrescription, Me.mnuAbout})
         Me.mnuForms.Name = "mnuForms"
         Me.mnuForms.Size = New System.Drawing.Size(60, 20)
         Me.mnuForms.Text = "&Forms"
@@ -184,6 +186,16 @@ Partial Class frmMDI
         Me.mnuNew.Name = "mnuNew"
         Me.mnuNew.Text = "Visits and appointments"
         '
+        'mnuPrescription
+        '
+        Me.mnuPrescription.Name = "mnuPrescription"
+        Me.mnuPrescription.Text = "Prescription"
+        '
+        'mnuAbout
+        '
+        Me.mnuAbout.Name = "mnuAbout"
+        Me.mnuAbout.Text = "About"
+        '
         'tool_Windows
         '
         Me.tool_Windows.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -237,5 +249,7 @@ Partial Class frmMDI
     Friend WithEvents mnuNickEdit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuSOpt As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuNew As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPrescription As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAbout As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents tool_Windows As System.Windows.Forms.ToolStrip
 End Class

@@ -4,6 +4,10 @@ Public Class frmMDI
         ' ExecuteCommand and ExecuteReader run on the shared connection and command.
         AppHelpers.Connection.Open()
         AppHelpers.Command.Connection = AppHelpers.Connection
+        ' The login opens frmMain; the trial check then sets IsLimitReached, which frmMain,
+        ' frmDrug2 and frmDrugBask read.
+        frmAbout.ShowDialog()
+        AppHelpers.CheckLicenseLimits()
     End Sub
 
     ' Shows a form inside this window.
@@ -131,5 +135,14 @@ Public Class frmMDI
 
     Private Sub mnuNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuNew.Click
         frmNew.ShowDialog()
+    End Sub
+
+    Private Sub mnuPrescription_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuPrescription.Click
+        ShowChild(frmMain)
+    End Sub
+
+    Private Sub mnuAbout_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
+        AppHelpers.PendingText = "TAMU"
+        frmAbout.ShowDialog()
     End Sub
 End Class

@@ -20,7 +20,7 @@ Friend Module Dialogs
 
     Private Sub Ticker_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Ticker.Tick
         For Each open As Form In Application.OpenForms.Cast(Of Form)().ToList()
-            If open.Modal Then
+            If open.Modal AndAlso Not open.IsDisposed Then
                 ' Mono's message box keeps its text in a field of its own.
                 Dim message = open.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 Said.Add(If(message Is Nothing, open.Text, message.GetValue(open)))
