@@ -20,4 +20,21 @@ Public Class StartTests
         Assert.Same(mdi.tool_Windows, mdi.Controls("tool_Windows"))
         Assert.NotNull(mdi.MainMenuStrip)
     End Sub
+
+    ' Each item of the menu opens its form: as a window inside frmMDI, or as a dialog.
+    <Fact>
+    Public Sub EachMenuItemOpensItsForm()
+        TestDb.Open()
+        Using mdi As New frmMDI
+            For Each item As ToolStripItem In mdi.mnuForms.DropDownItems
+                Dim children As Integer = mdi.MdiChildren.Length
+                Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(item, "Click"))
+                Assert.True(said.Count > 0 OrElse mdi.MdiChildren.Length > children, item.Text)
+            Next
+            For Each child As Form In mdi.MdiChildren
+                child.Dispose()
+            Next
+        End Using
+        TestDb.Open()
+    End Sub
 End Class
