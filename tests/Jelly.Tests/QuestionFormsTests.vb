@@ -5,18 +5,12 @@ Public Class QuestionFormsTests
         TestDb.Open()
     End Sub
 
-    ' Shows frmQAdd. Its Load stops at its first list fill (the text "Essay"
-    ' given as SQL) with its guard raised, so picking a type runs no lookup; the handler takes
-    ' that error as the error window's Continue does, and the form shows.
+    ' Shows frmQAdd. Its Load stops at its first list fill (the text "Essay" given as SQL) with
+    ' its guard raised, so picking a type runs no lookup; the error is taken (TestDb) as the
+    ' error window's Continue does, and the form shows.
     Private Function Opened() As frmQAdd
         Dim form As New frmQAdd
-        Dim takeError As Threading.ThreadExceptionEventHandler = Sub(sender, e) Exit Sub
-        AddHandler Application.ThreadException, takeError
-        Try
-            form.Show()
-        Finally
-            RemoveHandler Application.ThreadException, takeError
-        End Try
+        form.Show()
         Return form
     End Function
 
