@@ -1,4 +1,3 @@
-Imports System.Data.OleDb
 Public Class frmQA
     Private Sub frmQA_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Call FillQuestions()
