@@ -14,7 +14,7 @@ Public Class frmPtFind
         Dim DT As New DataTable
         DA.Fill(DT)
         DGV.DataSource = DT
-        lblRec.Text = "कुल रिकॉर्ड्स = " & (DGV.Rows.Count - 1)
+        lblRec.Text = "कुल रिकॉर्ड्स = " & DGV.Rows.Count
         ThisRecords = False
     End Sub
     Private Sub btnOpn_Click(sender As Object, e As EventArgs) Handles btnExit.Click, _

@@ -114,7 +114,7 @@ Public Class ListFormsTests
         Typing(String.Empty, Sub() Events.Raise(form.ExportButton, "Click"))
 
         Dim file As String = form.FolderDialog.SelectedPath & "\JELLY.DAT"
-        Assert.Equal("JELLY.DAT|0|[001]|Nick1|Caps|1x|2|Nick2|Syrup|5ml|3|[002]|a|b|c|d|e|f|4|[005]|r|5|6|[006]|7|p|8|#", IO.File.ReadAllText(file))
+        Assert.Equal("JELLY.DAT|" & AppHelpers.ClientVersion & "|[001]|Nick1|Caps|1x|2|Nick2|Syrup|5ml|3|[002]|a|b|c|d|e|f|4|[005]|r|5|6|[006]|7|p|8|#", IO.File.ReadAllText(file))
         For Each name In tables
             AppHelpers.ExecuteCommand("DELETE * FROM " & name)
         Next

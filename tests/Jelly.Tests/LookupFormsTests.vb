@@ -72,15 +72,22 @@ Public Class LookupFormsTests
         Assert.True(form.ResultsGrid.RowCount > 3)
     End Sub
 
-    ' Process.Start fails here as it does wherever Jel_Single.exe is missing.
+    ' The stand-in Jel_Single.exe (stubs/Jel_Single), built beside the program, is started with
+    ' the clicked cell's value as its one argument; Mono runs it, and its command line says so.
     <Fact>
     Public Sub DrugSearchDoubleClickStartsJelSingleWithTheClickedValue()
         AddDrug("Clicked Drug", "clicked generic", "Clicked Co")
         Dim form = OpenDrugSearch()
         form.TradeNameBox.Text = "Clicked Drug"
-        Dim started = Assert.Throws(Of TargetInvocationException)(Sub() Events.Raise(form.ResultsGrid, "CellDoubleClick", New DataGridViewCellEventArgs(form.GenericColumn.Index, 0)))
-        Assert.IsType(Of ComponentModel.Win32Exception)(started.InnerException)
+        Events.Raise(form.ResultsGrid, "CellDoubleClick", New DataGridViewCellEventArgs(form.GenericColumn.Index, 0))
         Assert.Equal("clicked generic", AppHelpers.PendingText)
+        Dim started As Process = Nothing
+        Threading.SpinWait.SpinUntil(Function()
+                                         started = Process.GetProcesses().FirstOrDefault(Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").EndsWith("Jel_Single.exe" & ChrW(0) & "clicked generic" & ChrW(0)))
+                                         Return started IsNot Nothing
+                                     End Function, 5000)
+        Assert.NotNull(started)
+        started.Kill()
     End Sub
 
     ' frmMain fills the four boxes before the dialog opens; Load stops at hidden string 609251528

@@ -137,6 +137,7 @@ Public Class RegisterFormsTests
         Events.Raise(form, "Load")
         Assert.Single(Names(form.DGV), "Recent Viewer")
         Assert.DoesNotContain("Old Viewer", Names(form.DGV))
+        Assert.Equal("कुल रिकॉर्ड्स = " & form.DGV.Rows.Count, form.lblRec.Text)
     End Sub
 
     <Fact>

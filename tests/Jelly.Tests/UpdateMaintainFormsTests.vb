@@ -35,22 +35,22 @@ Public Class UpdateMaintainFormsTests
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & number)
         ' Mono reads http_proxy at the first web request; an earlier test may have made one.
         Net.WebRequest.DefaultWebProxy = Net.WebRequest.GetSystemWebProxy()
-        IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "version.txt"), "|2|")
+        ' frmMDI's Load sets the program's version first; the connection the tests opened stops it
+        ' there, before the login.
+        Assert.Throws(Of TargetInvocationException)(Sub() Events.Raise(New frmMDI, "Load"))
+        Dim served = Sub(version As String) IO.File.WriteAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "version.txt"), version)
+        served("|1.1|")
         Threading.Thread.Sleep(500)
 
         Dim form As New frmUpdate
         form.SoftRadio.Checked = True
         form.PriceRadio.Checked = False
-        Assert.Equal({"New version 2 is available." & AppHelpers.LineBreak & "Do you want to continue?"},
+        Assert.Equal({"New version 1.1 is available." & AppHelpers.LineBreak & "Do you want to continue?"},
                      Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.UpdateButton, "Click")))
         Assert.Equal("Check Finished", form.DetailLabel.Text)
 
-        AppHelpers.ClientVersion = 2
-        Try
-            Assert.Equal({"You have the latest version"}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.UpdateButton, "Click")))
-        Finally
-            AppHelpers.ClientVersion = 0
-        End Try
+        served("|1.0|")
+        Assert.Equal({"You have the latest version"}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.UpdateButton, "Click")))
     End Sub
 
     ' The backup and the compaction both work on the data file under AppHelpers.UploadRootPath,

@@ -73,6 +73,8 @@ Public Class UserMessageFormsTests
 
     <Fact>
     Public Sub SmsSendChecksItsInputsThenStopsAtTheLicenceStatus()
+        ' Load fills the numbers from StatusText, which other windows use too.
+        AppHelpers.StatusText = String.Empty
         Dim f As New frmSMS
         Events.Raise(f, "Load")
         Dim send As Action = Sub() Events.Raise(f.btnSend, "Click")
