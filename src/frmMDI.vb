@@ -2,7 +2,7 @@ Public Class frmMDI
 
     Private Sub frmMDI_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
         ' The program's own version, major.minor, which the update check and the exports read.
-        AppHelpers.ClientVersion = Val(My.Application.Info.Version.Major & "." & My.Application.Info.Version.Minor)
+        AppHelpers.ClientVersion = Val(My.Application.Info.Version.ToString(2))
         ' ExecuteCommand and ExecuteReader run on the shared connection and command.
         AppHelpers.Connection.Open()
         AppHelpers.Command.Connection = AppHelpers.Connection
