@@ -109,11 +109,11 @@ Public Class frmMailSnd
         'Address To  Sending Of Reply
         mail.ReplyTo = New MailAddress(email)
         emailClient.Send(mail)
+        MsgBox("Mail has successfuly been sent.", MsgBoxStyle.Information)
       Catch ex As Exception
         MsgBox(ex.ToString, MsgBoxStyle.OkOnly)
       End Try
       Cursor = Cursors.Default
-      MsgBox("Mail has successfuly been sent.", MsgBoxStyle.Information)
     Catch ex As Exception
       MsgBox(ex.Message, MsgBoxStyle.Critical)
     End Try
@@ -128,7 +128,7 @@ Public Class frmMailSnd
 
   Private Sub lblAttach_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblAttach.LinkClicked
     If lblAttach.Text = String.Empty Then Exit Sub
-    System.Diagnostics.Process.Start(AppHelpers.UploadRootPath & lblAttach.Text)
+    System.Diagnostics.Process.Start(lblAttach.Text)
   End Sub
 
   Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked

@@ -37,7 +37,5 @@ Public Class frmMaintain
     Private Sub frmMaintain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The connection is closed before any backup or compact step runs.
         If AppHelpers.Connection.State <> ConnectionState.Closed Then AppHelpers.Connection.Close()
-        Me.Text = "Cleanup Complete"
-        MainLabel.Text = "The cleanup has completed successfully. Click the close button to exit."
     End Sub
 End Class

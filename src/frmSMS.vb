@@ -161,7 +161,7 @@ getout:
         If e.Length > 10 Then
             e = e.Replace("+", "") 'ensure no plus sign ensures Val can give reliable result
             If e.Length = 11 And e.Substring(0, 2) = "07" And Val(e.Substring(1)) <> 0 Then
-                b = "254" & e
+                b = "254" & e.Substring(1)
             ElseIf e.Length = 13 And e.Substring(0, 4) = "2547" And Val(e) <> 0 Then 'should not contain the "leading" + sign
                 b = e
             Else
@@ -185,7 +185,7 @@ getout:
     End Function
 
     Private Sub sms_single(ByVal _telno As String, ByVal _sender_name As String, ByVal _body As String)
-        Dim ec As String = "SendSMS?username=&token=" & _telno & "&sendername=" & _sender_name & "&smsbody=" & _body
+        Dim ec As String = "SendSMS?username=&token=" & _telno & "&sendername=" & Uri.EscapeDataString(_sender_name) & "&smsbody=" & Uri.EscapeDataString(_body)
         Dim resp As String = AppHelpers.DownloadPageToText(ec, "", True, "", True, False)
         Dim m As Integer = 0
 1:
@@ -261,6 +261,7 @@ getout:
     Private Sub DGV_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DGV.MouseDoubleClick
         ' Copies the saved numbers and text back into the editors so the message can be sent
         ' again.
+        If DGV.CurrentRow Is Nothing Then Exit Sub
         txtMob.Text = DGV.Item("clmnMob", DGV.CurrentRow.Index).Value
         txtBody.Text = DGV.Item("clmnMsg", DGV.CurrentRow.Index).Value
     End Sub

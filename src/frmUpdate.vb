@@ -64,7 +64,7 @@ Public Class frmUpdate
                 If ComP.ContainsKey(Adrugs(PassIndex + 4)) = False Then
                     nCom = ExecuteInsertAndGetId("Select ComID from Compan Where ComCod='" & SqlText(Adrugs(PassIndex + 4)) & "'")
                     ComP.Add(Adrugs(PassIndex + 4), nCom)
-                    ExecuteCommand("Insert into Compan (ComCod, ComNam) VALUES ('" & SqlText(Adrugs(PassIndex + 4)) & "', '" & nCom & "')")
+                    ExecuteCommand("Insert into Compan (ComCod, ComNam) VALUES ('" & SqlText(Adrugs(PassIndex + 4)) & "', '" & SqlText(Adrugs(PassIndex + 4)) & "')")
                 Else
                     nCom = ComP.Item(Adrugs(PassIndex + 4))
                 End If
@@ -167,9 +167,9 @@ Public Class frmUpdate
 
  
     Private Sub frmLock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        LoadDictionaryPairs(ComP, "SELECT ComName,ComID From Compan")
-        LoadDictionaryPairs(Shape, "SELECT ShapeNam,ShapeID From DrugShape")
-        LoadDictionaryPairs(DRug, "SELECT MainName,DrugID From DrugInfo")
-        LoadDictionaryPairs(Unit, "SELECT UnitNam,UnitID From DrugUnit")
+        LoadDictionaryPairs(ComP, "SELECT ComID,ComName From Compan")
+        LoadDictionaryPairs(Shape, "SELECT ShapeID,ShapeNam From DrugShape")
+        LoadDictionaryPairs(DRug, "SELECT DrugID,MainName From DrugInfo")
+        LoadDictionaryPairs(Unit, "SELECT UnitID,UnitNam From DrugUnit")
     End Sub
 End Class

@@ -16,10 +16,11 @@ Public Class UpdateMaintainFormsTests
         Dim form As New frmUpdate
         Events.Raise(form, "Load")
 
-        ' LoadDictionaryPairs keys each pair by the query's second column, the id.
+        ' The price update looks each name up for its id: LoadDictionaryPairs keys each pair by the
+        ' query's second column, the name.
         For Each pair As String() In {({"ComP", "Upd Co"}), ({"Shape", "Upd Tablet"}), ({"DRug", "Upd Main"}), ({"Unit", "Upd Box"})}
             Dim loaded = CType(GetType(frmUpdate).GetField(pair(0), BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(form), Dictionary(Of String, String))
-            Assert.Equal(pair(1), loaded("91017"))
+            Assert.Equal("91017", loaded(pair(1)))
         Next
     End Sub
 
@@ -61,6 +62,8 @@ Public Class UpdateMaintainFormsTests
         Dim missing As String = "Could not find file '" & AppHelpers.UploadRootPath & "patient.mdb'."
         Events.Raise(form, "Load")
         Assert.Equal(ConnectionState.Closed, AppHelpers.Connection.State)
+        Assert.Equal("File Maintenance", form.Text)
+        Assert.StartsWith("Please press next to begin", form.MainLabel.Text)
 
         Assert.Equal({"BackupBefComp Error: " & missing}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.NextButton, "Click")))
         Assert.Contains("\Backup\BAK" & Format(Today, "ddMMyy") & ".mdb", form.MainLabel.Text)

@@ -69,6 +69,11 @@ Public Class UserMessageFormsTests
         Assert.Equal({"Record deleted."}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(f.btnDel, "Click")))
         Assert.False(AppHelpers.RecordExists("select count(*) from [message] where mobile = '2547000000022'"))
         Assert.DoesNotContain(f.DGV.Rows.Cast(Of DataGridViewRow), Function(r) r.Cells("clmnMob").Value = "2547000000022")
+
+        ' A grid with no rows has no current row: the double-click does nothing.
+        Dim empty As New frmSMS
+        Events.Raise(empty.DGV, "MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        Assert.Equal("", empty.txtMob.Text)
     End Sub
 
     <Fact>
@@ -90,6 +95,12 @@ Public Class UserMessageFormsTests
         f.txtBody.Text = "Hello"
         Assert.Single(Dialogs.Answering(DialogResult.OK, send))
         Assert.Equal("Token...", f.lblStat.Text)
+
+        ' A local number, 07 and nine digits, is taken as 2547 and its nine digits.
+        f.txtMob.Text = "07123456789"
+        f.lblStat.Text = ""
+        Assert.Single(Dialogs.Answering(DialogResult.OK, send))
+        Assert.Equal("Token...", f.lblStat.Text)
         Assert.Equal("SMS Gateway:", f.lblBal.Text)
         Assert.True(f.btnSend.Enabled)
     End Sub
@@ -104,6 +115,20 @@ Public Class UserMessageFormsTests
         Assert.Equal("one@clinic.example,two@clinic.example", f.txtPMail.Text)
         Assert.Equal(attachment, f.lblAttach.Text)
         Assert.Equal({"", ""}, {AppHelpers.PendingText, AppHelpers.SelectedValue})
+
+        ' The attachment's link opens the file it names; a program (Mono runs an .exe) shows it started.
+        Dim program As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Jel_Single.exe")
+        AppHelpers.SelectedValue = program
+        Dim opening As New frmMailSnd
+        Events.Raise(opening, "Load")
+        Events.Raise(opening.lblAttach, "LinkClicked", New LinkLabelLinkClickedEventArgs(opening.lblAttach.Links(0)))
+        Dim started As Process = Nothing
+        Threading.SpinWait.SpinUntil(Function()
+                                         started = Process.GetProcesses().FirstOrDefault(Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").Contains(program & ChrW(0)))
+                                         Return started IsNot Nothing
+                                     End Function, 5000)
+        Assert.NotNull(started)
+        started.Kill()
 
         Events.Raise(f.LinkLabel1, "LinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
         Assert.Equal("", f.lblAttach.Text)
