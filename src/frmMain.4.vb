@@ -194,23 +194,23 @@ Partial Public Class frmMain
         Try
 
 
-            AppHelpers.ExecuteCommand(StringTable.GetString(609236723) & GetNinthTextBox.Text & StringTable.GetString(609236695) & Val(GetNumberTextBox.Text) _
-                & StringTable.GetString(609247738) & GetFirstComboBox.Text & StringTable.GetString(609247716) & cmbSex.Text _
-                & StringTable.GetString(609236697) & SearchTextBox.Text _
-                & StringTable.GetString(609247691) & GetThirteenthTextBox.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609242828), String.Empty) _
-                & StringTable.GetString(609247707) & txtMob.Text & StringTable.GetString(609236651) & txtMail.Text _
-                & StringTable.GetString(609247679) & GetSecondComboBox.Text & StringTable.GetString(609236667) & PreviewControl.GetDisplayText(True) _
+            AppHelpers.ExecuteCommand(StringTable.GetString(609236723) & SqlText(GetNinthTextBox.Text) & StringTable.GetString(609236695) & Val(GetNumberTextBox.Text) _
+                & StringTable.GetString(609247738) & SqlText(GetFirstComboBox.Text) & StringTable.GetString(609247716) & SqlText(cmbSex.Text) _
+                & StringTable.GetString(609236697) & SqlText(SearchTextBox.Text) _
+                & StringTable.GetString(609247691) & SqlText(GetThirteenthTextBox.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609242828), String.Empty)) _
+                & StringTable.GetString(609247707) & SqlText(txtMob.Text) & StringTable.GetString(609236651) & SqlText(txtMail.Text) _
+                & StringTable.GetString(609247679) & SqlText(GetSecondComboBox.Text) & StringTable.GetString(609236667) & SqlText(PreviewControl.GetDisplayText(True)) _
                 & StringTable.GetString(609236618) & _currentId)
 
             AppHelpers.ExecuteCommand(StringTable.GetString(609236583) & Val(txtTk.Text) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236603) & txtBP.Text & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236603) & SqlText(txtBP.Text) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236544) & Val(txtTemp.Text) & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236564) & Val(txtWt.Text) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236570) & CommentTextBox.Text & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236525) & PathTextBox.Text & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236528) & DescriptionTextBox.Text & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236483) & ValueTextBox.Text & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236502) & NameTextBox.Text & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236570) & SqlText(CommentTextBox.Text) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236525) & SqlText(PathTextBox.Text) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236528) & SqlText(DescriptionTextBox.Text) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236483) & SqlText(ValueTextBox.Text) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236502) & SqlText(NameTextBox.Text) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236505) & SortComboBox.SelectedIndex & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236972) & cmbPntS2.SelectedIndex & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236991) & TargetComboBox.SelectedIndex & StringTable.GetString(609254666) _
@@ -222,12 +222,12 @@ Partial Public Class frmMain
                 & StringTable.GetString(609236885) & GetFifthTextBox.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236839) & GetSecondTextBox.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236841) & IIf(GetFirstRadioButton.Checked, 0, 1) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236858) & PreText & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236858) & SqlText(PreText) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236815) & IIf(GetEnableCheckBox.Checked, 1, 0) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236819) & SLink & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236819) & SqlText(SLink) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236824) & IIf(GetOptionCheckBox.Checked, 1, 0) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236780) & GetLevelGauge.GetDisplayText(True) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236799) & GetProgressGauge.GetDisplayText(True) _
+                & StringTable.GetString(609236780) & SqlText(GetLevelGauge.GetDisplayText(True)) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236799) & SqlText(GetProgressGauge.GetDisplayText(True)) _
                 & StringTable.GetString(609236738) & t1 & StringTable.GetString(609236755) & t2 _
                 & StringTable.GetString(609236197) & _currentId2)
 
@@ -239,31 +239,31 @@ Partial Public Class frmMain
 
                 If CommentTextBox.Text.Length > 1 Then
                     If Not C1.ContainsKey(CommentTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & CommentTextBox.Text & StringTable.GetString(609247311))
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(CommentTextBox.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
                 If PathTextBox.Text.Length > 1 Then
                     If Not C1.ContainsKey(PathTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & PathTextBox.Text & StringTable.GetString(609247311))
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(PathTextBox.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
                 If DescriptionTextBox.Text.Length > 1 Then
                     If Not C1.ContainsKey(DescriptionTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & DescriptionTextBox.Text & StringTable.GetString(609247311))
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(DescriptionTextBox.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
                 If ValueTextBox.Text.Length > 1 Then
                     If Not C1.ContainsKey(ValueTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & ValueTextBox.Text & StringTable.GetString(609247311))
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(ValueTextBox.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
                 If NameTextBox.Text.Length > 1 Then
                     If Not C1.ContainsKey(NameTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & NameTextBox.Text & StringTable.GetString(609247311))
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(NameTextBox.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 

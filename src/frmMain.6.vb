@@ -33,10 +33,10 @@ Partial Public Class frmMain
         End If
         For Each AppHelpers.CurrentRow In _dataTable.Rows
             AppHelpers.ExecuteCommand(StringTable.GetString(609235777) & Vendor & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609254146)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609255256)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609252666)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609253623)) & StringTable.GetString(609235733))
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609254146))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609255256))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609252666))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609253623))) & StringTable.GetString(609235733))
         Next
     End Sub
 
@@ -53,10 +53,10 @@ Partial Public Class frmMain
         adapter1.Fill(tb1)
         For Each AppHelpers.CurrentRow In tb1.Rows
             AppHelpers.ExecuteCommand(StringTable.GetString(609236456) & CStr(_currentId2) & StringTable.GetString(609254666) & StringTable.GetString(609250616) &
-                AppHelpers.CurrentRow(StringTable.GetString(609254146)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609255256)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609252666)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609253623)) & StringTable.GetString(609247311))
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609254146))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609255256))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609252666))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609253623))) & StringTable.GetString(609247311))
         Next
         MsgBox(StringTable.GetString(609235046), MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
         AppHelpers.PauseMilliseconds(1000)
@@ -100,19 +100,19 @@ Partial Public Class frmMain
             GetFifthTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
             GetSecondTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247347) &
             IIf(GetFirstRadioButton.Checked, 0, 1) & StringTable.GetString(609247353) &
-            VendorRa & StringTable.GetString(609247347) &
+            SqlText(VendorRa) & StringTable.GetString(609247347) &
             IIf(GetEnableCheckBox.Checked, 1, 0) & StringTable.GetString(609247353) &
-            VendorPNRa & StringTable.GetString(609247347) &
+            SqlText(VendorPNRa) & StringTable.GetString(609247347) &
             IIf(GetOptionCheckBox.Checked, 1, 0) & StringTable.GetString(609247353) &
-            GetLevelGauge.ValueText(True) & StringTable.GetString(609247342) &
-            GetProgressGauge.ValueText(True) & StringTable.GetString(609247311))
+            SqlText(GetLevelGauge.ValueText(True)) & StringTable.GetString(609247342) &
+            SqlText(GetProgressGauge.ValueText(True)) & StringTable.GetString(609247311))
 
         For Each AppHelpers.CurrentRow In _dataTable.Rows
             AppHelpers.ExecuteCommand(StringTable.GetString(609235777) & VendorLP & StringTable.GetString(609236114) & VendorLP & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609254146)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609255256)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609252666)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609253623)) & StringTable.GetString(609235218))
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609254146))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609255256))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609252666))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609253623))) & StringTable.GetString(609235218))
         Next
         MsgBox(StringTable.GetString(609226467), MsgBoxStyle.Information)
     End Sub
@@ -163,10 +163,10 @@ Partial Public Class frmMain
         adapter1.Fill(tb1)
         For Each AppHelpers.CurrentRow In tb1.Rows
             AppHelpers.ExecuteCommand(StringTable.GetString(609236456) & CStr(_currentId2) & StringTable.GetString(609254666) & StringTable.GetString(609250616) &
-                AppHelpers.CurrentRow(StringTable.GetString(609254146)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609255256)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609252666)) & StringTable.GetString(609247342) &
-                AppHelpers.CurrentRow(StringTable.GetString(609253623)) & StringTable.GetString(609247311))
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609254146))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609255256))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609252666))) & StringTable.GetString(609247342) &
+                SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609253623))) & StringTable.GetString(609247311))
         Next
         MsgBox(StringTable.GetString(609226420), MsgBoxStyle.Information)
         AppHelpers.PauseMilliseconds(1000)
@@ -196,7 +196,7 @@ Partial Public Class frmMain
         Try
             Dim Vendor As New DataTable
             Vendor.Rows.Clear()
-            Dim adapter1 As New OleDb.OleDbDataAdapter(StringTable.GetString(609226352) & DataGridView2.Item(StringTable.GetString(609246193), e.RowIndex).Value & StringTable.GetString(609250616), AppHelpers.ConnectionString)
+            Dim adapter1 As New OleDb.OleDbDataAdapter(StringTable.GetString(609226352) & SqlText("" & DataGridView2.Item(StringTable.GetString(609246193), e.RowIndex).Value) & StringTable.GetString(609250616), AppHelpers.ConnectionString)
             adapter1.Fill(Vendor)
             DataGridView1.DataSource = Vendor
         Catch ex As Exception

@@ -78,13 +78,13 @@ Partial Public Class frmMain
             If itmLast >= 0 Then
                 e.SelectionStart = itmLast
                 e.SelectionLength = cAfter - itmLast
-                e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & GetFilterListBox().Text & StringTable.GetString(609250616))
+                e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(GetFilterListBox().Text) & StringTable.GetString(609250616))
                 Exit Sub
             End If
 
             Try
                 If GetFilterListBox().Text.Substring(0, 1) = StringTable.GetString(609242034) Then
-                    e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & GetFilterListBox().Text & StringTable.GetString(609250616))
+                    e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(GetFilterListBox().Text) & StringTable.GetString(609250616))
                     Exit Sub
                 End If
             Catch ex As Exception
@@ -235,7 +235,7 @@ Partial Public Class frmMain
 
         If e.KeyCode = Keys.Delete Then
 
-            AppHelpers.ExecuteCommand(StringTable.GetString(609225523) & GetFilterListBox().Text & StringTable.GetString(609250616))
+            AppHelpers.ExecuteCommand(StringTable.GetString(609225523) & SqlText(GetFilterListBox().Text) & StringTable.GetString(609250616))
 
             Dim dTbl As DataTable = GetFilterListBox().DataSource
             AppHelpers.CurrentRow = dTbl.DefaultView.Item(GetFilterListBox().SelectedIndex).Row

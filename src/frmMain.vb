@@ -188,7 +188,7 @@ Partial Public Class frmMain
         Dim ids As New Dictionary(Of String, String)
         AppHelpers.LoadDictionaryPairs(ids, StringTable.GetString(609280560))
         If ids.ContainsKey(heading) Then Return CInt(ids(heading))
-        If create Then Return CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609237779) & heading & StringTable.GetString(609247311)))
+        If create Then Return CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609237779) & SqlText(heading) & StringTable.GetString(609247311)))
         Return 0
     End Function
 
