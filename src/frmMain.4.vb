@@ -158,6 +158,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub HandleCellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+        If e.RowIndex < 0 Then Exit Sub
         _isEditing = True
         cmbIsbnClipboard.SelectedText = String.Empty & GetSuggestionGrid.Item(2, e.RowIndex).Value
         _isEditing = False

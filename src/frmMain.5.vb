@@ -59,13 +59,13 @@ Partial Public Class frmMain
             ComboBox5.Items.Add(New ComboItem(value, ComboBox5.Text))
             ComboBox5.AutoCompleteCustomSource.Add(ComboBox5.Text)
 
-        Else
+        ElseIf TypeOf ComboBox5.SelectedItem Is ComboItem Then
             value = DirectCast(ComboBox5.SelectedItem, ComboItem).Id
         End If
 
         Try
 
-            Dim strSQL As String = String.Concat("INSERT INTO tblBill (NumriCertifikates,BordroID,KlasaID,SubjectID,ISBN,[Date],NoOfBook) VALUES (", CStr(_currentId2), ",'", SqlText(ComboBox4.Text.Trim), "','", SqlText(ComboBox5.Text.Trim), "','", SqlText(TextBox2.Text.Trim), "','", SqlText(cmbIsbnClipboard.Text), StringTable.GetString(609247311))
+            Dim strSQL As String = String.Concat("INSERT INTO tblBill (NumriCertifikates,BordroID,KlasaID,SubjectID,ISBN,[Date],NoOfBook) VALUES (", CStr(_currentId2), ",'", SqlText(ComboBox5.Text.Trim), "','", SqlText(ComboBox4.Text.Trim), "','", SqlText(TextBox2.Text.Trim), "','", SqlText(cmbIsbnClipboard.Text), StringTable.GetString(609247311))
             ' The id returned by the insert becomes the row's CertificateID, and update, delete
             ' and move reach the database record only through that value.
             AppHelpers.PassIndex = CInt(AppHelpers.ExecuteInsertAndGetId(strSQL))
@@ -127,7 +127,7 @@ Partial Public Class frmMain
             Next
 
             'If not subject or board is specified, no bils can be saved
-            If ComboBox5.Text.Trim = String.Empty Or _
+            If ComboBox5.Text.Trim = String.Empty Or value = 0 Or _
             ComboBox4.Text.Trim = String.Empty Then GoTo SKIPBILINSERT
 
             '-- NOW saving into tbl Bordroja/Klasa
@@ -145,10 +145,11 @@ Partial Public Class frmMain
                 End If
 
             Catch ex As Exception
+                MsgBox(ex.Message, vbInformation)
             End Try
 
 ' The label lies inside the outer Try, so the jump skips only the tblBordroja step. Failures in
-' that step are swallowed and the saved row stays.
+' that step are shown and the saved row stays.
 SKIPBILINSERT:
 
         Catch ex As Exception
@@ -214,7 +215,7 @@ SKIPBILINSERT:
             ComboBox5.Items.Add(New ComboItem(value, ComboBox5.Text))
             ComboBox5.AutoCompleteCustomSource.Add(ComboBox5.Text)
 
-        Else
+        ElseIf TypeOf ComboBox5.SelectedItem Is ComboItem Then
             value = DirectCast(ComboBox5.SelectedItem, ComboItem).Id
         End If
 
@@ -273,7 +274,7 @@ SKIPBILINSERT:
             Next
 
             'If not subject or board is specified, no bils can be saved
-            If ComboBox5.Text.Trim = String.Empty Or ComboBox4.Text.Trim = String.Empty Then GoTo SKIPBILINSERT
+            If ComboBox5.Text.Trim = String.Empty Or value = 0 Or ComboBox4.Text.Trim = String.Empty Then GoTo SKIPBILINSERT
 
             '-- NOW saving into tbl Bordroja/Klasa
             Try
@@ -287,6 +288,7 @@ SKIPBILINSERT:
                 End If
 
             Catch ex As Exception
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
 
 SKIPBILINSERT:
@@ -340,6 +342,7 @@ SKIPBILINSERT:
     End Sub
 
     Private Sub GridCellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+        If e.RowIndex < 0 Then Exit Sub
         ShowRowForEdit(e.RowIndex)
     End Sub
 

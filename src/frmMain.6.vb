@@ -182,12 +182,13 @@ Partial Public Class frmMain
             MsgBox(StringTable.GetString(609226386), MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
             Return
         End If
+        If e.RowIndex < 0 Then Return
         Try
             AppHelpers.CurrentRow = _dataTable.DefaultView(DataGridView2.CurrentRow.Index).Row
+            AppHelpers.ExecuteCommand(StringTable.GetString(609235699) & SqlText("" & DataGridView1(0, e.RowIndex).Value) & StringTable.GetString(609235632) & AppHelpers.CurrentRow(StringTable.GetString(609245712)))
             AppHelpers.CurrentRow(StringTable.GetString(609255256)) = "" & DataGridView1(0, e.RowIndex).Value
-            AppHelpers.ExecuteCommand(StringTable.GetString(609235699) & DataGridView1(0, e.RowIndex).Value & StringTable.GetString(609235632) & AppHelpers.CurrentRow(StringTable.GetString(609245712)))
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
 
@@ -275,6 +276,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub FillDetailsFromRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+        If e.RowIndex < 0 Then Return
         ComboBox4.Text = "" & GetFirstGrid(StringTable.GetString(609244787), e.RowIndex).Value
         TextBox2.Text = "" & GetFirstGrid(StringTable.GetString(609244743), e.RowIndex).Value
         _isEditing = True
@@ -290,6 +292,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OpenLinkInBrowser(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Return
         AppHelpers.PendingText = CStr(DataGridView3(e.ColumnIndex, e.RowIndex).Value)
         System.Diagnostics.Process.Start(StringTable.GetString(609253065) & AppHelpers.PendingText)
     End Sub

@@ -207,10 +207,12 @@ Partial Public Class frmMain
 
     Private Sub OnGridCellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         ' A double-click copies the row's cell into ComboBox1's text.
+        If e.RowIndex < 0 Then Exit Sub
         ComboBox1().Text = GetGrid2().Item(StringTable.GetString(609243645), e.RowIndex).Value
     End Sub
 
     Private Sub LoadFieldGrid(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+        If e.RowIndex < 0 Then Exit Sub
         Try
             Dim _da As New OleDbDataAdapter(StringTable.GetString(609226114) & GetGrid2().Item(StringTable.GetString(609243598), e.RowIndex).Value & StringTable.GetString(609225447), AppHelpers.ConnectionString)
             Dim _dt As New DataTable
@@ -232,10 +234,12 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OnFieldGridCellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+        If e.RowIndex < 0 Then Exit Sub
         ComboBox5().Text = String.Empty & DataGridView5().Item(0, e.RowIndex).Value
     End Sub
 
     Private Sub OnTreeGridCellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+        If e.RowIndex < 0 Then Exit Sub
         ComboBox5().Text = String.Empty & DataGridView3().Item(0, e.RowIndex).Value
     End Sub
 

@@ -101,6 +101,74 @@ Public Class frmMainTests
     End Sub
 
     <Fact>
+    Public Sub ClicksOnAGridsHeaderRowDoNothing()
+        ' .NET's grid raises its cell events for the header row with row index -1; Mono's reads
+        ' the cell first, so the handlers are called here as .NET's grid calls them.
+        DrugList("Napa")
+        Dim header As New DataGridViewCellMouseEventArgs(0, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub()
+                                                            For Each handler As String In {"HandleCellMouseClick", "FillDetailsFromRow", "OnFieldGridCellMouseMove", "OnTreeGridCellMouseMove"}
+                                                                Run(handler, Nothing, header)
+                                                            Next
+                                                            For Each handler As String In {"GridCellClick", "OnGridCellDoubleClick", "OpenLinkInBrowser", "LoadFieldGrid", "ApplyCellEdit"}
+                                                                Run(handler, Nothing, New DataGridViewCellEventArgs(0, -1))
+                                                            Next
+                                                        End Sub))
+        Assert.False(form.ApplyButton.Enabled)
+    End Sub
+
+    ' The drug and form lists as the window's Load fills them: the empty choice first, then the
+    ' list's entries.
+    Private Sub DrugChoices()
+        Dim none As String = StringTable.GetString(609250638)
+        form.ComboBox5.Items.AddRange({none, New ComboItem(3, "Napa")})
+        form.ComboBox4.Items.AddRange({none, New ComboItem(1, "Tab")})
+    End Sub
+
+    <Fact>
+    Public Sub AddGoesOnWithNoDrugChosenAndTellsWhenTheFormIsNotRecorded()
+        Member("_currentId").SetValue(form, 5)
+        Dim table As DataTable = DrugList()
+        DrugChoices()
+        form.ComboBox5.Text = ""
+        form.cmbIsbnClipboard.Text = "after meal"
+        Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.BrowseButton, "Click")))
+        Assert.Equal({"after meal"}, table.Rows.Cast(Of DataRow).Select(Function(row) row("ISBN")))
+
+        ' A form typed, not chosen from its list, can't be recorded with the drug: the user is told.
+        Member("_ignoreComboChange").SetValue(form, True)
+        form.ComboBox5.SelectedIndex = 1
+        Member("_ignoreComboChange").SetValue(form, False)
+        form.ComboBox4.Text = "Syrup"
+        form.cmbIsbnClipboard.Text = "before meal"
+        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.BrowseButton, "Click")))
+        Assert.Equal(2, table.Rows.Count)
+    End Sub
+
+    <Fact>
+    Public Sub UpdateGoesOnWithNoDrugChosen()
+        DrugList("Napa")
+        DrugChoices()
+        form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
+        form.ComboBox5.Text = ""
+        form.cmbIsbnClipboard.Text = "after meal"
+        Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.ApplyButton, "Click"))
+        Assert.Equal({0, 0}, {form.ComboBox5.SelectedIndex, form.ComboBox4.SelectedIndex})
+    End Sub
+
+    <Fact>
+    Public Sub ChoosingADrugsEntryTellsWhenItIsNotWritten()
+        Dim table As DataTable = DrugList("Napa")
+        form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
+        Dim entries As New DataTable
+        entries.Columns.Add("Name")
+        entries.Rows.Add("Napa Extra")
+        form.DataGridView1.DataSource = entries
+        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.DataGridView1, "CellDoubleClick", New DataGridViewCellEventArgs(0, 0))))
+        Assert.Equal("Napa", table.Rows(0)("School"))
+    End Sub
+
+    <Fact>
     Public Sub FillListBoxGivesBackWhatJoinListItemsJoined()
         Dim list As New ListBox
         Dim back As New ListBox
