@@ -39,7 +39,7 @@ Partial Public Class frmMain
             Dim eTci As Integer
             '検索を開始する位置 現在のカーソル位置から後方向へ検索する
             eTci = strTmp.IndexOf(ControlChars.Lf, cAfter)
-            If eTci >= 0 And eTci < eTelm Then
+            If eTci >= 0 And (eTci < eTelm Or eTelm < 0) Then
                 eTelm = eTci
             End If
             If eTelm < 0 Then
@@ -110,8 +110,8 @@ Partial Public Class frmMain
 
             '検索を開始する位置 現在のカーソル位置から後方向へ検索する
             eTelm = eTxt.IndexOf(StringTable.GetString(609250638), cAfter)
-            eTci = eTxt.IndexOf(ControlChars.Lf, cAfter)
-            If eTci >= 0 And eTci < eTelm Then
+            eTci = eTxt.IndexOfAny(New Char() {ControlChars.Cr, ControlChars.Lf}, cAfter)
+            If eTci >= 0 And (eTci < eTelm Or eTelm < 0) Then
                 eTelm = eTci
             End If
             If eTelm < 0 Then
@@ -123,7 +123,7 @@ Partial Public Class frmMain
             Else
                 e.SelectionStart = 0
             End If
-            e.SelectionLength = eTelm - tTelm
+            e.SelectionLength = eTelm - e.SelectionStart
             e.SelectedText = GetFilterListBox().Text
 
         Catch ex As Exception

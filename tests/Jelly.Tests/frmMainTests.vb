@@ -208,6 +208,14 @@ Public Class frmMainTests
         Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Right))
         Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Control Or Keys.Space))
         Assert.Equal({"Fever", "Pantoprazole"}, box.Lines)
+
+        ' A line with more lines after it: only that line is listed and replaced.
+        box.Text = "Fever" & vbCrLf & "Pan" & vbCrLf & "Cough"
+        box.SelectionStart = 10
+        Events.Raise(box, "TextChanged")
+        Assert.Equal("Pan", form.GetSearchTextBox.Text)
+        Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Control Or Keys.Space))
+        Assert.Equal("Fever" & vbCrLf & "Pantoprazole" & vbCrLf & "Cough", box.Text)
     End Sub
 
     <Fact>
