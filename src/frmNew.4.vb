@@ -17,28 +17,26 @@ Partial Public Class frmNew
             AppHelpers.ReportSequence = CInt(AppHelpers.NextSequenceNumber())
             AppHelpers.PendingText = StringTable.GetString(609283215) & AppHelpers.ReportSequence & StringTable.GetString(609227360) & _
                        Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609247385) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609248787)) & StringTable.GetString(609247342) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609248423)) & StringTable.GetString(609247342) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609249557)) & StringTable.GetString(609247347) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248787))) & StringTable.GetString(609247342) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248423))) & StringTable.GetString(609247342) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249557))) & StringTable.GetString(609247347) & _
                        Val(String.Empty & AppHelpers.Reader(StringTable.GetString(609250173))) & StringTable.GetString(609247353) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609249045)) & StringTable.GetString(609247342) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609248449)) & StringTable.GetString(609247342) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609249149)) & StringTable.GetString(609247342) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609248491)) & StringTable.GetString(609247342) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609248433)) & StringTable.GetString(609247311)
-            AppHelpers.ExecuteCommand(AppHelpers.PendingText)
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249045))) & StringTable.GetString(609247342) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248449))) & StringTable.GetString(609247342) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249149))) & StringTable.GetString(609247342) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248491))) & StringTable.GetString(609247342) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248433))) & StringTable.GetString(609247311)
         Else
             AppHelpers.ReportSequence = CInt(AppHelpers.Reader(StringTable.GetString(609249125)))
-            AppHelpers.PendingText = StringTable.GetString(609283109) & AppHelpers.Reader(StringTable.GetString(609248787)) & StringTable.GetString(609236697) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609248423)) & StringTable.GetString(609247716) & _
-                       AppHelpers.Reader(StringTable.GetString(609249557)) & StringTable.GetString(609236695) & _
+            AppHelpers.PendingText = StringTable.GetString(609283109) & EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248787))) & StringTable.GetString(609236697) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248423))) & StringTable.GetString(609247716) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249557))) & StringTable.GetString(609236695) & _
                        Val(AppHelpers.Reader(StringTable.GetString(609250173))) & StringTable.GetString(609247738) & _
-                       AppHelpers.Reader(StringTable.GetString(609249045)) & StringTable.GetString(609247691) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609248449)) & StringTable.GetString(609247707) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609249149)) & StringTable.GetString(609236651) & _
-                       String.Empty & AppHelpers.Reader(StringTable.GetString(609248491)) & StringTable.GetString(609247679) & _
-                       AppHelpers.Reader(StringTable.GetString(609248433)) & StringTable.GetString(609283129) & AppHelpers.ReportSequence
-            AppHelpers.ExecuteCommand(AppHelpers.PendingText)
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249045))) & StringTable.GetString(609247691) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248449))) & StringTable.GetString(609247707) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249149))) & StringTable.GetString(609236651) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248491))) & StringTable.GetString(609247679) & _
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248433))) & StringTable.GetString(609283129) & AppHelpers.ReportSequence
         End If
         AppHelpers.Reader.Close()
 
@@ -48,6 +46,7 @@ Partial Public Class frmNew
             MsgBox(StringTable.GetString(609227766) & Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609236131), MsgBoxStyle.Critical)
             Return
         End If
+        AppHelpers.ExecuteCommand(AppHelpers.PendingText)
 
         AppHelpers.LastSequence = CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609227432) & AppHelpers.ReportSequence & _
                        StringTable.GetString(609227360) & Format(Date.Today, StringTable.GetString(609250435)) & _
@@ -74,18 +73,19 @@ Partial Public Class frmNew
 
         If AppHelpers.RecordExists(StringTable.GetString(609227318) & Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609227751) & AppHelpers.ReportSequence) Then
             MsgBox(StringTable.GetString(609227766) & Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609236131), MsgBoxStyle.Critical)
+            AppHelpers.Reader.Close()
             Return
         End If
 
-        AppHelpers.PendingText = StringTable.GetString(609283109) & AppHelpers.Reader(StringTable.GetString(609248787)) & StringTable.GetString(609236697) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609248423)) & StringTable.GetString(609247716) & _
-                   AppHelpers.Reader(StringTable.GetString(609249557)) & StringTable.GetString(609236695) & _
+        AppHelpers.PendingText = StringTable.GetString(609283109) & EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248787))) & StringTable.GetString(609236697) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248423))) & StringTable.GetString(609247716) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249557))) & StringTable.GetString(609236695) & _
                    Val(AppHelpers.Reader(StringTable.GetString(609250173))) & StringTable.GetString(609247738) & _
-                   AppHelpers.Reader(StringTable.GetString(609249045)) & StringTable.GetString(609247691) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609248449)) & StringTable.GetString(609247707) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609249149)) & StringTable.GetString(609236651) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609248491)) & StringTable.GetString(609247679) & _
-                   AppHelpers.Reader(StringTable.GetString(609248433)) & StringTable.GetString(609283129) & AppHelpers.ReportSequence
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249045))) & StringTable.GetString(609247691) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248449))) & StringTable.GetString(609247707) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249149))) & StringTable.GetString(609236651) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248491))) & StringTable.GetString(609247679) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248433))) & StringTable.GetString(609283129) & AppHelpers.ReportSequence
         AppHelpers.ExecuteCommand(AppHelpers.PendingText)
 
         AppHelpers.Reader.Close()
@@ -100,28 +100,28 @@ Partial Public Class frmNew
 
         AppHelpers.PendingText = StringTable.GetString(609227675) & AppHelpers.ReportSequence & StringTable.GetString(609227360) & _
                    Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609226916) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609244646)) & StringTable.GetString(609247347) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609244646))) & StringTable.GetString(609247347) & _
                    Val(String.Empty & AppHelpers.Reader(StringTable.GetString(609244656))) & StringTable.GetString(609254666) & _
                    Val(String.Empty & AppHelpers.Reader(StringTable.GetString(609237535))) & StringTable.GetString(609247353) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237678)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237683)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237688)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237645)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237650)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237595)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237551)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237555)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237511)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237515)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237607)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237611)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237631)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237571)) & StringTable.GetString(609247342) & _
-                   String.Empty & AppHelpers.Reader(StringTable.GetString(609237591)) & StringTable.GetString(609247347) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237678))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237683))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237688))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237645))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237650))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237595))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237551))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237555))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237511))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237515))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237607))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237611))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237631))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237571))) & StringTable.GetString(609247342) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237591))) & StringTable.GetString(609247347) & _
                    Val(String.Empty & AppHelpers.Reader(StringTable.GetString(609237964))) & StringTable.GetString(609247353) & _
-                   AppHelpers.Reader(StringTable.GetString(609244243)) & StringTable.GetString(609247347) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609244243))) & StringTable.GetString(609247347) & _
                    Val(String.Empty & AppHelpers.Reader(StringTable.GetString(609237982))) & StringTable.GetString(609247353) & _
-                   AppHelpers.Reader(StringTable.GetString(609237928)) & StringTable.GetString(609247347) & _
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237928))) & StringTable.GetString(609247347) & _
                    Val(String.Empty & AppHelpers.Reader(StringTable.GetString(609237923))) & StringTable.GetString(609226931)
         AppHelpers.LastSequence = CInt(AppHelpers.ExecuteInsertAndGetId(AppHelpers.PendingText))
         AppHelpers.TempLabel = Format(Date.Today, StringTable.GetString(609250435))
@@ -133,10 +133,10 @@ Partial Public Class frmNew
         If AppHelpers.Reader.HasRows Then
             While AppHelpers.Reader.Read()
                 AppHelpers.ExecuteCommand(StringTable.GetString(609236456) & AppHelpers.LastSequence & StringTable.GetString(609247353) & _
-                           String.Empty & AppHelpers.Reader(StringTable.GetString(609254146)) & StringTable.GetString(609247342) & _
-                           String.Empty & AppHelpers.Reader(StringTable.GetString(609255256)) & StringTable.GetString(609247342) & _
-                           String.Empty & AppHelpers.Reader(StringTable.GetString(609252666)) & StringTable.GetString(609247342) & _
-                           String.Empty & AppHelpers.Reader(StringTable.GetString(609253623)) & StringTable.GetString(609247311))
+                           EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609254146))) & StringTable.GetString(609247342) & _
+                           EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609255256))) & StringTable.GetString(609247342) & _
+                           EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609252666))) & StringTable.GetString(609247342) & _
+                           EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609253623))) & StringTable.GetString(609247311))
             End While
         End If
         AppHelpers.Reader.Close()

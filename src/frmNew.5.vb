@@ -122,8 +122,9 @@ Partial Public Class frmNew
         GetSplitContainer1().Panel2Collapsed = Not GetPreviewCheckBox().Checked
     End Sub
     Private Sub OnOpenSelectedRow(sender As Object, e As EventArgs)
-        ' Requires a current row. StatusText holds its value only while the modal detail form is
-        ' open.
+        ' Does nothing without a current row. StatusText holds its value only while the modal
+        ' detail form is open.
+        If GetDataGridView1().CurrentRow Is Nothing Then Return
         AppHelpers.StatusText = GetDataGridView1().Item(StringTable.GetString(609249111), GetDataGridView1().CurrentRow.Index).Value
         AppServices.GetForms().GetDetailForm().ShowDialog()
         AppHelpers.StatusText = String.Empty

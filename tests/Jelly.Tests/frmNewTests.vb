@@ -30,6 +30,14 @@ Public Class frmNewTests
     End Sub
 
     <Fact>
+    Public Sub SendWithAnEmptyListOpensNoDetailWindow()
+        Dim form As New frmNew
+        AppHelpers.StatusText = "kept"
+        Events.Raise(form.btnSend, "Click")
+        Assert.Equal("kept", AppHelpers.StatusText)
+    End Sub
+
+    <Fact>
     Public Sub NewPatientNeedsNameAndAge()
         Dim form As New frmNew
         Dim said = Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnUpdate, "Click"))
