@@ -540,7 +540,7 @@ Friend Module AppHelpers
             ConfigText = ConfigText & LineBreak & key & StringTable.GetString(609250719) & value
         End If
 
-        ExecuteCommand(StringTable.GetString(609267442) & ConfigText & StringTable.GetString(609250616))
+        ExecuteCommand(StringTable.GetString(609267442) & Replace(ConfigText, "'", "''") & StringTable.GetString(609250616))
     End Sub
 
     ' --------------------------------------------------------------------------
@@ -745,6 +745,8 @@ Friend Module AppHelpers
 
             Dim tagEnd As Int32
             tagEnd = text.IndexOf(StringTable.GetString(609276269), tagStart + 1)
+            ' A tag with no closing marker runs to the end of the text.
+            If tagEnd = -1 Then tagEnd = text.Length - 1
 
             text = text.Substring(0, tagStart) & text.Substring(tagEnd + 1)
         Loop
@@ -949,8 +951,9 @@ Friend Module AppHelpers
     ' --------------------------------------------------------------------------
     Public Function LoadRegistryValue(ByVal name As String, ByVal defaultValue As String) As String
         Dim key As Microsoft.Win32.RegistryKey
-        key = My.Computer.Registry.LocalMachine.OpenSubKey(StringTable.GetString(609267027), True)
-        key = key.CreateSubKey(StringTable.GetString(609266980))
+        key = My.Computer.Registry.LocalMachine.OpenSubKey(StringTable.GetString(609267027), False)
+        key = key.OpenSubKey(StringTable.GetString(609266980))
+        If key Is Nothing Then Return defaultValue
         LoadRegistryValue = key.GetValue(name, defaultValue)
         key.Close()
     End Function
@@ -960,7 +963,8 @@ Friend Module AppHelpers
         Dim column As DataGridViewColumn
         Dim html As String
         Dim cellText As String
-        Dim template As String
+        ' The page is the grid's own place marker, which the rows built below fill.
+        Dim template As String = StringTable.GetString(609266317)
 
         template = template.Replace(StringTable.GetString(609266998), filePrefix)
 
@@ -1138,11 +1142,11 @@ Friend Module AppHelpers
             notesAdapter.Fill(notesTable)
 
             For Each CurrentRow In notesTable.Rows
-                noteText = CurrentRow(StringTable.GetString(609253623))
-                If noteText.Substring(0, 1) <> StringTable.GetString(609236155) Then secondary.AppendFormattedText(StringTable.GetString(609266525), 0, True, StringTable.GetString(609266466), 0)
+                noteText = String.Empty & CurrentRow(StringTable.GetString(609253623))
+                If Left(noteText, 1) <> StringTable.GetString(609236155) Then secondary.AppendFormattedText(StringTable.GetString(609266525), 0, True, StringTable.GetString(609266466), 0)
                 If String.Empty & CurrentRow(StringTable.GetString(609255256)).ToString().Trim() = String.Empty And
                 String.Empty & CurrentRow(StringTable.GetString(609252666)).ToString().Trim() = String.Empty Then
-                    If noteText.Substring(0, 1) = StringTable.GetString(609236155) Then
+                    If Left(noteText, 1) = StringTable.GetString(609236155) Then
                         secondary.AppendFormattedText(noteText.Substring(1) & LineBreak, 0, False, StringTable.GetString(609266474), 0)
                     Else
                         noteText = noteText.Replace(LineBreak, LineBreak & StringTable.GetString(609276211))
@@ -1154,7 +1158,7 @@ Friend Module AppHelpers
                     noteText = noteText.Replace(LineBreak, LineBreak & StringTable.GetString(609276211))
                     secondary.AppendFormattedText(Space(3) & noteText, 1, False, StringTable.GetString(609266474), 0)
                 End If
-                If noteText.Substring(0, 1) <> StringTable.GetString(609236155) Then secondary.AppendFormattedText(StringTable.GetString(609266482), 0, False, StringTable.GetString(609266474), 0)
+                If Left(noteText, 1) <> StringTable.GetString(609236155) Then secondary.AppendFormattedText(StringTable.GetString(609266482), 0, False, StringTable.GetString(609266474), 0)
             Next CurrentRow
 
             notesAdapter.Dispose()
@@ -1317,11 +1321,11 @@ Friend Module AppHelpers
 
         Dim noteText As String
         For Each CurrentRow In notesTable.Rows
-            noteText = CurrentRow(StringTable.GetString(609253623))
-            If noteText.Substring(0, 1) <> StringTable.GetString(609236155) Then secondary.AppendFormattedText(StringTable.GetString(609266525), 0, True, StringTable.GetString(609266466), 0)
+            noteText = String.Empty & CurrentRow(StringTable.GetString(609253623))
+            If Left(noteText, 1) <> StringTable.GetString(609236155) Then secondary.AppendFormattedText(StringTable.GetString(609266525), 0, True, StringTable.GetString(609266466), 0)
             If String.Empty & CurrentRow(StringTable.GetString(609255256)).ToString().Trim() = String.Empty And
             String.Empty & CurrentRow(StringTable.GetString(609252666)).ToString().Trim() = String.Empty Then
-                If noteText.Substring(0, 1) = StringTable.GetString(609236155) Then
+                If Left(noteText, 1) = StringTable.GetString(609236155) Then
                     secondary.AppendFormattedText(noteText.Substring(1) & LineBreak, 0, False, StringTable.GetString(609266474), 0)
                 Else
                     noteText = noteText.Replace(LineBreak, LineBreak & StringTable.GetString(609276211))
@@ -1333,7 +1337,7 @@ Friend Module AppHelpers
                 noteText = noteText.Replace(LineBreak, LineBreak & StringTable.GetString(609276211))
                 secondary.AppendFormattedText(Space(3) & noteText, 1, False, StringTable.GetString(609266474), 0)
             End If
-            If noteText.Substring(0, 1) <> StringTable.GetString(609236155) Then secondary.AppendFormattedText(StringTable.GetString(609266482), 0, False, StringTable.GetString(609266474), 0)
+            If Left(noteText, 1) <> StringTable.GetString(609236155) Then secondary.AppendFormattedText(StringTable.GetString(609266482), 0, False, StringTable.GetString(609266474), 0)
         Next CurrentRow
 
         notesAdapter.Dispose()
@@ -1660,7 +1664,7 @@ Friend Module AppHelpers
 
     ' --------------------------------------------------------------------------
     Public Sub InsertLogEntry(ByVal category As String, ByVal message As String)
-        ExecuteCommand(StringTable.GetString(609265248) & category & StringTable.GetString(609265216) & message & StringTable.GetString(609265232))
+        ExecuteCommand(StringTable.GetString(609265248) & Replace(category, "'", "''") & StringTable.GetString(609265216) & Replace(message, "'", "''") & StringTable.GetString(609265232))
     End Sub
 
     ' --------------------------------------------------------------------------

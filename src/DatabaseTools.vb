@@ -73,7 +73,7 @@ Module DatabaseTools
     Public Sub MoveFileWithRetry(ByVal oldFullPath As String, ByVal newFullPath As String)
         Do While True
             Try
-                File.Move(newFullPath, oldFullPath)
+                File.Move(oldFullPath, newFullPath)
                 Exit Do
             Catch ex As Exception
             End Try

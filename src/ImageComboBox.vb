@@ -134,6 +134,7 @@ Public NotInheritable Class ImageComboBox
     Protected Overrides Sub OnDropDown(ByVal e As System.EventArgs)
         '//Change DropdownWidth
         Me.DropDownWidth = maxItemWidth + 30
+        MyBase.OnDropDown(e)
     End Sub
 End Class
 #End Region

@@ -67,6 +67,45 @@ Public Class DataLayerTests
     End Sub
 
     <Fact>
+    Public Sub MoveFileWithRetryMovesTheOldFileToTheNewPath()
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        IO.Directory.CreateDirectory(folder)
+        IO.File.WriteAllText(IO.Path.Combine(folder, "patient.mdb"), "data")
+
+        DatabaseTools.MoveFileWithRetry(IO.Path.Combine(folder, "patient.mdb"), IO.Path.Combine(folder, "patient.temp"))
+
+        Assert.False(IO.File.Exists(IO.Path.Combine(folder, "patient.mdb")))
+        Assert.Equal("data", IO.File.ReadAllText(IO.Path.Combine(folder, "patient.temp")))
+    End Sub
+
+    ' A page cut off inside a tag loses the unfinished tag, as a finished one is removed.
+    <Fact>
+    Public Sub RemoveTaggedSegmentsEndsOnAPageCutInsideATag()
+        Dim page As String = "Dose: 5 mg " & StringTable.GetString(609229426) & "td class"
+        Assert.Equal("Dose: 5 mg ", AppHelpers.RemoveTaggedSegments(page, "td", String.Empty))
+    End Sub
+
+    ' The file is written and announced; opening it then needs a browser, which is not here.
+    <Fact>
+    Public Sub ExportGridToHtmlWritesTheGridsCells()
+        Dim grid As New DataGridView With {.AllowUserToAddRows = False}
+        grid.Columns.Add("name", "Name")
+        grid.Rows.Add("O'Neil")
+        Dim prefix As String = IO.Path.Combine(IO.Path.GetTempPath(), IO.Path.GetRandomFileName())
+        Dim fileName As String = prefix & StringTable.GetString(609236114) & Format(Today, StringTable.GetString(609224213)) & StringTable.GetString(609266332)
+
+        Dim said = Dialogs.Answering(DialogResult.OK, Sub()
+                                                          Try
+                                                              AppHelpers.ExportGridToHtml(grid, prefix)
+                                                          Catch ex As ComponentModel.Win32Exception
+                                                          End Try
+                                                      End Sub)
+
+        Assert.Equal({StringTable.GetString(609281559) & fileName}, said.ToArray())
+        Assert.Contains("O'Neil", IO.File.ReadAllText(fileName))
+    End Sub
+
+    <Fact>
     Public Sub ExtractBetweenTakesTheSegmentOrFallsBack()
         Dim text As String = "id: <b>42</b> and <b>7</b>"
         Assert.Equal("42", AppHelpers.ExtractBetween(text, 0, "<b>", "</b>", String.Empty, False, False, False))
