@@ -77,7 +77,7 @@ Public Class frmSingle
 
     Private Sub btnCancel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         '-----------------------------  get current valuse
-        Me.txtNam.Text = Me.DGV.Item(1, Me.DGV.CurrentRow.Index).Value
+        If Me.DGV.CurrentRow IsNot Nothing Then Me.txtNam.Text = Me.DGV.Item(1, Me.DGV.CurrentRow.Index).Value
         '---------------------------------
         mySingleEditMode(False)
 
@@ -138,6 +138,7 @@ Public Class frmSingle
                 AppHelpers.CurrentRow(0) = newID
                 AppHelpers.CurrentRow(1) = Me.txtNam.Text
                 dt.Rows.Add(AppHelpers.CurrentRow)
+                dt.AcceptChanges()
                 MsgBox("บันทึกเรียบร้อยแล้ว", vbInformation)
             Catch ex As Exception
                 If ex.Message.ToLower.IndexOf("duplicate") > 0 Then
@@ -178,6 +179,7 @@ Public Class frmSingle
 
             AppHelpers.CurrentRow = dt.DefaultView.Item(Me.DGV.CurrentRow.Index).Row
             AppHelpers.CurrentRow(1) = Me.txtNam.Text
+            dt.AcceptChanges()
 
             MsgBox("Update แล้วครับ", vbInformation)
         Catch ex As Exception
@@ -196,6 +198,7 @@ Public Class frmSingle
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnDel.Click
+        If Me.DGV.CurrentRow Is Nothing Then Exit Sub
         AppHelpers.StatusText = Me.DGV.Item(1, Me.DGV.CurrentRow.Index).Value
         If AppHelpers.StatusText = StringTable.GetString(609251401) Or AppHelpers.StatusText = StringTable.GetString(609250051) Then
             Exit Sub
@@ -239,6 +242,7 @@ Public Class frmSingle
 
             AppHelpers.CurrentRow = dt.DefaultView.Item(Me.DGV.CurrentRow.Index).Row
             AppHelpers.CurrentRow.Delete()
+            dt.AcceptChanges()
 
             If AppHelpers.Retries = 2 Then
                 Try
@@ -263,6 +267,7 @@ Public Class frmSingle
 
 
     Private Sub DGV_CellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DGV.CellDoubleClick
+        If e.RowIndex < 0 Then Exit Sub
         Me.txtNam.Text = "" & Me.DGV.Item(1, e.RowIndex).Value
         Me.btnEdit.PerformClick()
     End Sub

@@ -227,13 +227,37 @@ Public Class RegisterFormsTests
 
     <Fact>
     Public Sub SingleSaveUpdatesTheSelectedRow()
-        Dim form As frmSingle = Lookup("Before Save")
+        Dim form As frmSingle = Lookup("Before Save", "Second Save")
         form.DGV.CurrentCell = form.DGV(1, Array.IndexOf(Names(form.DGV), "Before Save"))
         Events.Raise(form.btnEdit, "Click")
         form.txtNam.Text = "After Save"
         Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSave, "Click"))
         Assert.True(AppHelpers.RecordExists("SELECT COUNT(*) FROM TabOfferName WHERE OfferNam = 'After Save'"))
         Assert.Contains("After Save", Names(form.DGV))
+
+        ' A later save refused as a duplicate keeps the list as the table holds it.
+        form.DGV.CurrentCell = form.DGV(1, Array.IndexOf(Names(form.DGV), "Second Save"))
+        Events.Raise(form.btnEdit, "Click")
+        form.txtNam.Text = "After Save"
+        Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSave, "Click"))
+        Assert.Contains("After Save", Names(form.DGV))
+        Assert.DoesNotContain("Before Save", Names(form.DGV))
+    End Sub
+
+    ' Delete, New then Cancel, and a double-click on the column header, with no row current. The
+    ' header's double-click comes with row -1, which Mono's grid refuses before the form's own
+    ' handler; here that handler is given it as Windows gives it.
+    <Fact>
+    Public Sub SingleWithNoCurrentRowDeleteCancelAndHeaderDoubleClickDoNothing()
+        Dim form As frmSingle = Lookup("Listed Offer")
+        form.txtFind.Text = "No Such Offer"
+        Assert.Empty(Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.btnDel, "Click")))
+        Events.Raise(form.btnNew, "Click")
+        form.txtNam.Text = "Not Added"
+        Events.Raise(form.btnCancel, "Click")
+        Assert.True(form.txtNam.ReadOnly)
+        form.txtFind.Text = String.Empty
+        GetType(frmSingle).GetMethod("DGV_CellDoubleClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {form.DGV, New DataGridViewCellEventArgs(1, -1)})
     End Sub
 
     <Fact>
