@@ -136,7 +136,7 @@ Public Class frmAppn
     End Sub
     Private Sub opg()
         Dim dad As New OleDb.OleDbDataAdapter("select * from Patient where " & _
-        IIf(EntryOption.Checked = True, "DateLog", "DOB") & " = #" & Format(EntryDatePicker.Value, "dd/MM/yyyy") & "# order by ID", AppHelpers.ConnectionString)
+        IIf(EntryOption.Checked = True, "DateLog", "DOB") & " = #" & Format(EntryDatePicker.Value, "yyyy-MM-dd") & "# order by ID", AppHelpers.ConnectionString)
         Dim dt As New DataTable
         dt.Rows.Clear() : dad.Fill(dt) : dt.Columns.Add(New DataColumn("Index", Type.GetType("System.Int32"), "Rowindex"))
         RecordGrid.DataSource = dt : RecordCountLabel.Text = "Records : " & RecordGrid.RowCount

@@ -106,15 +106,16 @@ Public Class frmPtStat
     Private Sub ChangeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeButton.Click
 
         ' Both bounds are inclusive, and the format drops the pickers' time of day, so whole days
-        ' are compared. The same range filters all four views, each on its own date column.
-        AppHelpers.PendingText = "SELECT * FROM [vwPtStatTrd] WHERE SPravTime >= #" & Format(StartDatePicker.Value, "dd.MM.yyyy") & "# AND " & _
-                                                      "SPravTime <= #" & Format(EndDatePicker.Value, "dd.MM.yyyy") & "#"
+        ' are compared: the end date counts up to the day after it. Year first, Jet reads day and
+        ' month one way only. The same range filters all four views, each on its own date column.
+        AppHelpers.PendingText = "SELECT * FROM [vwPtStatTrd] WHERE SPravTime >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
+                                                      "SPravTime < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
         Dim da As New OleDb.OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
         Dim dt As New DataTable
         da.Fill(dt)
         GeneralGrid.DataSource = dt
-        AppHelpers.PendingText = "SELECT * FROM [vwPtStatSpr] WHERE SPravTime >= #" & Format(StartDatePicker.Value, "dd.MM.yyyy") & "# AND " & _
-                                                     "SPravTime <= #" & Format(EndDatePicker.Value, "dd.MM.yyyy") & "#"
+        AppHelpers.PendingText = "SELECT * FROM [vwPtStatSpr] WHERE SPravTime >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
+                                                     "SPravTime < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
 
         Dim da2 As New OleDb.OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
         Dim dt2 As New DataTable
@@ -122,8 +123,8 @@ Public Class frmPtStat
 
         ComparisonGrid.DataSource = dt2
 
-        AppHelpers.PendingText = "SELECT * FROM [vwPtStatDlv] WHERE DELTIME >= #" & Format(StartDatePicker.Value, "dd.MM.yyyy") & "# AND " & _
-                                                     "DELTIME <= #" & Format(EndDatePicker.Value, "dd.MM.yyyy") & "#"
+        AppHelpers.PendingText = "SELECT * FROM [vwPtStatDlv] WHERE DELTIME >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
+                                                     "DELTIME < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
 
         Dim da3 As New OleDb.OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
         Dim dt3 As New DataTable
@@ -131,8 +132,8 @@ Public Class frmPtStat
 
         Me.TrendGrid.DataSource = dt3
 
-        AppHelpers.PendingText = "SELECT * FROM [vwPtStatPur] WHERE PUDelTime >= #" & Format(StartDatePicker.Value, "dd.MM.yyyy") & "# AND " & _
-                                             "PUDelTime <= #" & Format(EndDatePicker.Value, "dd.MM.yyyy") & "#"
+        AppHelpers.PendingText = "SELECT * FROM [vwPtStatPur] WHERE PUDelTime >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
+                                             "PUDelTime < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
 
         Dim da4 As New OleDb.OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
         Dim dt4 As New DataTable

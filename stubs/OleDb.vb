@@ -124,6 +124,16 @@ Namespace Global.System.Data.OleDb
             If value.TimeOfDay = TimeSpan.Zero Then Return value.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)
             Return value.ToString("yyyy-MM-dd HH:mm:ss", CultureInfo.InvariantCulture)
         End Function
+
+        ' A #date# literal as Jet reads it: digits month first where that makes a date, whatever
+        ' the locale; else as a date written as text.
+        Friend Shared Function LiteralToIso(ByVal text As String) As String
+            Dim value As Date
+            If Date.TryParseExact(text.Trim(), {"M/d/yyyy", "M-d-yyyy", "M.d.yyyy"}, CultureInfo.InvariantCulture, DateTimeStyles.None, value) Then
+                Return value.ToString("yyyy-MM-dd", CultureInfo.InvariantCulture)
+            End If
+            Return ToIso(text)
+        End Function
     End Class
 
     Public Class OleDbParameterCollection
@@ -249,7 +259,8 @@ Namespace Global.System.Data.OleDb
     End Class
 
     ' Access SQL as the program writes it, in SQLite's words: "DELETE * FROM" loses its star and
-    ' #date# literals become ISO text; quoted text and [names] are left as they are.
+    ' #date# literals become ISO text, read month first as Jet reads them; quoted text and [names]
+    ' are left as they are.
     Friend NotInheritable Class AccessSql
 
         Public Shared Function Translate(ByVal sql As String) As String
@@ -263,7 +274,7 @@ Namespace Global.System.Data.OleDb
                     close = sql.IndexOf(If(c = "["c, "]"c, c), i + 1)
                 ElseIf c = "#"c Then
                     close = sql.IndexOf("#"c, i + 1)
-                    Dim iso As String = If(close < 0, Nothing, AccessDate.ToIso(sql.Substring(i + 1, close - i - 1)))
+                    Dim iso As String = If(close < 0, Nothing, AccessDate.LiteralToIso(sql.Substring(i + 1, close - i - 1)))
                     If iso IsNot Nothing Then
                         result.Append("'" & iso & "'")
                         i = close + 1

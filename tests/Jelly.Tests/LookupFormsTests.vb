@@ -175,12 +175,15 @@ Public Class LookupFormsTests
         Assert.Contains("Range Period", Column(form.SummaryGrid, form.SummaryNameColumn.Index))
     End Sub
 
-    ' Both bounds are whole days and inclusive, whatever the pickers' time of day; Load's range is
-    ' the last 1095 days.
+    ' Both bounds are whole days and inclusive, whatever the pickers' time of day and the record's
+    ' hour, and a day of 12 or less is the day; Load's range is the last 1095 days.
     <Fact>
     Public Sub StatisticsDateRangeTakesWholeDaysInclusive()
         For Each offset As Integer In {-1096, -1095, -600, -500, -400, -399}
             AppHelpers.ExecuteCommand("INSERT INTO PtStatTrd (SupplName, Total, SPravTime) VALUES ('Bound " & offset & "', 1, '" & Format(Today.AddDays(offset), "yyyy-MM-dd") & "')")
+        Next
+        For Each stamp As String In {"2031-03-01 23:00:00", "2031-03-02", "2031-03-10 18:30:00", "2031-03-11", "2031-06-01"}
+            AppHelpers.ExecuteCommand("INSERT INTO PtStatTrd (SupplName, Total, SPravTime) VALUES ('Bound " & stamp & "', 1, '" & stamp & "')")
         Next
         Dim form As New frmPtStat
         Dim bounds = Function() Column(form.GeneralGrid, form.GeneralNameColumn.Index).Where(Function(n) CStr(n).StartsWith("Bound")).ToArray()
@@ -192,5 +195,10 @@ Public Class LookupFormsTests
         form.EndDatePicker.Value = Today.AddDays(-400).AddHours(15)
         Events.Raise(form.ChangeButton, "Click")
         Assert.Equal({"Bound -500", "Bound -400"}, bounds())
+
+        form.StartDatePicker.Value = #3/2/2031#
+        form.EndDatePicker.Value = #3/10/2031#
+        Events.Raise(form.ChangeButton, "Click")
+        Assert.Equal({"Bound 2031-03-02", "Bound 2031-03-10 18:30:00"}, bounds())
     End Sub
 End Class

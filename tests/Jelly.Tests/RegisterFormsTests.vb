@@ -44,6 +44,10 @@ Public Class RegisterFormsTests
         AddPatient("Day Visit", "04/03/2031", "03/03/2031")
         Assert.Equal({"Day Entry"}, Names(Register(#3/3/2031#).RecordGrid))
         Assert.Equal({"Day Visit"}, Names(Register(#3/3/2031#, True).RecordGrid))
+        ' A day of 12 or less is taken as the day, not as the month.
+        AddPatient("Ninth April", "09/04/2031", "09/04/2031")
+        AddPatient("Fourth September", "04/09/2031", "04/09/2031")
+        Assert.Equal({"Ninth April"}, Names(Register(#4/9/2031#).RecordGrid))
     End Sub
 
     <Fact>
@@ -55,7 +59,7 @@ Public Class RegisterFormsTests
         form.NameTextBox.Text = "Added Camper" : form.MobileTextBox.Text = "0301"
         Assert.Equal({"Record added"}, Run(Sub() Events.Raise(form.AddButton, "Click")))
         Assert.True(AppHelpers.RecordExists("SELECT COUNT(*) FROM Patient WHERE Name = 'Added Camper' AND Mobile = '0301' AND Age = 45" &
-            " AND EntryType = 'Entry' AND DateLog = #" & Format(Today, "dd/MM/yyyy") & "#"))
+            " AND EntryType = 'Entry' AND DateLog = #" & Format(Today, "yyyy-MM-dd") & "#"))
     End Sub
 
     <Fact>
