@@ -146,13 +146,15 @@ Partial Public Class frmMQAdd
         End If
 
         Try
-            AppHelpers.ExecuteCommand("INSERT INTO SifCNTG (TGrpID, TGrID) VALUES (" & GenID & ", " & TheID & ");")
+            AppHelpers.ExecuteCommand("INSERT INTO SifCNTG (TGrpID, TGrID) VALUES (" & GrpID & ", " & TheID & ");")
         Catch ex As Exception
         End Try
 
         Try
             AppHelpers.ExecuteCommand(StringTable.GetString(609254750) & Replace(txtDNam.Text, "'", "''") & StringTable.GetString(609247347) & GenID & ", " & GrpID & ");")
         Catch ex As Exception
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
         ' ErrorCount carries the generic group id back to the calling screen. Cancel, the

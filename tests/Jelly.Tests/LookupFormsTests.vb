@@ -127,6 +127,29 @@ Public Class LookupFormsTests
         Assert.Equal(5, AppHelpers.ErrorCount)
     End Sub
 
+    Private Shared Sub Choose(ByVal combo As ComboBox, ByVal item As ComboItem)
+        combo.Items.Add(item)
+        combo.SelectedItem = item
+    End Sub
+
+    ' Chosen from the lists, the group is linked to the category by the group's own id. The drug's
+    ' record is written with hidden string 609254750; where that fails, the dialog says so and
+    ' returns no id.
+    <Fact>
+    Public Sub GenericNameDialogAddLinksTheChosenGroupAndTellsAFailedSave()
+        Dim form As New frmMQAdd
+        form.txtDNam.Text = "Ibuprofen"
+        Choose(form.cmbGen, New ComboItem(8101, "Propionic"))
+        Choose(form.cmbCNam, New ComboItem(8202, "Pain"))
+        Choose(form.cmbTh1, New ComboItem(8303, "NSAID"))
+        AppHelpers.ErrorCount = 0
+        Dim said = Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.btnAdd, "Click"))
+        Assert.True(AppHelpers.RecordExists("SELECT COUNT(*) FROM SifCNTG WHERE TGrpID = 8202 AND TGrID = 8303"))
+        Assert.Equal(2, said.Count)
+        Assert.Contains("[609254750]", said(1))
+        Assert.Equal(0, AppHelpers.ErrorCount)
+    End Sub
+
     ' A name shorter than two characters closes with no id; a group shorter than three keeps the
     ' dialog open and asks nothing further.
     <Fact>
