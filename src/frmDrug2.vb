@@ -31,7 +31,7 @@ Public Class frmDrug2
     AppHelpers.CreateBorderedPictureBox(Me, GenericNameCombo, 3)
     AppHelpers.CreateBorderedPictureBox(Me, CompanyCombo, 3)
     fill = False
-    da = New OleDb.OleDbDataAdapter("SELECT drug_name_id, drug_name, drug_name_ar, drug_generic_name_ar, drug_company_name_ar FROM drug_name LEFT OUTER JOIN drug_company ON drug_name.drug_company_id = drug_company.drug_company_id LEFT OUTER JOIN drug_generic_name ON drug_name.drug_generic_name_id = drug_generic_name.drug_generic_name_ID ORDER BY drug_name_ar", AppHelpers.ConnectionString)
+    da = New OleDb.OleDbDataAdapter("SELECT drug_name_id, drug_name, drug_name_ar, drug_generic_name_ar, drug_company_name_ar FROM (drug_name LEFT OUTER JOIN drug_company ON drug_name.drug_company_id = drug_company.drug_company_id) LEFT OUTER JOIN drug_generic_name ON drug_name.drug_generic_name_id = drug_generic_name.drug_generic_name_ID WHERE drug_name_visible <> 0 ORDER BY drug_name_ar", AppHelpers.ConnectionString)
     dt = New DataTable
     da.Fill(dt)
     RecordGrid.DataSource = dt
@@ -126,6 +126,7 @@ Public Class frmDrug2
       AppHelpers.CurrentRow(GenericColumn.DataPropertyName) = GenericNameCombo.Text
       AppHelpers.CurrentRow(CompanyColumn.DataPropertyName) = CompanyCombo.Text
       dt.Rows.Add(AppHelpers.CurrentRow)
+      dt.AcceptChanges()
 
       MsgBox("تم إدخال البيانات لقاعدة البيانات", MsgBoxStyle.Information)
     Catch ex As Exception
@@ -136,7 +137,7 @@ Public Class frmDrug2
         Exit Sub
       End If
       MsgBox(ex.Message, MsgBoxStyle.OkOnly)
-      dt.RejectChanges()
+      If dt IsNot Nothing Then dt.RejectChanges()
 
     End Try
 
@@ -165,6 +166,7 @@ Public Class frmDrug2
       AppHelpers.CurrentRow(NameColumn.DataPropertyName) = TradeNameTextBox.Text
       AppHelpers.CurrentRow(GenericColumn.DataPropertyName) = GenericNameCombo.Text
       AppHelpers.CurrentRow(CompanyColumn.DataPropertyName) = CompanyCombo.Text
+      dt.AcceptChanges()
       AppHelpers.PauseMilliseconds(1000)
 
       MsgBox("تم تعديل البيانات بنجاح", MsgBoxStyle.Information)
@@ -199,6 +201,7 @@ Public Class frmDrug2
     ' drops it from the view and the grid.
     AppHelpers.CurrentRow = dt.DefaultView(RecordGrid.CurrentRow.Index).Row
     AppHelpers.CurrentRow.Delete()
+    dt.AcceptChanges()
     RecordGrid.Focus()
     StatusLabel.Text = RecordGrid.RowCount & " دواء"
 
@@ -273,6 +276,7 @@ Public Class frmDrug2
 
   Private Sub FindTextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindTextBox.TextChanged
 
+    If dt Is Nothing Then Exit Sub
     If FindTextBox.Text = String.Empty Then
       dt.DefaultView.RowFilter = String.Empty
       StatusLabel.Text = RecordGrid.RowCount & " دواء"

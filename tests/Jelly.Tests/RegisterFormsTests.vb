@@ -191,6 +191,23 @@ Public Class RegisterFormsTests
             "' AND drug_company_name_ar = '" & company.Id & "' AND drug_name_visible = 1"))
     End Sub
 
+    ' With the limit reached Load lists nothing; the find box and Add then find no list to change.
+    <Fact>
+    Public Sub Drug2LimitReachedFindAndAddLeaveTheEmptyList()
+        AppHelpers.IsLimitReached = True
+        Try
+            Dim form As New frmDrug2
+            Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form, "Load"))
+            form.FindTextBox.Text = "Limited"
+            Events.Raise(form.NewButton, "Click")
+            form.TradeNameTextBox.Text = "Limited Drug"
+            Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.AddButton, "Click")))
+            Assert.Null(form.RecordGrid.DataSource)
+        Finally
+            AppHelpers.IsLimitReached = False
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Drug2BrowseButtonsOpenTheLookupsInsideFrmMDI()
         AppHelpers.ExecuteCommand("INSERT INTO drug_generic_name (drug_generic_name) VALUES ('Browsegenericum')")
