@@ -9,7 +9,7 @@ Public Class frmPtFind
         ' Default range is the last 1095 days, three 365-day years, ending today.
         DTP1.Value = Today.AddDays(-1095)
         DTP2.Value = Today
-        Dim QQ As String = "SELECT ptmaster.*, ptjanch.LastViewed FROM ptmaster LEFT JOIN ptjanch ON ptmaster.ID = ptjanch.ptID WHERE ptjanch.LastViewed BETWEEN #" & Format(DTP1.Value, "dd-MMM-yyyy") & "# AND #" & Format(DTP2.Value, "dd-MMM-yyyy") & "# GROUP BY ptmaster.ID"
+        Dim QQ As String = "SELECT ptmaster.ID, ptmaster.Name, ptmaster.Mobile, ptmaster.Address, Max(ptjanch.LastViewed) AS LastViewed FROM ptmaster LEFT JOIN ptjanch ON ptmaster.ID = ptjanch.ptID WHERE ptjanch.LastViewed BETWEEN #" & Format(DTP1.Value, "dd-MMM-yyyy") & "# AND #" & Format(DTP2.Value, "dd-MMM-yyyy") & "# GROUP BY ptmaster.ID, ptmaster.Name, ptmaster.Mobile, ptmaster.Address"
         Dim DA As New OleDb.OleDbDataAdapter(QQ, AppHelpers.ConnectionString)
         Dim DT As New DataTable
         DA.Fill(DT)
@@ -33,7 +33,7 @@ DTP2.ValueChanged
         If ThisRecords = True Then
             Exit Sub
         End If
-        Dim ss As String = "SELECT ptmaster.*, ptjanch.LastViewed FROM ptmaster LEFT JOIN ptjanch ON ptmaster.ID = ptjanch.ptID WHERE ptjanch.LastViewed BETWEEN #" & Format(DTP1.Value, "dd-MMM-yyyy") & "# AND #" & Format(DTP2.Value, "dd-MMM-yyyy") & "#"
+        Dim ss As String = "SELECT ptmaster.ID, ptmaster.Name, ptmaster.Mobile, ptmaster.Address, Max(ptjanch.LastViewed) AS LastViewed FROM ptmaster LEFT JOIN ptjanch ON ptmaster.ID = ptjanch.ptID WHERE ptjanch.LastViewed BETWEEN #" & Format(DTP1.Value, "dd-MMM-yyyy") & "# AND #" & Format(DTP2.Value, "dd-MMM-yyyy") & "#"
         ' Slot 0 is never set, so each clause is added only when its box has text.
         Dim msg(3) As String
         If txtNam.Text.Length > 0 Then
@@ -46,7 +46,7 @@ DTP2.ValueChanged
             msg(3) = " AND Address LIKE ?"
         End If
 
-        Dim ThisQ As String = ss & msg(0) & msg(1) & msg(2) & msg(3) & " GROUP BY ID ORDER BY Name;"
+        Dim ThisQ As String = ss & msg(0) & msg(1) & msg(2) & msg(3) & " GROUP BY ptmaster.ID, ptmaster.Name, ptmaster.Mobile, ptmaster.Address ORDER BY Name;"
         Dim DA As New OleDb.OleDbDataAdapter(ThisQ, AppHelpers.ConnectionString)
         ' OLE DB binds ? markers by position, not name, so parameters must be added in the same
         ' Name, Mobile, Address order as the clauses.

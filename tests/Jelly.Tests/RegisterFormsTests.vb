@@ -133,6 +133,11 @@ Public Class RegisterFormsTests
         Next
     End Sub
 
+    ' The date listed for a patient: the latest of his viewings in the range.
+    Private Shared Function LastViewed(ByVal grid As DataGridView, ByVal name As String) As Date
+        Return CDate(grid.Rows.Cast(Of DataGridViewRow).Single(Function(r) CStr(r.Cells(1).Value) = name).Cells("clmnDt").Value)
+    End Function
+
     <Fact>
     Public Sub PtFindListsThePatientsLastViewedInTheDateRange()
         Viewed(7101, "Recent Viewer", "0311", "Lake", 10, 5)
@@ -140,13 +145,14 @@ Public Class RegisterFormsTests
         Dim form As New frmPtFind
         Events.Raise(form, "Load")
         Assert.Single(Names(form.DGV), "Recent Viewer")
+        Assert.Equal(Today.AddDays(-5), LastViewed(form.DGV, "Recent Viewer"))
         Assert.DoesNotContain("Old Viewer", Names(form.DGV))
         Assert.Equal("कुल रिकॉर्ड्स = " & form.DGV.Rows.Count, form.lblRec.Text)
     End Sub
 
     <Fact>
     Public Sub PtFindNameMobileAndAddressBoxesNarrowTheList()
-        Viewed(7201, "Narrow Alpha", "0355501", "River Bank", 3)
+        Viewed(7201, "Narrow Alpha", "0355501", "River Bank", 8, 3)
         Viewed(7202, "Narrow Beta", "0355502", "River Side", 3)
         Viewed(7203, "Narrow Gamma", "0355501", "Hill Top", 3)
         Dim form As New frmPtFind
@@ -157,6 +163,7 @@ Public Class RegisterFormsTests
         Assert.Equal({"Narrow Alpha", "Narrow Gamma"}, Names(form.DGV))
         form.txtAddr.Text = "River"
         Assert.Equal({"Narrow Alpha"}, Names(form.DGV))
+        Assert.Equal(Today.AddDays(-3), LastViewed(form.DGV, "Narrow Alpha"))
     End Sub
 
     <Fact>
