@@ -147,7 +147,7 @@ Public Class frmDrugBask
         If e.RowIndex < 0 OrElse e.ColumnIndex < 0 Then Return
 
         ' Takes the value of whichever cell was clicked, not only the name column.
-        AppHelpers.PendingText = CStr(Me.ResultsGrid.Item(e.ColumnIndex, e.RowIndex).Value)
+        AppHelpers.PendingText = Convert.ToString(Me.ResultsGrid.Item(e.ColumnIndex, e.RowIndex).Value)
         System.Diagnostics.Process.Start("Jel_Single.exe", QuoteArgument(AppHelpers.PendingText))
 
     End Sub

@@ -73,21 +73,25 @@ Public Class LookupFormsTests
     End Sub
 
     ' The stand-in Jel_Single.exe (stubs/Jel_Single), built beside the program, is started with
-    ' the clicked cell's value as its one argument; Mono runs it, and its command line says so.
+    ' the clicked cell's value as its one argument, an empty cell's as empty text; Mono runs it,
+    ' and its command line says so.
     <Fact>
     Public Sub DrugSearchDoubleClickStartsJelSingleWithTheClickedValue()
         AddDrug("Clicked Drug", "clicked generic", "Clicked Co")
+        AppHelpers.ExecuteCommand("INSERT INTO Drug ([نام]) VALUES ('Clicked Bare Drug')")
         Dim form = OpenDrugSearch()
-        form.TradeNameBox.Text = "Clicked Drug"
-        Events.Raise(form.ResultsGrid, "CellDoubleClick", New DataGridViewCellEventArgs(form.GenericColumn.Index, 0))
-        Assert.Equal("clicked generic", AppHelpers.PendingText)
-        Dim started As Process = Nothing
-        Threading.SpinWait.SpinUntil(Function()
-                                         started = Process.GetProcesses().FirstOrDefault(Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").EndsWith("Jel_Single.exe" & ChrW(0) & "clicked generic" & ChrW(0)))
-                                         Return started IsNot Nothing
-                                     End Function, 5000)
-        Assert.NotNull(started)
-        started.Kill()
+        For Each clicked As String() In {({"Clicked Drug", "clicked generic"}), ({"Clicked Bare Drug", ""})}
+            form.TradeNameBox.Text = clicked(0)
+            Events.Raise(form.ResultsGrid, "CellDoubleClick", New DataGridViewCellEventArgs(form.GenericColumn.Index, 0))
+            Assert.Equal(clicked(1), AppHelpers.PendingText)
+            Dim started As Process = Nothing
+            Threading.SpinWait.SpinUntil(Function()
+                                             started = Process.GetProcesses().FirstOrDefault(Function(p) IO.File.Exists("/proc/" & p.Id & "/cmdline") AndAlso IO.File.ReadAllText("/proc/" & p.Id & "/cmdline").EndsWith("Jel_Single.exe" & ChrW(0) & clicked(1) & ChrW(0)))
+                                             Return started IsNot Nothing
+                                         End Function, 5000)
+            Assert.NotNull(started)
+            started.Kill()
+        Next
     End Sub
 
     ' frmMain fills the four boxes before the dialog opens; Load stops at hidden string 609251528
