@@ -92,7 +92,7 @@ Public Class frmNickDList
                 For i = 0 To 6
                     dFrm = dFrm & drw.Item(i) & "|"
                 Next
-            Next : dFrm = Mid(dFrm, 1, dFrm.Length - 1)
+            Next : If dFrm <> String.Empty Then dFrm = Mid(dFrm, 1, dFrm.Length - 1)
 
             Dim adpRi As New OleDb.OleDbDataAdapter("SELECT *FROM [005];", AppHelpers.ConnectionString)
             Dim dtbri As New DataTable : Dim dri As String = String.Empty
@@ -101,7 +101,7 @@ Public Class frmNickDList
                 For i = 0 To 2
                     dri = dri & drw.Item(i) & "|"
                 Next
-            Next : dri = Mid(dri, 1, dri.Length - 1)
+            Next : If dri <> String.Empty Then dri = Mid(dri, 1, dri.Length - 1)
 
             Dim adPp As New OleDb.OleDbDataAdapter("SELECT *FROM [006];", AppHelpers.ConnectionString)
             Dim dtbpp As New DataTable : Dim dpp As String = String.Empty
@@ -110,7 +110,7 @@ Public Class frmNickDList
                 For i = 0 To 2
                     dpp = dpp & drw.Item(i) & "|"
                 Next
-            Next : dpp = Mid(dpp, 1, dpp.Length - 1)
+            Next : If dpp <> String.Empty Then dpp = Mid(dpp, 1, dpp.Length - 1)
 
             File.WriteAllText(dp + "JELLY.DAT", "JELLY.DAT|" + CStr(AppHelpers.ClientVersion) + "|[001]|" + dNik + "|[002]|" + dFrm + "|[005]|" + dri + "|[006]|" + dpp + "|#")
             MsgBox(vbNewLine + "  Nickname Esportati in " + dp + "jelly.dat   " + vbNewLine, MsgBoxStyle.OkOnly)
@@ -127,7 +127,6 @@ Public Class frmNickDList
         Try
             If Not File.Exists(dp) Then Throw New Exception("Il File esiste o non è stato possibile accedervi.")
 
-            AppHelpers.ExecuteCommand("DELETE *FROM [001];") : AppHelpers.ExecuteCommand("DELETE *FROM [002];") : AppHelpers.ExecuteCommand("DELETE *FROM [005];") : AppHelpers.ExecuteCommand("DELETE *FROM [006];")
             Dim txt As String = File.ReadAllText(dp)
             Dim dd As String = String.Empty + AppHelpers.ExtractBetween(txt, 0, "JELLY.DAT|", "|", String.Empty, False, False, False)
             Dim drg, drf, dri, dpp As String
@@ -137,6 +136,8 @@ Public Class frmNickDList
             dpp = AppHelpers.ExtractBetween(txt, 0, "|[006]|", "|#", String.Empty, False, False, False)
 
             Dim sNik = drg.Split("|"c)
+            If sNik.Length Mod 4 <> 0 Then Throw New Exception("Il File non contiene Nickname validi da importare.")
+            AppHelpers.ExecuteCommand("DELETE *FROM [001];") : AppHelpers.ExecuteCommand("DELETE *FROM [002];") : AppHelpers.ExecuteCommand("DELETE *FROM [005];") : AppHelpers.ExecuteCommand("DELETE *FROM [006];")
             Dim ix As Integer = sNik.Length - 1
             For AppHelpers.PassIndex = 0 To ix Step 4
                 AppHelpers.PendingText = "INSERT INTO [001] VALUES('" + sNik(AppHelpers.PassIndex + 0).Replace("'", "''") + "','" + sNik(AppHelpers.PassIndex + 1).Replace("'", "''") + "','" + sNik(AppHelpers.PassIndex + 2).Replace("'", "''") + "','" + CStr(Val(sNik(AppHelpers.PassIndex + 3))) + "','" + "');"
@@ -146,7 +147,7 @@ Public Class frmNickDList
             Try
                 Dim sFrm = drf.Split("|"c)
                 ix = sFrm.Length - 1
-                For AppHelpers.PassIndex = 0 To ix Step 7
+                For AppHelpers.PassIndex = 0 To ix - 6 Step 7
                     AppHelpers.PendingText = "INSERT INTO [002] VALUES('" + sFrm(AppHelpers.PassIndex + 0).Replace("'", "''") + "','" + sFrm(AppHelpers.PassIndex + 1).Replace("'", "''") + "','" + sFrm(AppHelpers.PassIndex + 2).Replace("'", "''") + "','" + sFrm(AppHelpers.PassIndex + 3).Replace("'", "''") + "','" + sFrm(AppHelpers.PassIndex + 4).Replace("'", "''") + "','" + sFrm(AppHelpers.PassIndex + 5).Replace("'", "''") + "','" + CStr(Val(sFrm(AppHelpers.PassIndex + 6))) + "','" + "');"
                     AppHelpers.ExecuteCommand(AppHelpers.PendingText)
                 Next
@@ -155,7 +156,7 @@ Public Class frmNickDList
             Try
                 Dim sri = dri.Split("|"c)
                 ix = sri.Length - 1
-                For AppHelpers.PassIndex = 0 To ix Step 3
+                For AppHelpers.PassIndex = 0 To ix - 2 Step 3
                     AppHelpers.PendingText = "INSERT INTO [005] VALUES('" + sri(AppHelpers.PassIndex + 0).Replace("'", "''") + "','" + CStr(Val(sri(AppHelpers.PassIndex + 1))) + "','" + CStr(Val(sri(AppHelpers.PassIndex + 2))) + "','" + "');"
                     AppHelpers.ExecuteCommand(AppHelpers.PendingText)
                 Next
@@ -163,7 +164,7 @@ Public Class frmNickDList
             Try
                 Dim spp = dpp.Split("|"c)
                 ix = spp.Length - 1
-                For AppHelpers.PassIndex = 0 To ix Step 3
+                For AppHelpers.PassIndex = 0 To ix - 2 Step 3
                     AppHelpers.PendingText = "INSERT INTO [006] VALUES('" + CStr(Val(spp(AppHelpers.PassIndex + 0))) + "','" + spp(AppHelpers.PassIndex + 1).Replace("'", "''") + "','" + CStr(Val(spp(AppHelpers.PassIndex + 2))) + "','" + "');"
                     AppHelpers.ExecuteCommand(AppHelpers.PendingText)
                 Next

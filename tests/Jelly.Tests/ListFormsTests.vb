@@ -122,6 +122,38 @@ Public Class ListFormsTests
         Assert.Equal(before, tables.Select(AddressOf Rows).ToArray())
     End Sub
 
+    ' A JELLY.DAT without the list markers, as the export wrote it before it had them.
+    <Fact>
+    Public Sub NickDListImportRefusesAFileWithoutTheListsAndKeepsTheLists()
+        AppHelpers.ExecuteCommand("DELETE * FROM [001]")
+        AppHelpers.ExecuteCommand("INSERT INTO [001] VALUES ('Kept', 'Caps', '1x', 2, '')")
+        Dim before = Rows("[001]")
+        Dim file As String = IO.Path.Combine(NewFolder(), "JELLY.DAT")
+        IO.File.WriteAllText(file, "JELLY.DAT|1.0|Kept|Caps|1x|2|#")
+        Dim said = Typing(file, Sub() Events.Raise(New frmNickDList().ImportButton, "Click"))
+        Assert.Equal("Il File non contiene Nickname validi da importare.", said.Last())
+        Assert.Equal(before, Rows("[001]"))
+    End Sub
+
+    <Fact>
+    Public Sub NickDListExportAndImportTakeEmptyLists()
+        Dim tables = {"[001]", "[002]", "[005]", "[006]"}
+        For Each name In tables
+            AppHelpers.ExecuteCommand("DELETE * FROM " & name)
+        Next
+        AppHelpers.ExecuteCommand("INSERT INTO [001] VALUES ('Nick3', 'Drops', '2x', 1, '')")
+        Dim form As New frmNickDList
+        form.FolderDialog.SelectedPath = NewFolder()
+        Typing(String.Empty, Sub() Events.Raise(form.ExportButton, "Click"))
+
+        Dim file As String = form.FolderDialog.SelectedPath & "\JELLY.DAT"
+        Assert.Equal("JELLY.DAT|" & AppHelpers.ClientVersion & "|[001]|Nick3|Drops|2x|1|[002]||[005]||[006]||#", IO.File.ReadAllText(file))
+        AppHelpers.ExecuteCommand("DELETE * FROM [001]")
+        Dim said = Typing(file, Sub() Events.Raise(form.ImportButton, "Click"))
+        Assert.Equal("I Nickname sono stati importati con successo.", Assert.Single(said.Skip(1)))
+        Assert.Equal("Nick3|Drops|2x|1|", Rows("[001]"))
+    End Sub
+
     ' Load stops at hidden string 609280560 (the categories) before it lists the entries; the
     ' test gives the form a category and the entries as Load would.
     Private Shared Function NickEditListing() As frmNickEdit
