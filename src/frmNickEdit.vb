@@ -97,9 +97,9 @@ Public Class frmNickEdit
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        ' Reloads the boxes from the current row to discard typed changes. This needs a current
-        ' row.
-        DGV_RowEnter(DGV.CurrentRow.Index)
+        ' Reloads the boxes from the current row to discard typed changes. With no row listed
+        ' there is none to reload.
+        If DGV.CurrentRow IsNot Nothing Then DGV_RowEnter(DGV.CurrentRow.Index)
         EditMode(False)
     End Sub
 
@@ -213,6 +213,7 @@ Public Class frmNickEdit
     End Sub
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
+        If DGV.CurrentRow Is Nothing Then Exit Sub
         If MsgBox("Դուք համոզա՞ծ եք որ ուզում եք ջնջել «" & DGV("clmnNick", DGV.CurrentRow.Index).Value & "»-ը տվյալների բազայից․․․", MsgBoxStyle.YesNo Or MsgBoxStyle.Information, "Հաստատում․․․") = MsgBoxResult.No Then Exit Sub
         AppHelpers.ExecuteCommand("Delete From [ԲԱՌԱՐԱՆ ԳԸՆԴ Տեքստ] where ID = " & DGV(0, DGV.CurrentRow.Index).Value)
         ' The grid index is mapped through DefaultView for the same reason as in btnSave.

@@ -221,6 +221,19 @@ Public Class ListFormsTests
         Assert.Empty(form.DGV.Rows)
     End Sub
 
+    ' With no entry listed (here a search that finds none) Delete and a New's Cancel do nothing.
+    <Fact>
+    Public Sub NickEditDeleteAndCancelWithNoEntryListedDoNothing()
+        Dim form = NickEditListing()
+        Dim before = Rows("[ԲԱՌԱՐԱՆ ԳԸՆԴ Տեքստ]")
+        form.txtFind.Text = "No entry holds this"
+        Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.btnDel, "Click"))
+        Events.Raise(form.btnNew, "Click")
+        Events.Raise(form.btnCancel, "Click")
+        Assert.True(form.DGV.Enabled)
+        Assert.Equal(before, Rows("[ԲԱՌԱՐԱՆ ԳԸՆԴ Տեքստ]"))
+    End Sub
+
     ' The .ahry file: texts (4 fields a row), files (6) and parts (23), joined by <#>.
     <Fact>
     Public Sub NickEditExportWritesAhryThatImportReadsBackTextsAndFiles()
