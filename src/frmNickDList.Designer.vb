@@ -76,7 +76,7 @@ Partial Class frmNickDList
         Me.CancelButton.Name = "btnCancel"
         Me.CancelButton.Size = New System.Drawing.Size(81, 25)
         Me.CancelButton.TabIndex = 8
-        Me.CancelButton.Text = "Rinomina"
+        Me.CancelButton.Text = "Annulla"
         Me.CancelButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
         Me.CancelButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
         Me.CancelButton.UseVisualStyleBackColor = True

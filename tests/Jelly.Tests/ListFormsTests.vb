@@ -69,6 +69,7 @@ Public Class ListFormsTests
 
         Events.Raise(form.OpenButton, "Click")
         Assert.Equal("NickShown", AppHelpers.StatusText)
+        Assert.Equal("Annulla", form.CancelButton.Text)
         Events.Raise(form.CancelButton, "Click")
         Assert.Equal(String.Empty, AppHelpers.StatusText)
         Events.Raise(form.NickList, "MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
