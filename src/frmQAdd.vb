@@ -247,13 +247,14 @@ Public Class frmQAdd
                 Exit Sub
             Else
                 ' The new entry lets later saves in this window pick it from the list. It stays
-                ' even if the commands below fail, because their errors are ignored.
+                ' even if the commands below fail.
                 GenreComboBox.Items.Add(New ComboItem(idGen, GenreComboBox.Text))
                 Try
                     AppHelpers.ExecuteCommand("insert into tblCore (methodName) Values('" & SqlText(GenreComboBox.Text) & StringTable.GetString(609247347) & idGen & "')")
                     AppHelpers.ExecuteCommand("update tblCore set methodD = 'General_" & idGen & StringTable.GetString(609228805))
                 Catch ex As Exception
-
+                    MsgBox(ex.Message, MsgBoxStyle.Critical)
+                    Exit Sub
                 End Try
             End If
         End If
@@ -287,7 +288,8 @@ Public Class frmQAdd
         Try
             AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName) Values('" & "Child_" & idGen & "','" & iTh1 & "')")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
         ' A second category is saved only while its panel is visible, its text has at least 3
         ' characters, and the text differs from the "Essay" placeholder.
@@ -304,7 +306,8 @@ Public Class frmQAdd
             Try
                 AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName) Values('" & "Child_" & idGen & "','" & iTh2 & "')")
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             End Try
         End If
 
@@ -313,7 +316,8 @@ final_core:
         Try
             AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Core_" & SqlText(NameTextBox.Text) & StringTable.GetString(609247347) & idGen & "','" & idCNam & "')")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
         ' Field 1 is resolved after the core row, so a failed lookup here leaves that row in the
@@ -332,7 +336,8 @@ final_core:
         Try
             AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idF1 & "','" & SqlText(Detail1TextBox.Text) & "')")
         Catch ex As Exception
-
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Exit Sub
         End Try
 
         ' Rows 2 to 5 are saved only while their panel is visible and the format has at least 3
@@ -354,7 +359,8 @@ final_core:
             Try
                 AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idTh2 & "','" & SqlText(Detail2TextBox.Text) & "')")
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             End Try
 
         End If
@@ -372,7 +378,8 @@ final_core:
             Try
                 AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idTh3 & "','" & SqlText(Detail3TextBox.Text) & "')")
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             End Try
 
         End If
@@ -388,7 +395,8 @@ final_core:
             Try
                 AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idTh4 & "','" & SqlText(Detail4TextBox.Text) & "')")
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             End Try
 
         End If
@@ -404,7 +412,8 @@ final_core:
             Try
                 AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idTh5 & "','" & SqlText(Detail5TextBox.Text) & "')")
             Catch ex As Exception
-
+                MsgBox(ex.Message, MsgBoxStyle.Critical)
+                Exit Sub
             End Try
 
         End If

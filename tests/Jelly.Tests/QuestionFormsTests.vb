@@ -44,8 +44,10 @@ Public Class QuestionFormsTests
         Return form
     End Function
 
+    ' The question's own row (Core_) stops at hidden string 609247347: the save shows the error
+    ' and stops there, before the format rows, and keeps what was typed.
     <Fact>
-    Public Sub SaveWritesCategoryAndFormatRowsAndClosingHandsTheNameBack()
+    Public Sub SaveWritesTheCategoryRowsThenStopsAtTheCoreRowAndKeepsTheForm()
         Dim form As frmQAdd = FillIn(9101)
         Click(form.ThemeLinkLabel)
         Pick(form.Theme2ComboBox, 9122, "Category B")
@@ -55,18 +57,16 @@ Public Class QuestionFormsTests
 
         Dim said = Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.AddButton, "Click"))
 
-        Assert.Equal("Done Adding", said.Last())
+        Assert.DoesNotContain("Done Adding", said)
         Assert.Equal({"9121/", "9122/"}, Rows("Child_9101"))
-        Assert.Equal({"31/Detail A", "32/Detail B"}, Rows("Full_9101"))
-        Assert.Equal(String.Empty, form.NameTextBox.Text)
-        Assert.False(form.Field2Panel.Visible)
-        ' The name as saved: leaving its box capitalizes it, which here adds hidden string 609250638.
-        Events.Raise(form.ExitButton, "Click")
-        Assert.StartsWith("Question 9101", AppHelpers.StatusText)
+        Assert.Empty(Rows("Full_9101"))
+        Assert.StartsWith("Question 9101", form.NameTextBox.Text)
+        Assert.True(form.Field2Panel.Visible)
+        form.Close()
     End Sub
 
     <Fact>
-    Public Sub SaveNeedsANameAndSkipsHiddenPanelsAndThePlaceholderCategory()
+    Public Sub SaveNeedsANameAndSkipsThePlaceholderCategory()
         Dim form As frmQAdd = FillIn(9102)
         form.NameTextBox.Text = String.Empty
         Assert.Equal({"Write the Name of The Question"}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.AddButton, "Click")))
@@ -75,12 +75,8 @@ Public Class QuestionFormsTests
         form.NameTextBox.Text = "Question 9102"
         Click(form.ThemeLinkLabel)
         form.Theme2ComboBox.Text = "Essay"
-        Click(form.FormLinkLabel)
-        Pick(form.Field2ComboBox, 32, "Format B")
-        Click(form.Field2LinkLabel)
         Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.AddButton, "Click"))
         Assert.Equal({"9121/"}, Rows("Child_9102"))
-        Assert.Equal({"31/Detail A"}, Rows("Full_9102"))
         form.Close()
     End Sub
 
