@@ -370,10 +370,9 @@ Public Class frmNickEdit
 
             lastIndex = fTputs.Length - 1
             ' The archive stores four fields per text entry: category, text, translation, and a
-            ' file value used as the lookup key. The loop steps by four, so a field count that is
-            ' not a multiple of four raises an index error, and the Catch below stops the import
-            ' at that point.
-            For AppHelpers.PassIndex = 0 To lastIndex Step 4
+            ' file value used as the lookup key. The loop takes whole entries of four only, so an
+            ' empty section adds nothing and a short last entry is skipped.
+            For AppHelpers.PassIndex = 0 To lastIndex - 3 Step 4
                 ' Categories 0 and -1 are the two built-in entries added to the combo box on load,
                 ' so they are stored directly without looking up or creating a file row.
                 If fTputs(AppHelpers.PassIndex) = "0" Or fTputs(AppHelpers.PassIndex) = "-1" Then
@@ -417,7 +416,7 @@ Public Class frmNickEdit
             lastIndex = fTarg.Length - 1
             ' Six fields per file row, matching the six columns the export writes for each file
             ' row.
-            For AppHelpers.PassIndex = 0 To lastIndex Step 6
+            For AppHelpers.PassIndex = 0 To lastIndex - 5 Step 6
                 ' The last two columns are always written as empty strings and are not read from
                 ' the archive.
                 AppHelpers.PendingText = "Insert Into [ԲԱՌԱՐԱՆ ԳԸՆԴ Ֆայլեր] (ID,[Տեսակ],[Կողմ],[Տարի],[Թարգմանություն],[Ծրագիր],[Ֆ․Անուն],Սքրինշոթ) values ('" &
@@ -431,7 +430,7 @@ Public Class frmNickEdit
 
             lastIndex = fParts.Length - 1
             ' Twenty-three fields per part row, matching columns 1 to 23 written by the export.
-            For AppHelpers.PassIndex = 0 To lastIndex Step 23
+            For AppHelpers.PassIndex = 0 To lastIndex - 22 Step 23
 
                 AppHelpers.PendingText = "Insert Into [ԲԱՌԱՐԱՆ ԳԸՆԴ Մաս․] (ID,[Տեսակ],[Ֆ․ID],[Կարգ],[Գլուխ],[Մաս],[Թեկունդ],[Խոսք],[Բառ],[Գծանկար],[Անուն], [Հնարավորություն],[Գործելակերպ],[Շարժում],[Հարձակող],[Պաշտպան],[Նկարագրություն],[Պաշտպան Կադր],[Հարձ․ կադր]) values ('" &
                     SqlText(fParts(AppHelpers.PassIndex)) & "','" & SqlText(fParts(AppHelpers.PassIndex + 1)) & "','" & SqlText(fParts(AppHelpers.PassIndex + 2)) & "','" &

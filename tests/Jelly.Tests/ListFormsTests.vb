@@ -251,7 +251,9 @@ Public Class ListFormsTests
 
         AppHelpers.ExecuteCommand("DELETE * FROM [ԲԱՌԱՐԱՆ ԳԸՆԴ Տեքստ] WHERE [Տեքստ] = '" & vbTab & "Exported'")
         AppHelpers.ExecuteCommand("DELETE * FROM [ԲԱՌԱՐԱՆ ԳԸՆԴ Ֆայլեր] WHERE ID = 900")
-        Typing(file, Sub() Events.Raise(form.btnImport, "Click"))
+        ' There are no parts: their section is empty, and the import still ends as done.
+        Dim said = Typing(file, Sub() Events.Raise(form.btnImport, "Click"))
+        Assert.Equal("Ներմուծումը կատարված է․․․", said.Last())
         Assert.Equal("Արտահանված", Translation("Exported"))
         Assert.Equal(files, Rows("[ԲԱՌԱՐԱՆ ԳԸՆԴ Ֆայլեր]"))
     End Sub
