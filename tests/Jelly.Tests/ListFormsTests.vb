@@ -121,6 +121,16 @@ Public Class ListFormsTests
         Next
         Typing(file, Sub() Events.Raise(form.ImportButton, "Click"))
         Assert.Equal(before, tables.Select(AddressOf Rows).ToArray())
+
+        ' An empty list is written as an empty section, which the import takes as no rows.
+        For Each name In tables.Skip(1)
+            AppHelpers.ExecuteCommand("DELETE * FROM " & name)
+        Next
+        Typing(String.Empty, Sub() Events.Raise(form.ExportButton, "Click"))
+        Assert.EndsWith("|[001]|Nick1|Caps|1x|2|Nick2|Syrup|5ml|3|[002]||[005]||[006]||#", IO.File.ReadAllText(file))
+        Dim said = Typing(file, Sub() Events.Raise(form.ImportButton, "Click"))
+        Assert.Equal("I Nickname sono stati importati con successo.", Assert.Single(said.Skip(1)))
+        Assert.Equal({before(0), String.Empty, String.Empty, String.Empty}, tables.Select(AddressOf Rows).ToArray())
     End Sub
 
     ' A JELLY.DAT without the list markers, as the export wrote it before it had them.
@@ -134,25 +144,6 @@ Public Class ListFormsTests
         Dim said = Typing(file, Sub() Events.Raise(New frmNickDList().ImportButton, "Click"))
         Assert.Equal("Il File non contiene Nickname validi da importare.", said.Last())
         Assert.Equal(before, Rows("[001]"))
-    End Sub
-
-    <Fact>
-    Public Sub NickDListExportAndImportTakeEmptyLists()
-        Dim tables = {"[001]", "[002]", "[005]", "[006]"}
-        For Each name In tables
-            AppHelpers.ExecuteCommand("DELETE * FROM " & name)
-        Next
-        AppHelpers.ExecuteCommand("INSERT INTO [001] VALUES ('Nick3', 'Drops', '2x', 1, '')")
-        Dim form As New frmNickDList
-        form.FolderDialog.SelectedPath = NewFolder()
-        Typing(String.Empty, Sub() Events.Raise(form.ExportButton, "Click"))
-
-        Dim file As String = form.FolderDialog.SelectedPath & "\JELLY.DAT"
-        Assert.Equal("JELLY.DAT|" & AppHelpers.ClientVersion & "|[001]|Nick3|Drops|2x|1|[002]||[005]||[006]||#", IO.File.ReadAllText(file))
-        AppHelpers.ExecuteCommand("DELETE * FROM [001]")
-        Dim said = Typing(file, Sub() Events.Raise(form.ImportButton, "Click"))
-        Assert.Equal("I Nickname sono stati importati con successo.", Assert.Single(said.Skip(1)))
-        Assert.Equal("Nick3|Drops|2x|1|", Rows("[001]"))
     End Sub
 
     ' Load stops at hidden string 609280560 (the categories) before it lists the entries; the
