@@ -20,26 +20,26 @@ Partial Class frmUpdate
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmUpdate))
-        Me.UpdateButton = New System.Windows.Forms.Button
+        Me.btnUpdate = New System.Windows.Forms.Button
         Me.btnExit = New System.Windows.Forms.Button
-        Me.DetailLabel = New System.Windows.Forms.Label
-        Me.PriceRadio = New System.Windows.Forms.RadioButton
-        Me.SoftRadio = New System.Windows.Forms.RadioButton
+        Me.lblDet = New System.Windows.Forms.Label
+        Me.rbPrice = New System.Windows.Forms.RadioButton
+        Me.rbSoft = New System.Windows.Forms.RadioButton
         Me.SuspendLayout()
         '
         'btnUpdate
         '
-        Me.UpdateButton.BackColor = System.Drawing.Color.SeaShell
-        Me.UpdateButton.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.UpdateButton.Image = ImageResources.Image14()
-        Me.UpdateButton.Location = New System.Drawing.Point(82, 105)
-        Me.UpdateButton.Name = "btnUpdate"
-        Me.UpdateButton.Size = New System.Drawing.Size(84, 33)
-        Me.UpdateButton.TabIndex = 6
-        Me.UpdateButton.Text = "Update"
-        Me.UpdateButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.UpdateButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.UpdateButton.UseVisualStyleBackColor = False
+        Me.btnUpdate.BackColor = System.Drawing.Color.SeaShell
+        Me.btnUpdate.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnUpdate.Image = ImageResources.Image14()
+        Me.btnUpdate.Location = New System.Drawing.Point(82, 105)
+        Me.btnUpdate.Name = "btnUpdate"
+        Me.btnUpdate.Size = New System.Drawing.Size(84, 33)
+        Me.btnUpdate.TabIndex = 6
+        Me.btnUpdate.Text = "Update"
+        Me.btnUpdate.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.btnUpdate.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnUpdate.UseVisualStyleBackColor = False
         '
         'btnExit
         '
@@ -58,51 +58,51 @@ Partial Class frmUpdate
         '
         'lblDet
         '
-        Me.DetailLabel.BackColor = System.Drawing.Color.Black
-        Me.DetailLabel.ForeColor = System.Drawing.Color.White
-        Me.DetailLabel.Location = New System.Drawing.Point(-1, 158)
-        Me.DetailLabel.Name = "lblDet"
-        Me.DetailLabel.Size = New System.Drawing.Size(353, 21)
-        Me.DetailLabel.TabIndex = 11
+        Me.lblDet.BackColor = System.Drawing.Color.Black
+        Me.lblDet.ForeColor = System.Drawing.Color.White
+        Me.lblDet.Location = New System.Drawing.Point(-1, 158)
+        Me.lblDet.Name = "lblDet"
+        Me.lblDet.Size = New System.Drawing.Size(353, 21)
+        Me.lblDet.TabIndex = 11
         '
         'rbPrice
         '
-        Me.PriceRadio.AutoSize = True
-        Me.PriceRadio.Checked = True
-        Me.PriceRadio.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PriceRadio.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.PriceRadio.Location = New System.Drawing.Point(79, 14)
-        Me.PriceRadio.Name = "rbPrice"
-        Me.PriceRadio.Size = New System.Drawing.Size(184, 20)
-        Me.PriceRadio.TabIndex = 0
-        Me.PriceRadio.TabStop = True
-        Me.PriceRadio.Text = "Medicine Details / Prices / Barcode"
-        Me.PriceRadio.UseVisualStyleBackColor = True
+        Me.rbPrice.AutoSize = True
+        Me.rbPrice.Checked = True
+        Me.rbPrice.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rbPrice.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.rbPrice.Location = New System.Drawing.Point(79, 14)
+        Me.rbPrice.Name = "rbPrice"
+        Me.rbPrice.Size = New System.Drawing.Size(184, 20)
+        Me.rbPrice.TabIndex = 0
+        Me.rbPrice.TabStop = True
+        Me.rbPrice.Text = "Medicine Details / Prices / Barcode"
+        Me.rbPrice.UseVisualStyleBackColor = True
         '
         'rbSoft
         '
-        Me.SoftRadio.AutoSize = True
-        Me.SoftRadio.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SoftRadio.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.SoftRadio.Location = New System.Drawing.Point(79, 51)
-        Me.SoftRadio.Name = "rbSoft"
-        Me.SoftRadio.Size = New System.Drawing.Size(160, 20)
-        Me.SoftRadio.TabIndex = 3
-        Me.SoftRadio.Text = "Software Info  " & ChrW(8220) & "Company" & ChrW(8221)
-        Me.SoftRadio.UseVisualStyleBackColor = True
+        Me.rbSoft.AutoSize = True
+        Me.rbSoft.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rbSoft.ForeColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.rbSoft.Location = New System.Drawing.Point(79, 51)
+        Me.rbSoft.Name = "rbSoft"
+        Me.rbSoft.Size = New System.Drawing.Size(160, 20)
+        Me.rbSoft.TabIndex = 3
+        Me.rbSoft.Text = "Software Info  " & ChrW(8220) & "Company" & ChrW(8221)
+        Me.rbSoft.UseVisualStyleBackColor = True
         '
         'frmUpdate
         '
-        Me.AcceptButton = Me.UpdateButton
+        Me.AcceptButton = Me.btnUpdate
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Azure
         Me.CancelButton = Me.btnExit
         Me.ClientSize = New System.Drawing.Size(342, 180)
-        Me.Controls.Add(Me.SoftRadio)
-        Me.Controls.Add(Me.PriceRadio)
-        Me.Controls.Add(Me.DetailLabel)
-        Me.Controls.Add(Me.UpdateButton)
+        Me.Controls.Add(Me.rbSoft)
+        Me.Controls.Add(Me.rbPrice)
+        Me.Controls.Add(Me.lblDet)
+        Me.Controls.Add(Me.btnUpdate)
         Me.Controls.Add(Me.btnExit)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedToolWindow
         Me.KeyPreview = True
@@ -115,9 +115,9 @@ Partial Class frmUpdate
         Me.PerformLayout()
 
     End Sub
-    Friend WithEvents UpdateButton As System.Windows.Forms.Button
+    Friend WithEvents btnUpdate As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
-    Friend WithEvents DetailLabel As System.Windows.Forms.Label
-    Friend WithEvents PriceRadio As System.Windows.Forms.RadioButton
-    Friend WithEvents SoftRadio As System.Windows.Forms.RadioButton
+    Friend WithEvents lblDet As System.Windows.Forms.Label
+    Friend WithEvents rbPrice As System.Windows.Forms.RadioButton
+    Friend WithEvents rbSoft As System.Windows.Forms.RadioButton
 End Class

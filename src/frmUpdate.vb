@@ -5,22 +5,22 @@ Public Class frmUpdate
     Dim Shape As New Dictionary(Of String, String)
     Dim Unit As New Dictionary(Of String, String)
 
-    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles UpdateButton.Click
-        UpdateButton.Enabled = False
+    Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
+        btnUpdate.Enabled = False
         Cursor = Cursors.WaitCursor
-        AssignTextAndRefresh(DetailLabel, "           Done")
+        AssignTextAndRefresh(lblDet, "           Done")
 
 
-        If PriceRadio.Checked = True Then
+        If rbPrice.Checked = True Then
             UpdateDrug()
         End If
 
-        If SoftRadio.Checked = True Then
+        If rbSoft.Checked = True Then
             CheckSoftwareUpdate()
         End If
 
         Cursor = Cursors.Default
-        UpdateButton.Enabled = True
+        btnUpdate.Enabled = True
     End Sub
 
    
@@ -33,7 +33,7 @@ Public Class frmUpdate
             Dim txtCSV As String = FetchRemoteStatus("AllDrugs")
             If txtCSV <> "CSVOK" Then Throw New Exception(txtCSV)
 
-            AssignTextAndRefresh(DetailLabel, "Download Drugs List")
+            AssignTextAndRefresh(lblDet, "Download Drugs List")
 
             Dim GTable As String = RemoteServiceUrl & "SELECT DrugID,ComNam, MainName,DrugCode,ShapeNam, UnitTxt,MaxUnits,UnitNum,DAte, Price,Sales,AvrPrDKG,AvrPrM2,Barcode,DrugLoc FROM DrugInfo " & _
                                     "WHERE DrugID>" & DrugID & "" & ClientName
@@ -50,7 +50,7 @@ Public Class frmUpdate
 
             Dim Adrugs() As String = DrugV.Split("|")
 
-            AssignTextAndRefresh(DetailLabel, "Check Prices")
+            AssignTextAndRefresh(lblDet, "Check Prices")
 
             RecordIndex = 0
             For PassIndex = 0 To Adrugs.Length - 1
@@ -58,7 +58,7 @@ Public Class frmUpdate
                         Long.Parse(Adrugs(PassIndex).Trim(), Globalization.NumberStyles.Integer, Globalization.CultureInfo.InvariantCulture).ToString(Globalization.CultureInfo.InvariantCulture) & ",'" & SqlText(Adrugs(PassIndex + 1)) & "','" & SqlText(Adrugs(PassIndex + 2)) & "','" & SqlText(Adrugs(PassIndex + 6)) & "','" & SqlText(Adrugs(PassIndex + 3)) & "','" & SqlText(Adrugs(PassIndex + 4)) & "','" & SqlText(Adrugs(PassIndex + 5)) & "','" & SqlText(Adrugs(PassIndex + 6)) & "','" & SqlText(Adrugs(PassIndex + 7)) & "','" & SqlText(Adrugs(PassIndex + 8)) & _
                         "')")
                 RecordIndex += 1
-                AssignTextAndRefresh(DetailLabel, "Update " & Adrugs(PassIndex + 2))
+                AssignTextAndRefresh(lblDet, "Update " & Adrugs(PassIndex + 2))
 
                 Dim nCom As Integer
                 If ComP.ContainsKey(Adrugs(PassIndex + 4)) = False Then
@@ -126,7 +126,7 @@ Public Class frmUpdate
 
             MsgBox("Update Finished " & LineBreak & RecordIndex & " Medicine" & vbCrLf & vbCrLf & _
                     "Medicine Database, Prices and Barcode updated", MsgBoxStyle.Information)
-            DetailLabel.Text = "Update Finished "
+            lblDet.Text = "Update Finished "
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -162,7 +162,7 @@ Public Class frmUpdate
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
 
-        DetailLabel.Text = "Check Finished"
+        lblDet.Text = "Check Finished"
     End Sub
 
  

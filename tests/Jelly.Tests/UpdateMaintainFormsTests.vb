@@ -44,14 +44,14 @@ Public Class UpdateMaintainFormsTests
         Threading.Thread.Sleep(500)
 
         Dim form As New frmUpdate
-        form.SoftRadio.Checked = True
-        form.PriceRadio.Checked = False
+        form.rbSoft.Checked = True
+        form.rbPrice.Checked = False
         Assert.Equal({"New version 1.1 is available." & AppHelpers.LineBreak & "Do you want to continue?"},
-                     Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.UpdateButton, "Click")))
-        Assert.Equal("Check Finished", form.DetailLabel.Text)
+                     Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.btnUpdate, "Click")))
+        Assert.Equal("Check Finished", form.lblDet.Text)
 
         served("|1.0|")
-        Assert.Equal({"You have the latest version"}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.UpdateButton, "Click")))
+        Assert.Equal({"You have the latest version"}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnUpdate, "Click")))
     End Sub
 
     ' The backup and the compaction both work on the data file under AppHelpers.UploadRootPath,
