@@ -137,7 +137,7 @@ Public Class frmUpdate
         Return Replace(value, "'", "''")
     End Function
 
-    Private Sub frmWhats_Closed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
+    Private Sub frmUpdate_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
         Me.Dispose()
     End Sub
    
@@ -166,7 +166,7 @@ Public Class frmUpdate
     End Sub
 
  
-    Private Sub frmLock_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+    Private Sub frmUpdate_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         LoadDictionaryPairs(ComP, "SELECT ComID,ComName From Compan")
         LoadDictionaryPairs(Shape, "SELECT ShapeID,ShapeNam From DrugShape")
         LoadDictionaryPairs(DRug, "SELECT DrugID,MainName From DrugInfo")
