@@ -22,42 +22,42 @@ Partial Class frmMaintain
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Me.NextButton = New System.Windows.Forms.Button
-        Me.MainLabel = New System.Windows.Forms.Label
+        Me.btnNext = New System.Windows.Forms.Button
+        Me.lblMain = New System.Windows.Forms.Label
         Me.SuspendLayout()
         '
-        'NextButton
+        'btnNext
         '
-        Me.NextButton.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.NextButton.Image = CType(ImageResources.Image22(), System.Drawing.Image)
-        Me.NextButton.Location = New System.Drawing.Point(308, 95)
-        Me.NextButton.Name = "btnNext"
-        Me.NextButton.Size = New System.Drawing.Size(69, 26)
-        Me.NextButton.TabIndex = 123
-        Me.NextButton.Text = "Next"
-        Me.NextButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.NextButton.UseVisualStyleBackColor = True
+        Me.btnNext.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnNext.Image = CType(ImageResources.Image22(), System.Drawing.Image)
+        Me.btnNext.Location = New System.Drawing.Point(308, 95)
+        Me.btnNext.Name = "btnNext"
+        Me.btnNext.Size = New System.Drawing.Size(69, 26)
+        Me.btnNext.TabIndex = 123
+        Me.btnNext.Text = "Next"
+        Me.btnNext.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.btnNext.UseVisualStyleBackColor = True
         '
-        'MainLabel
+        'lblMain
         '
-        Me.MainLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MainLabel.ForeColor = System.Drawing.Color.Maroon
-        Me.MainLabel.Location = New System.Drawing.Point(8, 7)
-        Me.MainLabel.Name = "lblMain"
-        Me.MainLabel.Size = New System.Drawing.Size(372, 80)
-        Me.MainLabel.TabIndex = 124
-        Me.MainLabel.Text = "Please press next to begin file maintenance procedures.  This process should take" & _
+        Me.lblMain.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.lblMain.ForeColor = System.Drawing.Color.Maroon
+        Me.lblMain.Location = New System.Drawing.Point(8, 7)
+        Me.lblMain.Name = "lblMain"
+        Me.lblMain.Size = New System.Drawing.Size(372, 80)
+        Me.lblMain.TabIndex = 124
+        Me.lblMain.Text = "Please press next to begin file maintenance procedures.  This process should take" & _
             " less than a minute, and when complete you'll automatically be led back to the d" & _
             "atabase."
         '
         'frmMaintain
         '
-        Me.AcceptButton = Me.NextButton
+        Me.AcceptButton = Me.btnNext
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(388, 128)
-        Me.Controls.Add(Me.MainLabel)
-        Me.Controls.Add(Me.NextButton)
+        Me.Controls.Add(Me.lblMain)
+        Me.Controls.Add(Me.btnNext)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
@@ -67,6 +67,6 @@ Partial Class frmMaintain
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents NextButton As System.Windows.Forms.Button
-    Friend WithEvents MainLabel As System.Windows.Forms.Label
+    Friend WithEvents btnNext As System.Windows.Forms.Button
+    Friend WithEvents lblMain As System.Windows.Forms.Label
 End Class

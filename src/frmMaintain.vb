@@ -7,30 +7,30 @@ Public Class frmMaintain
         ' Add any initialization after the InitializeComponent() call.
     End Sub
 
-    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NextButton.Click
+    Private Sub btnNext_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNext.Click
 
         ' Disabled while a step runs, so a repeated click cannot start the same step twice.
-        NextButton.Enabled = False
+        btnNext.Enabled = False
         Select Case viPage
             Case 0
                 Dim vsBackup As String = AppHelpers.UploadRootPath & "\Backup\BAK" & Format(Today, "ddMMyy") & ".mdb"
                 DatabaseTools.BackupDatabase()
                 Me.Text = "File Maintenance"
-                MainLabel.Text = "The database has been backed up to the file " & AppHelpers.LineBreak & vsBackup & AppHelpers.LineBreak & AppHelpers.LineBreak & _
+                lblMain.Text = "The database has been backed up to the file " & AppHelpers.LineBreak & vsBackup & AppHelpers.LineBreak & AppHelpers.LineBreak & _
                                "Please click the next button to continue compress and repair..."
             ' This step only updates the text. Compacting runs on the following click.
             Case 1
                 Me.Text = "Compress and Repair"
-                MainLabel.Text = "Compressing and repairing the database..."
+                lblMain.Text = "Compressing and repairing the database..."
             Case 2
                 DatabaseTools.CompactAndReplaceDatabase()
-                MainLabel.Text = "The database has now been compressed and repaired, click finish to exit!"
+                lblMain.Text = "The database has now been compressed and repaired, click finish to exit!"
             ' End stops the whole application at once, without raising the usual form closing
             ' events.
             Case 3 : End
         End Select
         viPage += 1
-        NextButton.Enabled = True
+        btnNext.Enabled = True
 
    End Sub
 

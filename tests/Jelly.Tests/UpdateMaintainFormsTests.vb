@@ -63,13 +63,13 @@ Public Class UpdateMaintainFormsTests
         Events.Raise(form, "Load")
         Assert.Equal(ConnectionState.Closed, AppHelpers.Connection.State)
         Assert.Equal("File Maintenance", form.Text)
-        Assert.StartsWith("Please press next to begin", form.MainLabel.Text)
+        Assert.StartsWith("Please press next to begin", form.lblMain.Text)
 
-        Assert.Equal({"BackupBefComp Error: " & missing}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.NextButton, "Click")))
-        Assert.Contains("\Backup\BAK" & Format(Today, "ddMMyy") & ".mdb", form.MainLabel.Text)
-        Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.NextButton, "Click")))
+        Assert.Equal({"BackupBefComp Error: " & missing}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnNext, "Click")))
+        Assert.Contains("\Backup\BAK" & Format(Today, "ddMMyy") & ".mdb", form.lblMain.Text)
+        Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnNext, "Click")))
         Assert.Equal("Compress and Repair", form.Text)
-        Assert.Equal({"Compact Error: " & missing}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.NextButton, "Click")))
+        Assert.Equal({"Compact Error: " & missing}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnNext, "Click")))
         Assert.Equal(ConnectionState.Open, AppHelpers.Connection.State)
     End Sub
 
