@@ -29,7 +29,7 @@ Partial Class frmMaintain
         'btnNext
         '
         Me.btnNext.Anchor = CType((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnNext.Image = CType(ImageResources.Image22(), System.Drawing.Image)
+        Me.btnNext.Image = ImageResources.Image22()
         Me.btnNext.Location = New System.Drawing.Point(308, 95)
         Me.btnNext.Name = "btnNext"
         Me.btnNext.Size = New System.Drawing.Size(69, 26)
