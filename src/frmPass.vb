@@ -3,7 +3,7 @@ Imports System.Data
 
 Public Class frmPass
 
-    Private Sub ClearDB()
+    Private Sub LoadUsers()
         Dim da As New OleDb.OleDbDataAdapter(StringTable.GetString(609286010), AppHelpers.ConnectionString)
         Dim ds As New DataTable
         ds.Rows.Clear()
@@ -24,7 +24,7 @@ Public Class frmPass
             AppHelpers.PauseMilliseconds(2)
             MsgBox(StringTable.GetString(609247511), MsgBoxStyle.Information)
             CheckAdminUser()
-            ClearDB()
+            LoadUsers()
         End If
     End Sub
 
@@ -89,7 +89,7 @@ Public Class frmPass
         AppHelpers.PauseMilliseconds(1)
         MsgBox(StringTable.GetString(609285181), MsgBoxStyle.Information)
         CheckAdminUser()
-        ClearDB()
+        LoadUsers()
     End Sub
 
     Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExit.Click
@@ -97,7 +97,7 @@ Public Class frmPass
     End Sub
 
     Private Sub frmPass_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ClearDB()
+        LoadUsers()
         cmbLevel.SelectedIndex = 0
 
 
