@@ -13,7 +13,7 @@ Public Class frmPass
     End Sub
 
     Private Function SqlText(ByVal value As Object) As String
-        Return Replace(CStr(value & ""), "'", "''")
+        Return Replace(value & "", "'", "''")
     End Function
 
     Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
