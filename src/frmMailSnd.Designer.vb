@@ -34,7 +34,7 @@ Partial Class frmMailSnd
     Me.btnExit = New System.Windows.Forms.Button()
     Me.btnSend = New System.Windows.Forms.Button()
     Me.lblAttach = New System.Windows.Forms.LinkLabel()
-    Me.LinkLabel1 = New System.Windows.Forms.LinkLabel()
+    Me.lblClear = New System.Windows.Forms.LinkLabel()
     Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me.components)
     Me.SuspendLayout()
     '
@@ -145,15 +145,15 @@ Partial Class frmMailSnd
     Me.lblAttach.TabStop = True
     Me.lblAttach.Text = "Attachement"
     '
-    'LinkLabel1
+    'lblClear
     '
-    Me.LinkLabel1.Location = New System.Drawing.Point(333, 111)
-    Me.LinkLabel1.Name = "LinkLabel1"
-    Me.LinkLabel1.Size = New System.Drawing.Size(47, 19)
-    Me.LinkLabel1.TabIndex = 77
-    Me.LinkLabel1.TabStop = True
-    Me.LinkLabel1.Text = "Clear"
-    Me.ToolTip1.SetToolTip(Me.LinkLabel1, "Click for clear attachments")
+    Me.lblClear.Location = New System.Drawing.Point(333, 111)
+    Me.lblClear.Name = "lblClear"
+    Me.lblClear.Size = New System.Drawing.Size(47, 19)
+    Me.lblClear.TabIndex = 77
+    Me.lblClear.TabStop = True
+    Me.lblClear.Text = "Clear"
+    Me.ToolTip1.SetToolTip(Me.lblClear, "Click for clear attachments")
     '
     'frmMailSnd
     '
@@ -161,7 +161,7 @@ Partial Class frmMailSnd
     Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
     Me.CancelButton = Me.btnExit
     Me.ClientSize = New System.Drawing.Size(378, 331)
-    Me.Controls.Add(Me.LinkLabel1)
+    Me.Controls.Add(Me.lblClear)
     Me.Controls.Add(Me.lblAttach)
     Me.Controls.Add(Me.Label5)
     Me.Controls.Add(Me.Label4)
@@ -192,6 +192,6 @@ Partial Class frmMailSnd
   Friend WithEvents txtBody As System.Windows.Forms.TextBox
   Friend WithEvents Label5 As System.Windows.Forms.Label
   Friend WithEvents lblAttach As System.Windows.Forms.LinkLabel
-  Friend WithEvents LinkLabel1 As System.Windows.Forms.LinkLabel
+  Friend WithEvents lblClear As System.Windows.Forms.LinkLabel
   Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
 End Class

@@ -131,7 +131,7 @@ Public Class frmMailSnd
     System.Diagnostics.Process.Start(lblAttach.Text)
   End Sub
 
-  Private Sub LinkLabel1_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles LinkLabel1.LinkClicked
+  Private Sub lblClear_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lblClear.LinkClicked
     lblAttach.Text = String.Empty
   End Sub
 End Class

@@ -130,7 +130,7 @@ Public Class UserMessageFormsTests
         Assert.NotNull(started)
         started.Kill()
 
-        Events.Raise(f.LinkLabel1, "LinkClicked", New LinkLabelLinkClickedEventArgs(f.LinkLabel1.Links(0)))
+        Events.Raise(f.lblClear, "LinkClicked", New LinkLabelLinkClickedEventArgs(f.lblClear.Links(0)))
         Assert.Equal("", f.lblAttach.Text)
     End Sub
 End Class
