@@ -4,8 +4,8 @@ Imports System.IO
 
 Public Class frmMailSnd
   Dim mail As New MailMessage
-  Dim smtp As String = String.Empty
-  Dim cc As String = String.Empty
+  Dim smtpPass As String = String.Empty
+  Dim senderMail As String = String.Empty
   Dim email As String = String.Empty
   Dim fm As String = String.Empty
   Private Sub frmMailSnd_FormClosed(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
@@ -16,8 +16,8 @@ Public Class frmMailSnd
     ' The prefix is added only when an account is configured, so an empty setting stays empty and
     ' is caught before sending.
     If Not fm = String.Empty Then fm = "pelravia\" & fm
-    cc = AppHelpers.ReadConfigEntry("email", String.Empty)
-    smtp = AppHelpers.ReadConfigEntry("smtp", String.Empty)
+    senderMail = AppHelpers.ReadConfigEntry("email", String.Empty)
+    smtpPass = AppHelpers.ReadConfigEntry("smtp", String.Empty)
     email = AppHelpers.ReadConfigEntry("fromemail", String.Empty)
 
 
@@ -72,7 +72,7 @@ Public Class frmMailSnd
 
       Dim emailClient As New System.Net.Mail.SmtpClient
 
-      emailClient.Credentials = New System.Net.NetworkCredential(cc, smtp)
+      emailClient.Credentials = New System.Net.NetworkCredential(senderMail, smtpPass)
       emailClient.Host = "smtp.mailhost.example"
       emailClient.Port = 25
       emailClient.EnableSsl = True
@@ -87,7 +87,7 @@ Public Class frmMailSnd
         '**** MY CONTACT ADDRESS ********************************************************************
         '**** (OUTLOOK RESTRICT EMAILING FROM ADDRESS WHICH ARE NOT YOURS..Confiugred in Outlook IDE) ***
         '************************************************************************************************
-        mail.From = New MailAddress(cc, fm, System.Text.Encoding.UTF8)
+        mail.From = New MailAddress(senderMail, fm, System.Text.Encoding.UTF8)
 
         ' The index is a Byte, so more than 256 comma-separated entries overflow CByte.
         For I As Byte = 0 To CByte(ARtoMail.Length - 1)
