@@ -73,10 +73,8 @@ Public Class frmSMS
         AppHelpers.AssignTextAndRefresh(lblStat, "Sending...")
 
         ''2.0.BEGIN: SET FINAL RECIPIENTs' NO(s)
-        Dim sDestination As String
-        sDestination = txtMob.Text
         Dim ns() As String
-        ns = sDestination.Split(CChar(","))
+        ns = txtMob.Text.Split(CChar(","))
         Dim lst As List(Of String) = New List(Of String)
         For Each n As String In ns
             AppHelpers.PendingText = n 'current number to be validated by validate_tel
