@@ -59,13 +59,6 @@ Partial Class frmPtStat
         Me.RefreshTimer = New System.Windows.Forms.Timer(Me.components)
         Me.MainTabs = New System.Windows.Forms.TabControl
         Me.ChartsTab = New System.Windows.Forms.TabPage
-        Me.YearlyGrid = New System.Windows.Forms.DataGridView
-        Me.YearlyLabelColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.YearlyAmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.YearlyFirstValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.YearlySecondValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.YearlyTotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.YearlyChart = New ChartDirector.WinChartViewer
         Me.MonthlyGrid = New System.Windows.Forms.DataGridView
         Me.MonthlyLabelColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.MonthlyAmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -73,6 +66,13 @@ Partial Class frmPtStat
         Me.MonthlySecondValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.MonthlyTotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.MonthlyChart = New ChartDirector.WinChartViewer
+        Me.YearlyGrid = New System.Windows.Forms.DataGridView
+        Me.YearlyLabelColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlyAmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlyFirstValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlySecondValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlyTotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlyChart = New ChartDirector.WinChartViewer
         Me.FilterTab = New System.Windows.Forms.TabPage
         Me.SummaryGrid = New System.Windows.Forms.DataGridView
         Me.SummaryNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
@@ -89,10 +89,10 @@ Partial Class frmPtStat
         Me.TrendValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.MainTabs.SuspendLayout()
         Me.ChartsTab.SuspendLayout()
-        CType(Me.YearlyGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.YearlyChart, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MonthlyGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.MonthlyChart, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.YearlyGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.YearlyChart, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.FilterTab.SuspendLayout()
         CType(Me.SummaryGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.ComparisonGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -169,10 +169,10 @@ Partial Class frmPtStat
         '
         'ChartsTab
         '
-        Me.ChartsTab.Controls.Add(Me.YearlyGrid)
-        Me.ChartsTab.Controls.Add(Me.YearlyChart)
         Me.ChartsTab.Controls.Add(Me.MonthlyGrid)
         Me.ChartsTab.Controls.Add(Me.MonthlyChart)
+        Me.ChartsTab.Controls.Add(Me.YearlyGrid)
+        Me.ChartsTab.Controls.Add(Me.YearlyChart)
         Me.ChartsTab.Location = New System.Drawing.Point(4, 22)
         Me.ChartsTab.Name = "ChartsTab"
         Me.ChartsTab.Padding = New System.Windows.Forms.Padding(3)
@@ -181,16 +181,16 @@ Partial Class frmPtStat
         Me.ChartsTab.Text = "Годишни Обороти"
         Me.ChartsTab.UseVisualStyleBackColor = True
         '
-        'YearlyGrid
+        'MonthlyGrid
         '
-        Me.YearlyGrid.AllowUserToAddRows = False
-        Me.YearlyGrid.AllowUserToDeleteRows = False
-        Me.YearlyGrid.AllowUserToResizeRows = False
+        Me.MonthlyGrid.AllowUserToAddRows = False
+        Me.MonthlyGrid.AllowUserToDeleteRows = False
+        Me.MonthlyGrid.AllowUserToResizeRows = False
         DataGridViewCellStyle1.BackColor = System.Drawing.Color.AntiqueWhite
-        Me.YearlyGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
-        Me.YearlyGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.MonthlyGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle1
+        Me.MonthlyGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.YearlyGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        Me.MonthlyGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         DataGridViewCellStyle2.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle2.BackColor = System.Drawing.Color.SlateGray
         DataGridViewCellStyle2.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -198,9 +198,9 @@ Partial Class frmPtStat
         DataGridViewCellStyle2.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle2.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.YearlyGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
-        Me.YearlyGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.YearlyGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.YearlyLabelColumn, Me.YearlyAmountColumn, Me.YearlyFirstValueColumn, Me.YearlySecondValueColumn, Me.YearlyTotalColumn})
+        Me.MonthlyGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
+        Me.MonthlyGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.MonthlyGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MonthlyLabelColumn, Me.MonthlyAmountColumn, Me.MonthlyFirstValueColumn, Me.MonthlySecondValueColumn, Me.MonthlyTotalColumn})
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle3.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -208,111 +208,19 @@ Partial Class frmPtStat
         DataGridViewCellStyle3.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         DataGridViewCellStyle3.SelectionForeColor = System.Drawing.Color.Red
         DataGridViewCellStyle3.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.YearlyGrid.DefaultCellStyle = DataGridViewCellStyle3
-        Me.YearlyGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
-        Me.YearlyGrid.EnableHeadersVisualStyles = False
-        Me.YearlyGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.YearlyGrid.Location = New System.Drawing.Point(499, 3)
-        Me.YearlyGrid.MultiSelect = False
-        Me.YearlyGrid.Name = "YearlyGrid"
-        Me.YearlyGrid.RowHeadersVisible = False
-        Me.YearlyGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
-        Me.YearlyGrid.ShowCellToolTips = False
-        Me.YearlyGrid.Size = New System.Drawing.Size(486, 239)
-        Me.YearlyGrid.StandardTab = True
-        Me.YearlyGrid.TabIndex = 27
-        '
-        'YearlyLabelColumn
-        '
-        Me.YearlyLabelColumn.DataPropertyName = "Firma"
-        Me.YearlyLabelColumn.HeaderText = "Фирма"
-        Me.YearlyLabelColumn.Name = "YearlyLabelColumn"
-        Me.YearlyLabelColumn.Width = 110
-        '
-        'YearlyAmountColumn
-        '
-        Me.YearlyAmountColumn.DataPropertyName = "Period"
-        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.YearlyAmountColumn.DefaultCellStyle = DataGridViewCellStyle4
-        Me.YearlyAmountColumn.HeaderText = "Пер-д"
-        Me.YearlyAmountColumn.Name = "YearlyAmountColumn"
-        Me.YearlyAmountColumn.Width = 90
-        '
-        'YearlyFirstValueColumn
-        '
-        Me.YearlyFirstValueColumn.DataPropertyName = "Compl"
-        DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.YearlyFirstValueColumn.DefaultCellStyle = DataGridViewCellStyle5
-        Me.YearlyFirstValueColumn.HeaderText = "Компл"
-        Me.YearlyFirstValueColumn.Name = "YearlyFirstValueColumn"
-        Me.YearlyFirstValueColumn.Width = 70
-        '
-        'YearlySecondValueColumn
-        '
-        Me.YearlySecondValueColumn.DataPropertyName = "TotPr"
-        DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.YearlySecondValueColumn.DefaultCellStyle = DataGridViewCellStyle6
-        Me.YearlySecondValueColumn.HeaderText = "Прих"
-        Me.YearlySecondValueColumn.Name = "YearlySecondValueColumn"
-        Me.YearlySecondValueColumn.Width = 80
-        '
-        'YearlyTotalColumn
-        '
-        Me.YearlyTotalColumn.DataPropertyName = "TotEx"
-        DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.YearlyTotalColumn.DefaultCellStyle = DataGridViewCellStyle7
-        Me.YearlyTotalColumn.HeaderText = "Разх"
-        Me.YearlyTotalColumn.Name = "YearlyTotalColumn"
-        Me.YearlyTotalColumn.Width = 80
-        '
-        'YearlyChart
-        '
-        Me.YearlyChart.Location = New System.Drawing.Point(496, 245)
-        Me.YearlyChart.Name = "YearlyChart"
-        Me.YearlyChart.Size = New System.Drawing.Size(495, 290)
-        Me.YearlyChart.TabIndex = 26
-        Me.YearlyChart.TabStop = False
-        '
-        'MonthlyGrid
-        '
-        Me.MonthlyGrid.AllowUserToAddRows = False
-        Me.MonthlyGrid.AllowUserToDeleteRows = False
-        Me.MonthlyGrid.AllowUserToResizeRows = False
-        DataGridViewCellStyle8.BackColor = System.Drawing.Color.AntiqueWhite
-        Me.MonthlyGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle8
-        Me.MonthlyGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
-                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.MonthlyGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
-        DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
-        DataGridViewCellStyle9.BackColor = System.Drawing.Color.SlateGray
-        DataGridViewCellStyle9.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        DataGridViewCellStyle9.ForeColor = System.Drawing.Color.White
-        DataGridViewCellStyle9.SelectionBackColor = System.Drawing.SystemColors.Highlight
-        DataGridViewCellStyle9.SelectionForeColor = System.Drawing.SystemColors.HighlightText
-        DataGridViewCellStyle9.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.MonthlyGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle9
-        Me.MonthlyGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.MonthlyGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MonthlyLabelColumn, Me.MonthlyAmountColumn, Me.MonthlyFirstValueColumn, Me.MonthlySecondValueColumn, Me.MonthlyTotalColumn})
-        DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
-        DataGridViewCellStyle10.BackColor = System.Drawing.SystemColors.Window
-        DataGridViewCellStyle10.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        DataGridViewCellStyle10.ForeColor = System.Drawing.Color.Black
-        DataGridViewCellStyle10.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
-        DataGridViewCellStyle10.SelectionForeColor = System.Drawing.Color.Red
-        DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.MonthlyGrid.DefaultCellStyle = DataGridViewCellStyle10
+        Me.MonthlyGrid.DefaultCellStyle = DataGridViewCellStyle3
         Me.MonthlyGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
         Me.MonthlyGrid.EnableHeadersVisualStyles = False
         Me.MonthlyGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.MonthlyGrid.Location = New System.Drawing.Point(0, 3)
+        Me.MonthlyGrid.Location = New System.Drawing.Point(499, 3)
         Me.MonthlyGrid.MultiSelect = False
         Me.MonthlyGrid.Name = "MonthlyGrid"
         Me.MonthlyGrid.RowHeadersVisible = False
         Me.MonthlyGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
         Me.MonthlyGrid.ShowCellToolTips = False
-        Me.MonthlyGrid.Size = New System.Drawing.Size(492, 239)
+        Me.MonthlyGrid.Size = New System.Drawing.Size(486, 239)
         Me.MonthlyGrid.StandardTab = True
-        Me.MonthlyGrid.TabIndex = 24
+        Me.MonthlyGrid.TabIndex = 27
         '
         'MonthlyLabelColumn
         '
@@ -324,8 +232,8 @@ Partial Class frmPtStat
         'MonthlyAmountColumn
         '
         Me.MonthlyAmountColumn.DataPropertyName = "Period"
-        DataGridViewCellStyle11.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.MonthlyAmountColumn.DefaultCellStyle = DataGridViewCellStyle11
+        DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.MonthlyAmountColumn.DefaultCellStyle = DataGridViewCellStyle4
         Me.MonthlyAmountColumn.HeaderText = "Пер-д"
         Me.MonthlyAmountColumn.Name = "MonthlyAmountColumn"
         Me.MonthlyAmountColumn.Width = 90
@@ -333,8 +241,8 @@ Partial Class frmPtStat
         'MonthlyFirstValueColumn
         '
         Me.MonthlyFirstValueColumn.DataPropertyName = "Compl"
-        DataGridViewCellStyle12.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.MonthlyFirstValueColumn.DefaultCellStyle = DataGridViewCellStyle12
+        DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.MonthlyFirstValueColumn.DefaultCellStyle = DataGridViewCellStyle5
         Me.MonthlyFirstValueColumn.HeaderText = "Компл"
         Me.MonthlyFirstValueColumn.Name = "MonthlyFirstValueColumn"
         Me.MonthlyFirstValueColumn.Width = 70
@@ -342,8 +250,8 @@ Partial Class frmPtStat
         'MonthlySecondValueColumn
         '
         Me.MonthlySecondValueColumn.DataPropertyName = "TotPr"
-        DataGridViewCellStyle13.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.MonthlySecondValueColumn.DefaultCellStyle = DataGridViewCellStyle13
+        DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.MonthlySecondValueColumn.DefaultCellStyle = DataGridViewCellStyle6
         Me.MonthlySecondValueColumn.HeaderText = "Прих"
         Me.MonthlySecondValueColumn.Name = "MonthlySecondValueColumn"
         Me.MonthlySecondValueColumn.Width = 80
@@ -351,19 +259,111 @@ Partial Class frmPtStat
         'MonthlyTotalColumn
         '
         Me.MonthlyTotalColumn.DataPropertyName = "TotEx"
-        DataGridViewCellStyle14.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.MonthlyTotalColumn.DefaultCellStyle = DataGridViewCellStyle14
+        DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.MonthlyTotalColumn.DefaultCellStyle = DataGridViewCellStyle7
         Me.MonthlyTotalColumn.HeaderText = "Разх"
         Me.MonthlyTotalColumn.Name = "MonthlyTotalColumn"
         Me.MonthlyTotalColumn.Width = 80
         '
         'MonthlyChart
         '
-        Me.MonthlyChart.Location = New System.Drawing.Point(-1, 245)
+        Me.MonthlyChart.Location = New System.Drawing.Point(496, 245)
         Me.MonthlyChart.Name = "MonthlyChart"
-        Me.MonthlyChart.Size = New System.Drawing.Size(497, 290)
-        Me.MonthlyChart.TabIndex = 19
+        Me.MonthlyChart.Size = New System.Drawing.Size(495, 290)
+        Me.MonthlyChart.TabIndex = 26
         Me.MonthlyChart.TabStop = False
+        '
+        'YearlyGrid
+        '
+        Me.YearlyGrid.AllowUserToAddRows = False
+        Me.YearlyGrid.AllowUserToDeleteRows = False
+        Me.YearlyGrid.AllowUserToResizeRows = False
+        DataGridViewCellStyle8.BackColor = System.Drawing.Color.AntiqueWhite
+        Me.YearlyGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle8
+        Me.YearlyGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+                    Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
+        Me.YearlyGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
+        DataGridViewCellStyle9.BackColor = System.Drawing.Color.SlateGray
+        DataGridViewCellStyle9.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle9.ForeColor = System.Drawing.Color.White
+        DataGridViewCellStyle9.SelectionBackColor = System.Drawing.SystemColors.Highlight
+        DataGridViewCellStyle9.SelectionForeColor = System.Drawing.SystemColors.HighlightText
+        DataGridViewCellStyle9.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.YearlyGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle9
+        Me.YearlyGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.YearlyGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.YearlyLabelColumn, Me.YearlyAmountColumn, Me.YearlyFirstValueColumn, Me.YearlySecondValueColumn, Me.YearlyTotalColumn})
+        DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
+        DataGridViewCellStyle10.BackColor = System.Drawing.SystemColors.Window
+        DataGridViewCellStyle10.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        DataGridViewCellStyle10.ForeColor = System.Drawing.Color.Black
+        DataGridViewCellStyle10.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
+        DataGridViewCellStyle10.SelectionForeColor = System.Drawing.Color.Red
+        DataGridViewCellStyle10.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
+        Me.YearlyGrid.DefaultCellStyle = DataGridViewCellStyle10
+        Me.YearlyGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.YearlyGrid.EnableHeadersVisualStyles = False
+        Me.YearlyGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.YearlyGrid.Location = New System.Drawing.Point(0, 3)
+        Me.YearlyGrid.MultiSelect = False
+        Me.YearlyGrid.Name = "YearlyGrid"
+        Me.YearlyGrid.RowHeadersVisible = False
+        Me.YearlyGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.YearlyGrid.ShowCellToolTips = False
+        Me.YearlyGrid.Size = New System.Drawing.Size(492, 239)
+        Me.YearlyGrid.StandardTab = True
+        Me.YearlyGrid.TabIndex = 24
+        '
+        'YearlyLabelColumn
+        '
+        Me.YearlyLabelColumn.DataPropertyName = "Firma"
+        Me.YearlyLabelColumn.HeaderText = "Фирма"
+        Me.YearlyLabelColumn.Name = "YearlyLabelColumn"
+        Me.YearlyLabelColumn.Width = 110
+        '
+        'YearlyAmountColumn
+        '
+        Me.YearlyAmountColumn.DataPropertyName = "Period"
+        DataGridViewCellStyle11.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.YearlyAmountColumn.DefaultCellStyle = DataGridViewCellStyle11
+        Me.YearlyAmountColumn.HeaderText = "Пер-д"
+        Me.YearlyAmountColumn.Name = "YearlyAmountColumn"
+        Me.YearlyAmountColumn.Width = 90
+        '
+        'YearlyFirstValueColumn
+        '
+        Me.YearlyFirstValueColumn.DataPropertyName = "Compl"
+        DataGridViewCellStyle12.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.YearlyFirstValueColumn.DefaultCellStyle = DataGridViewCellStyle12
+        Me.YearlyFirstValueColumn.HeaderText = "Компл"
+        Me.YearlyFirstValueColumn.Name = "YearlyFirstValueColumn"
+        Me.YearlyFirstValueColumn.Width = 70
+        '
+        'YearlySecondValueColumn
+        '
+        Me.YearlySecondValueColumn.DataPropertyName = "TotPr"
+        DataGridViewCellStyle13.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.YearlySecondValueColumn.DefaultCellStyle = DataGridViewCellStyle13
+        Me.YearlySecondValueColumn.HeaderText = "Прих"
+        Me.YearlySecondValueColumn.Name = "YearlySecondValueColumn"
+        Me.YearlySecondValueColumn.Width = 80
+        '
+        'YearlyTotalColumn
+        '
+        Me.YearlyTotalColumn.DataPropertyName = "TotEx"
+        DataGridViewCellStyle14.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
+        Me.YearlyTotalColumn.DefaultCellStyle = DataGridViewCellStyle14
+        Me.YearlyTotalColumn.HeaderText = "Разх"
+        Me.YearlyTotalColumn.Name = "YearlyTotalColumn"
+        Me.YearlyTotalColumn.Width = 80
+        '
+        'YearlyChart
+        '
+        Me.YearlyChart.Location = New System.Drawing.Point(-1, 245)
+        Me.YearlyChart.Name = "YearlyChart"
+        Me.YearlyChart.Size = New System.Drawing.Size(497, 290)
+        Me.YearlyChart.TabIndex = 19
+        Me.YearlyChart.TabStop = False
         '
         'FilterTab
         '
@@ -642,10 +642,10 @@ Partial Class frmPtStat
         Me.Text = "Статистика (Пазарни Дялове)"
         Me.MainTabs.ResumeLayout(False)
         Me.ChartsTab.ResumeLayout(False)
-        CType(Me.YearlyGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.YearlyChart, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MonthlyGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.MonthlyChart, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.YearlyGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.YearlyChart, System.ComponentModel.ISupportInitialize).EndInit()
         Me.FilterTab.ResumeLayout(False)
         Me.FilterTab.PerformLayout()
         CType(Me.SummaryGrid, System.ComponentModel.ISupportInitialize).EndInit()
@@ -664,9 +664,9 @@ Partial Class frmPtStat
     Friend WithEvents MainTabs As System.Windows.Forms.TabControl
     Friend WithEvents ChartsTab As System.Windows.Forms.TabPage
     Friend WithEvents FilterTab As System.Windows.Forms.TabPage
-    Friend WithEvents MonthlyChart As ChartDirector.WinChartViewer
-    Friend WithEvents MonthlyGrid As System.Windows.Forms.DataGridView
     Friend WithEvents YearlyChart As ChartDirector.WinChartViewer
+    Friend WithEvents YearlyGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents MonthlyChart As ChartDirector.WinChartViewer
     Friend WithEvents ComparisonGrid As System.Windows.Forms.DataGridView
     Friend WithEvents GeneralGrid As System.Windows.Forms.DataGridView
     Friend WithEvents TrendGrid As System.Windows.Forms.DataGridView
@@ -677,17 +677,17 @@ Partial Class frmPtStat
     Friend WithEvents GeneralValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents TrendNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents TrendValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlyGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents YearlyLabelColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlyAmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlyFirstValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlySecondValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlyTotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MonthlyGrid As System.Windows.Forms.DataGridView
     Friend WithEvents MonthlyLabelColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents MonthlyAmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents MonthlyFirstValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents MonthlySecondValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents MonthlyTotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyLabelColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyAmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyFirstValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlySecondValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyTotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents SummaryGrid As System.Windows.Forms.DataGridView
     Friend WithEvents SummaryNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents SummaryValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn

@@ -7,11 +7,11 @@ Public Class frmPtStat
         Me.StartDatePicker.Value = Today.AddDays(-1095)
         Me.EndDatePicker.Value = Today
         Call ChartYear()
-        Call Schedule()
+        Call ChartMonth()
     End Sub
 
     ''' <summary>
-    ''' Draws vwPtAnCr into MonthlyChart and binds the same table to MonthlyGrid.
+    ''' Draws vwPtAnCr into YearlyChart and binds the same table to YearlyGrid.
     ''' </summary>
     Private Sub ChartYear()
 
@@ -36,10 +36,10 @@ Public Class frmPtStat
             LY(i) = CStr(AppHelpers.CurrentRow("Firma"))
         Next
 
-        Dim c As New XYChart(Me.MonthlyChart.Width, Me.MonthlyChart.Height, &HFFFFCC)
+        Dim c As New XYChart(Me.YearlyChart.Width, Me.YearlyChart.Height, &HFFFFCC)
         ' With the 497 by 290 viewer the plot area is 445 by 178, which leaves the lower margin
         ' for labels turned 70 degrees.
-        c.setPlotArea(36, 30, Me.MonthlyChart.Width - 52, Me.MonthlyChart.Height - 112)
+        c.setPlotArea(36, 30, Me.YearlyChart.Width - 52, Me.YearlyChart.Height - 112)
 
         c.addTitle("Пазарен дял в лева", "Arial Bold", 12)
         c.xAxis().setLabels(LY).setFontAngle(70)
@@ -51,17 +51,17 @@ Public Class frmPtStat
         barLayer2.setAggregateLabelStyle()
         barLayer2.setDataLabelStyle()
 
-        Me.MonthlyChart.Image = c.makeImage()
-        Me.MonthlyChart.ImageMap = c.getHTMLImageMap("", String.Empty, "title='{xLabel}: {dataSetName} {value}'")
+        Me.YearlyChart.Image = c.makeImage()
+        Me.YearlyChart.ImageMap = c.getHTMLImageMap("", String.Empty, "title='{xLabel}: {dataSetName} {value}'")
         ' The grid columns bind by DataPropertyName, so the view must return Firma, Period, Compl,
         ' TotPr and TotEx.
-        MonthlyGrid.DataSource = dt
+        YearlyGrid.DataSource = dt
     End Sub
 
     ''' <summary>
-    ''' Draws vwPtAnMo into YearlyChart and binds the same table to YearlyGrid.
+    ''' Draws vwPtAnMo into MonthlyChart and binds the same table to MonthlyGrid.
     ''' </summary>
-    Private Sub Schedule()
+    Private Sub ChartMonth()
 
         AppHelpers.PendingText = "SELECT * FROM [vwPtAnMo]"
         Dim da As New OleDb.OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
@@ -80,11 +80,11 @@ Public Class frmPtStat
             LY(i) = CStr(AppHelpers.CurrentRow("Firma"))
         Next
 
-        Dim c As New XYChart(Me.YearlyChart.Width, Me.YearlyChart.Height, &HFFFFCC)
+        Dim c As New XYChart(Me.MonthlyChart.Width, Me.MonthlyChart.Height, &HFFFFCC)
         ' Width less 150 leaves a strip on the right for the legend placed at Width less 95.
-        c.setPlotArea(40, 30, Me.YearlyChart.Width - 150, Me.YearlyChart.Height - 62)
+        c.setPlotArea(40, 30, Me.MonthlyChart.Width - 150, Me.MonthlyChart.Height - 62)
 
-        c.addLegend(Me.YearlyChart.Width - 95, 100)
+        c.addLegend(Me.MonthlyChart.Width - 95, 100)
         c.addTitle("Пазарен дял в лева", "Arial Bold", 12)
         c.xAxis().setLabels(LY).setFontAngle(70)
         Dim barLayer2 As BarLayer = c.addBarLayer2(Chart.Stack, 4)
@@ -93,10 +93,10 @@ Public Class frmPtStat
         barLayer2.setAggregateLabelStyle()
         barLayer2.setDataLabelStyle()
 
-        Me.YearlyChart.Image = c.makeImage()
-        Me.YearlyChart.ImageMap = c.getHTMLImageMap("", String.Empty, "title='{xLabel}: {dataSetName} {value}'")
+        Me.MonthlyChart.Image = c.makeImage()
+        Me.MonthlyChart.ImageMap = c.getHTMLImageMap("", String.Empty, "title='{xLabel}: {dataSetName} {value}'")
 
-        YearlyGrid.DataSource = dt
+        MonthlyGrid.DataSource = dt
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click

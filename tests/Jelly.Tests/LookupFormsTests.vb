@@ -178,11 +178,11 @@ Public Class LookupFormsTests
         Dim form As New frmPtStat
         Events.Raise(form, "Load")
 
-        Assert.Contains("Yearly Firm", Column(form.MonthlyGrid, form.MonthlyLabelColumn.Index))
-        Assert.Contains("Monthly Firm", Column(form.YearlyGrid, form.YearlyLabelColumn.Index))
-        Assert.Contains("title='Yearly Firm: Прих 20'", form.MonthlyChart.ImageMap)
-        Assert.Contains("title='Monthly Firm: Компл 7'", form.YearlyChart.ImageMap)
-        Assert.Equal(form.MonthlyChart.Size, form.MonthlyChart.Image.Size)
+        Assert.Contains("Yearly Firm", Column(form.YearlyGrid, form.YearlyLabelColumn.Index))
+        Assert.Contains("Monthly Firm", Column(form.MonthlyGrid, form.MonthlyLabelColumn.Index))
+        Assert.Contains("title='Yearly Firm: Прих 20'", form.YearlyChart.ImageMap)
+        Assert.Contains("title='Monthly Firm: Компл 7'", form.MonthlyChart.ImageMap)
+        Assert.Equal(form.YearlyChart.Size, form.YearlyChart.Image.Size)
     End Sub
 
     <Fact>
