@@ -60,33 +60,33 @@ Partial Class frmPtStat
         Me.MainTabs = New System.Windows.Forms.TabControl
         Me.ChartsTab = New System.Windows.Forms.TabPage
         Me.MonthlyGrid = New System.Windows.Forms.DataGridView
-        Me.MonthlyLabelColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.MonthlyAmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.MonthlyFirstValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.MonthlySecondValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.MonthlyTotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.MonthlyFirmColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.MonthlyPeriodColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.MonthlyComplColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.MonthlyIncomeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.MonthlyExpenseColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.MonthlyChart = New ChartDirector.WinChartViewer
         Me.YearlyGrid = New System.Windows.Forms.DataGridView
-        Me.YearlyLabelColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.YearlyAmountColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.YearlyFirstValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.YearlySecondValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.YearlyTotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlyFirmColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlyPeriodColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlyComplColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlyIncomeColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.YearlyExpenseColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.YearlyChart = New ChartDirector.WinChartViewer
         Me.FilterTab = New System.Windows.Forms.TabPage
-        Me.SummaryGrid = New System.Windows.Forms.DataGridView
-        Me.SummaryNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.SummaryValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.ChangeButton = New System.Windows.Forms.Button
-        Me.ComparisonGrid = New System.Windows.Forms.DataGridView
-        Me.ComparisonNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.ComparisonValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.GeneralGrid = New System.Windows.Forms.DataGridView
-        Me.GeneralNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.GeneralValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.TrendGrid = New System.Windows.Forms.DataGridView
-        Me.TrendNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
-        Me.TrendValueColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.PurchaseGrid = New System.Windows.Forms.DataGridView
+        Me.PurchasePeriodColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.PurchaseTotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.FilterButton = New System.Windows.Forms.Button
+        Me.InquiryGrid = New System.Windows.Forms.DataGridView
+        Me.InquiryIdColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.InquiryTotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.SupplierGrid = New System.Windows.Forms.DataGridView
+        Me.SupplierNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.SupplierTotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.ClientGrid = New System.Windows.Forms.DataGridView
+        Me.ClientNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
+        Me.ClientTotalColumn = New System.Windows.Forms.DataGridViewTextBoxColumn
         Me.MainTabs.SuspendLayout()
         Me.ChartsTab.SuspendLayout()
         CType(Me.MonthlyGrid, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -94,10 +94,10 @@ Partial Class frmPtStat
         CType(Me.YearlyGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.YearlyChart, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.FilterTab.SuspendLayout()
-        CType(Me.SummaryGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.ComparisonGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GeneralGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.TrendGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.PurchaseGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.InquiryGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.SupplierGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.ClientGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         '
         'StartDateLabel
@@ -200,7 +200,7 @@ Partial Class frmPtStat
         DataGridViewCellStyle2.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.MonthlyGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.MonthlyGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.MonthlyGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MonthlyLabelColumn, Me.MonthlyAmountColumn, Me.MonthlyFirstValueColumn, Me.MonthlySecondValueColumn, Me.MonthlyTotalColumn})
+        Me.MonthlyGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.MonthlyFirmColumn, Me.MonthlyPeriodColumn, Me.MonthlyComplColumn, Me.MonthlyIncomeColumn, Me.MonthlyExpenseColumn})
         DataGridViewCellStyle3.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle3.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle3.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -222,48 +222,48 @@ Partial Class frmPtStat
         Me.MonthlyGrid.StandardTab = True
         Me.MonthlyGrid.TabIndex = 27
         '
-        'MonthlyLabelColumn
+        'MonthlyFirmColumn
         '
-        Me.MonthlyLabelColumn.DataPropertyName = "Firma"
-        Me.MonthlyLabelColumn.HeaderText = "Фирма"
-        Me.MonthlyLabelColumn.Name = "MonthlyLabelColumn"
-        Me.MonthlyLabelColumn.Width = 110
+        Me.MonthlyFirmColumn.DataPropertyName = "Firma"
+        Me.MonthlyFirmColumn.HeaderText = "Фирма"
+        Me.MonthlyFirmColumn.Name = "MonthlyFirmColumn"
+        Me.MonthlyFirmColumn.Width = 110
         '
-        'MonthlyAmountColumn
+        'MonthlyPeriodColumn
         '
-        Me.MonthlyAmountColumn.DataPropertyName = "Period"
+        Me.MonthlyPeriodColumn.DataPropertyName = "Period"
         DataGridViewCellStyle4.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.MonthlyAmountColumn.DefaultCellStyle = DataGridViewCellStyle4
-        Me.MonthlyAmountColumn.HeaderText = "Пер-д"
-        Me.MonthlyAmountColumn.Name = "MonthlyAmountColumn"
-        Me.MonthlyAmountColumn.Width = 90
+        Me.MonthlyPeriodColumn.DefaultCellStyle = DataGridViewCellStyle4
+        Me.MonthlyPeriodColumn.HeaderText = "Пер-д"
+        Me.MonthlyPeriodColumn.Name = "MonthlyPeriodColumn"
+        Me.MonthlyPeriodColumn.Width = 90
         '
-        'MonthlyFirstValueColumn
+        'MonthlyComplColumn
         '
-        Me.MonthlyFirstValueColumn.DataPropertyName = "Compl"
+        Me.MonthlyComplColumn.DataPropertyName = "Compl"
         DataGridViewCellStyle5.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.MonthlyFirstValueColumn.DefaultCellStyle = DataGridViewCellStyle5
-        Me.MonthlyFirstValueColumn.HeaderText = "Компл"
-        Me.MonthlyFirstValueColumn.Name = "MonthlyFirstValueColumn"
-        Me.MonthlyFirstValueColumn.Width = 70
+        Me.MonthlyComplColumn.DefaultCellStyle = DataGridViewCellStyle5
+        Me.MonthlyComplColumn.HeaderText = "Компл"
+        Me.MonthlyComplColumn.Name = "MonthlyComplColumn"
+        Me.MonthlyComplColumn.Width = 70
         '
-        'MonthlySecondValueColumn
+        'MonthlyIncomeColumn
         '
-        Me.MonthlySecondValueColumn.DataPropertyName = "TotPr"
+        Me.MonthlyIncomeColumn.DataPropertyName = "TotPr"
         DataGridViewCellStyle6.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.MonthlySecondValueColumn.DefaultCellStyle = DataGridViewCellStyle6
-        Me.MonthlySecondValueColumn.HeaderText = "Прих"
-        Me.MonthlySecondValueColumn.Name = "MonthlySecondValueColumn"
-        Me.MonthlySecondValueColumn.Width = 80
+        Me.MonthlyIncomeColumn.DefaultCellStyle = DataGridViewCellStyle6
+        Me.MonthlyIncomeColumn.HeaderText = "Прих"
+        Me.MonthlyIncomeColumn.Name = "MonthlyIncomeColumn"
+        Me.MonthlyIncomeColumn.Width = 80
         '
-        'MonthlyTotalColumn
+        'MonthlyExpenseColumn
         '
-        Me.MonthlyTotalColumn.DataPropertyName = "TotEx"
+        Me.MonthlyExpenseColumn.DataPropertyName = "TotEx"
         DataGridViewCellStyle7.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.MonthlyTotalColumn.DefaultCellStyle = DataGridViewCellStyle7
-        Me.MonthlyTotalColumn.HeaderText = "Разх"
-        Me.MonthlyTotalColumn.Name = "MonthlyTotalColumn"
-        Me.MonthlyTotalColumn.Width = 80
+        Me.MonthlyExpenseColumn.DefaultCellStyle = DataGridViewCellStyle7
+        Me.MonthlyExpenseColumn.HeaderText = "Разх"
+        Me.MonthlyExpenseColumn.Name = "MonthlyExpenseColumn"
+        Me.MonthlyExpenseColumn.Width = 80
         '
         'MonthlyChart
         '
@@ -292,7 +292,7 @@ Partial Class frmPtStat
         DataGridViewCellStyle9.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
         Me.YearlyGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle9
         Me.YearlyGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.YearlyGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.YearlyLabelColumn, Me.YearlyAmountColumn, Me.YearlyFirstValueColumn, Me.YearlySecondValueColumn, Me.YearlyTotalColumn})
+        Me.YearlyGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.YearlyFirmColumn, Me.YearlyPeriodColumn, Me.YearlyComplColumn, Me.YearlyIncomeColumn, Me.YearlyExpenseColumn})
         DataGridViewCellStyle10.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle10.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle10.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -314,48 +314,48 @@ Partial Class frmPtStat
         Me.YearlyGrid.StandardTab = True
         Me.YearlyGrid.TabIndex = 24
         '
-        'YearlyLabelColumn
+        'YearlyFirmColumn
         '
-        Me.YearlyLabelColumn.DataPropertyName = "Firma"
-        Me.YearlyLabelColumn.HeaderText = "Фирма"
-        Me.YearlyLabelColumn.Name = "YearlyLabelColumn"
-        Me.YearlyLabelColumn.Width = 110
+        Me.YearlyFirmColumn.DataPropertyName = "Firma"
+        Me.YearlyFirmColumn.HeaderText = "Фирма"
+        Me.YearlyFirmColumn.Name = "YearlyFirmColumn"
+        Me.YearlyFirmColumn.Width = 110
         '
-        'YearlyAmountColumn
+        'YearlyPeriodColumn
         '
-        Me.YearlyAmountColumn.DataPropertyName = "Period"
+        Me.YearlyPeriodColumn.DataPropertyName = "Period"
         DataGridViewCellStyle11.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.YearlyAmountColumn.DefaultCellStyle = DataGridViewCellStyle11
-        Me.YearlyAmountColumn.HeaderText = "Пер-д"
-        Me.YearlyAmountColumn.Name = "YearlyAmountColumn"
-        Me.YearlyAmountColumn.Width = 90
+        Me.YearlyPeriodColumn.DefaultCellStyle = DataGridViewCellStyle11
+        Me.YearlyPeriodColumn.HeaderText = "Пер-д"
+        Me.YearlyPeriodColumn.Name = "YearlyPeriodColumn"
+        Me.YearlyPeriodColumn.Width = 90
         '
-        'YearlyFirstValueColumn
+        'YearlyComplColumn
         '
-        Me.YearlyFirstValueColumn.DataPropertyName = "Compl"
+        Me.YearlyComplColumn.DataPropertyName = "Compl"
         DataGridViewCellStyle12.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.YearlyFirstValueColumn.DefaultCellStyle = DataGridViewCellStyle12
-        Me.YearlyFirstValueColumn.HeaderText = "Компл"
-        Me.YearlyFirstValueColumn.Name = "YearlyFirstValueColumn"
-        Me.YearlyFirstValueColumn.Width = 70
+        Me.YearlyComplColumn.DefaultCellStyle = DataGridViewCellStyle12
+        Me.YearlyComplColumn.HeaderText = "Компл"
+        Me.YearlyComplColumn.Name = "YearlyComplColumn"
+        Me.YearlyComplColumn.Width = 70
         '
-        'YearlySecondValueColumn
+        'YearlyIncomeColumn
         '
-        Me.YearlySecondValueColumn.DataPropertyName = "TotPr"
+        Me.YearlyIncomeColumn.DataPropertyName = "TotPr"
         DataGridViewCellStyle13.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.YearlySecondValueColumn.DefaultCellStyle = DataGridViewCellStyle13
-        Me.YearlySecondValueColumn.HeaderText = "Прих"
-        Me.YearlySecondValueColumn.Name = "YearlySecondValueColumn"
-        Me.YearlySecondValueColumn.Width = 80
+        Me.YearlyIncomeColumn.DefaultCellStyle = DataGridViewCellStyle13
+        Me.YearlyIncomeColumn.HeaderText = "Прих"
+        Me.YearlyIncomeColumn.Name = "YearlyIncomeColumn"
+        Me.YearlyIncomeColumn.Width = 80
         '
-        'YearlyTotalColumn
+        'YearlyExpenseColumn
         '
-        Me.YearlyTotalColumn.DataPropertyName = "TotEx"
+        Me.YearlyExpenseColumn.DataPropertyName = "TotEx"
         DataGridViewCellStyle14.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.YearlyTotalColumn.DefaultCellStyle = DataGridViewCellStyle14
-        Me.YearlyTotalColumn.HeaderText = "Разх"
-        Me.YearlyTotalColumn.Name = "YearlyTotalColumn"
-        Me.YearlyTotalColumn.Width = 80
+        Me.YearlyExpenseColumn.DefaultCellStyle = DataGridViewCellStyle14
+        Me.YearlyExpenseColumn.HeaderText = "Разх"
+        Me.YearlyExpenseColumn.Name = "YearlyExpenseColumn"
+        Me.YearlyExpenseColumn.Width = 80
         '
         'YearlyChart
         '
@@ -367,13 +367,13 @@ Partial Class frmPtStat
         '
         'FilterTab
         '
-        Me.FilterTab.Controls.Add(Me.SummaryGrid)
-        Me.FilterTab.Controls.Add(Me.ChangeButton)
-        Me.FilterTab.Controls.Add(Me.ComparisonGrid)
+        Me.FilterTab.Controls.Add(Me.PurchaseGrid)
+        Me.FilterTab.Controls.Add(Me.FilterButton)
+        Me.FilterTab.Controls.Add(Me.InquiryGrid)
         Me.FilterTab.Controls.Add(Me.EndDatePicker)
         Me.FilterTab.Controls.Add(Me.RangeLabel)
-        Me.FilterTab.Controls.Add(Me.GeneralGrid)
-        Me.FilterTab.Controls.Add(Me.TrendGrid)
+        Me.FilterTab.Controls.Add(Me.SupplierGrid)
+        Me.FilterTab.Controls.Add(Me.ClientGrid)
         Me.FilterTab.Controls.Add(Me.StartDateLabel)
         Me.FilterTab.Controls.Add(Me.StartDatePicker)
         Me.FilterTab.Location = New System.Drawing.Point(4, 22)
@@ -383,16 +383,16 @@ Partial Class frmPtStat
         Me.FilterTab.Text = "Разработка на данни"
         Me.FilterTab.UseVisualStyleBackColor = True
         '
-        'SummaryGrid
+        'PurchaseGrid
         '
-        Me.SummaryGrid.AllowUserToAddRows = False
-        Me.SummaryGrid.AllowUserToDeleteRows = False
-        Me.SummaryGrid.AllowUserToResizeRows = False
+        Me.PurchaseGrid.AllowUserToAddRows = False
+        Me.PurchaseGrid.AllowUserToDeleteRows = False
+        Me.PurchaseGrid.AllowUserToResizeRows = False
         DataGridViewCellStyle15.BackColor = System.Drawing.Color.AntiqueWhite
-        Me.SummaryGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle15
-        Me.SummaryGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.PurchaseGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle15
+        Me.PurchaseGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.SummaryGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        Me.PurchaseGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         DataGridViewCellStyle16.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle16.BackColor = System.Drawing.Color.SlateGray
         DataGridViewCellStyle16.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -400,9 +400,9 @@ Partial Class frmPtStat
         DataGridViewCellStyle16.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle16.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle16.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.SummaryGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle16
-        Me.SummaryGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.SummaryGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SummaryNameColumn, Me.SummaryValueColumn})
+        Me.PurchaseGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle16
+        Me.PurchaseGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.PurchaseGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.PurchasePeriodColumn, Me.PurchaseTotalColumn})
         DataGridViewCellStyle17.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle17.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle17.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -410,58 +410,58 @@ Partial Class frmPtStat
         DataGridViewCellStyle17.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         DataGridViewCellStyle17.SelectionForeColor = System.Drawing.Color.Red
         DataGridViewCellStyle17.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.SummaryGrid.DefaultCellStyle = DataGridViewCellStyle17
-        Me.SummaryGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
-        Me.SummaryGrid.EnableHeadersVisualStyles = False
-        Me.SummaryGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.SummaryGrid.Location = New System.Drawing.Point(645, 405)
-        Me.SummaryGrid.MultiSelect = False
-        Me.SummaryGrid.Name = "SummaryGrid"
-        Me.SummaryGrid.RowHeadersVisible = False
-        Me.SummaryGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
-        Me.SummaryGrid.ShowCellToolTips = False
-        Me.SummaryGrid.Size = New System.Drawing.Size(295, 121)
-        Me.SummaryGrid.StandardTab = True
-        Me.SummaryGrid.TabIndex = 6
+        Me.PurchaseGrid.DefaultCellStyle = DataGridViewCellStyle17
+        Me.PurchaseGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.PurchaseGrid.EnableHeadersVisualStyles = False
+        Me.PurchaseGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.PurchaseGrid.Location = New System.Drawing.Point(645, 405)
+        Me.PurchaseGrid.MultiSelect = False
+        Me.PurchaseGrid.Name = "PurchaseGrid"
+        Me.PurchaseGrid.RowHeadersVisible = False
+        Me.PurchaseGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.PurchaseGrid.ShowCellToolTips = False
+        Me.PurchaseGrid.Size = New System.Drawing.Size(295, 121)
+        Me.PurchaseGrid.StandardTab = True
+        Me.PurchaseGrid.TabIndex = 6
         '
-        'SummaryNameColumn
+        'PurchasePeriodColumn
         '
-        Me.SummaryNameColumn.DataPropertyName = "Период"
-        Me.SummaryNameColumn.HeaderText = "Период"
-        Me.SummaryNameColumn.Name = "SummaryNameColumn"
-        Me.SummaryNameColumn.Width = 200
+        Me.PurchasePeriodColumn.DataPropertyName = "Период"
+        Me.PurchasePeriodColumn.HeaderText = "Период"
+        Me.PurchasePeriodColumn.Name = "PurchasePeriodColumn"
+        Me.PurchasePeriodColumn.Width = 200
         '
-        'SummaryValueColumn
+        'PurchaseTotalColumn
         '
-        Me.SummaryValueColumn.DataPropertyName = "Total"
+        Me.PurchaseTotalColumn.DataPropertyName = "Total"
         DataGridViewCellStyle18.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.SummaryValueColumn.DefaultCellStyle = DataGridViewCellStyle18
-        Me.SummaryValueColumn.HeaderText = "Общо"
-        Me.SummaryValueColumn.Name = "SummaryValueColumn"
-        Me.SummaryValueColumn.Width = 70
+        Me.PurchaseTotalColumn.DefaultCellStyle = DataGridViewCellStyle18
+        Me.PurchaseTotalColumn.HeaderText = "Общо"
+        Me.PurchaseTotalColumn.Name = "PurchaseTotalColumn"
+        Me.PurchaseTotalColumn.Width = 70
         '
-        'ChangeButton
+        'FilterButton
         '
-        Me.ChangeButton.Image = CType(ImageResources.Image22, System.Drawing.Image)
-        Me.ChangeButton.Location = New System.Drawing.Point(337, 6)
-        Me.ChangeButton.Name = "ChangeButton"
-        Me.ChangeButton.Size = New System.Drawing.Size(75, 24)
-        Me.ChangeButton.TabIndex = 2
-        Me.ChangeButton.Text = "Филтър"
-        Me.ChangeButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-        Me.ChangeButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.ChangeButton.UseVisualStyleBackColor = True
+        Me.FilterButton.Image = CType(ImageResources.Image22, System.Drawing.Image)
+        Me.FilterButton.Location = New System.Drawing.Point(337, 6)
+        Me.FilterButton.Name = "FilterButton"
+        Me.FilterButton.Size = New System.Drawing.Size(75, 24)
+        Me.FilterButton.TabIndex = 2
+        Me.FilterButton.Text = "Филтър"
+        Me.FilterButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+        Me.FilterButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.FilterButton.UseVisualStyleBackColor = True
         '
-        'ComparisonGrid
+        'InquiryGrid
         '
-        Me.ComparisonGrid.AllowUserToAddRows = False
-        Me.ComparisonGrid.AllowUserToDeleteRows = False
-        Me.ComparisonGrid.AllowUserToResizeRows = False
+        Me.InquiryGrid.AllowUserToAddRows = False
+        Me.InquiryGrid.AllowUserToDeleteRows = False
+        Me.InquiryGrid.AllowUserToResizeRows = False
         DataGridViewCellStyle19.BackColor = System.Drawing.Color.AntiqueWhite
-        Me.ComparisonGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle19
-        Me.ComparisonGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.InquiryGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle19
+        Me.InquiryGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.ComparisonGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        Me.InquiryGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         DataGridViewCellStyle20.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle20.BackColor = System.Drawing.Color.SlateGray
         DataGridViewCellStyle20.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -469,9 +469,9 @@ Partial Class frmPtStat
         DataGridViewCellStyle20.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle20.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle20.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.ComparisonGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle20
-        Me.ComparisonGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.ComparisonGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ComparisonNameColumn, Me.ComparisonValueColumn})
+        Me.InquiryGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle20
+        Me.InquiryGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.InquiryGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.InquiryIdColumn, Me.InquiryTotalColumn})
         DataGridViewCellStyle21.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle21.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle21.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -479,46 +479,46 @@ Partial Class frmPtStat
         DataGridViewCellStyle21.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         DataGridViewCellStyle21.SelectionForeColor = System.Drawing.Color.Red
         DataGridViewCellStyle21.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.ComparisonGrid.DefaultCellStyle = DataGridViewCellStyle21
-        Me.ComparisonGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
-        Me.ComparisonGrid.EnableHeadersVisualStyles = False
-        Me.ComparisonGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.ComparisonGrid.Location = New System.Drawing.Point(645, 36)
-        Me.ComparisonGrid.MultiSelect = False
-        Me.ComparisonGrid.Name = "ComparisonGrid"
-        Me.ComparisonGrid.RowHeadersVisible = False
-        Me.ComparisonGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
-        Me.ComparisonGrid.ShowCellToolTips = False
-        Me.ComparisonGrid.Size = New System.Drawing.Size(295, 354)
-        Me.ComparisonGrid.StandardTab = True
-        Me.ComparisonGrid.TabIndex = 5
+        Me.InquiryGrid.DefaultCellStyle = DataGridViewCellStyle21
+        Me.InquiryGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.InquiryGrid.EnableHeadersVisualStyles = False
+        Me.InquiryGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.InquiryGrid.Location = New System.Drawing.Point(645, 36)
+        Me.InquiryGrid.MultiSelect = False
+        Me.InquiryGrid.Name = "InquiryGrid"
+        Me.InquiryGrid.RowHeadersVisible = False
+        Me.InquiryGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.InquiryGrid.ShowCellToolTips = False
+        Me.InquiryGrid.Size = New System.Drawing.Size(295, 354)
+        Me.InquiryGrid.StandardTab = True
+        Me.InquiryGrid.TabIndex = 5
         '
-        'ComparisonNameColumn
+        'InquiryIdColumn
         '
-        Me.ComparisonNameColumn.DataPropertyName = "SPravID"
-        Me.ComparisonNameColumn.HeaderText = "Справка ID"
-        Me.ComparisonNameColumn.Name = "ComparisonNameColumn"
-        Me.ComparisonNameColumn.Width = 200
+        Me.InquiryIdColumn.DataPropertyName = "SPravID"
+        Me.InquiryIdColumn.HeaderText = "Справка ID"
+        Me.InquiryIdColumn.Name = "InquiryIdColumn"
+        Me.InquiryIdColumn.Width = 200
         '
-        'ComparisonValueColumn
+        'InquiryTotalColumn
         '
-        Me.ComparisonValueColumn.DataPropertyName = "Total"
+        Me.InquiryTotalColumn.DataPropertyName = "Total"
         DataGridViewCellStyle22.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.ComparisonValueColumn.DefaultCellStyle = DataGridViewCellStyle22
-        Me.ComparisonValueColumn.HeaderText = "Общо"
-        Me.ComparisonValueColumn.Name = "ComparisonValueColumn"
-        Me.ComparisonValueColumn.Width = 70
+        Me.InquiryTotalColumn.DefaultCellStyle = DataGridViewCellStyle22
+        Me.InquiryTotalColumn.HeaderText = "Общо"
+        Me.InquiryTotalColumn.Name = "InquiryTotalColumn"
+        Me.InquiryTotalColumn.Width = 70
         '
-        'GeneralGrid
+        'SupplierGrid
         '
-        Me.GeneralGrid.AllowUserToAddRows = False
-        Me.GeneralGrid.AllowUserToDeleteRows = False
-        Me.GeneralGrid.AllowUserToResizeRows = False
+        Me.SupplierGrid.AllowUserToAddRows = False
+        Me.SupplierGrid.AllowUserToDeleteRows = False
+        Me.SupplierGrid.AllowUserToResizeRows = False
         DataGridViewCellStyle23.BackColor = System.Drawing.Color.AntiqueWhite
-        Me.GeneralGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle23
-        Me.GeneralGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.SupplierGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle23
+        Me.SupplierGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.GeneralGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        Me.SupplierGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         DataGridViewCellStyle24.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle24.BackColor = System.Drawing.Color.SlateGray
         DataGridViewCellStyle24.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -526,9 +526,9 @@ Partial Class frmPtStat
         DataGridViewCellStyle24.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle24.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle24.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.GeneralGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle24
-        Me.GeneralGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.GeneralGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.GeneralNameColumn, Me.GeneralValueColumn})
+        Me.SupplierGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle24
+        Me.SupplierGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.SupplierGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.SupplierNameColumn, Me.SupplierTotalColumn})
         DataGridViewCellStyle25.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle25.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle25.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -536,46 +536,46 @@ Partial Class frmPtStat
         DataGridViewCellStyle25.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         DataGridViewCellStyle25.SelectionForeColor = System.Drawing.Color.Red
         DataGridViewCellStyle25.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.GeneralGrid.DefaultCellStyle = DataGridViewCellStyle25
-        Me.GeneralGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
-        Me.GeneralGrid.EnableHeadersVisualStyles = False
-        Me.GeneralGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.GeneralGrid.Location = New System.Drawing.Point(346, 36)
-        Me.GeneralGrid.MultiSelect = False
-        Me.GeneralGrid.Name = "GeneralGrid"
-        Me.GeneralGrid.RowHeadersVisible = False
-        Me.GeneralGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
-        Me.GeneralGrid.ShowCellToolTips = False
-        Me.GeneralGrid.Size = New System.Drawing.Size(295, 490)
-        Me.GeneralGrid.StandardTab = True
-        Me.GeneralGrid.TabIndex = 4
+        Me.SupplierGrid.DefaultCellStyle = DataGridViewCellStyle25
+        Me.SupplierGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.SupplierGrid.EnableHeadersVisualStyles = False
+        Me.SupplierGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.SupplierGrid.Location = New System.Drawing.Point(346, 36)
+        Me.SupplierGrid.MultiSelect = False
+        Me.SupplierGrid.Name = "SupplierGrid"
+        Me.SupplierGrid.RowHeadersVisible = False
+        Me.SupplierGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.SupplierGrid.ShowCellToolTips = False
+        Me.SupplierGrid.Size = New System.Drawing.Size(295, 490)
+        Me.SupplierGrid.StandardTab = True
+        Me.SupplierGrid.TabIndex = 4
         '
-        'GeneralNameColumn
+        'SupplierNameColumn
         '
-        Me.GeneralNameColumn.DataPropertyName = "SupplName"
-        Me.GeneralNameColumn.HeaderText = "Име на доставчик"
-        Me.GeneralNameColumn.Name = "GeneralNameColumn"
-        Me.GeneralNameColumn.Width = 200
+        Me.SupplierNameColumn.DataPropertyName = "SupplName"
+        Me.SupplierNameColumn.HeaderText = "Име на доставчик"
+        Me.SupplierNameColumn.Name = "SupplierNameColumn"
+        Me.SupplierNameColumn.Width = 200
         '
-        'GeneralValueColumn
+        'SupplierTotalColumn
         '
-        Me.GeneralValueColumn.DataPropertyName = "Total"
+        Me.SupplierTotalColumn.DataPropertyName = "Total"
         DataGridViewCellStyle26.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.GeneralValueColumn.DefaultCellStyle = DataGridViewCellStyle26
-        Me.GeneralValueColumn.HeaderText = "Общо"
-        Me.GeneralValueColumn.Name = "GeneralValueColumn"
-        Me.GeneralValueColumn.Width = 70
+        Me.SupplierTotalColumn.DefaultCellStyle = DataGridViewCellStyle26
+        Me.SupplierTotalColumn.HeaderText = "Общо"
+        Me.SupplierTotalColumn.Name = "SupplierTotalColumn"
+        Me.SupplierTotalColumn.Width = 70
         '
-        'TrendGrid
+        'ClientGrid
         '
-        Me.TrendGrid.AllowUserToAddRows = False
-        Me.TrendGrid.AllowUserToDeleteRows = False
-        Me.TrendGrid.AllowUserToResizeRows = False
+        Me.ClientGrid.AllowUserToAddRows = False
+        Me.ClientGrid.AllowUserToDeleteRows = False
+        Me.ClientGrid.AllowUserToResizeRows = False
         DataGridViewCellStyle27.BackColor = System.Drawing.Color.AntiqueWhite
-        Me.TrendGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle27
-        Me.TrendGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
+        Me.ClientGrid.AlternatingRowsDefaultCellStyle = DataGridViewCellStyle27
+        Me.ClientGrid.Anchor = CType(((System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom) _
                     Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
-        Me.TrendGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
+        Me.ClientGrid.ColumnHeadersBorderStyle = System.Windows.Forms.DataGridViewHeaderBorderStyle.[Single]
         DataGridViewCellStyle28.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleCenter
         DataGridViewCellStyle28.BackColor = System.Drawing.Color.SlateGray
         DataGridViewCellStyle28.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -583,9 +583,9 @@ Partial Class frmPtStat
         DataGridViewCellStyle28.SelectionBackColor = System.Drawing.SystemColors.Highlight
         DataGridViewCellStyle28.SelectionForeColor = System.Drawing.SystemColors.HighlightText
         DataGridViewCellStyle28.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.TrendGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle28
-        Me.TrendGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.TrendGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.TrendNameColumn, Me.TrendValueColumn})
+        Me.ClientGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle28
+        Me.ClientGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+        Me.ClientGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.ClientNameColumn, Me.ClientTotalColumn})
         DataGridViewCellStyle29.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle29.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle29.Font = New System.Drawing.Font("Arial", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -593,35 +593,35 @@ Partial Class frmPtStat
         DataGridViewCellStyle29.SelectionBackColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(255, Byte), Integer), CType(CType(192, Byte), Integer))
         DataGridViewCellStyle29.SelectionForeColor = System.Drawing.Color.Red
         DataGridViewCellStyle29.WrapMode = System.Windows.Forms.DataGridViewTriState.[False]
-        Me.TrendGrid.DefaultCellStyle = DataGridViewCellStyle29
-        Me.TrendGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
-        Me.TrendGrid.EnableHeadersVisualStyles = False
-        Me.TrendGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.TrendGrid.Location = New System.Drawing.Point(47, 36)
-        Me.TrendGrid.MultiSelect = False
-        Me.TrendGrid.Name = "TrendGrid"
-        Me.TrendGrid.RowHeadersVisible = False
-        Me.TrendGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
-        Me.TrendGrid.ShowCellToolTips = False
-        Me.TrendGrid.Size = New System.Drawing.Size(295, 490)
-        Me.TrendGrid.StandardTab = True
-        Me.TrendGrid.TabIndex = 3
+        Me.ClientGrid.DefaultCellStyle = DataGridViewCellStyle29
+        Me.ClientGrid.EditMode = System.Windows.Forms.DataGridViewEditMode.EditProgrammatically
+        Me.ClientGrid.EnableHeadersVisualStyles = False
+        Me.ClientGrid.GridColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.ClientGrid.Location = New System.Drawing.Point(47, 36)
+        Me.ClientGrid.MultiSelect = False
+        Me.ClientGrid.Name = "ClientGrid"
+        Me.ClientGrid.RowHeadersVisible = False
+        Me.ClientGrid.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.CellSelect
+        Me.ClientGrid.ShowCellToolTips = False
+        Me.ClientGrid.Size = New System.Drawing.Size(295, 490)
+        Me.ClientGrid.StandardTab = True
+        Me.ClientGrid.TabIndex = 3
         '
-        'TrendNameColumn
+        'ClientNameColumn
         '
-        Me.TrendNameColumn.DataPropertyName = "ClientName"
-        Me.TrendNameColumn.HeaderText = "Име на клиент"
-        Me.TrendNameColumn.Name = "TrendNameColumn"
-        Me.TrendNameColumn.Width = 200
+        Me.ClientNameColumn.DataPropertyName = "ClientName"
+        Me.ClientNameColumn.HeaderText = "Име на клиент"
+        Me.ClientNameColumn.Name = "ClientNameColumn"
+        Me.ClientNameColumn.Width = 200
         '
-        'TrendValueColumn
+        'ClientTotalColumn
         '
-        Me.TrendValueColumn.DataPropertyName = "Total"
+        Me.ClientTotalColumn.DataPropertyName = "Total"
         DataGridViewCellStyle30.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
-        Me.TrendValueColumn.DefaultCellStyle = DataGridViewCellStyle30
-        Me.TrendValueColumn.HeaderText = "Общо"
-        Me.TrendValueColumn.Name = "TrendValueColumn"
-        Me.TrendValueColumn.Width = 70
+        Me.ClientTotalColumn.DefaultCellStyle = DataGridViewCellStyle30
+        Me.ClientTotalColumn.HeaderText = "Общо"
+        Me.ClientTotalColumn.Name = "ClientTotalColumn"
+        Me.ClientTotalColumn.Width = 70
         '
         'frmPtStat
         '
@@ -648,10 +648,10 @@ Partial Class frmPtStat
         CType(Me.YearlyChart, System.ComponentModel.ISupportInitialize).EndInit()
         Me.FilterTab.ResumeLayout(False)
         Me.FilterTab.PerformLayout()
-        CType(Me.SummaryGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.ComparisonGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GeneralGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.TrendGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.PurchaseGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.InquiryGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.SupplierGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.ClientGrid, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
     End Sub
@@ -667,28 +667,28 @@ Partial Class frmPtStat
     Friend WithEvents YearlyChart As ChartDirector.WinChartViewer
     Friend WithEvents YearlyGrid As System.Windows.Forms.DataGridView
     Friend WithEvents MonthlyChart As ChartDirector.WinChartViewer
-    Friend WithEvents ComparisonGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents GeneralGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents TrendGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents ChangeButton As System.Windows.Forms.Button
-    Friend WithEvents ComparisonNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents ComparisonValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents GeneralNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents GeneralValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents TrendNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents TrendValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InquiryGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents SupplierGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents ClientGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents FilterButton As System.Windows.Forms.Button
+    Friend WithEvents InquiryIdColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents InquiryTotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SupplierNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents SupplierTotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ClientNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ClientTotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents MonthlyGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents MonthlyLabelColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents MonthlyAmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents MonthlyFirstValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents MonthlySecondValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents MonthlyTotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlyLabelColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlyAmountColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlyFirstValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlySecondValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents YearlyTotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents SummaryGrid As System.Windows.Forms.DataGridView
-    Friend WithEvents SummaryNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents SummaryValueColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MonthlyFirmColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MonthlyPeriodColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MonthlyComplColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MonthlyIncomeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents MonthlyExpenseColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyFirmColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyPeriodColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyComplColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyIncomeColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents YearlyExpenseColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PurchaseGrid As System.Windows.Forms.DataGridView
+    Friend WithEvents PurchasePeriodColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents PurchaseTotalColumn As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

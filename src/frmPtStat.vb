@@ -103,7 +103,7 @@ Public Class frmPtStat
         Me.Close()
     End Sub
 
-    Private Sub ChangeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeButton.Click
+    Private Sub FilterButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FilterButton.Click
 
         ' Both bounds are inclusive, and the format drops the pickers' time of day, so whole days
         ' are compared: the end date counts up to the day after it. Year first, Jet reads day and
@@ -113,7 +113,7 @@ Public Class frmPtStat
         Dim da As New OleDb.OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
         Dim dt As New DataTable
         da.Fill(dt)
-        GeneralGrid.DataSource = dt
+        SupplierGrid.DataSource = dt
         AppHelpers.PendingText = "SELECT * FROM [vwPtStatSpr] WHERE SPravTime >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
                                                      "SPravTime < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
 
@@ -121,7 +121,7 @@ Public Class frmPtStat
         Dim dt2 As New DataTable
         da2.Fill(dt2)
 
-        ComparisonGrid.DataSource = dt2
+        InquiryGrid.DataSource = dt2
 
         AppHelpers.PendingText = "SELECT * FROM [vwPtStatDlv] WHERE DELTIME >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
                                                      "DELTIME < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
@@ -130,7 +130,7 @@ Public Class frmPtStat
         Dim dt3 As New DataTable
         da3.Fill(dt3)
 
-        Me.TrendGrid.DataSource = dt3
+        Me.ClientGrid.DataSource = dt3
 
         AppHelpers.PendingText = "SELECT * FROM [vwPtStatPur] WHERE PUDelTime >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
                                              "PUDelTime < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
@@ -139,7 +139,7 @@ Public Class frmPtStat
         Dim dt4 As New DataTable
         da4.Fill(dt4)
 
-        Me.SummaryGrid.DataSource = dt4
+        Me.PurchaseGrid.DataSource = dt4
 
         da.Dispose()
         da2.Dispose()

@@ -178,8 +178,8 @@ Public Class LookupFormsTests
         Dim form As New frmPtStat
         Events.Raise(form, "Load")
 
-        Assert.Contains("Yearly Firm", Column(form.YearlyGrid, form.YearlyLabelColumn.Index))
-        Assert.Contains("Monthly Firm", Column(form.MonthlyGrid, form.MonthlyLabelColumn.Index))
+        Assert.Contains("Yearly Firm", Column(form.YearlyGrid, form.YearlyFirmColumn.Index))
+        Assert.Contains("Monthly Firm", Column(form.MonthlyGrid, form.MonthlyFirmColumn.Index))
         Assert.Contains("title='Yearly Firm: Прих 20'", form.YearlyChart.ImageMap)
         Assert.Contains("title='Monthly Firm: Компл 7'", form.MonthlyChart.ImageMap)
         Assert.Equal(form.YearlyChart.Size, form.YearlyChart.Image.Size)
@@ -194,12 +194,12 @@ Public Class LookupFormsTests
         AppHelpers.ExecuteCommand("INSERT INTO PtStatPur ([Период], Total, PUDelTime) VALUES ('Range Period', 4, '" & day & "')")
         Dim form As New frmPtStat
         Events.Raise(form, "Load")
-        Events.Raise(form.ChangeButton, "Click")
+        Events.Raise(form.FilterButton, "Click")
 
-        Assert.Contains("Range Supplier", Column(form.GeneralGrid, form.GeneralNameColumn.Index))
-        Assert.Contains(4711, Column(form.ComparisonGrid, form.ComparisonNameColumn.Index))
-        Assert.Contains("Range Client", Column(form.TrendGrid, form.TrendNameColumn.Index))
-        Assert.Contains("Range Period", Column(form.SummaryGrid, form.SummaryNameColumn.Index))
+        Assert.Contains("Range Supplier", Column(form.SupplierGrid, form.SupplierNameColumn.Index))
+        Assert.Contains(4711, Column(form.InquiryGrid, form.InquiryIdColumn.Index))
+        Assert.Contains("Range Client", Column(form.ClientGrid, form.ClientNameColumn.Index))
+        Assert.Contains("Range Period", Column(form.PurchaseGrid, form.PurchasePeriodColumn.Index))
     End Sub
 
     ' Both bounds are whole days and inclusive, whatever the pickers' time of day and the record's
@@ -213,19 +213,19 @@ Public Class LookupFormsTests
             AppHelpers.ExecuteCommand("INSERT INTO PtStatTrd (SupplName, Total, SPravTime) VALUES ('Bound " & stamp & "', 1, '" & stamp & "')")
         Next
         Dim form As New frmPtStat
-        Dim bounds = Function() Column(form.GeneralGrid, form.GeneralNameColumn.Index).Where(Function(n) CStr(n).StartsWith("Bound")).ToArray()
+        Dim bounds = Function() Column(form.SupplierGrid, form.SupplierNameColumn.Index).Where(Function(n) CStr(n).StartsWith("Bound")).ToArray()
         Events.Raise(form, "Load")
-        Events.Raise(form.ChangeButton, "Click")
+        Events.Raise(form.FilterButton, "Click")
         Assert.Equal({"Bound -1095", "Bound -600", "Bound -500", "Bound -400", "Bound -399"}, bounds())
 
         form.StartDatePicker.Value = Today.AddDays(-500).AddHours(15)
         form.EndDatePicker.Value = Today.AddDays(-400).AddHours(15)
-        Events.Raise(form.ChangeButton, "Click")
+        Events.Raise(form.FilterButton, "Click")
         Assert.Equal({"Bound -500", "Bound -400"}, bounds())
 
         form.StartDatePicker.Value = #3/2/2031#
         form.EndDatePicker.Value = #3/10/2031#
-        Events.Raise(form.ChangeButton, "Click")
+        Events.Raise(form.FilterButton, "Click")
         Assert.Equal({"Bound 2031-03-02", "Bound 2031-03-10 18:30:00"}, bounds())
     End Sub
 End Class
