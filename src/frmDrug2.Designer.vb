@@ -40,7 +40,7 @@ Partial Class frmDrug2
     Me.FindTextBox = New System.Windows.Forms.TextBox
     Me.CompanyBrowseButton = New System.Windows.Forms.Button
     Me.AddButton = New System.Windows.Forms.Button
-    Me.CancelButton = New System.Windows.Forms.Button
+    Me.CancelEditButton = New System.Windows.Forms.Button
     Me.SaveButton = New System.Windows.Forms.Button
     Me.EditButton = New System.Windows.Forms.Button
     Me.ExitButton = New System.Windows.Forms.Button
@@ -175,18 +175,18 @@ Partial Class frmDrug2
     Me.AddButton.UseVisualStyleBackColor = True
     Me.AddButton.Visible = False
     '
-    'CancelButton
+    'CancelEditButton
     '
-    Me.CancelButton.Image = CType(ImageResources.Image48, System.Drawing.Image)
-    Me.CancelButton.Location = New System.Drawing.Point(402, 60)
-    Me.CancelButton.Name = "CancelButton"
-    Me.CancelButton.Size = New System.Drawing.Size(75, 26)
-    Me.CancelButton.TabIndex = 10
-    Me.CancelButton.Text = "تراجع"
-    Me.CancelButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
-    Me.CancelButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-    Me.CancelButton.UseVisualStyleBackColor = True
-    Me.CancelButton.Visible = False
+    Me.CancelEditButton.Image = CType(ImageResources.Image48, System.Drawing.Image)
+    Me.CancelEditButton.Location = New System.Drawing.Point(402, 60)
+    Me.CancelEditButton.Name = "CancelEditButton"
+    Me.CancelEditButton.Size = New System.Drawing.Size(75, 26)
+    Me.CancelEditButton.TabIndex = 10
+    Me.CancelEditButton.Text = "تراجع"
+    Me.CancelEditButton.TextAlign = System.Drawing.ContentAlignment.MiddleRight
+    Me.CancelEditButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+    Me.CancelEditButton.UseVisualStyleBackColor = True
+    Me.CancelEditButton.Visible = False
     '
     'SaveButton
     '
@@ -376,7 +376,7 @@ Partial Class frmDrug2
     Me.Controls.Add(Me.TradeNameLabel)
     Me.Controls.Add(Me.SaveButton)
     Me.Controls.Add(Me.AddButton)
-    Me.Controls.Add(Me.CancelButton)
+    Me.Controls.Add(Me.CancelEditButton)
     Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
     Me.MaximizeBox = False
     Me.MinimizeBox = False
@@ -399,7 +399,7 @@ Partial Class frmDrug2
   Friend WithEvents FindTextBox As System.Windows.Forms.TextBox
   Friend WithEvents CompanyBrowseButton As System.Windows.Forms.Button
   Friend WithEvents AddButton As System.Windows.Forms.Button
-  Friend Shadows WithEvents CancelButton As System.Windows.Forms.Button
+  Friend WithEvents CancelEditButton As System.Windows.Forms.Button
   Friend WithEvents SaveButton As System.Windows.Forms.Button
   Friend WithEvents EditButton As System.Windows.Forms.Button
   Friend WithEvents ExitButton As System.Windows.Forms.Button

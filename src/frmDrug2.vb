@@ -64,7 +64,7 @@ Public Class frmDrug2
     RecordGrid.Enabled = Not vis
     TradeNameTextBox.ReadOnly = Not vis
     SaveButton.Visible = vis
-    CancelButton.Visible = vis
+    CancelEditButton.Visible = vis
     AddButton.Visible = vis
     FindTextBox.ReadOnly = vis
 
@@ -75,7 +75,7 @@ Public Class frmDrug2
       SaveButton.Visible = Not Add
       Me.AcceptButton = SaveButton
       If Add Then Me.AcceptButton = AddButton
-      MyBase.CancelButton = CancelButton
+      MyBase.CancelButton = CancelEditButton
       TradeNameTextBox.Focus()
     Else
       MyBase.CancelButton = ExitButton
@@ -98,7 +98,7 @@ Public Class frmDrug2
 
   End Sub
 
-  Private Sub CancelButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+  Private Sub CancelEditButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelEditButton.Click
 
     ' Cancel restores the fields from the current grid row, which also replaces the blank name
     ' left by New.
