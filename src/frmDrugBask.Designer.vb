@@ -46,13 +46,13 @@ Partial Class frmDrugBask
         Me.NameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.GenericColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.FormColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.ChemicalNameColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.AdvertColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.CompanyColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.ManufacturerColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.TherapyColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.HumanUseColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.UsageFormColumn = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.StatusLabel = New System.Windows.Forms.Label()
         Me.GenericNameBox = New System.Windows.Forms.TextBox()
-        Me.ChemicalNameBox = New System.Windows.Forms.TextBox()
+        Me.CompanyNameBox = New System.Windows.Forms.TextBox()
         Me.StartsWithOption = New System.Windows.Forms.RadioButton()
         Me.ContainsOption = New System.Windows.Forms.RadioButton()
         Me.FilterLabel = New System.Windows.Forms.Label()
@@ -100,7 +100,7 @@ Partial Class frmDrugBask
         Me.ResultsGrid.ColumnHeadersDefaultCellStyle = DataGridViewCellStyle2
         Me.ResultsGrid.ColumnHeadersHeight = 22
         Me.ResultsGrid.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.DisableResizing
-        Me.ResultsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IdColumn, Me.NameColumn, Me.GenericColumn, Me.FormColumn, Me.ChemicalNameColumn, Me.AdvertColumn, Me.TherapyColumn, Me.HumanUseColumn})
+        Me.ResultsGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.IdColumn, Me.NameColumn, Me.GenericColumn, Me.FormColumn, Me.CompanyColumn, Me.ManufacturerColumn, Me.TherapyColumn, Me.UsageFormColumn})
         DataGridViewCellStyle9.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleLeft
         DataGridViewCellStyle9.BackColor = System.Drawing.SystemColors.Window
         DataGridViewCellStyle9.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
@@ -174,24 +174,24 @@ Partial Class frmDrugBask
         Me.FormColumn.ToolTipText = "برای مرتب کردن لیست ، روی عنوان هر ستون کلیک نمایید."
         Me.FormColumn.Width = 120
         '
-        'ChemicalNameColumn
+        'CompanyColumn
         '
-        Me.ChemicalNameColumn.DataPropertyName = "نام_شرکت_تجارت"
+        Me.CompanyColumn.DataPropertyName = "نام_شرکت_تجارت"
         DataGridViewCellStyle7.Font = New System.Drawing.Font("Tahoma", 11.25!)
-        Me.ChemicalNameColumn.DefaultCellStyle = DataGridViewCellStyle7
-        Me.ChemicalNameColumn.HeaderText = "نام شرکت تجارت"
-        Me.ChemicalNameColumn.Name = "clmnCNam"
-        Me.ChemicalNameColumn.ReadOnly = True
-        Me.ChemicalNameColumn.ToolTipText = "برای مرتب کردن لیست ، روی عنوان هر ستون کلیک نمایید."
-        Me.ChemicalNameColumn.Width = 200
+        Me.CompanyColumn.DefaultCellStyle = DataGridViewCellStyle7
+        Me.CompanyColumn.HeaderText = "نام شرکت تجارت"
+        Me.CompanyColumn.Name = "clmnCNam"
+        Me.CompanyColumn.ReadOnly = True
+        Me.CompanyColumn.ToolTipText = "برای مرتب کردن لیست ، روی عنوان هر ستون کلیک نمایید."
+        Me.CompanyColumn.Width = 200
         '
-        'AdvertColumn
+        'ManufacturerColumn
         '
-        Me.AdvertColumn.DataPropertyName = "نام_سازنده"
-        Me.AdvertColumn.HeaderText = "نام سازنده"
-        Me.AdvertColumn.Name = "clmnbDAdv"
-        Me.AdvertColumn.ReadOnly = True
-        Me.AdvertColumn.Width = 200
+        Me.ManufacturerColumn.DataPropertyName = "نام_سازنده"
+        Me.ManufacturerColumn.HeaderText = "نام سازنده"
+        Me.ManufacturerColumn.Name = "clmnbDAdv"
+        Me.ManufacturerColumn.ReadOnly = True
+        Me.ManufacturerColumn.Width = 200
         '
         'TherapyColumn
         '
@@ -202,15 +202,15 @@ Partial Class frmDrugBask
         Me.TherapyColumn.ToolTipText = "برای مرتب کردن لیست ، روی عنوان هر ستون کلیک نمایید."
         Me.TherapyColumn.Width = 120
         '
-        'HumanUseColumn
+        'UsageFormColumn
         '
-        Me.HumanUseColumn.DataPropertyName = "فرم_مصرف"
+        Me.UsageFormColumn.DataPropertyName = "فرم_مصرف"
         DataGridViewCellStyle8.Font = New System.Drawing.Font("Tahoma", 11.25!)
-        Me.HumanUseColumn.DefaultCellStyle = DataGridViewCellStyle8
-        Me.HumanUseColumn.HeaderText = "فرم مصرف"
-        Me.HumanUseColumn.Name = "clmnHum"
-        Me.HumanUseColumn.ReadOnly = True
-        Me.HumanUseColumn.ToolTipText = "برای مرتب کردن لیست ، روی عنوان هر ستون کلیک نمایید."
+        Me.UsageFormColumn.DefaultCellStyle = DataGridViewCellStyle8
+        Me.UsageFormColumn.HeaderText = "فرم مصرف"
+        Me.UsageFormColumn.Name = "clmnHum"
+        Me.UsageFormColumn.ReadOnly = True
+        Me.UsageFormColumn.ToolTipText = "برای مرتب کردن لیست ، روی عنوان هر ستون کلیک نمایید."
         '
         'StatusLabel
         '
@@ -234,15 +234,15 @@ Partial Class frmDrugBask
         Me.GenericNameBox.Size = New System.Drawing.Size(153, 22)
         Me.GenericNameBox.TabIndex = 1
         '
-        'ChemicalNameBox
+        'CompanyNameBox
         '
-        Me.ChemicalNameBox.BackColor = System.Drawing.Color.White
-        Me.ChemicalNameBox.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ChemicalNameBox.Location = New System.Drawing.Point(842, 6)
-        Me.ChemicalNameBox.MaxLength = 100
-        Me.ChemicalNameBox.Name = "txtCNam"
-        Me.ChemicalNameBox.Size = New System.Drawing.Size(97, 22)
-        Me.ChemicalNameBox.TabIndex = 4
+        Me.CompanyNameBox.BackColor = System.Drawing.Color.White
+        Me.CompanyNameBox.Font = New System.Drawing.Font("Tahoma", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CompanyNameBox.Location = New System.Drawing.Point(842, 6)
+        Me.CompanyNameBox.MaxLength = 100
+        Me.CompanyNameBox.Name = "txtCNam"
+        Me.CompanyNameBox.Size = New System.Drawing.Size(97, 22)
+        Me.CompanyNameBox.TabIndex = 4
         '
         'StartsWithOption
         '
@@ -311,7 +311,7 @@ Partial Class frmDrugBask
         Me.Controls.Add(Me.FilterLabel)
         Me.Controls.Add(Me.ContainsOption)
         Me.Controls.Add(Me.StartsWithOption)
-        Me.Controls.Add(Me.ChemicalNameBox)
+        Me.Controls.Add(Me.CompanyNameBox)
         Me.Controls.Add(Me.GenericNameBox)
         Me.Controls.Add(Me.StatusLabel)
         Me.Controls.Add(Me.ResultsGrid)
@@ -334,7 +334,7 @@ Partial Class frmDrugBask
     Friend WithEvents ResultsGrid As System.Windows.Forms.DataGridView
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
     Friend WithEvents GenericNameBox As System.Windows.Forms.TextBox
-    Friend WithEvents ChemicalNameBox As System.Windows.Forms.TextBox
+    Friend WithEvents CompanyNameBox As System.Windows.Forms.TextBox
     Friend WithEvents StartsWithOption As System.Windows.Forms.RadioButton
     Friend WithEvents ContainsOption As System.Windows.Forms.RadioButton
     Friend WithEvents FilterLabel As System.Windows.Forms.Label
@@ -343,8 +343,8 @@ Partial Class frmDrugBask
     Friend WithEvents NameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents GenericColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents FormColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents ChemicalNameColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents AdvertColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents CompanyColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents ManufacturerColumn As System.Windows.Forms.DataGridViewTextBoxColumn
     Friend WithEvents TherapyColumn As System.Windows.Forms.DataGridViewTextBoxColumn
-    Friend WithEvents HumanUseColumn As System.Windows.Forms.DataGridViewTextBoxColumn
+    Friend WithEvents UsageFormColumn As System.Windows.Forms.DataGridViewTextBoxColumn
 End Class

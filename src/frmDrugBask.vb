@@ -68,8 +68,8 @@ Public Class frmDrugBask
                     ofiList(1) = " AND نام_ژنریک Like '" & EscapeFilterValue(Me.GenericNameBox.Text) & "%'"
                 End If
 
-                If Me.ChemicalNameBox.Text.Length > 0 Then
-                    ofiList(2) = " AND نام_شرکت_تجارت Like '" & EscapeFilterValue(Me.ChemicalNameBox.Text) & "%'"
+                If Me.CompanyNameBox.Text.Length > 0 Then
+                    ofiList(2) = " AND نام_شرکت_تجارت Like '" & EscapeFilterValue(Me.CompanyNameBox.Text) & "%'"
                 End If
 
             Else
@@ -82,8 +82,8 @@ Public Class frmDrugBask
                     ofiList(1) = " AND نام_ژنریک Like '%" & EscapeFilterValue(Me.GenericNameBox.Text) & "%'"
                 End If
 
-                If Me.ChemicalNameBox.Text.Length > 0 Then
-                    ofiList(2) = " AND نام_شرکت_تجارت Like '%" & EscapeFilterValue(Me.ChemicalNameBox.Text) & "%'"
+                If Me.CompanyNameBox.Text.Length > 0 Then
+                    ofiList(2) = " AND نام_شرکت_تجارت Like '%" & EscapeFilterValue(Me.CompanyNameBox.Text) & "%'"
                 End If
 
             End If
@@ -117,7 +117,7 @@ Public Class frmDrugBask
         End If
     End Sub
 
-    Private Sub frmPatientBask_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmDrugBask_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         ' When the limit is reached, diTable and MyAdapter stay Nothing, so later code must allow
         ' for that.
@@ -137,7 +137,7 @@ Public Class frmDrugBask
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         Me.Close()
     End Sub
-    Private Sub txt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChemicalNameBox.TextChanged, TradeNameBox.TextChanged, GenericNameBox.TextChanged
+    Private Sub txt_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyNameBox.TextChanged, TradeNameBox.TextChanged, GenericNameBox.TextChanged
         Me.BindData()
     End Sub
 

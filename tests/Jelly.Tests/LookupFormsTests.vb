@@ -60,11 +60,11 @@ Public Class LookupFormsTests
         form.TradeNameBox.Text = String.Empty
         form.GenericNameBox.Text = "Qx"
         Assert.Equal({"Beta Qx", "Gamma Qx"}, names())
-        form.ChemicalNameBox.Text = "QxCo"
+        form.CompanyNameBox.Text = "QxCo"
         Assert.Equal({"Beta Qx"}, names())
 
         form.ContainsOption.Checked = True
-        form.ChemicalNameBox.Text = String.Empty
+        form.CompanyNameBox.Text = String.Empty
         form.GenericNameBox.Text = "Qx 5%"
         Assert.Equal({"QxAlpha"}, names())
         form.GenericNameBox.Text = String.Empty
