@@ -52,54 +52,53 @@ Public Class frmDrugBask
     Private Sub BindData()
 
         Try
-            Dim Filter3, AllFilters As String
-            Dim ofiList(3) As String
-            ofiList(0) = String.Empty
-            ofiList(1) = String.Empty
-            ofiList(2) = String.Empty
+            Dim AllFilters As String
+            Dim clauses(3) As String
+            clauses(0) = String.Empty
+            clauses(1) = String.Empty
+            clauses(2) = String.Empty
 
             If (Me.StartsWithOption.Checked) Then
 
                 If Me.TradeNameBox.Text.Length > 0 Then
-                    ofiList(0) = " AND نام Like '" & EscapeFilterValue(Me.TradeNameBox.Text) & "%'"
+                    clauses(0) = " AND نام Like '" & EscapeFilterValue(Me.TradeNameBox.Text) & "%'"
                 End If
 
                 If Me.GenericNameBox.Text.Length > 0 Then
-                    ofiList(1) = " AND نام_ژنریک Like '" & EscapeFilterValue(Me.GenericNameBox.Text) & "%'"
+                    clauses(1) = " AND نام_ژنریک Like '" & EscapeFilterValue(Me.GenericNameBox.Text) & "%'"
                 End If
 
                 If Me.CompanyNameBox.Text.Length > 0 Then
-                    ofiList(2) = " AND نام_شرکت_تجارت Like '" & EscapeFilterValue(Me.CompanyNameBox.Text) & "%'"
+                    clauses(2) = " AND نام_شرکت_تجارت Like '" & EscapeFilterValue(Me.CompanyNameBox.Text) & "%'"
                 End If
 
             Else
 
                 If Me.TradeNameBox.Text.Length > 0 Then
-                    ofiList(0) = " AND نام Like '%" & EscapeFilterValue(Me.TradeNameBox.Text) & "%'"
+                    clauses(0) = " AND نام Like '%" & EscapeFilterValue(Me.TradeNameBox.Text) & "%'"
                 End If
 
                 If Me.GenericNameBox.Text.Length > 0 Then
-                    ofiList(1) = " AND نام_ژنریک Like '%" & EscapeFilterValue(Me.GenericNameBox.Text) & "%'"
+                    clauses(1) = " AND نام_ژنریک Like '%" & EscapeFilterValue(Me.GenericNameBox.Text) & "%'"
                 End If
 
                 If Me.CompanyNameBox.Text.Length > 0 Then
-                    ofiList(2) = " AND نام_شرکت_تجارت Like '%" & EscapeFilterValue(Me.CompanyNameBox.Text) & "%'"
+                    clauses(2) = " AND نام_شرکت_تجارت Like '%" & EscapeFilterValue(Me.CompanyNameBox.Text) & "%'"
                 End If
 
             End If
 
             ' Each clause starts with " AND ", and the box order does not matter because all
             ' clauses are joined with AND.
-            AllFilters = ofiList(0) + ofiList(1) + ofiList(2)
+            AllFilters = clauses(0) + clauses(1) + clauses(2)
             ' Drops the leading " AND " (5 characters). With no text in any box the filter is
             ' cleared, so every row shows.
             If AllFilters.Length > 5 Then
-                Filter3 = AllFilters.Substring(5)
-                Me.diTable.DefaultView.RowFilter = Filter3
+                Me.diTable.DefaultView.RowFilter = AllFilters.Substring(5)
             Else
                 Me.diTable.DefaultView.RowFilter = String.Empty
             End If
-        Catch Exception As Exception
+        Catch ex As Exception
 
         End Try
 
