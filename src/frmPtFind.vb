@@ -4,7 +4,7 @@ Public Class frmPtFind
     ''' Stays True until Load finishes, so the filter handler ignores the ValueChanged events raised
     ''' by setting the date pickers.
     ''' </summary>
-    Dim ThisRecords As Boolean = True
+    Dim loading As Boolean = True
     Private Sub frmPtFind_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         ' Default range is the last 1095 days, three 365-day years, ending today.
         DTP1.Value = Today.AddDays(-1095)
@@ -15,7 +15,7 @@ Public Class frmPtFind
         DA.Fill(DT)
         DGV.DataSource = DT
         lblRec.Text = "कुल रिकॉर्ड्स = " & DGV.Rows.Count
-        ThisRecords = False
+        loading = False
     End Sub
     Private Sub btnOpn_Click(sender As Object, e As EventArgs) Handles btnExit.Click, _
 btnOpn.Click
@@ -30,23 +30,23 @@ btnOpn.Click
     Private Sub txtNam_TextChanged(sender As Object, e As EventArgs) Handles _
 txtAddr.TextChanged, txtMob.TextChanged, txtNam.TextChanged, DTP1.ValueChanged, _
 DTP2.ValueChanged
-        If ThisRecords = True Then
+        If loading = True Then
             Exit Sub
         End If
         Dim ss As String = "SELECT ptmaster.ID, ptmaster.Name, ptmaster.Mobile, ptmaster.Address, Max(ptjanch.LastViewed) AS LastViewed FROM ptmaster LEFT JOIN ptjanch ON ptmaster.ID = ptjanch.ptID WHERE ptjanch.LastViewed BETWEEN #" & Format(DTP1.Value, "dd-MMM-yyyy") & "# AND #" & Format(DTP2.Value, "dd-MMM-yyyy") & "#"
         ' Slot 0 is never set, so each clause is added only when its box has text.
-        Dim msg(3) As String
+        Dim clauses(3) As String
         If txtNam.Text.Length > 0 Then
-            msg(1) = " AND Name LIKE ?"
+            clauses(1) = " AND Name LIKE ?"
         End If
         If txtMob.Text.Length > 0 Then
-            msg(2) = " AND Mobile LIKE ?"
+            clauses(2) = " AND Mobile LIKE ?"
         End If
         If txtAddr.Text.Length > 0 Then
-            msg(3) = " AND Address LIKE ?"
+            clauses(3) = " AND Address LIKE ?"
         End If
 
-        Dim ThisQ As String = ss & msg(0) & msg(1) & msg(2) & msg(3) & " GROUP BY ptmaster.ID, ptmaster.Name, ptmaster.Mobile, ptmaster.Address ORDER BY Name;"
+        Dim ThisQ As String = ss & clauses(0) & clauses(1) & clauses(2) & clauses(3) & " GROUP BY ptmaster.ID, ptmaster.Name, ptmaster.Mobile, ptmaster.Address ORDER BY Name;"
         Dim DA As New OleDb.OleDbDataAdapter(ThisQ, AppHelpers.ConnectionString)
         ' OLE DB binds ? markers by position, not name, so parameters must be added in the same
         ' Name, Mobile, Address order as the clauses.
