@@ -23,7 +23,7 @@ btnOpn.Click
             AppHelpers.ReportSequence = CInt(DGV.Item(0, DGV.CurrentRow.Index).Value)
         Else
             ' Exit, or no selected row, returns 0.
-            AppHelpers.ReportSequence = CInt("0")
+            AppHelpers.ReportSequence = 0
         End If
         Me.Close()
     End Sub
