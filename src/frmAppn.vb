@@ -1,30 +1,30 @@
 Public Class frmAppn
-    Dim newrec As Boolean = False
+    Dim ignoreChanges As Boolean = False
     Dim rn As Int32 = 0
-    Dim pnam, padd As New AutoCompleteStringCollection
+    Dim addressSuggestions, nameSuggestions As New AutoCompleteStringCollection
     Private Sub frmAppn_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         AgeCombo.SelectedIndex = 0 : SexCombo.SelectedIndex = 0 : OccupationCombo.SelectedIndex = 0 : VisitTypeCombo.SelectedIndex = 0
-        newrec = True
+        ignoreChanges = True
         EntryDatePicker.Value = Today : VisitDatePicker.Value = Today
         AppHelpers.PopulateListItems(PidCombo, "SELECT PatientID from Patient order by ID Desc limit 1", String.Empty, False, False, Nothing)
-        newrec = False
+        ignoreChanges = False
         AppHelpers.CreateBorderedPictureBox(Me, VisitTypeCombo, 3) : AppHelpers.CreateBorderedPictureBox(Me, SexCombo, 3)
         AppHelpers.CreateBorderedPictureBox(Me, AgeCombo, 3) : AppHelpers.CreateBorderedPictureBox(Me, OccupationCombo, 3)
         AppHelpers.CreateBorderedPictureBox(Me, VisitDatePicker, 3) : AppHelpers.CreateBorderedPictureBox(Me, PidCombo, 3)
-        opg()
-        AppHelpers.SetupAutoComplete(AddressTextBox, "SELECT Address from Patient order by Address", "Address", pnam)
-        AppHelpers.SetupAutoComplete(NameTextBox, "SELECT Name from Patient order by Name", "Name", padd)
-        AppHelpers.SetupAutoComplete(CoTextBox, "SELECT CampOffice from Patient order by CampOffice", "CampOffice", padd)
+        LoadRecords()
+        AppHelpers.SetupAutoComplete(AddressTextBox, "SELECT Address from Patient order by Address", "Address", addressSuggestions)
+        AppHelpers.SetupAutoComplete(NameTextBox, "SELECT Name from Patient order by Name", "Name", nameSuggestions)
+        AppHelpers.SetupAutoComplete(CoTextBox, "SELECT CampOffice from Patient order by CampOffice", "CampOffice", nameSuggestions)
     End Sub
     Private Sub ExitButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         Close()
     End Sub
     Private Sub FindButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindButton.Click
-        frmPtFind.ShowDialog() : newrec = True
+        frmPtFind.ShowDialog() : ignoreChanges = True
         If AppHelpers.ReportSequence = 0 Then Exit Sub
-        PidCombo.Text = AppHelpers.ReportSequence : newrec = False : fall(PidCombo.Text)
+        PidCombo.Text = AppHelpers.ReportSequence : ignoreChanges = False : FillFromPatient(PidCombo.Text)
     End Sub
-    Private Sub crc(ByVal edit As Boolean, ByVal isNew As Boolean)
+    Private Sub SetEditMode(ByVal edit As Boolean, ByVal isNew As Boolean)
         For Each ctl As Object In Me.Controls
             If TypeOf ctl Is PictureBox Then ctl.Visible = Not edit
         Next
@@ -73,14 +73,14 @@ Public Class frmAppn
 
     Private Sub EditButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EditButton.Click
         If RecordGrid.RowCount = 0 Then Exit Sub
-        crc(True, False)
+        SetEditMode(True, False)
     End Sub
     Private Sub NewButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NewButton.Click
-        fmm() : crc(True, True)
+        ClearFields() : SetEditMode(True, True)
     End Sub
     Private Sub CancelEditButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelEditButton.Click
         On Error Resume Next
-        frrv(RecordGrid.CurrentRow.Index) : crc(False, False) : rn = 0
+        ShowRow(RecordGrid.CurrentRow.Index) : SetEditMode(False, False) : rn = 0
     End Sub
     Private Function SqlText(ByVal value As String) As String
         Return Replace(value, "'", "''")
@@ -101,8 +101,8 @@ Public Class frmAppn
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub
         End Try
-        newrec = True : EntryOption.Checked = True : EntryDatePicker.Value = Today : newrec = False : AppHelpers.PauseMilliseconds(1000) : MsgBox("Record added", MsgBoxStyle.Information)
-        crc(False, False) : opg()
+        ignoreChanges = True : EntryOption.Checked = True : EntryDatePicker.Value = Today : ignoreChanges = False : AppHelpers.PauseMilliseconds(1000) : MsgBox("Record added", MsgBoxStyle.Information)
+        SetEditMode(False, False) : LoadRecords()
     End Sub
     Private Sub SaveButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SaveButton.Click
         If Val(AgeTextBox.Text) = 0 Then MsgBox("Invalid Age", MsgBoxStyle.Information) : AgeTextBox.Focus() : Exit Sub
@@ -119,22 +119,22 @@ Public Class frmAppn
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub
         End Try
-        newrec = True : EntryOption.Checked = True : EntryDatePicker.Value = Today : newrec = False : AppHelpers.PauseMilliseconds(1000) : crc(False, False) : MsgBox("Record added", MsgBoxStyle.Information) : opg()
+        ignoreChanges = True : EntryOption.Checked = True : EntryDatePicker.Value = Today : ignoreChanges = False : AppHelpers.PauseMilliseconds(1000) : SetEditMode(False, False) : MsgBox("Record added", MsgBoxStyle.Information) : LoadRecords()
     End Sub
 
     Private Sub DeleteButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles DeleteButton.Click
         If RecordGrid.RowCount = 0 Then Exit Sub
         If MsgBox("Do you want to delete record of '" & RecordGrid.Item("clmnNam", RecordGrid.CurrentRow.Index).Value & "' ?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
             AppHelpers.ExecuteCommand("delete from Patient where ID = " & RecordGrid.Item("clmnID", RecordGrid.CurrentRow.Index).Value)
-            AppHelpers.PauseMilliseconds(1000) : MsgBox("Record deleted", MsgBoxStyle.Information) : opg()
+            AppHelpers.PauseMilliseconds(1000) : MsgBox("Record deleted", MsgBoxStyle.Information) : LoadRecords()
         End If
     End Sub
 
     Private Sub EntryDatePicker_ValueChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles EntryDatePicker.ValueChanged, DateFindButton.Click
-        If newrec = True Then Exit Sub
-        opg()
+        If ignoreChanges = True Then Exit Sub
+        LoadRecords()
     End Sub
-    Private Sub opg()
+    Private Sub LoadRecords()
         Dim dad As New OleDb.OleDbDataAdapter("select * from Patient where " & _
         IIf(EntryOption.Checked = True, "DateLog", "DOB") & " = #" & Format(EntryDatePicker.Value, "yyyy-MM-dd") & "# order by ID", AppHelpers.ConnectionString)
         Dim dt As New DataTable
@@ -146,10 +146,10 @@ Public Class frmAppn
         If VisitTypeCombo.SelectedIndex > 0 Then PidLabel.Visible = True : PidCombo.Visible = True : FindButton.Visible = True : NameTextBox.ReadOnly = True Else PidLabel.Visible = False : PidCombo.Visible = False : FindButton.Visible = False : NameTextBox.ReadOnly = False
     End Sub
     Private Sub PidCombo_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PidCombo.SelectedIndexChanged
-        If newrec = True Then Exit Sub
-        fall(PidCombo.Text)
+        If ignoreChanges = True Then Exit Sub
+        FillFromPatient(PidCombo.Text)
     End Sub
-    Private Sub fall(ByVal id As String)
+    Private Sub FillFromPatient(ByVal id As String)
         AppHelpers.Reader = AppHelpers.ExecuteReader("SELECT Name, CampOffice, Mobile, Email, Sex, Occupation, Address, Age, AgeUnit, EntryType from Patient where PatientID = " & id)
         If AppHelpers.Reader.HasRows Then
             AppHelpers.Reader.Read() : NameTextBox.Text = AppHelpers.Reader.Item("Name") : CoTextBox.Text = String.Empty & AppHelpers.Reader.Item("CampOffice") : AddressTextBox.Text = String.Empty & AppHelpers.Reader.Item("Address") : MobileTextBox.Text = String.Empty & AppHelpers.Reader.Item("Mobile") : MailTextBox.Text = String.Empty & AppHelpers.Reader.Item("Email") : SexCombo.Text = String.Empty & AppHelpers.Reader.Item("Sex") : AgeTextBox.Text = String.Empty & AppHelpers.Reader.Item("Age") : AgeCombo.Text = String.Empty & AppHelpers.Reader.Item("AgeUnit") : OccupationCombo.Text = String.Empty & AppHelpers.Reader.Item("Occupation")
@@ -166,9 +166,9 @@ Public Class frmAppn
         If e.KeyCode = Keys.Delete Then DeleteButton.PerformClick()
     End Sub
     Private Sub RecordGrid_RowEnter(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles RecordGrid.RowEnter
-        frrv(e.RowIndex)
+        ShowRow(e.RowIndex)
     End Sub
-    Private Sub frrv(ByVal index As Int32)
+    Private Sub ShowRow(ByVal index As Int32)
         NameTextBox.Text = RecordGrid.Item("clmnNam", index).Value
         CoTextBox.Text = RecordGrid.Item("clmnCO", index).Value
         AddressTextBox.Text = RecordGrid.Item("clmnAddr", index).Value
@@ -207,7 +207,7 @@ Public Class frmAppn
         Catch ex As Exception
         End Try
     End Sub
-    Private Sub fmm()
+    Private Sub ClearFields()
         NameTextBox.Text = String.Empty : CoTextBox.Text = String.Empty : AddressTextBox.Text = String.Empty : MobileTextBox.Text = String.Empty : MailTextBox.Text = String.Empty : SexCombo.SelectedIndex = 0 : AgeTextBox.Text = 45 : AgeCombo.SelectedIndex = 0
         OccupationCombo.Text = "No Occupation" : VisitDatePicker.Value = Today : VisitTypeCombo.SelectedIndex = 0
     End Sub

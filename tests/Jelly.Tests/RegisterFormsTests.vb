@@ -8,7 +8,7 @@ Public Class RegisterFormsTests
 
     ' Runs a job as the user does, answering its message boxes with Yes, and returns what they said.
     ' frmAppn's and frmDrug2's Load stop at hidden string 609275927 (CreateBorderedPictureBox); then
-    ' frmAppn's list stops in RowEnter (frrv reads the frames Load was to name with hidden string
+    ' frmAppn's list stops in RowEnter (ShowRow reads the frames Load was to name with hidden string
     ' 609254987) and frmDrug2's Add at hidden string 609276383 (the new id). What a job did before
     ' its stop stays, and the tests read that.
     Private Shared Function Run(ByVal job As Action) As List(Of String)
