@@ -91,7 +91,7 @@ Public Class frmAppn
         If NameTextBox.Text = String.Empty Then MsgBox("Invalid Name", MsgBoxStyle.Information) : NameTextBox.Focus() : Exit Sub
         If VisitTypeCombo.SelectedIndex > 0 AndAlso PidCombo.SelectedIndex < 0 Then MsgBox("Invalid Patient ID Number", MsgBoxStyle.Information) : PidCombo.Focus() : Exit Sub
         If VisitDatePicker.Value < Today Then MsgBox("Invalid Entry Date", MsgBoxStyle.Information) : VisitDatePicker.Focus() : Exit Sub
-        Dim d As Double = VisitTypeCombo.SelectedIndex + 1 : AppHelpers.SelectedValue = Choose(d, "Entry", "In Camp", "Follow Up")
+        AppHelpers.SelectedValue = Choose(VisitTypeCombo.SelectedIndex + 1, "Entry", "In Camp", "Follow Up")
         Try
             AppHelpers.ExecuteCommand("insert into Patient (DateLog, DOB, Name, Sex, Age, AgeUnit, Address, Mobile, Email, Occupation, EntryType, PatientID, CampOffice)" & _
             " values ('" & Format(Today, "dd/MM/yyyy") & "','" & Format(VisitDatePicker.Value, "dd/MM/yyyy") & "','" & SqlText(NameTextBox.Text) & "','" & SexCombo.Text & _
@@ -108,7 +108,7 @@ Public Class frmAppn
         If Val(AgeTextBox.Text) = 0 Then MsgBox("Invalid Age", MsgBoxStyle.Information) : AgeTextBox.Focus() : Exit Sub
         NameTextBox.Text = NameTextBox.Text.Trim
         If NameTextBox.Text = String.Empty Then MsgBox("Invalid Name", MsgBoxStyle.Information) : NameTextBox.Focus() : Exit Sub
-        Dim d As Double = VisitTypeCombo.SelectedIndex + 1 : AppHelpers.SelectedValue = Choose(d, "Entry", "In Camp", "Follow Up")
+        AppHelpers.SelectedValue = Choose(VisitTypeCombo.SelectedIndex + 1, "Entry", "In Camp", "Follow Up")
         Try
             AppHelpers.ExecuteCommand("update Patient set DateLog = '" & Format(Today, "dd/MM/yyyy") & "', DOB = '" & Format(VisitDatePicker.Value, "dd/MM/yyyy") & "', Name = '" & SqlText(NameTextBox.Text) & _
             "', Sex = '" & SexCombo.Text & "'," & " Age = " & Val(AgeTextBox.Text) & ", AgeUnit = '" & AgeCombo.Text & "', Address = '" & SqlText(AddressTextBox.Text) & _
