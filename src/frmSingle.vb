@@ -4,7 +4,7 @@ Public Class frmSingle
     Dim da_List As OleDbDataAdapter
     Dim dt As DataTable
     Dim myTabTH As String
-    Dim myAccCol As String
+    Dim myAccTab As String
     Dim myAccColID As String
     Dim myAccColNam As String
     Dim newID As Integer
@@ -19,35 +19,35 @@ Public Class frmSingle
         Select Case AppHelpers.Retries
             Case 2 'sbu
                 myTabTH = "สบู่"
-                myAccCol = "TabSabu"
+                myAccTab = "TabSabu"
                 myAccColID = "ID"
                 myAccColNam = "Sabu"
                 Me.DGV.Columns(1).DefaultCellStyle.Font = New System.Drawing.Font("Tahoma", 12)
                 Me.txtNam.Font = New System.Drawing.Font("Tahoma", 12)
             Case 3 'gmtype
                 myTabTH = "กลุ่มชนิดสินค้า (กิโล)"
-                myAccCol = "TabBrandCategory"
+                myAccTab = "TabBrandCategory"
                 myAccColNam = "BrandCat"
                 myAccColID = "ID"
             Case 4 'gmitem
                 myTabTH = "กลุ่มรายการสินค้า (สต๊อค)"
-                myAccCol = "TabGMType"
+                myAccTab = "TabGMType"
                 myAccColNam = "GMType"
                 myAccColID = "ID"
             Case 5 'offer
                 myTabTH = "Offer"
-                myAccCol = "TabOfferName"
+                myAccTab = "TabOfferName"
                 myAccColID = "ID"
                 myAccColNam = "OfferNam"
             Case 6 'Stok 
                 myTabTH = ""
-                myAccCol = ""
+                myAccTab = ""
                 myAccColNam = ""
                 myAccColID = ""
         End Select
 
         '- make SqlCode ของ Load----
-        AppHelpers.PendingText = "SELECT " & myAccColID & ", " & myAccColNam & " FROM " & myAccCol & _
+        AppHelpers.PendingText = "SELECT " & myAccColID & ", " & myAccColNam & " FROM " & myAccTab & _
                     " ORDER BY " & myAccColNam
 
         Me.lblCap.Text = myTabTH
@@ -126,7 +126,7 @@ Public Class frmSingle
             Me.txtNam.Focus()
         Else
             Try
-                newID = CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609279785) & myAccCol & _
+                newID = CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609279785) & myAccTab & _
                      StringTable.GetString(609286443) & myAccColNam & StringTable.GetString(609279750) & _
                      Me.txtNam.Text & StringTable.GetString(609247311)))
                 Select Case newID
@@ -159,7 +159,7 @@ Public Class frmSingle
 
     End Sub
 
-    Private Sub btnSAVE_E_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
+    Private Sub btnSave_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnSave.Click
 
         'แก้ "'" เป็น " ไม่งั้นติด SQL ------------------
         Me.txtNam.Text = Me.txtNam.Text.Replace("'", String.Empty)
@@ -174,7 +174,7 @@ Public Class frmSingle
         'เช็ค ว่าซ้ำรึป่าว
         '----------------------
         Try
-            AppHelpers.ExecuteCommand("UPDATE " & myAccCol & " SET " & myAccColNam & " = '" & Me.txtNam.Text & _
+            AppHelpers.ExecuteCommand("UPDATE " & myAccTab & " SET " & myAccColNam & " = '" & Me.txtNam.Text & _
                 "' WHERE " & myAccColID & "=" & Me.DGV.Item(0, Me.DGV.CurrentRow.Index).Value)
 
             AppHelpers.CurrentRow = dt.DefaultView.Item(Me.DGV.CurrentRow.Index).Row
@@ -237,7 +237,7 @@ Public Class frmSingle
                     End If
             End Select
 
-            AppHelpers.ExecuteCommand(StringTable.GetString(609279299) & myAccCol & StringTable.GetString(609279312) & _
+            AppHelpers.ExecuteCommand(StringTable.GetString(609279299) & myAccTab & StringTable.GetString(609279312) & _
                 myAccColID & "=" & AppHelpers.CellColumnIndex)
 
             AppHelpers.CurrentRow = dt.DefaultView.Item(Me.DGV.CurrentRow.Index).Row
@@ -293,7 +293,7 @@ Public Class frmSingle
         lblStatus.Text = Me.DGV.RowCount & " รายการ..."
     End Sub
 
-    Private Sub txt_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNam.LostFocus
+    Private Sub txtNam_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtNam.LostFocus
         AppHelpers.CapitalizeWords(sender)
     End Sub
 
