@@ -7,11 +7,11 @@ Public Class frmPtStat
         Me.StartDatePicker.Value = Today.AddDays(-1095)
         Me.EndDatePicker.Value = Today
         Call ChartYear()
-        Call Schedule()
+        Call ChartMonth()
     End Sub
 
     ''' <summary>
-    ''' Draws vwPtAnCr into MonthlyChart and binds the same table to MonthlyGrid.
+    ''' Draws vwPtAnCr into YearlyChart and binds the same table to YearlyGrid.
     ''' </summary>
     Private Sub ChartYear()
 
@@ -36,10 +36,10 @@ Public Class frmPtStat
             LY(i) = CStr(AppHelpers.CurrentRow("Firma"))
         Next
 
-        Dim c As New XYChart(Me.MonthlyChart.Width, Me.MonthlyChart.Height, &HFFFFCC)
+        Dim c As New XYChart(Me.YearlyChart.Width, Me.YearlyChart.Height, &HFFFFCC)
         ' With the 497 by 290 viewer the plot area is 445 by 178, which leaves the lower margin
         ' for labels turned 70 degrees.
-        c.setPlotArea(36, 30, Me.MonthlyChart.Width - 52, Me.MonthlyChart.Height - 112)
+        c.setPlotArea(36, 30, Me.YearlyChart.Width - 52, Me.YearlyChart.Height - 112)
 
         c.addTitle("Пазарен дял в лева", "Arial Bold", 12)
         c.xAxis().setLabels(LY).setFontAngle(70)
@@ -51,17 +51,17 @@ Public Class frmPtStat
         barLayer2.setAggregateLabelStyle()
         barLayer2.setDataLabelStyle()
 
-        Me.MonthlyChart.Image = c.makeImage()
-        Me.MonthlyChart.ImageMap = c.getHTMLImageMap("", String.Empty, "title='{xLabel}: {dataSetName} {value}'")
+        Me.YearlyChart.Image = c.makeImage()
+        Me.YearlyChart.ImageMap = c.getHTMLImageMap("", String.Empty, "title='{xLabel}: {dataSetName} {value}'")
         ' The grid columns bind by DataPropertyName, so the view must return Firma, Period, Compl,
         ' TotPr and TotEx.
-        MonthlyGrid.DataSource = dt
+        YearlyGrid.DataSource = dt
     End Sub
 
     ''' <summary>
-    ''' Draws vwPtAnMo into YearlyChart and binds the same table to YearlyGrid.
+    ''' Draws vwPtAnMo into MonthlyChart and binds the same table to MonthlyGrid.
     ''' </summary>
-    Private Sub Schedule()
+    Private Sub ChartMonth()
 
         AppHelpers.PendingText = "SELECT * FROM [vwPtAnMo]"
         Dim da As New OleDb.OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
@@ -80,11 +80,11 @@ Public Class frmPtStat
             LY(i) = CStr(AppHelpers.CurrentRow("Firma"))
         Next
 
-        Dim c As New XYChart(Me.YearlyChart.Width, Me.YearlyChart.Height, &HFFFFCC)
+        Dim c As New XYChart(Me.MonthlyChart.Width, Me.MonthlyChart.Height, &HFFFFCC)
         ' Width less 150 leaves a strip on the right for the legend placed at Width less 95.
-        c.setPlotArea(40, 30, Me.YearlyChart.Width - 150, Me.YearlyChart.Height - 62)
+        c.setPlotArea(40, 30, Me.MonthlyChart.Width - 150, Me.MonthlyChart.Height - 62)
 
-        c.addLegend(Me.YearlyChart.Width - 95, 100)
+        c.addLegend(Me.MonthlyChart.Width - 95, 100)
         c.addTitle("Пазарен дял в лева", "Arial Bold", 12)
         c.xAxis().setLabels(LY).setFontAngle(70)
         Dim barLayer2 As BarLayer = c.addBarLayer2(Chart.Stack, 4)
@@ -93,17 +93,17 @@ Public Class frmPtStat
         barLayer2.setAggregateLabelStyle()
         barLayer2.setDataLabelStyle()
 
-        Me.YearlyChart.Image = c.makeImage()
-        Me.YearlyChart.ImageMap = c.getHTMLImageMap("", String.Empty, "title='{xLabel}: {dataSetName} {value}'")
+        Me.MonthlyChart.Image = c.makeImage()
+        Me.MonthlyChart.ImageMap = c.getHTMLImageMap("", String.Empty, "title='{xLabel}: {dataSetName} {value}'")
 
-        YearlyGrid.DataSource = dt
+        MonthlyGrid.DataSource = dt
     End Sub
 
     Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         Me.Close()
     End Sub
 
-    Private Sub ChangeButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ChangeButton.Click
+    Private Sub FilterButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FilterButton.Click
 
         ' Both bounds are inclusive, and the format drops the pickers' time of day, so whole days
         ' are compared: the end date counts up to the day after it. Year first, Jet reads day and
@@ -113,7 +113,7 @@ Public Class frmPtStat
         Dim da As New OleDb.OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
         Dim dt As New DataTable
         da.Fill(dt)
-        GeneralGrid.DataSource = dt
+        SupplierGrid.DataSource = dt
         AppHelpers.PendingText = "SELECT * FROM [vwPtStatSpr] WHERE SPravTime >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
                                                      "SPravTime < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
 
@@ -121,7 +121,7 @@ Public Class frmPtStat
         Dim dt2 As New DataTable
         da2.Fill(dt2)
 
-        ComparisonGrid.DataSource = dt2
+        InquiryGrid.DataSource = dt2
 
         AppHelpers.PendingText = "SELECT * FROM [vwPtStatDlv] WHERE DELTIME >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
                                                      "DELTIME < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
@@ -130,7 +130,7 @@ Public Class frmPtStat
         Dim dt3 As New DataTable
         da3.Fill(dt3)
 
-        Me.TrendGrid.DataSource = dt3
+        Me.ClientGrid.DataSource = dt3
 
         AppHelpers.PendingText = "SELECT * FROM [vwPtStatPur] WHERE PUDelTime >= #" & Format(StartDatePicker.Value, "yyyy-MM-dd") & "# AND " & _
                                              "PUDelTime < #" & Format(EndDatePicker.Value.AddDays(1), "yyyy-MM-dd") & "#"
@@ -139,7 +139,7 @@ Public Class frmPtStat
         Dim dt4 As New DataTable
         da4.Fill(dt4)
 
-        Me.SummaryGrid.DataSource = dt4
+        Me.PurchaseGrid.DataSource = dt4
 
         da.Dispose()
         da2.Dispose()
