@@ -4,57 +4,57 @@ Public Class frmNickDList
 
     Private mudalock As Boolean = True
 
-    Private Sub frmNickList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        AppHelpers.PopulateListItems(NickList, StringTable.GetString(609282883), String.Empty, False, False, Nothing)
+    Private Sub frmNickDList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AppHelpers.PopulateListItems(lstNick, StringTable.GetString(609282883), String.Empty, False, False, Nothing)
         mudalock = False
-        If NickList.Items.Count > 0 Then NickList.SelectedIndex = 0
+        If lstNick.Items.Count > 0 Then lstNick.SelectedIndex = 0
         AppHelpers.StatusText = String.Empty
     End Sub
 
-    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CancelButton.Click
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
         AppHelpers.StatusText = String.Empty : Me.Close()
     End Sub
 
-    Private Sub btnOpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenButton.Click
-        AppHelpers.StatusText = NickList.Text : Me.Close()
+    Private Sub btnOpn_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOpn.Click
+        AppHelpers.StatusText = lstNick.Text : Me.Close()
     End Sub
 
-    Private Sub lstNick_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles NickList.KeyDown
-        If e.KeyCode = Keys.Delete Then DeleteButton.PerformClick()
+    Private Sub lstNick_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles lstNick.KeyDown
+        If e.KeyCode = Keys.Delete Then btnDel.PerformClick()
     End Sub
 
-    Private Sub lstNick_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles NickList.MouseDoubleClick
-        AppHelpers.StatusText = NickList.Text : Me.Close()
+    Private Sub lstNick_MouseDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles lstNick.MouseDoubleClick
+        AppHelpers.StatusText = lstNick.Text : Me.Close()
     End Sub
 
-    Private Sub lstNick_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles NickList.SelectedIndexChanged
+    Private Sub lstNick_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lstNick.SelectedIndexChanged
         If mudalock Then Exit Sub
-        Dim qry As String = "SELECT *FROM " + NickList.Text + ";"
+        Dim qry As String = "SELECT *FROM " + lstNick.Text + ";"
         Dim ado As New OleDb.OleDbDataAdapter(qry, AppHelpers.ConnectionString)
         Dim dtt As New DataTable
         dtt.Rows.Clear()
         ado.Fill(dtt)
-        Me.NickGrid.DataSource = dtt
+        Me.dgvNick.DataSource = dtt
     End Sub
 
-    Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DeleteButton.Click
-        If NickList.Items.Count = 0 Then Exit Sub
-        If NickList.SelectedIndex < 0 Then MsgBox("Selezionare dall'elenco il nickname" + vbNewLine + "da eliminare.", MsgBoxStyle.Information) : Exit Sub
-        If MsgBox("Si vuol eliminare definitivamente il nickname" + vbNewLine + NickList.Text + "?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = vbYes Then
+    Private Sub btnDel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDel.Click
+        If lstNick.Items.Count = 0 Then Exit Sub
+        If lstNick.SelectedIndex < 0 Then MsgBox("Selezionare dall'elenco il nickname" + vbNewLine + "da eliminare.", MsgBoxStyle.Information) : Exit Sub
+        If MsgBox("Si vuol eliminare definitivamente il nickname" + vbNewLine + lstNick.Text + "?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = vbYes Then
             mudalock = True
-            AppHelpers.ExecuteCommand("DELETE *FROM " + NickList.Text + ";")
+            AppHelpers.ExecuteCommand("DELETE *FROM " + lstNick.Text + ";")
             MsgBox("Il Nickname selezionato è stato eliminato.", MsgBoxStyle.Information)
             AppHelpers.PauseMilliseconds(1000)
-            AppHelpers.PopulateListItems(NickList, StringTable.GetString(609282883), String.Empty, False, False, Nothing)
+            AppHelpers.PopulateListItems(lstNick, StringTable.GetString(609282883), String.Empty, False, False, Nothing)
         End If
         mudalock = False
-        If NickList.Items.Count > 0 Then NickList.SelectedIndex = 0
+        If lstNick.Items.Count > 0 Then lstNick.SelectedIndex = 0
     End Sub
 
-    Private Sub btnRen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RenameButton.Click
-        If NickList.Items.Count = 0 Then Exit Sub
-        If NickList.SelectedIndex < 0 Then MsgBox("Selezionare dall'elenco il nickname" + vbNewLine + "da rinominare.", MsgBoxStyle.Information) : Exit Sub
-        AppHelpers.PendingText = String.Empty + InputBox("Digitare il nuovo Nickname", "Rinomina", NickList.Text)
+    Private Sub btnRen_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRen.Click
+        If lstNick.Items.Count = 0 Then Exit Sub
+        If lstNick.SelectedIndex < 0 Then MsgBox("Selezionare dall'elenco il nickname" + vbNewLine + "da rinominare.", MsgBoxStyle.Information) : Exit Sub
+        AppHelpers.PendingText = String.Empty + InputBox("Digitare il nuovo Nickname", "Rinomina", lstNick.Text)
         AppHelpers.PendingText = AppHelpers.PendingText.Replace(";", String.Empty).Replace("[", String.Empty).Replace("]", String.Empty)
         If AppHelpers.PendingText = String.Empty Then Exit Sub
         If AppHelpers.PendingText.Length < 2 Or AppHelpers.PendingText.Length > 20 Then
@@ -63,16 +63,16 @@ Public Class frmNickDList
         If AppHelpers.RecordExists("SELECT * FROM [" + AppHelpers.PendingText + "];") Then
             MsgBox("Esiste già un nickname con questo nome.", MsgBoxStyle.Information) : Exit Sub
         Else
-            AppHelpers.ExecuteCommand("ALTER TABLE [" + NickList.Text + "] RENAME TO " + AppHelpers.PendingText + ";")
+            AppHelpers.ExecuteCommand("ALTER TABLE [" + lstNick.Text + "] RENAME TO " + AppHelpers.PendingText + ";")
             MsgBox("Il Nickname è stato rinominato con successo.", MsgBoxStyle.Information)
             AppHelpers.PauseMilliseconds(1000)
-            AppHelpers.PopulateListItems(NickList, StringTable.GetString(609282883), String.Empty, False, False, Nothing)
+            AppHelpers.PopulateListItems(lstNick, StringTable.GetString(609282883), String.Empty, False, False, Nothing)
         End If
     End Sub
 
-    Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExportButton.Click
-        If Me.FolderDialog.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Dim dp As String = Me.FolderDialog.SelectedPath
+    Private Sub btnExport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnExport.Click
+        If Me.dlgFolder.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        Dim dp As String = Me.dlgFolder.SelectedPath
         If Not dp.EndsWith("\") Then dp += "\"
         Try
             Dim adenik As New OleDb.OleDbDataAdapter("SELECT *FROM [001];", AppHelpers.ConnectionString)
@@ -119,11 +119,11 @@ Public Class frmNickDList
         Catch ex As Exception : MsgBox(ex.Message, MsgBoxStyle.Information) : End Try
     End Sub
 
-    Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ImportButton.Click
+    Private Sub btnImport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImport.Click
         If MsgBox("Si vuole importare i nickname dalla versione : " + AppHelpers.LineBreak + "?", MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Exit Sub
-        OpenDialog.FileName = String.Empty : OpenDialog.Filter = "Nickname Positive (JELLY.DAT)|JELLY.DAT" : OpenDialog.FileName = "JELLY.DAT"
-        If OpenDialog.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
-        Dim dp As String = OpenDialog.FileName
+        dlgOpen.FileName = String.Empty : dlgOpen.Filter = "Nickname Positive (JELLY.DAT)|JELLY.DAT" : dlgOpen.FileName = "JELLY.DAT"
+        If dlgOpen.ShowDialog = Windows.Forms.DialogResult.Cancel Then Exit Sub
+        Dim dp As String = dlgOpen.FileName
         Try
             If Not File.Exists(dp) Then Throw New Exception("Il File esiste o non è stato possibile accedervi.")
 

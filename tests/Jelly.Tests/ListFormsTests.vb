@@ -56,30 +56,30 @@ Public Class ListFormsTests
         AppHelpers.ExecuteCommand("CREATE TABLE " & list & " (CODICE_F TEXT, PRINC_ATT TEXT, DOSE_TOT TEXT, DES_PREP TEXT)")
         AppHelpers.ExecuteCommand("INSERT INTO " & list & " VALUES ('1', 'Tab', '2x', 'after meals')")
         Dim form As New frmNickDList
-        form.NickList.Items.Add(list)
+        form.lstNick.Items.Add(list)
         GetType(frmNickDList).GetField("mudalock", BindingFlags.NonPublic Or BindingFlags.Instance).SetValue(form, False)
-        form.NickList.SelectedIndex = 0
+        form.lstNick.SelectedIndex = 0
         Return form
     End Function
 
     <Fact>
     Public Sub NickDListShowsTheChosenListAndApplyDoubleClickOrCancelReturnIt()
         Dim form = NickDListWith("NickShown")
-        Assert.Equal("after meals", CType(form.NickGrid.DataSource, DataTable).Rows(0)("DES_PREP"))
+        Assert.Equal("after meals", CType(form.dgvNick.DataSource, DataTable).Rows(0)("DES_PREP"))
 
-        Events.Raise(form.OpenButton, "Click")
+        Events.Raise(form.btnOpn, "Click")
         Assert.Equal("NickShown", AppHelpers.StatusText)
-        Assert.Equal("Annulla", form.CancelButton.Text)
-        Events.Raise(form.CancelButton, "Click")
+        Assert.Equal("Annulla", form.btnCancel.Text)
+        Events.Raise(form.btnCancel, "Click")
         Assert.Equal(String.Empty, AppHelpers.StatusText)
-        Events.Raise(form.NickList, "MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
+        Events.Raise(form.lstNick, "MouseDoubleClick", New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
         Assert.Equal("NickShown", AppHelpers.StatusText)
     End Sub
 
     <Fact>
     Public Sub NickDListDeleteEmptiesTheListThenStopsReloadingIt()
         Dim form = NickDListWith("NickEmptied")
-        Dim stopped = Assert.ThrowsAny(Of Exception)(Sub() Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.DeleteButton, "Click")))
+        Dim stopped = Assert.ThrowsAny(Of Exception)(Sub() Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.btnDel, "Click")))
         Assert.Contains("609282883", stopped.InnerException.Message)
         Assert.Equal(String.Empty, Rows("NickEmptied"))
     End Sub
@@ -90,10 +90,10 @@ Public Class ListFormsTests
         Dim form = NickDListWith("NickKept")
         NickDListWith("NickRenameTaken12345")
         For Each name As String In {"[N;]", "NickRenameTaken123456"}
-            Dim said = Typing(name, Sub() Events.Raise(form.RenameButton, "Click"))
+            Dim said = Typing(name, Sub() Events.Raise(form.btnRen, "Click"))
             Assert.StartsWith("Attenzione", Assert.Single(said))
         Next
-        Assert.Equal({"Esiste già un nickname con questo nome."}, Typing("[NickRenameTaken12345;]", Sub() Events.Raise(form.RenameButton, "Click")))
+        Assert.Equal({"Esiste già un nickname con questo nome."}, Typing("[NickRenameTaken12345;]", Sub() Events.Raise(form.btnRen, "Click")))
         Assert.Equal("1|Tab|2x|after meals", Rows("NickKept"))
     End Sub
 
@@ -111,24 +111,24 @@ Public Class ListFormsTests
         AppHelpers.ExecuteCommand("INSERT INTO [006] VALUES (7, 'p', 8, '')")
         Dim before = tables.Select(AddressOf Rows).ToArray()
         Dim form As New frmNickDList
-        form.FolderDialog.SelectedPath = NewFolder()
-        Typing(String.Empty, Sub() Events.Raise(form.ExportButton, "Click"))
+        form.dlgFolder.SelectedPath = NewFolder()
+        Typing(String.Empty, Sub() Events.Raise(form.btnExport, "Click"))
 
-        Dim file As String = form.FolderDialog.SelectedPath & "\JELLY.DAT"
+        Dim file As String = form.dlgFolder.SelectedPath & "\JELLY.DAT"
         Assert.Equal("JELLY.DAT|" & AppHelpers.ClientVersion & "|[001]|Nick1|Caps|1x|2|Nick2|Syrup|5ml|3|[002]|a|b|c|d|e|f|4|[005]|r|5|6|[006]|7|p|8|#", IO.File.ReadAllText(file))
         For Each name In tables
             AppHelpers.ExecuteCommand("DELETE * FROM " & name)
         Next
-        Typing(file, Sub() Events.Raise(form.ImportButton, "Click"))
+        Typing(file, Sub() Events.Raise(form.btnImport, "Click"))
         Assert.Equal(before, tables.Select(AddressOf Rows).ToArray())
 
         ' An empty list is written as an empty section, which the import takes as no rows.
         For Each name In tables.Skip(1)
             AppHelpers.ExecuteCommand("DELETE * FROM " & name)
         Next
-        Typing(String.Empty, Sub() Events.Raise(form.ExportButton, "Click"))
+        Typing(String.Empty, Sub() Events.Raise(form.btnExport, "Click"))
         Assert.EndsWith("|[001]|Nick1|Caps|1x|2|Nick2|Syrup|5ml|3|[002]||[005]||[006]||#", IO.File.ReadAllText(file))
-        Dim said = Typing(file, Sub() Events.Raise(form.ImportButton, "Click"))
+        Dim said = Typing(file, Sub() Events.Raise(form.btnImport, "Click"))
         Assert.Equal("I Nickname sono stati importati con successo.", Assert.Single(said.Skip(1)))
         Assert.Equal({before(0), String.Empty, String.Empty, String.Empty}, tables.Select(AddressOf Rows).ToArray())
     End Sub
@@ -141,7 +141,7 @@ Public Class ListFormsTests
         Dim before = Rows("[001]")
         Dim file As String = IO.Path.Combine(NewFolder(), "JELLY.DAT")
         IO.File.WriteAllText(file, "JELLY.DAT|1.0|Kept|Caps|1x|2|#")
-        Dim said = Typing(file, Sub() Events.Raise(New frmNickDList().ImportButton, "Click"))
+        Dim said = Typing(file, Sub() Events.Raise(New frmNickDList().btnImport, "Click"))
         Assert.Equal("Il File non contiene Nickname validi da importare.", said.Last())
         Assert.Equal(before, Rows("[001]"))
     End Sub
