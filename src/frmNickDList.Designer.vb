@@ -58,7 +58,7 @@ Partial Class frmNickDList
         '
         'btnOpn
         '
-        Me.btnOpn.Image = CType(ImageResources.Image36(), System.Drawing.Image)
+        Me.btnOpn.Image = ImageResources.Image36()
         Me.btnOpn.Location = New System.Drawing.Point(434, 287)
         Me.btnOpn.Name = "btnOpn"
         Me.btnOpn.Size = New System.Drawing.Size(144, 25)
@@ -71,7 +71,7 @@ Partial Class frmNickDList
         'btnCancel
         '
         Me.btnCancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.btnCancel.Image = CType(ImageResources.Image48(), System.Drawing.Image)
+        Me.btnCancel.Image = ImageResources.Image48()
         Me.btnCancel.Location = New System.Drawing.Point(758, 287)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(81, 25)
@@ -83,7 +83,7 @@ Partial Class frmNickDList
         '
         'btnExport
         '
-        Me.btnExport.Image = CType(ImageResources.Image49(), System.Drawing.Image)
+        Me.btnExport.Image = ImageResources.Image49()
         Me.btnExport.Location = New System.Drawing.Point(419, -7)
         Me.btnExport.Name = "btnExport"
         Me.btnExport.Size = New System.Drawing.Size(101, 25)
@@ -95,7 +95,7 @@ Partial Class frmNickDList
         '
         'btnRen
         '
-        Me.btnRen.Image = CType(ImageResources.Image22(), System.Drawing.Image)
+        Me.btnRen.Image = ImageResources.Image22()
         Me.btnRen.Location = New System.Drawing.Point(81, 287)
         Me.btnRen.Name = "btnRen"
         Me.btnRen.Size = New System.Drawing.Size(75, 25)
@@ -106,7 +106,7 @@ Partial Class frmNickDList
         '
         'btnDel
         '
-        Me.btnDel.Image = CType(ImageResources.Image16(), System.Drawing.Image)
+        Me.btnDel.Image = ImageResources.Image16()
         Me.btnDel.Location = New System.Drawing.Point(5, 287)
         Me.btnDel.Name = "btnDel"
         Me.btnDel.Size = New System.Drawing.Size(75, 25)
@@ -167,7 +167,7 @@ Partial Class frmNickDList
         '
         'btnImport
         '
-        Me.btnImport.Image = CType(ImageResources.Image17(), System.Drawing.Image)
+        Me.btnImport.Image = ImageResources.Image17()
         Me.btnImport.Location = New System.Drawing.Point(500, -7)
         Me.btnImport.Name = "btnImport"
         Me.btnImport.Size = New System.Drawing.Size(101, 25)
