@@ -27,9 +27,9 @@ Partial Class frmQAdd
         Me.NameLabel = New System.Windows.Forms.Label()
         Me.GenreLabel = New System.Windows.Forms.Label()
         Me.Theme1ComboBox = New System.Windows.Forms.ComboBox()
-        Me.SubjectLabel = New System.Windows.Forms.Label()
+        Me.Theme1Label = New System.Windows.Forms.Label()
         Me.cmbCNam = New System.Windows.Forms.ComboBox()
-        Me.CourseLabel = New System.Windows.Forms.Label()
+        Me.CNamLabel = New System.Windows.Forms.Label()
         Me.StatusLabel = New System.Windows.Forms.Label()
         Me.DetailsGroupBox = New System.Windows.Forms.GroupBox()
         Me.Field5Panel = New System.Windows.Forms.Panel()
@@ -57,20 +57,20 @@ Partial Class frmQAdd
         Me.Detail2TextBox = New System.Windows.Forms.TextBox()
         Me.Field2ComboBox = New System.Windows.Forms.ComboBox()
         Me.Field1Panel = New System.Windows.Forms.Panel()
-        Me.Label6 = New System.Windows.Forms.Label()
-        Me.Group1TitleLabel = New System.Windows.Forms.Label()
+        Me.Field1Label = New System.Windows.Forms.Label()
+        Me.Field1TitleLabel = New System.Windows.Forms.Label()
         Me.Detail1TextBox = New System.Windows.Forms.TextBox()
         Me.Field1ComboBox = New System.Windows.Forms.ComboBox()
-        Me.FormLinkLabel = New System.Windows.Forms.LinkLabel()
-        Me.SecondGroupBox = New System.Windows.Forms.GroupBox()
+        Me.FieldLinkLabel = New System.Windows.Forms.LinkLabel()
+        Me.ThemeGroupBox = New System.Windows.Forms.GroupBox()
         Me.ThemeLinkLabel = New System.Windows.Forms.LinkLabel()
         Me.Theme1Panel = New System.Windows.Forms.Panel()
         Me.Theme2Panel = New System.Windows.Forms.Panel()
-        Me.ThemeHeaderLinkLabel = New System.Windows.Forms.LinkLabel()
+        Me.Theme2LinkLabel = New System.Windows.Forms.LinkLabel()
         Me.Theme2ComboBox = New System.Windows.Forms.ComboBox()
         Me.Theme2Label = New System.Windows.Forms.Label()
-        Me.GenreLinkLabel = New System.Windows.Forms.LinkLabel()
-        Me.TitleNameLinkLabel = New System.Windows.Forms.LinkLabel()
+        Me.SearchLinkLabel = New System.Windows.Forms.LinkLabel()
+        Me.CategoriesLinkLabel = New System.Windows.Forms.LinkLabel()
         Me.AddButton = New System.Windows.Forms.Button()
         Me.ExitButton = New System.Windows.Forms.Button()
         Me.DetailsGroupBox.SuspendLayout()
@@ -79,7 +79,7 @@ Partial Class frmQAdd
         Me.Field3Panel.SuspendLayout()
         Me.Field2Panel.SuspendLayout()
         Me.Field1Panel.SuspendLayout()
-        Me.SecondGroupBox.SuspendLayout()
+        Me.ThemeGroupBox.SuspendLayout()
         Me.Theme1Panel.SuspendLayout()
         Me.Theme2Panel.SuspendLayout()
         Me.SuspendLayout()
@@ -141,16 +141,16 @@ Partial Class frmQAdd
         Me.Theme1ComboBox.Size = New System.Drawing.Size(267, 24)
         Me.Theme1ComboBox.TabIndex = 0
         '
-        'SubjectLabel
+        'Theme1Label
         '
-        Me.SubjectLabel.AutoSize = True
-        Me.SubjectLabel.BackColor = System.Drawing.Color.Transparent
-        Me.SubjectLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SubjectLabel.Location = New System.Drawing.Point(6, 22)
-        Me.SubjectLabel.Name = "SubjectLabel"
-        Me.SubjectLabel.Size = New System.Drawing.Size(113, 13)
-        Me.SubjectLabel.TabIndex = 117
-        Me.SubjectLabel.Text = "Question Category :"
+        Me.Theme1Label.AutoSize = True
+        Me.Theme1Label.BackColor = System.Drawing.Color.Transparent
+        Me.Theme1Label.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Theme1Label.Location = New System.Drawing.Point(6, 22)
+        Me.Theme1Label.Name = "Theme1Label"
+        Me.Theme1Label.Size = New System.Drawing.Size(113, 13)
+        Me.Theme1Label.TabIndex = 117
+        Me.Theme1Label.Text = "Question Category :"
         '
         'cmbCNam
         '
@@ -165,16 +165,16 @@ Partial Class frmQAdd
         Me.cmbCNam.Size = New System.Drawing.Size(272, 24)
         Me.cmbCNam.TabIndex = 2
         '
-        'CourseLabel
+        'CNamLabel
         '
-        Me.CourseLabel.AutoSize = True
-        Me.CourseLabel.BackColor = System.Drawing.Color.Transparent
-        Me.CourseLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.CourseLabel.Location = New System.Drawing.Point(19, 106)
-        Me.CourseLabel.Name = "CourseLabel"
-        Me.CourseLabel.Size = New System.Drawing.Size(94, 13)
-        Me.CourseLabel.TabIndex = 121
-        Me.CourseLabel.Text = "Question Name"
+        Me.CNamLabel.AutoSize = True
+        Me.CNamLabel.BackColor = System.Drawing.Color.Transparent
+        Me.CNamLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CNamLabel.Location = New System.Drawing.Point(19, 106)
+        Me.CNamLabel.Name = "CNamLabel"
+        Me.CNamLabel.Size = New System.Drawing.Size(94, 13)
+        Me.CNamLabel.TabIndex = 121
+        Me.CNamLabel.Text = "Question Name"
         '
         'StatusLabel
         '
@@ -196,7 +196,7 @@ Partial Class frmQAdd
         Me.DetailsGroupBox.Controls.Add(Me.Field3Panel)
         Me.DetailsGroupBox.Controls.Add(Me.Field2Panel)
         Me.DetailsGroupBox.Controls.Add(Me.Field1Panel)
-        Me.DetailsGroupBox.Controls.Add(Me.FormLinkLabel)
+        Me.DetailsGroupBox.Controls.Add(Me.FieldLinkLabel)
         Me.DetailsGroupBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.DetailsGroupBox.ForeColor = System.Drawing.Color.Black
         Me.DetailsGroupBox.Location = New System.Drawing.Point(308, 16)
@@ -490,8 +490,8 @@ Partial Class frmQAdd
         '
         Me.Field1Panel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.Field1Panel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Field1Panel.Controls.Add(Me.Label6)
-        Me.Field1Panel.Controls.Add(Me.Group1TitleLabel)
+        Me.Field1Panel.Controls.Add(Me.Field1Label)
+        Me.Field1Panel.Controls.Add(Me.Field1TitleLabel)
         Me.Field1Panel.Controls.Add(Me.Detail1TextBox)
         Me.Field1Panel.Controls.Add(Me.Field1ComboBox)
         Me.Field1Panel.Location = New System.Drawing.Point(3, 15)
@@ -499,27 +499,27 @@ Partial Class frmQAdd
         Me.Field1Panel.Size = New System.Drawing.Size(183, 64)
         Me.Field1Panel.TabIndex = 0
         '
-        'Label6
+        'Field1Label
         '
-        Me.Label6.AutoSize = True
-        Me.Label6.BackColor = System.Drawing.Color.Transparent
-        Me.Label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label6.Location = New System.Drawing.Point(3, 41)
-        Me.Label6.Name = "Label6"
-        Me.Label6.Size = New System.Drawing.Size(44, 13)
-        Me.Label6.TabIndex = 118
-        Me.Label6.Text = "Format"
+        Me.Field1Label.AutoSize = True
+        Me.Field1Label.BackColor = System.Drawing.Color.Transparent
+        Me.Field1Label.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Field1Label.Location = New System.Drawing.Point(3, 41)
+        Me.Field1Label.Name = "Field1Label"
+        Me.Field1Label.Size = New System.Drawing.Size(44, 13)
+        Me.Field1Label.TabIndex = 118
+        Me.Field1Label.Text = "Format"
         '
-        'Group1TitleLabel
+        'Field1TitleLabel
         '
-        Me.Group1TitleLabel.AutoSize = True
-        Me.Group1TitleLabel.BackColor = System.Drawing.Color.Transparent
-        Me.Group1TitleLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Group1TitleLabel.Location = New System.Drawing.Point(5, 10)
-        Me.Group1TitleLabel.Name = "Group1TitleLabel"
-        Me.Group1TitleLabel.Size = New System.Drawing.Size(42, 13)
-        Me.Group1TitleLabel.TabIndex = 119
-        Me.Group1TitleLabel.Text = "Name"
+        Me.Field1TitleLabel.AutoSize = True
+        Me.Field1TitleLabel.BackColor = System.Drawing.Color.Transparent
+        Me.Field1TitleLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Field1TitleLabel.Location = New System.Drawing.Point(5, 10)
+        Me.Field1TitleLabel.Name = "Field1TitleLabel"
+        Me.Field1TitleLabel.Size = New System.Drawing.Size(42, 13)
+        Me.Field1TitleLabel.TabIndex = 119
+        Me.Field1TitleLabel.Text = "Name"
         '
         'Detail1TextBox
         '
@@ -542,30 +542,30 @@ Partial Class frmQAdd
         Me.Field1ComboBox.Size = New System.Drawing.Size(112, 24)
         Me.Field1ComboBox.TabIndex = 0
         '
-        'FormLinkLabel
+        'FieldLinkLabel
         '
-        Me.FormLinkLabel.AutoSize = True
-        Me.FormLinkLabel.Location = New System.Drawing.Point(46, -5)
-        Me.FormLinkLabel.Name = "FormLinkLabel"
-        Me.FormLinkLabel.Size = New System.Drawing.Size(142, 13)
-        Me.FormLinkLabel.TabIndex = 120
-        Me.FormLinkLabel.TabStop = True
-        Me.FormLinkLabel.Text = "Click Here For More Options"
+        Me.FieldLinkLabel.AutoSize = True
+        Me.FieldLinkLabel.Location = New System.Drawing.Point(46, -5)
+        Me.FieldLinkLabel.Name = "FieldLinkLabel"
+        Me.FieldLinkLabel.Size = New System.Drawing.Size(142, 13)
+        Me.FieldLinkLabel.TabIndex = 120
+        Me.FieldLinkLabel.TabStop = True
+        Me.FieldLinkLabel.Text = "Click Here For More Options"
         '
-        'SecondGroupBox
+        'ThemeGroupBox
         '
-        Me.SecondGroupBox.BackColor = System.Drawing.SystemColors.ButtonFace
-        Me.SecondGroupBox.Controls.Add(Me.ThemeLinkLabel)
-        Me.SecondGroupBox.Controls.Add(Me.Theme1Panel)
-        Me.SecondGroupBox.Controls.Add(Me.Theme2Panel)
-        Me.SecondGroupBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SecondGroupBox.ForeColor = System.Drawing.Color.Black
-        Me.SecondGroupBox.Location = New System.Drawing.Point(8, 157)
-        Me.SecondGroupBox.Name = "SecondGroupBox"
-        Me.SecondGroupBox.Size = New System.Drawing.Size(283, 209)
-        Me.SecondGroupBox.TabIndex = 3
-        Me.SecondGroupBox.TabStop = False
-        Me.SecondGroupBox.Text = "Select Which Part"
+        Me.ThemeGroupBox.BackColor = System.Drawing.SystemColors.ButtonFace
+        Me.ThemeGroupBox.Controls.Add(Me.ThemeLinkLabel)
+        Me.ThemeGroupBox.Controls.Add(Me.Theme1Panel)
+        Me.ThemeGroupBox.Controls.Add(Me.Theme2Panel)
+        Me.ThemeGroupBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ThemeGroupBox.ForeColor = System.Drawing.Color.Black
+        Me.ThemeGroupBox.Location = New System.Drawing.Point(8, 157)
+        Me.ThemeGroupBox.Name = "ThemeGroupBox"
+        Me.ThemeGroupBox.Size = New System.Drawing.Size(283, 209)
+        Me.ThemeGroupBox.TabIndex = 3
+        Me.ThemeGroupBox.TabStop = False
+        Me.ThemeGroupBox.Text = "Select Which Part"
         '
         'ThemeLinkLabel
         '
@@ -582,7 +582,7 @@ Partial Class frmQAdd
         Me.Theme1Panel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.Theme1Panel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.Theme1Panel.Controls.Add(Me.Theme1ComboBox)
-        Me.Theme1Panel.Controls.Add(Me.SubjectLabel)
+        Me.Theme1Panel.Controls.Add(Me.Theme1Label)
         Me.Theme1Panel.ForeColor = System.Drawing.Color.Black
         Me.Theme1Panel.Location = New System.Drawing.Point(3, 18)
         Me.Theme1Panel.Name = "Theme1Panel"
@@ -593,7 +593,7 @@ Partial Class frmQAdd
         '
         Me.Theme2Panel.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.Theme2Panel.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Theme2Panel.Controls.Add(Me.ThemeHeaderLinkLabel)
+        Me.Theme2Panel.Controls.Add(Me.Theme2LinkLabel)
         Me.Theme2Panel.Controls.Add(Me.Theme2ComboBox)
         Me.Theme2Panel.Controls.Add(Me.Theme2Label)
         Me.Theme2Panel.ForeColor = System.Drawing.Color.Black
@@ -603,17 +603,17 @@ Partial Class frmQAdd
         Me.Theme2Panel.TabIndex = 1
         Me.Theme2Panel.Visible = False
         '
-        'ThemeHeaderLinkLabel
+        'Theme2LinkLabel
         '
-        Me.ThemeHeaderLinkLabel.AutoSize = True
-        Me.ThemeHeaderLinkLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.ThemeHeaderLinkLabel.LinkColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.ThemeHeaderLinkLabel.Location = New System.Drawing.Point(256, -4)
-        Me.ThemeHeaderLinkLabel.Name = "ThemeHeaderLinkLabel"
-        Me.ThemeHeaderLinkLabel.Size = New System.Drawing.Size(21, 21)
-        Me.ThemeHeaderLinkLabel.TabIndex = 132
-        Me.ThemeHeaderLinkLabel.TabStop = True
-        Me.ThemeHeaderLinkLabel.Text = "X"
+        Me.Theme2LinkLabel.AutoSize = True
+        Me.Theme2LinkLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.Theme2LinkLabel.LinkColor = System.Drawing.Color.FromArgb(CType(CType(192, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.Theme2LinkLabel.Location = New System.Drawing.Point(256, -4)
+        Me.Theme2LinkLabel.Name = "Theme2LinkLabel"
+        Me.Theme2LinkLabel.Size = New System.Drawing.Size(21, 21)
+        Me.Theme2LinkLabel.TabIndex = 132
+        Me.Theme2LinkLabel.TabStop = True
+        Me.Theme2LinkLabel.Text = "X"
         '
         'Theme2ComboBox
         '
@@ -639,31 +639,31 @@ Partial Class frmQAdd
         Me.Theme2Label.TabIndex = 117
         Me.Theme2Label.Text = "Question Category :"
         '
-        'GenreLinkLabel
+        'SearchLinkLabel
         '
-        Me.GenreLinkLabel.AutoSize = True
-        Me.GenreLinkLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GenreLinkLabel.ForeColor = System.Drawing.Color.Maroon
-        Me.GenreLinkLabel.LinkColor = System.Drawing.Color.Purple
-        Me.GenreLinkLabel.Location = New System.Drawing.Point(217, 431)
-        Me.GenreLinkLabel.Name = "GenreLinkLabel"
-        Me.GenreLinkLabel.Size = New System.Drawing.Size(105, 17)
-        Me.GenreLinkLabel.TabIndex = 125
-        Me.GenreLinkLabel.TabStop = True
-        Me.GenreLinkLabel.Text = "Advance Search"
+        Me.SearchLinkLabel.AutoSize = True
+        Me.SearchLinkLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.SearchLinkLabel.ForeColor = System.Drawing.Color.Maroon
+        Me.SearchLinkLabel.LinkColor = System.Drawing.Color.Purple
+        Me.SearchLinkLabel.Location = New System.Drawing.Point(217, 431)
+        Me.SearchLinkLabel.Name = "SearchLinkLabel"
+        Me.SearchLinkLabel.Size = New System.Drawing.Size(105, 17)
+        Me.SearchLinkLabel.TabIndex = 125
+        Me.SearchLinkLabel.TabStop = True
+        Me.SearchLinkLabel.Text = "Advance Search"
         '
-        'TitleNameLinkLabel
+        'CategoriesLinkLabel
         '
-        Me.TitleNameLinkLabel.AutoSize = True
-        Me.TitleNameLinkLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.TitleNameLinkLabel.ForeColor = System.Drawing.Color.Maroon
-        Me.TitleNameLinkLabel.LinkColor = System.Drawing.Color.Purple
-        Me.TitleNameLinkLabel.Location = New System.Drawing.Point(79, 447)
-        Me.TitleNameLinkLabel.Name = "TitleNameLinkLabel"
-        Me.TitleNameLinkLabel.Size = New System.Drawing.Size(86, 17)
-        Me.TitleNameLinkLabel.TabIndex = 126
-        Me.TitleNameLinkLabel.TabStop = True
-        Me.TitleNameLinkLabel.Text = "Categories"
+        Me.CategoriesLinkLabel.AutoSize = True
+        Me.CategoriesLinkLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 11.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CategoriesLinkLabel.ForeColor = System.Drawing.Color.Maroon
+        Me.CategoriesLinkLabel.LinkColor = System.Drawing.Color.Purple
+        Me.CategoriesLinkLabel.Location = New System.Drawing.Point(79, 447)
+        Me.CategoriesLinkLabel.Name = "CategoriesLinkLabel"
+        Me.CategoriesLinkLabel.Size = New System.Drawing.Size(86, 17)
+        Me.CategoriesLinkLabel.TabIndex = 126
+        Me.CategoriesLinkLabel.TabStop = True
+        Me.CategoriesLinkLabel.Text = "Categories"
         '
         'AddButton
         '
@@ -701,13 +701,13 @@ Partial Class frmQAdd
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.CancelButton = Me.ExitButton
         Me.ClientSize = New System.Drawing.Size(506, 467)
-        Me.Controls.Add(Me.TitleNameLinkLabel)
-        Me.Controls.Add(Me.GenreLinkLabel)
-        Me.Controls.Add(Me.SecondGroupBox)
+        Me.Controls.Add(Me.CategoriesLinkLabel)
+        Me.Controls.Add(Me.SearchLinkLabel)
+        Me.Controls.Add(Me.ThemeGroupBox)
         Me.Controls.Add(Me.StatusLabel)
         Me.Controls.Add(Me.ExitButton)
         Me.Controls.Add(Me.AddButton)
-        Me.Controls.Add(Me.CourseLabel)
+        Me.Controls.Add(Me.CNamLabel)
         Me.Controls.Add(Me.NameLabel)
         Me.Controls.Add(Me.GenreLabel)
         Me.Controls.Add(Me.cmbCNam)
@@ -732,8 +732,8 @@ Partial Class frmQAdd
         Me.Field2Panel.PerformLayout()
         Me.Field1Panel.ResumeLayout(False)
         Me.Field1Panel.PerformLayout()
-        Me.SecondGroupBox.ResumeLayout(False)
-        Me.SecondGroupBox.PerformLayout()
+        Me.ThemeGroupBox.ResumeLayout(False)
+        Me.ThemeGroupBox.PerformLayout()
         Me.Theme1Panel.ResumeLayout(False)
         Me.Theme1Panel.PerformLayout()
         Me.Theme2Panel.ResumeLayout(False)
@@ -747,19 +747,19 @@ Partial Class frmQAdd
     Friend WithEvents NameLabel As System.Windows.Forms.Label
     Friend WithEvents GenreLabel As System.Windows.Forms.Label
     Friend WithEvents Theme1ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents SubjectLabel As System.Windows.Forms.Label
+    Friend WithEvents Theme1Label As System.Windows.Forms.Label
     Friend WithEvents cmbCNam As System.Windows.Forms.ComboBox
-    Friend WithEvents CourseLabel As System.Windows.Forms.Label
+    Friend WithEvents CNamLabel As System.Windows.Forms.Label
     Friend WithEvents ExitButton As System.Windows.Forms.Button
     Friend WithEvents AddButton As System.Windows.Forms.Button
     Friend WithEvents StatusLabel As System.Windows.Forms.Label
     Friend WithEvents DetailsGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents FormLinkLabel As System.Windows.Forms.LinkLabel
-    Friend WithEvents Label6 As System.Windows.Forms.Label
-    Friend WithEvents Group1TitleLabel As System.Windows.Forms.Label
+    Friend WithEvents FieldLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents Field1Label As System.Windows.Forms.Label
+    Friend WithEvents Field1TitleLabel As System.Windows.Forms.Label
     Friend WithEvents Detail1TextBox As System.Windows.Forms.TextBox
     Friend WithEvents Field1ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents SecondGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents ThemeGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents ThemeLinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents Theme1Panel As System.Windows.Forms.Panel
     Friend WithEvents Theme2Panel As System.Windows.Forms.Panel
@@ -786,11 +786,11 @@ Partial Class frmQAdd
     Friend WithEvents Field2TitleLabel As System.Windows.Forms.Label
     Friend WithEvents Detail2TextBox As System.Windows.Forms.TextBox
     Friend WithEvents Field2ComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents ThemeHeaderLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents Theme2LinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents Field5LinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents Field4LinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents Field3LinkLabel As System.Windows.Forms.LinkLabel
     Friend WithEvents Field2LinkLabel As System.Windows.Forms.LinkLabel
-    Friend WithEvents GenreLinkLabel As System.Windows.Forms.LinkLabel
-    Friend WithEvents TitleNameLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents SearchLinkLabel As System.Windows.Forms.LinkLabel
+    Friend WithEvents CategoriesLinkLabel As System.Windows.Forms.LinkLabel
 End Class

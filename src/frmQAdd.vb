@@ -4,7 +4,7 @@ Public Class frmQAdd
     ''' While True, the Genre selection handler returns at once, so text set in code during load or
     ''' after a save never starts a lookup or overwrites the fields.
     ''' </summary>
-    Dim iDataSet As Boolean = False
+    Dim lookupLocked As Boolean = False
     Dim sTbl As String
     Dim iColTexts As New System.Windows.Forms.AutoCompleteStringCollection()
     Dim iColNames As New System.Windows.Forms.AutoCompleteStringCollection()
@@ -14,8 +14,8 @@ Public Class frmQAdd
         ' reads it.
         AppHelpers.StatusText = NameTextBox.Tag
     End Sub
-    Private Sub Add_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        iDataSet = True
+    Private Sub frmQAdd_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        lookupLocked = True
         AppHelpers.PopulateNamedValues(GenreComboBox, "Essay", String.Empty, False)
         AppHelpers.PopulateNamedValues(Theme1ComboBox, "Essay", String.Empty, False)
         AppHelpers.PopulateNamedValues(Theme2ComboBox, "Essay", String.Empty, False)
@@ -63,7 +63,7 @@ Public Class frmQAdd
         Detail5TextBox.AutoCompleteMode = AutoCompleteMode.Suggest
         Detail5TextBox.AutoCompleteCustomSource = iColNames
 
-        iDataSet = False
+        lookupLocked = False
 
         ' StatusText and FieldBuffer(0..1) pass a name, format and detail in from another window.
         ' They are cleared after reading so the next open starts blank.
@@ -89,25 +89,25 @@ Public Class frmQAdd
 
         ' Places each link 5 px below its first panel before any extra panel is shown.
         ThemeLinkLabel.Top = Theme1Panel.Top + Theme1Panel.Height + 5
-        FormLinkLabel.Top = Field1Panel.Top + Field1Panel.Height + 5
+        FieldLinkLabel.Top = Field1Panel.Top + Field1Panel.Height + 5
 
     End Sub
     ''' <summary>
     ''' Capitalizes the words of each main entry when focus leaves it.
     ''' </summary>
-    Private Sub cLoads(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
+    Private Sub CapitalizeEntry(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles _
             NameTextBox.LostFocus, GenreComboBox.LostFocus, Theme1ComboBox.LostFocus, cmbCNam.LostFocus, Theme2ComboBox.LostFocus
         AppHelpers.CapitalizeWords(sender)
     End Sub
-    Private Sub cmbGen_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenreComboBox.SelectedIndexChanged
-        If iDataSet Then Exit Sub
+    Private Sub GenreComboBox_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GenreComboBox.SelectedIndexChanged
+        If lookupLocked Then Exit Sub
         Dim da As New OleDb.OleDbDataAdapter("Select methodD From tblCore Where ID = " & CType(GenreComboBox.SelectedItem, ComboItem).Id & StringTable.GetString(609241427), AppHelpers.ConnectionString)
         Dim ds As New DataTable
         da.Fill(ds)
 
         ' Stays raised until the end of this handler, so any re-entry during the fill returns at
         ' once.
-        iDataSet = True
+        lookupLocked = True
         Try
             ' The first two rows fill the two category boxes in query order. A missing row falls
             ' back to "Essay".
@@ -181,11 +181,11 @@ Public Class frmQAdd
             Detail5TextBox.Text = String.Empty
         End Try
 
-        iDataSet = False
+        lookupLocked = False
     End Sub
 
 
-    Private Sub btnExit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
+    Private Sub ExitButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExitButton.Click
         Me.Close()
     End Sub
     Private Function SqlText(ByVal value As String) As String
@@ -193,7 +193,7 @@ Public Class frmQAdd
         ' it's becomes it''s.
         Return If(value, String.Empty).Replace("'", "''")
     End Function
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
+    Private Sub AddButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddButton.Click
         ' The name needs at least 2 characters and the other required fields at least 3. The
         ' Question Name placeholder text passes its check.
         If NameTextBox.Text.Length < 2 Then
@@ -234,7 +234,7 @@ Public Class frmQAdd
             Exit Sub
         End If
 
-        Dim idGen, idCNam, iTh1, idF1, idTh2, idTh3, idTh4, idTh5, iTh2 As Integer
+        Dim idGen, idCNam, iTh1, idF1, idF2, idF3, idF4, idF5, iTh2 As Integer
 
         ' An item picked from the list supplies its Id. Typed text is looked up instead, and a
         ' negative result stops the save.
@@ -344,20 +344,20 @@ final_core:
         ' characters. A hidden panel keeps its text but is skipped.
         If Field2Panel.Visible = True And Field2ComboBox.Text.Length >= 3 Then
             If Field2ComboBox.SelectedIndex >= 0 Then
-                idTh2 = CType(Field2ComboBox.SelectedItem, ComboItem).Id
+                idF2 = CType(Field2ComboBox.SelectedItem, ComboItem).Id
             Else
-                idTh2 = CInt(AppHelpers.ExecuteInsertAndGetId("select ID from tblCore where methodName = '" & SqlText(Field2ComboBox.Text) & "'"))
-                If idTh2 < 0 Then
+                idF2 = CInt(AppHelpers.ExecuteInsertAndGetId("select ID from tblCore where methodName = '" & SqlText(Field2ComboBox.Text) & "'"))
+                If idF2 < 0 Then
                     MsgBox("Invalid Menu Item Selected", MsgBoxStyle.Information)
                     ' For row 2 a failed lookup leaves the handler, so the form is not reset.
                     Exit Sub
                 Else
-                    Field2ComboBox.Items.Add(New ComboItem(idTh2, Field2ComboBox.Text))
+                    Field2ComboBox.Items.Add(New ComboItem(idF2, Field2ComboBox.Text))
                 End If
             End If
 
             Try
-                AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idTh2 & "','" & SqlText(Detail2TextBox.Text) & "')")
+                AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idF2 & "','" & SqlText(Detail2TextBox.Text) & "')")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
                 Exit Sub
@@ -366,17 +366,17 @@ final_core:
         End If
         If Field3Panel.Visible = True And Field3ComboBox.Text.Length >= 3 Then
             If Field3ComboBox.SelectedIndex >= 0 Then
-                idTh3 = CType(Field3ComboBox.SelectedItem, ComboItem).Id
+                idF3 = CType(Field3ComboBox.SelectedItem, ComboItem).Id
             Else
-                idTh3 = CInt(AppHelpers.ExecuteInsertAndGetId("select ID from tblCore where methodName = '" & SqlText(Field3ComboBox.Text) & "'"))
+                idF3 = CInt(AppHelpers.ExecuteInsertAndGetId("select ID from tblCore where methodName = '" & SqlText(Field3ComboBox.Text) & "'"))
                 ' If a typed format is not found for rows 3 to 5, the remaining rows are skipped.
                 ' The form is still reset and "Done Adding" is still shown.
-                If idTh3 < 0 Then GoTo chl
-                Field3ComboBox.Items.Add(New ComboItem(idTh3, Field3ComboBox.Text))
+                If idF3 < 0 Then GoTo done_adding
+                Field3ComboBox.Items.Add(New ComboItem(idF3, Field3ComboBox.Text))
             End If
 
             Try
-                AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idTh3 & "','" & SqlText(Detail3TextBox.Text) & "')")
+                AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idF3 & "','" & SqlText(Detail3TextBox.Text) & "')")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
                 Exit Sub
@@ -385,15 +385,15 @@ final_core:
         End If
         If Field4Panel.Visible = True And Field4ComboBox.Text.Length >= 3 Then
             If Field4ComboBox.SelectedIndex >= 0 Then
-                idTh4 = CType(Field4ComboBox.SelectedItem, ComboItem).Id
+                idF4 = CType(Field4ComboBox.SelectedItem, ComboItem).Id
             Else
-                idTh4 = CInt(AppHelpers.ExecuteInsertAndGetId("select ID from tblCore where methodName = '" & SqlText(Field4ComboBox.Text) & "'"))
-                If idTh4 < 0 Then GoTo chl
-                Field4ComboBox.Items.Add(New ComboItem(idTh4, Field4ComboBox.Text))
+                idF4 = CInt(AppHelpers.ExecuteInsertAndGetId("select ID from tblCore where methodName = '" & SqlText(Field4ComboBox.Text) & "'"))
+                If idF4 < 0 Then GoTo done_adding
+                Field4ComboBox.Items.Add(New ComboItem(idF4, Field4ComboBox.Text))
             End If
 
             Try
-                AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idTh4 & "','" & SqlText(Detail4TextBox.Text) & "')")
+                AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idF4 & "','" & SqlText(Detail4TextBox.Text) & "')")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
                 Exit Sub
@@ -402,22 +402,22 @@ final_core:
         End If
         If Field5Panel.Visible = True And Field5ComboBox.Text.Length >= 3 Then
             If Field5ComboBox.SelectedIndex >= 0 Then
-                idTh5 = CType(Field5ComboBox.SelectedItem, ComboItem).Id
+                idF5 = CType(Field5ComboBox.SelectedItem, ComboItem).Id
             Else
-                idTh5 = CInt(AppHelpers.ExecuteInsertAndGetId("select ID from tblCore where methodName = '" & SqlText(Field5ComboBox.Text) & "'"))
-                If idTh5 < 0 Then GoTo chl
-                Field5ComboBox.Items.Add(New ComboItem(idTh5, Field5ComboBox.Text))
+                idF5 = CInt(AppHelpers.ExecuteInsertAndGetId("select ID from tblCore where methodName = '" & SqlText(Field5ComboBox.Text) & "'"))
+                If idF5 < 0 Then GoTo done_adding
+                Field5ComboBox.Items.Add(New ComboItem(idF5, Field5ComboBox.Text))
             End If
 
             Try
-                AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idTh5 & "','" & SqlText(Detail5TextBox.Text) & "')")
+                AppHelpers.ExecuteCommand("insert into tblCore (methodD,methodName,NAME) Values('Full_" & idGen & "','" & idF5 & "','" & SqlText(Detail5TextBox.Text) & "')")
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
                 Exit Sub
             End Try
 
         End If
-chl:
+done_adding:
         MsgBox("Done Adding", MsgBoxStyle.Information)
 
         ' Keeps the saved name for FormClosing after the text box is cleared below.
@@ -425,11 +425,11 @@ chl:
 
         ' Clearing the Genre text can move its selection to none, and the handler would then read
         ' an empty SelectedItem. The guard stops the handler from running.
-        iDataSet = True
+        lookupLocked = True
         NameTextBox.Text = String.Empty
         GenreComboBox.Text = String.Empty
         cmbCNam.Text = "No data found in stored database."
-        iDataSet = False
+        lookupLocked = False
         Theme1ComboBox.Text = "Essay"
         Theme2ComboBox.Text = "Essay"
         Theme2Panel.Visible = False
@@ -438,19 +438,19 @@ chl:
         Field3Panel.Visible = False
         Field4Panel.Visible = False
         Field5Panel.Visible = False
-        FormLinkLabel.Visible = True
-        FormLinkLabel.Top = Field1Panel.Top + Field1Panel.Height + 5
+        FieldLinkLabel.Visible = True
+        FieldLinkLabel.Top = Field1Panel.Top + Field1Panel.Height + 5
         ' Matches the state where only Field1Panel is visible, so the next click shows
         ' Field2Panel.
         counter = 0
     End Sub
-    Private Sub cThHd_lnk(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ThemeLinkLabel.LinkClicked
+    Private Sub ThemeLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ThemeLinkLabel.LinkClicked
         Theme2Panel.Visible = True
         ThemeLinkLabel.Top = Theme2Panel.Top + Theme2Panel.Height + 5
     End Sub
-    Private Sub cClck(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles FormLinkLabel.LinkClicked
+    Private Sub FieldLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles FieldLinkLabel.LinkClicked
         ' counter picks which hidden panel the next click shows, in order 2, 3, 4, 5. The case for
-        ' panel 5 leaves it unchanged, and cPlus recomputes it after every click.
+        ' panel 5 leaves it unchanged, and StackFieldPanels recomputes it after every click.
         Select Case counter
             Case 0
                 counter = 1
@@ -464,13 +464,13 @@ chl:
             Case 3
                 Field5Panel.Visible = True
         End Select
-        Call cPlus()
+        Call StackFieldPanels()
     End Sub
-    Private Sub cThHd_lnkHide(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles ThemeHeaderLinkLabel.LinkClicked
+    Private Sub Theme2LinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Theme2LinkLabel.LinkClicked
         Theme2Panel.Visible = False
         ThemeLinkLabel.Top = Theme1Panel.Top + Theme2Panel.Height + 5
     End Sub
-    Private Sub cClckHide(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Field2LinkLabel.LinkClicked, Field3LinkLabel.LinkClicked, Field4LinkLabel.LinkClicked, Field5LinkLabel.LinkClicked
+    Private Sub HideFieldPanel(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles Field2LinkLabel.LinkClicked, Field3LinkLabel.LinkClicked, Field4LinkLabel.LinkClicked, Field5LinkLabel.LinkClicked
         If sender Is Field2LinkLabel Then
             Field2Panel.Visible = False
         ElseIf sender Is Field3LinkLabel Then
@@ -480,9 +480,9 @@ chl:
         ElseIf sender Is Field5LinkLabel Then
             Field5Panel.Visible = False
         End If
-        Call cPlus()
+        Call StackFieldPanels()
     End Sub
-    Private Sub cPlus()
+    Private Sub StackFieldPanels()
         ' Stacks the visible extra panels 3 px apart under Field1Panel, and the link follows the
         ' last one. Field1Panel at top 15, height 64 ends at 79, so Field2Panel goes to 82 and the
         ' next panel to 149.
@@ -490,25 +490,25 @@ chl:
         If Field2Panel.Visible = True Then
             Field2Panel.Top = iH
             iH = Field2Panel.Bottom + 3
-            FormLinkLabel.Top = iH
+            FieldLinkLabel.Top = iH
         End If
         If Field3Panel.Visible = True Then
             Field3Panel.Top = iH
             iH = Field3Panel.Bottom + 3
-            FormLinkLabel.Top = iH
+            FieldLinkLabel.Top = iH
         End If
         If Field4Panel.Visible = True Then
             Field4Panel.Top = iH
             iH = Field4Panel.Bottom + 3
-            FormLinkLabel.Top = iH
+            FieldLinkLabel.Top = iH
         End If
         If Field5Panel.Visible = True Then
             Field5Panel.Top = iH
             iH = Field5Panel.Bottom + 3
-            FormLinkLabel.Top = iH
+            FieldLinkLabel.Top = iH
         End If
         If Field2Panel.Visible = False And Field3Panel.Visible = False And Field4Panel.Visible = False And Field5Panel.Visible = False Then
-            FormLinkLabel.Top = Field1Panel.Top + Field1Panel.Height + 3
+            FieldLinkLabel.Top = Field1Panel.Top + Field1Panel.Height + 3
             counter = 0
         End If
         If Field5Panel.Visible = False Then
@@ -527,12 +527,12 @@ chl:
         End If
     End Sub
 
-    Private Sub cText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Detail1TextBox.LostFocus _
+    Private Sub CleanDetailText(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Detail1TextBox.LostFocus _
         , Detail2TextBox.LostFocus, Detail3TextBox.LostFocus, Detail4TextBox.LostFocus, Detail5TextBox.LostFocus
         ' Cleans a detail entry when focus leaves it.
         AppHelpers.CleanTextBoxText(CType(sender, TextBox))
     End Sub
-    Private Sub cRwt(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles GenreLinkLabel.LinkClicked
+    Private Sub SearchLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles SearchLinkLabel.LinkClicked
         frmQA.MdiParent = frmMDI
         frmQA.Show()
         ' Restores the window if it was minimized, then brings it in front of the other MDI
@@ -540,7 +540,7 @@ chl:
         frmQA.WindowState = FormWindowState.Normal
         frmQA.BringToFront()
     End Sub
-    Private Sub clink(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles TitleNameLinkLabel.LinkClicked
+    Private Sub CategoriesLinkLabel_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles CategoriesLinkLabel.LinkClicked
         frmQC.MdiParent = frmMDI
         frmQC.Show()
         frmQC.WindowState = FormWindowState.Normal

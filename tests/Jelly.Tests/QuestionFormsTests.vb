@@ -51,7 +51,7 @@ Public Class QuestionFormsTests
         Dim form As frmQAdd = FillIn(9101)
         Click(form.ThemeLinkLabel)
         Pick(form.Theme2ComboBox, 9122, "Category B")
-        Click(form.FormLinkLabel)
+        Click(form.FieldLinkLabel)
         Pick(form.Field2ComboBox, 32, "Format B")
         form.Detail2TextBox.Text = "Detail B"
 
@@ -85,20 +85,20 @@ Public Class QuestionFormsTests
         Dim form As frmQAdd = Opened()
         For Each shown As Panel In {form.Field2Panel, form.Field3Panel, form.Field4Panel, form.Field5Panel}
             Assert.False(shown.Visible)
-            Click(form.FormLinkLabel)
+            Click(form.FieldLinkLabel)
             Assert.True(shown.Visible)
         Next
         Click(form.Field3LinkLabel)
         Assert.False(form.Field3Panel.Visible)
         Assert.Equal(form.Field2Panel.Bottom + 3, form.Field4Panel.Top)
-        Assert.Equal(form.Field5Panel.Bottom + 3, form.FormLinkLabel.Top)
-        Click(form.FormLinkLabel)
+        Assert.Equal(form.Field5Panel.Bottom + 3, form.FieldLinkLabel.Top)
+        Click(form.FieldLinkLabel)
         Assert.True(form.Field3Panel.Visible)
         Assert.Equal(form.Field2Panel.Bottom + 3, form.Field3Panel.Top)
 
         Click(form.ThemeLinkLabel)
         Assert.True(form.Theme2Panel.Visible)
-        Click(form.ThemeHeaderLinkLabel)
+        Click(form.Theme2LinkLabel)
         Assert.False(form.Theme2Panel.Visible)
         form.Close()
     End Sub
@@ -106,8 +106,8 @@ Public Class QuestionFormsTests
     <Fact>
     Public Sub AdvanceSearchAndCategoriesOpenInsideFrmMDI()
         Dim form As New frmQAdd
-        Click(form.GenreLinkLabel)
-        Click(form.TitleNameLinkLabel)
+        Click(form.SearchLinkLabel)
+        Click(form.CategoriesLinkLabel)
         Assert.Same(Jelly.My.MyProject.Forms.frmMDI, Jelly.My.MyProject.Forms.frmQA.MdiParent)
         Assert.Same(Jelly.My.MyProject.Forms.frmMDI, Jelly.My.MyProject.Forms.frmQC.MdiParent)
         Jelly.My.MyProject.Forms.frmQA.Dispose()
