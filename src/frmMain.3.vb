@@ -25,8 +25,8 @@ Partial Public Class frmMain
 
         ' These two selections are made before _ignoreComboChange is raised, so they are not
         ' masked by it.
-        GetSecondComboBox.SelectedIndex = 0
-        GetFirstComboBox.SelectedIndex = 0
+        cmbOccu.SelectedIndex = 0
+        cmbAge.SelectedIndex = 0
 
         ' The flag stays raised while the combo boxes are filled and preselected. It is cleared
         ' again before LoadFontsAndData runs.
@@ -38,8 +38,8 @@ Partial Public Class frmMain
 
         PopulateNamedValues(ComboBox4, StringTable.GetString(609238031), String.Empty, False)
 
-        PopulateListItems(ThemeComboBox, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
-        PopulateListItems(GetModeComboBox, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
+        PopulateListItems(cmbDx, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
+        PopulateListItems(cmbDD, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
 
         ' The extra entry goes in at index 0, so selecting index 0 below picks it rather than the
         ' first loaded value.
@@ -54,15 +54,15 @@ Partial Public Class frmMain
         _ignoreComboChange = False
 
         LoadFontsAndData()
-        GetLevelGauge.Body.Visible = False
-        GetProgressGauge.Body.Visible = False
+        txtLPan.Body.Visible = False
+        txtRPan.Body.Visible = False
 
         ' Reparents the close button from its container onto the form itself.
         btnExit.Parent = Me
 
         ToolTip1.SetToolTip(DataGridView5, StringTable.GetString(609238436))
         ToolTip1.SetToolTip(DataGridView3, StringTable.GetString(609238436))
-        ToolTip1.SetToolTip(GetGrid2, StringTable.GetString(609238421))
+        ToolTip1.SetToolTip(DGVview, StringTable.GetString(609238421))
 
     End Sub
 
@@ -166,29 +166,29 @@ Partial Public Class frmMain
         Next
 
         SetupAutoComplete(TextBox2, StringTable.GetString(609251796), StringTable.GetString(609252666), _addSource)
-        SetupAutoComplete(GetThirteenthTextBox, StringTable.GetString(609247783), StringTable.GetString(609248449), _autoCompleteItems)
-        SetupAutoComplete(SearchTextBox, StringTable.GetString(609247764), StringTable.GetString(609248787), _autoCompleteHistory)
+        SetupAutoComplete(txtAddress, StringTable.GetString(609247783), StringTable.GetString(609248449), _autoCompleteItems)
+        SetupAutoComplete(txtCO, StringTable.GetString(609247764), StringTable.GetString(609248787), _autoCompleteHistory)
 
-        CommentTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        PathTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        DescriptionTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        ValueTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        NameTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFourthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFifteenthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetThirdTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFifthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetSecondTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt1.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt2.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt3.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt4.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt5.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt1.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt2.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt3.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt4.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt5.Font = New Font(ReportSubtitle, LargeFontSize)
         cmbIsbnClipboard.Font = New Font(ReportSubtitle, LargeFontSize)
 
         ' The filter list uses a fixed size of 10, not LargeFontSize.
-        GetFilterListBox.Font = New Font(ReportSubtitle, 10)
+        lstWord.Font = New Font(ReportSubtitle, 10)
         ' Columns are looked up by name. An unknown name throws and stops the rest of the load.
-        GetThirdGrid.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
+        dgvNick.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
         GetSuggestionGrid.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
         DataGridView2.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
         GetFirstGrid.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        PreviewControl.DropDownList.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtNote.DropDownList.Font = New Font(ReportSubtitle, LargeFontSize)
 
         Dim daData As New OleDb.OleDbDataAdapter(StringTable.GetString(609238808), ConnectionString)
         daData.Fill(_wordTable)
@@ -211,8 +211,8 @@ Partial Public Class frmMain
         End While
 
         ' Bound after the merge, so the list shows both the adapter rows and the reader rows.
-        GetFilterListBox.DataSource = _wordTable
-        GetFilterListBox.DisplayMember = StringTable.GetString(609238176)
+        lstWord.DataSource = _wordTable
+        lstWord.DisplayMember = StringTable.GetString(609238176)
 
         Dim daData2 As New OleDb.OleDbDataAdapter(StringTable.GetString(609238198), ConnectionString)
         daData2.Fill(_briefTable)

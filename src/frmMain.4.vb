@@ -12,16 +12,16 @@ Partial Public Class frmMain
         End If
 
         If ee.KeyCode = Keys.F5 Then
-            If sender Is GetFourthTextBox Then
-                AppHelpers.PassIndex = LookupId(CommentTextBox.Text, True)
-            ElseIf sender Is GetFifteenthTextBox Then
-                AppHelpers.PassIndex = LookupId(PathTextBox.Text, True)
-            ElseIf sender Is GetThirdTextBox Then
-                AppHelpers.PassIndex = LookupId(DescriptionTextBox.Text, True)
-            ElseIf sender Is GetFifthTextBox Then
-                AppHelpers.PassIndex = LookupId(ValueTextBox.Text, True)
-            ElseIf sender Is GetSecondTextBox Then
-                AppHelpers.PassIndex = LookupId(NameTextBox.Text, True)
+            If sender Is txtPnt1 Then
+                AppHelpers.PassIndex = LookupId(cmbPnt1.Text, True)
+            ElseIf sender Is txtPnt2 Then
+                AppHelpers.PassIndex = LookupId(cmbPnt2.Text, True)
+            ElseIf sender Is txtPnt3 Then
+                AppHelpers.PassIndex = LookupId(cmbPnt3.Text, True)
+            ElseIf sender Is txtPnt4 Then
+                AppHelpers.PassIndex = LookupId(cmbPnt4.Text, True)
+            ElseIf sender Is txtPnt5 Then
+                AppHelpers.PassIndex = LookupId(cmbPnt5.Text, True)
             End If
 
             If CallByName(sender, StringTable.GetString(609241233), CallType.Get) > 2 Then
@@ -44,7 +44,7 @@ Partial Public Class frmMain
                                 ee.KeyCode = Keys.PageDown Or _
                                 ee.KeyCode = Keys.PageUp) Then
             _isEditing = True
-            GetSearchTextBox.Text = String.Empty
+            txtWord.Text = String.Empty
             _isEditing = False
         End If
 
@@ -57,7 +57,7 @@ Partial Public Class frmMain
 
         If ee.KeyCode = Keys.Right Then
             Try
-                GetFilterListBox.SelectedIndex = GetFilterListBox.SelectedIndex + 1
+                lstWord.SelectedIndex = lstWord.SelectedIndex + 1
                 _historyPosition = -3
             Catch o As Exception
 
@@ -66,7 +66,7 @@ Partial Public Class frmMain
 
         If ee.KeyCode = Keys.Left Then
             Try
-                GetFilterListBox.SelectedIndex = GetFilterListBox.SelectedIndex - 1
+                lstWord.SelectedIndex = lstWord.SelectedIndex - 1
                 _historyPosition = -3
             Catch o As Exception
 
@@ -113,7 +113,7 @@ Partial Public Class frmMain
         If i = -1 Then
             GetSuggestionGrid.DataSource = tbl
         Else
-            GetThirdGrid.DataSource = tbl
+            dgvNick.DataSource = tbl
         End If
 
     End Sub
@@ -122,20 +122,20 @@ Partial Public Class frmMain
     Private Sub HandleSearchButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim box As TextBox
         If sender Is btnSet1 Then
-            AppHelpers.PassIndex = LookupId(CommentTextBox.Text, True)
-            box = GetFourthTextBox
+            AppHelpers.PassIndex = LookupId(cmbPnt1.Text, True)
+            box = txtPnt1
         ElseIf sender Is btnSet2 Then
-            AppHelpers.PassIndex = LookupId(PathTextBox.Text, True)
-            box = GetFifteenthTextBox
+            AppHelpers.PassIndex = LookupId(cmbPnt2.Text, True)
+            box = txtPnt2
         ElseIf sender Is btnSet3 Then
-            AppHelpers.PassIndex = LookupId(DescriptionTextBox.Text, True)
-            box = GetThirdTextBox
+            AppHelpers.PassIndex = LookupId(cmbPnt3.Text, True)
+            box = txtPnt3
         ElseIf sender Is btnSet4 Then
-            AppHelpers.PassIndex = LookupId(ValueTextBox.Text, True)
-            box = GetFifthTextBox
+            AppHelpers.PassIndex = LookupId(cmbPnt4.Text, True)
+            box = txtPnt4
         ElseIf sender Is btnSet5 Then
-            AppHelpers.PassIndex = LookupId(NameTextBox.Text, True)
-            box = GetSecondTextBox
+            AppHelpers.PassIndex = LookupId(cmbPnt5.Text, True)
+            box = txtPnt5
         End If
 
         If box.SelectionLength > 2 Then
@@ -172,63 +172,63 @@ Partial Public Class frmMain
         End If
 
 
-        If Val(GetNumberTextBox.Text) = 0 Then
+        If Val(txtAge.Text) = 0 Then
             MsgBox(StringTable.GetString(609248144), MsgBoxStyle.Information)
-            GetNumberTextBox.Focus()
+            txtAge.Focus()
             Exit Sub
         End If
 
-        GetNinthTextBox.Text = GetNinthTextBox.Text.Trim.Replace(StringTable.GetString(609250616), String.Empty)
-        If GetNinthTextBox.Text = String.Empty Then
+        txtNam.Text = txtNam.Text.Trim.Replace(StringTable.GetString(609250616), String.Empty)
+        If txtNam.Text = String.Empty Then
             MsgBox(StringTable.GetString(609248104), MsgBoxStyle.Information)
-            GetNinthTextBox.Focus()
+            txtNam.Focus()
             Exit Sub
         End If
 
-        Dim PreText As String = JoinListItems(ItemListBox)
-        Dim SLink As String = JoinListItems(GetItemsListBox)
+        Dim PreText As String = JoinListItems(lstDx)
+        Dim SLink As String = JoinListItems(lstDD)
 
-        Dim t1 As Integer = CInt(IIf(GetSeventeenthLabel.Text.IndexOf(StringTable.GetString(609253250)) = 0, 1, 0))
-        Dim t2 As Integer = CInt(IIf(GetSeventeenthLabel.Text.IndexOf(StringTable.GetString(609236704)) = 0, 1, 0))
+        Dim t1 As Integer = CInt(IIf(lblVTyp.Text.IndexOf(StringTable.GetString(609253250)) = 0, 1, 0))
+        Dim t2 As Integer = CInt(IIf(lblVTyp.Text.IndexOf(StringTable.GetString(609236704)) = 0, 1, 0))
 
 
         Try
 
 
-            AppHelpers.ExecuteCommand(StringTable.GetString(609236723) & SqlText(GetNinthTextBox.Text) & StringTable.GetString(609236695) & Val(GetNumberTextBox.Text) _
-                & StringTable.GetString(609247738) & SqlText(GetFirstComboBox.Text) & StringTable.GetString(609247716) & SqlText(cmbSex.Text) _
-                & StringTable.GetString(609236697) & SqlText(SearchTextBox.Text) _
-                & StringTable.GetString(609247691) & SqlText(GetThirteenthTextBox.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609242828), String.Empty)) _
+            AppHelpers.ExecuteCommand(StringTable.GetString(609236723) & SqlText(txtNam.Text) & StringTable.GetString(609236695) & Val(txtAge.Text) _
+                & StringTable.GetString(609247738) & SqlText(cmbAge.Text) & StringTable.GetString(609247716) & SqlText(cmbSex.Text) _
+                & StringTable.GetString(609236697) & SqlText(txtCO.Text) _
+                & StringTable.GetString(609247691) & SqlText(txtAddress.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609242828), String.Empty)) _
                 & StringTable.GetString(609247707) & SqlText(txtMob.Text) & StringTable.GetString(609236651) & SqlText(txtMail.Text) _
-                & StringTable.GetString(609247679) & SqlText(GetSecondComboBox.Text) & StringTable.GetString(609236667) & SqlText(PreviewControl.GetDisplayText(True)) _
+                & StringTable.GetString(609247679) & SqlText(cmbOccu.Text) & StringTable.GetString(609236667) & SqlText(txtNote.GetDisplayText(True)) _
                 & StringTable.GetString(609236618) & _currentId)
 
             AppHelpers.ExecuteCommand(StringTable.GetString(609236583) & Val(txtTk.Text) & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236603) & SqlText(txtBP.Text) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236544) & Val(txtTemp.Text) & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236564) & Val(txtWt.Text) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236570) & SqlText(CommentTextBox.Text) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236525) & SqlText(PathTextBox.Text) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236528) & SqlText(DescriptionTextBox.Text) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236483) & SqlText(ValueTextBox.Text) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236502) & SqlText(NameTextBox.Text) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236505) & SortComboBox.SelectedIndex & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236570) & SqlText(cmbPnt1.Text) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236525) & SqlText(cmbPnt2.Text) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236528) & SqlText(cmbPnt3.Text) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236483) & SqlText(cmbPnt4.Text) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236502) & SqlText(cmbPnt5.Text) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236505) & cmbPntS1.SelectedIndex & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236972) & cmbPntS2.SelectedIndex & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236991) & TargetComboBox.SelectedIndex & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236991) & cmbPntS3.SelectedIndex & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236930) & cmbPntS4.SelectedIndex & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236949) & GetThirdComboBox.SelectedIndex & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236952) & GetFourthTextBox.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236913) & GetFifteenthTextBox.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236867) & GetThirdTextBox.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236885) & GetFifthTextBox.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236839) & GetSecondTextBox.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236841) & IIf(GetFirstRadioButton.Checked, 0, 1) & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236949) & cmbPntS5.SelectedIndex & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236952) & txtPnt1.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236913) & txtPnt2.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236867) & txtPnt3.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236885) & txtPnt4.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236839) & txtPnt5.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236841) & IIf(optPnt5Lt.Checked, 0, 1) & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236858) & SqlText(PreText) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236815) & IIf(GetEnableCheckBox.Checked, 1, 0) & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236815) & IIf(chkDx.Checked, 1, 0) & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236819) & SqlText(SLink) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236824) & IIf(GetOptionCheckBox.Checked, 1, 0) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236780) & SqlText(GetLevelGauge.GetDisplayText(True)) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236799) & SqlText(GetProgressGauge.GetDisplayText(True)) _
+                & StringTable.GetString(609236824) & IIf(chkDD.Checked, 1, 0) & StringTable.GetString(609254666) _
+                & StringTable.GetString(609236780) & SqlText(txtLPan.GetDisplayText(True)) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236799) & SqlText(txtRPan.GetDisplayText(True)) _
                 & StringTable.GetString(609236738) & t1 & StringTable.GetString(609236755) & t2 _
                 & StringTable.GetString(609236197) & _currentId2)
 
@@ -238,33 +238,33 @@ Partial Public Class frmMain
 
             Try
 
-                If CommentTextBox.Text.Length > 1 Then
-                    If Not C1.ContainsKey(CommentTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(CommentTextBox.Text) & StringTable.GetString(609247311))
+                If cmbPnt1.Text.Length > 1 Then
+                    If Not C1.ContainsKey(cmbPnt1.Text) Then
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt1.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
-                If PathTextBox.Text.Length > 1 Then
-                    If Not C1.ContainsKey(PathTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(PathTextBox.Text) & StringTable.GetString(609247311))
+                If cmbPnt2.Text.Length > 1 Then
+                    If Not C1.ContainsKey(cmbPnt2.Text) Then
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt2.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
-                If DescriptionTextBox.Text.Length > 1 Then
-                    If Not C1.ContainsKey(DescriptionTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(DescriptionTextBox.Text) & StringTable.GetString(609247311))
+                If cmbPnt3.Text.Length > 1 Then
+                    If Not C1.ContainsKey(cmbPnt3.Text) Then
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt3.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
-                If ValueTextBox.Text.Length > 1 Then
-                    If Not C1.ContainsKey(ValueTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(ValueTextBox.Text) & StringTable.GetString(609247311))
+                If cmbPnt4.Text.Length > 1 Then
+                    If Not C1.ContainsKey(cmbPnt4.Text) Then
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt4.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
-                If NameTextBox.Text.Length > 1 Then
-                    If Not C1.ContainsKey(NameTextBox.Text) Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(NameTextBox.Text) & StringTable.GetString(609247311))
+                If cmbPnt5.Text.Length > 1 Then
+                    If Not C1.ContainsKey(cmbPnt5.Text) Then
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt5.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
@@ -275,7 +275,7 @@ Partial Public Class frmMain
 
 
 
-            Dim yx As String = GetFourthTextBox.Text & StringTable.GetString(609250638) & GetFifteenthTextBox.Text & StringTable.GetString(609250638) & GetThirdTextBox.Text & StringTable.GetString(609250638) & GetFifthTextBox.Text & StringTable.GetString(609250638) & GetSecondTextBox.Text
+            Dim yx As String = txtPnt1.Text & StringTable.GetString(609250638) & txtPnt2.Text & StringTable.GetString(609250638) & txtPnt3.Text & StringTable.GetString(609250638) & txtPnt4.Text & StringTable.GetString(609250638) & txtPnt5.Text
             yx = yx.Replace(StringTable.GetString(609236179), String.Empty).Replace(StringTable.GetString(609236187), String.Empty).Replace(StringTable.GetString(609236131), String.Empty).Replace(StringTable.GetString(609236139), String.Empty).Replace(StringTable.GetString(609250616), StringTable.GetString(609236906))
             yx = yx.Replace(AppHelpers.LineBreak, StringTable.GetString(609250638)).Replace(StringTable.GetString(609236147), String.Empty).Replace(StringTable.GetString(609254673), String.Empty).Replace(StringTable.GetString(609236155), String.Empty).Replace(StringTable.GetString(609236099), String.Empty)
             yx = yx.Replace(StringTable.GetString(609236106), String.Empty).Replace(StringTable.GetString(609236114), String.Empty).Replace(StringTable.GetString(609236122), String.Empty)
@@ -300,7 +300,7 @@ Partial Public Class frmMain
             Next
 
             _hasLoaded = False
-            GetLabel1.Visible = True
+            lblMsg.Visible = True
             _historyPosition = 1
 
         Catch ex As Exception

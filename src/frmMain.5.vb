@@ -164,7 +164,7 @@ SKIPBILINSERT:
         ComboBox4.SelectedIndex = 0
         cmbIsbnClipboard.Text = String.Empty
         TextBox2.Text = String.Empty
-        cmdClearClipboard.Visible = False
+        btnClear.Visible = False
     End Sub
 
     ''' <summary>
@@ -184,9 +184,9 @@ SKIPBILINSERT:
         'If both controls are empty then cancel the update
         If ComboBox5.Text.Trim = String.Empty And cmbIsbnClipboard.Text.Trim = String.Empty Then
 
-            ' An empty update is abandoned by raising GetPreviousButton's click, so whatever that
+            ' An empty update is abandoned by raising btnCancel's click, so whatever that
             ' button does on cancel happens here too.
-            GetPreviousButton.PerformClick()
+            btnCancel.PerformClick()
 
             Exit Sub
 
@@ -299,16 +299,16 @@ SKIPBILINSERT:
 
         'Reset the controls to the original state
 
-        ApplyButton.Enabled = False
-        GetPreviousButton.Visible = False
-        BrowseButton.Visible = True
+        btnChng.Enabled = False
+        btnCancel.Visible = False
+        btnAdd.Visible = True
         TabControl1.Enabled = True
 
         ComboBox5.SelectedIndex = 0
         ComboBox4.SelectedIndex = 0
         cmbIsbnClipboard.Text = String.Empty
         TextBox2.Text = String.Empty
-        cmdClearClipboard.Visible = False
+        btnClear.Visible = False
 
     End Sub
 
@@ -325,11 +325,11 @@ SKIPBILINSERT:
         cmbIsbnClipboard.Text = String.Empty & DataGridView2("ISBN", e).Value
 
         'Enable the editing controls
-        ApplyButton.Enabled = True
+        btnChng.Enabled = True
         'Show the button to cancel the update
-        GetPreviousButton.Visible = True
+        btnCancel.Visible = True
         'Hide the save button
-        BrowseButton.Visible = False
+        btnAdd.Visible = False
         'Disable the tabs while editing
         TabControl1.Enabled = False
 
@@ -353,11 +353,11 @@ SKIPBILINSERT:
         TextBox2.Text = String.Empty
         cmbIsbnClipboard.Text = String.Empty
         'Leave the update mode
-        ApplyButton.Enabled = False
-        GetPreviousButton.Visible = False
-        BrowseButton.Visible = True
+        btnChng.Enabled = False
+        btnCancel.Visible = False
+        btnAdd.Visible = True
         TabControl1.Enabled = True
-        cmdClearClipboard.Visible = False
+        btnClear.Visible = False
     End Sub
 
     Private Sub DeleteRow(ByVal sender As System.Object, ByVal e As System.EventArgs)

@@ -80,32 +80,32 @@ Partial Public Class frmMain
             AppHelpers.ExecuteCommand(StringTable.GetString(609235403) & VendorLP & StringTable.GetString(609250616))
             AppHelpers.ExecuteCommand(StringTable.GetString(609235866) & VendorLP & StringTable.GetString(609236114) & VendorLP & StringTable.GetString(609250616))
         End If
-        VendorRa = JoinListItems(ItemListBox)
-        VendorPNRa = JoinListItems(GetItemsListBox)
+        VendorRa = JoinListItems(lstDx)
+        VendorPNRa = JoinListItems(lstDD)
 
         AppHelpers.ExecuteCommand(StringTable.GetString(609235376) & VendorLP & StringTable.GetString(609247342) &
-            CommentTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
-            PathTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
-            DescriptionTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
-            ValueTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
-            NameTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247347) &
-            CStr(SortComboBox.SelectedIndex) & StringTable.GetString(609254666) &
+            cmbPnt1.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
+            cmbPnt2.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
+            cmbPnt3.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
+            cmbPnt4.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
+            cmbPnt5.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247347) &
+            CStr(cmbPntS1.SelectedIndex) & StringTable.GetString(609254666) &
             CStr(cmbPntS2.SelectedIndex) & StringTable.GetString(609254666) &
-            CStr(TargetComboBox.SelectedIndex) & StringTable.GetString(609254666) &
+            CStr(cmbPntS3.SelectedIndex) & StringTable.GetString(609254666) &
             CStr(cmbPntS4.SelectedIndex) & StringTable.GetString(609254666) &
-            CStr(GetThirdComboBox.SelectedIndex) & StringTable.GetString(609247353) &
-            GetFourthTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
-            GetFifteenthTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
-            GetThirdTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
-            GetFifthTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
-            GetSecondTextBox.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247347) &
-            IIf(GetFirstRadioButton.Checked, 0, 1) & StringTable.GetString(609247353) &
+            CStr(cmbPntS5.SelectedIndex) & StringTable.GetString(609247353) &
+            txtPnt1.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
+            txtPnt2.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
+            txtPnt3.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
+            txtPnt4.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
+            txtPnt5.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247347) &
+            IIf(optPnt5Lt.Checked, 0, 1) & StringTable.GetString(609247353) &
             SqlText(VendorRa) & StringTable.GetString(609247347) &
-            IIf(GetEnableCheckBox.Checked, 1, 0) & StringTable.GetString(609247353) &
+            IIf(chkDx.Checked, 1, 0) & StringTable.GetString(609247353) &
             SqlText(VendorPNRa) & StringTable.GetString(609247347) &
-            IIf(GetOptionCheckBox.Checked, 1, 0) & StringTable.GetString(609247353) &
-            SqlText(GetLevelGauge.ValueText(True)) & StringTable.GetString(609247342) &
-            SqlText(GetProgressGauge.ValueText(True)) & StringTable.GetString(609247311))
+            IIf(chkDD.Checked, 1, 0) & StringTable.GetString(609247353) &
+            SqlText(txtLPan.ValueText(True)) & StringTable.GetString(609247342) &
+            SqlText(txtRPan.ValueText(True)) & StringTable.GetString(609247311))
 
         For Each AppHelpers.CurrentRow In _dataTable.Rows
             AppHelpers.ExecuteCommand(StringTable.GetString(609235777) & VendorLP & StringTable.GetString(609236114) & VendorLP & StringTable.GetString(609247342) &
@@ -126,31 +126,31 @@ Partial Public Class frmMain
         AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609226433) & AppHelpers.StatusText & StringTable.GetString(609250616))
         If AppHelpers.Reader.HasRows Then
             AppHelpers.Reader.Read()
-            CommentTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237678))
-            PathTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237683))
-            DescriptionTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237688))
-            ValueTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237645))
-            NameTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237650))
-            GetFourthTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237607))
-            GetFifteenthTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237611))
-            GetThirdTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237631))
-            GetFifthTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237571))
-            GetSecondTextBox.Text = "" & AppHelpers.Reader(StringTable.GetString(609237591))
-            SortComboBox.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237595))))
+            cmbPnt1.Text = "" & AppHelpers.Reader(StringTable.GetString(609237678))
+            cmbPnt2.Text = "" & AppHelpers.Reader(StringTable.GetString(609237683))
+            cmbPnt3.Text = "" & AppHelpers.Reader(StringTable.GetString(609237688))
+            cmbPnt4.Text = "" & AppHelpers.Reader(StringTable.GetString(609237645))
+            cmbPnt5.Text = "" & AppHelpers.Reader(StringTable.GetString(609237650))
+            txtPnt1.Text = "" & AppHelpers.Reader(StringTable.GetString(609237607))
+            txtPnt2.Text = "" & AppHelpers.Reader(StringTable.GetString(609237611))
+            txtPnt3.Text = "" & AppHelpers.Reader(StringTable.GetString(609237631))
+            txtPnt4.Text = "" & AppHelpers.Reader(StringTable.GetString(609237571))
+            txtPnt5.Text = "" & AppHelpers.Reader(StringTable.GetString(609237591))
+            cmbPntS1.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237595))))
             cmbPntS2.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237551))))
-            TargetComboBox.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237555))))
+            cmbPntS3.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237555))))
             cmbPntS4.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237511))))
-            GetThirdComboBox.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237515))))
-            GetFirstRadioButton.Checked = True
+            cmbPntS5.SelectedIndex = CInt(Val("" & AppHelpers.Reader(StringTable.GetString(609237515))))
+            optPnt5Lt.Checked = True
             If AppHelpers.Reader(StringTable.GetString(609237964)) = 1 Then optPnt5Rt.Checked = True
-            GetEnableCheckBox.Checked = False
-            If AppHelpers.Reader(StringTable.GetString(609237982)) = 1 Then GetEnableCheckBox.Checked = True
-            GetOptionCheckBox.Checked = False
-            If AppHelpers.Reader(StringTable.GetString(609237923)) = 1 Then GetOptionCheckBox.Checked = True
-            FillListBox("" & AppHelpers.Reader(StringTable.GetString(609244243)), ItemListBox)
-            FillListBox("" & AppHelpers.Reader(StringTable.GetString(609237928)), GetItemsListBox)
-            GetLevelGauge.ValueText(True, "" & AppHelpers.Reader(StringTable.GetString(609237951)))
-            GetProgressGauge.ValueText(True, "" & AppHelpers.Reader(StringTable.GetString(609237892)))
+            chkDx.Checked = False
+            If AppHelpers.Reader(StringTable.GetString(609237982)) = 1 Then chkDx.Checked = True
+            chkDD.Checked = False
+            If AppHelpers.Reader(StringTable.GetString(609237923)) = 1 Then chkDD.Checked = True
+            FillListBox("" & AppHelpers.Reader(StringTable.GetString(609244243)), lstDx)
+            FillListBox("" & AppHelpers.Reader(StringTable.GetString(609237928)), lstDD)
+            txtLPan.ValueText(True, "" & AppHelpers.Reader(StringTable.GetString(609237951)))
+            txtRPan.ValueText(True, "" & AppHelpers.Reader(StringTable.GetString(609237892)))
         End If
         AppHelpers.Reader.Close()
         If _dataTable.Rows.Count > 0 Then
@@ -221,58 +221,58 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub EnableActionButtons(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        GetAnimationTimer.Enabled = True
+        tmrBtoE.Enabled = True
     End Sub
 
     Private Sub ShowPopup(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetPanel1.Parent = SearchTabPage
-        GetPanel1.Location = New Point(45, 30)
-        GetPanel1.Visible = True
-        GetPanel1.BringToFront()
+        panForm.Parent = SearchTabPage
+        panForm.Location = New Point(45, 30)
+        panForm.Visible = True
+        panForm.BringToFront()
         Panel1.Height = 165
-        GetAnimationTimer.Enabled = True
-        GetLabel3.Text = StringTable.GetString(609226654) & ComboBox5.Text
+        tmrBtoE.Enabled = True
+        lblPanForm.Text = StringTable.GetString(609226654) & ComboBox5.Text
     End Sub
 
     Private Sub ShowPopupIfText(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetPanel1.Parent = SearchTabPage
-        GetPanel1.Location = New Point(45, 30)
+        panForm.Parent = SearchTabPage
+        panForm.Location = New Point(45, 30)
         Panel1.Height = 165
         If ComboBox5.Text.Trim = String.Empty Then Return
-        GetPanel1.Visible = True
-        GetPanel1.BringToFront()
-        GetAnimationTimer.Enabled = True
-        GetLabel3.Text = StringTable.GetString(609226654) & ComboBox5.Text
+        panForm.Visible = True
+        panForm.BringToFront()
+        tmrBtoE.Enabled = True
+        lblPanForm.Text = StringTable.GetString(609226654) & ComboBox5.Text
     End Sub
 
     Private Sub HidePopup(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        GetPanel1.Visible = False
-        Panel7.Visible = False
+        panForm.Visible = False
+        panAuto.Visible = False
         Panel1.Height = 165
     End Sub
 
     Private Sub HidePopupAndSuggestions(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        GetPanel1.Visible = False
-        Panel7.Visible = False
+        panForm.Visible = False
+        panAuto.Visible = False
         Panel1.Height = 165
     End Sub
 
     Private Sub HidePanel(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        GetPanel1.Visible = False
+        panForm.Visible = False
     End Sub
 
     Private Sub HideSuggestions(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Panel7.Visible = False
+        panAuto.Visible = False
     End Sub
 
     Private Sub HidePopupAndReset(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetPanel1.Visible = False
-        Panel7.Visible = False
+        panForm.Visible = False
+        panAuto.Visible = False
         Panel1.Height = 165
     End Sub
 
     Private Sub HidePanelOnLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        GetPanel1.Visible = False
+        panForm.Visible = False
     End Sub
 
     Private Sub FillDetailsFromRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
@@ -282,13 +282,13 @@ Partial Public Class frmMain
         _isEditing = True
         cmbIsbnClipboard.Text = "" & GetFirstGrid(StringTable.GetString(609244746), e.RowIndex).Value
         _isEditing = False
-        GetPanel1.Visible = False
-        BrowseButton.Focus()
+        panForm.Visible = False
+        btnAdd.Focus()
     End Sub
 
     Private Sub SearchAndShow(ByVal sender As Object, ByVal e As System.EventArgs)
         AppHelpers.CapitalizeWords(ComboBox5)
-        GetLabel3.Text = StringTable.GetString(609226654) & ComboBox5.Text
+        lblPanForm.Text = StringTable.GetString(609226654) & ComboBox5.Text
     End Sub
 
     Private Sub OpenLinkInBrowser(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
@@ -298,15 +298,15 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub FilterByText(ByVal sender As Object, ByVal e As System.EventArgs)
-        If GetPanel1.Visible = False Then Return
+        If panForm.Visible = False Then Return
         If _ignoreComboChange = True Then Return
         If ComboBox5.Text.Trim = String.Empty Then
             _briefTable.DefaultView.RowFilter = String.Empty
         Else
             Dim rowFilter As String = String.Empty
-            If GetRadio2.Checked = True Then
+            If rbGNam.Checked = True Then
                 rowFilter = StringTable.GetString(609226575) & ComboBox5.Text.Replace(StringTable.GetString(609250616), "").Replace(StringTable.GetString(609226588), "") & StringTable.GetString(609254296)
-            ElseIf GetRadio1.Checked = True Then
+            ElseIf rbTNam.Checked = True Then
                 rowFilter = StringTable.GetString(609226532) & ComboBox5.Text.Replace(StringTable.GetString(609250616), "").Replace(StringTable.GetString(609226588), "") & StringTable.GetString(609254296)
             End If
             _briefTable.DefaultView.RowFilter = rowFilter

@@ -6,7 +6,7 @@ Partial Public Class frmMain
 
     Private Sub FilterBriefTable(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Filtering runs only while the panel is shown and not while the combo is being refilled.
-        If Not GetPanel1().Visible Then Exit Sub
+        If Not panForm().Visible Then Exit Sub
         If _ignoreComboChange Then Exit Sub
 
         ' Text that is blank or whitespace-only clears the filter and shows every row.
@@ -15,12 +15,12 @@ Partial Public Class frmMain
         Else
             Dim str As String = String.Empty
             ' If neither radio is checked, str stays empty and the filter is cleared.
-            If GetRadio2().Checked Then
+            If rbGNam().Checked Then
                 ' The characters given by these two entries are stripped from the typed text
                 ' before it is placed inside the filter expression.
                 str = StringTable.GetString(609226575) & ComboBox5().Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609226588), String.Empty) & _
                     StringTable.GetString(609254296)
-            ElseIf GetRadio1().Checked Then
+            ElseIf rbTNam().Checked Then
                 str = StringTable.GetString(609226532) & ComboBox5().Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609226588), String.Empty) & _
                     StringTable.GetString(609254296)
             End If
@@ -31,11 +31,11 @@ Partial Public Class frmMain
     Private Sub OnTableComboChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _ignoreComboChange Then Exit Sub
         If ComboBox5().Text = StringTable.GetString(609250638) Then
-            GetLinkLabel().Text = String.Empty
+            lblGNam().Text = String.Empty
             Exit Sub
         End If
 
-        GetLabel3().Text = StringTable.GetString(609226654) & ComboBox5().Text
+        lblPanForm().Text = StringTable.GetString(609226654) & ComboBox5().Text
         ' This needs a ComboItem selected in ComboBox5, because its Id is appended to the query.
         AppHelpers.PendingText = StringTable.GetString(609226545) & CType(ComboBox5().SelectedItem, ComboItem).Id & StringTable.GetString(609225903)
         Dim _dta As OleDbDataAdapter
@@ -45,8 +45,8 @@ Partial Public Class frmMain
         _da.Fill(_dt)
         GetFirstGrid().DataSource = _dt
         ComboBox1().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609255227), StringTable.GetString(609225859), StringTable.GetString(609242981) & CType(ComboBox5().SelectedItem, ComboItem).Id)
-        GetLinkLabel().Text = ComboBox1().Text
-        GetTextBox1().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(ComboBox5().SelectedItem, ComboItem).Id)
+        lblGNam().Text = ComboBox1().Text
+        txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(ComboBox5().SelectedItem, ComboItem).Id)
         Dim _dtt As New DataTable
         _dtt.Rows.Clear()
         ' Single quotes are doubled so a name containing one stays a single SQL literal; ab'c
@@ -186,8 +186,8 @@ Partial Public Class frmMain
                     CType(ComboBox2().SelectedItem, ComboItem).Id & StringTable.GetString(609226157), AppHelpers.ConnectionString)
         Dim _dt As New DataTable
         _da.Fill(_dt)
-        GetGrid2().DataSource = _dt
-        ToolTip1().SetToolTip(GetGrid2(), StringTable.GetString(609238421))
+        DGVview().DataSource = _dt
+        ToolTip1().SetToolTip(DGVview(), StringTable.GetString(609238421))
     End Sub
 
     Private Sub OnTreeComboChanged(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -202,23 +202,23 @@ Partial Public Class frmMain
         Dim _dtt As New DataTable
         _dta.Fill(_dtt)
         DataGridView3().DataSource = _dtt
-        GetTextBox1().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(ComboBox1().SelectedItem, ComboItem).Id)
+        txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(ComboBox1().SelectedItem, ComboItem).Id)
     End Sub
 
     Private Sub OnGridCellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         ' A double-click copies the row's cell into ComboBox1's text.
         If e.RowIndex < 0 Then Exit Sub
-        ComboBox1().Text = GetGrid2().Item(StringTable.GetString(609243645), e.RowIndex).Value
+        ComboBox1().Text = DGVview().Item(StringTable.GetString(609243645), e.RowIndex).Value
     End Sub
 
     Private Sub LoadFieldGrid(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If e.RowIndex < 0 Then Exit Sub
         Try
-            Dim _da As New OleDbDataAdapter(StringTable.GetString(609226114) & GetGrid2().Item(StringTable.GetString(609243598), e.RowIndex).Value & StringTable.GetString(609225447), AppHelpers.ConnectionString)
+            Dim _da As New OleDbDataAdapter(StringTable.GetString(609226114) & DGVview().Item(StringTable.GetString(609243598), e.RowIndex).Value & StringTable.GetString(609225447), AppHelpers.ConnectionString)
             Dim _dt As New DataTable
             _da.Fill(_dt)
             DataGridView5().DataSource = _dt
-            GetTextBox1().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & GetGrid2().Item(StringTable.GetString(609243598), e.RowIndex).Value)
+            txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & DGVview().Item(StringTable.GetString(609243598), e.RowIndex).Value)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
         End Try
@@ -245,27 +245,27 @@ Partial Public Class frmMain
 
     Private Sub FilterTableGrid(ByVal sender As Object, ByVal e As System.EventArgs)
         ' This assumes the grid is bound to a DataTable. Refreshtablelist binds it that way.
-        Dim _dt As DataTable = CType(GetThirdGrid().DataSource, DataTable)
-        If GetFirstTextBox().Text = String.Empty Then
+        Dim _dt As DataTable = CType(dgvNick().DataSource, DataTable)
+        If txtFSet().Text = String.Empty Then
             _dt.DefaultView.RowFilter = String.Empty
         Else
             _dt.DefaultView.RowFilter = StringTable.GetString(609241575) & _
-                GetFirstTextBox().Text.Replace(StringTable.GetString(609250616), String.Empty) & StringTable.GetString(609254296)
+                txtFSet().Text.Replace(StringTable.GetString(609250616), String.Empty) & StringTable.GetString(609254296)
         End If
     End Sub
 
     Private Sub OnQueryFilterChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ' No filtering is done here; only the timer is enabled.
-        GetAnimationTimer().Enabled = True
+        tmrBtoE().Enabled = True
     End Sub
 
     Private Sub FilterQueryGrid(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim _dt As DataTable = CType(GetSuggestionGrid().DataSource, DataTable)
-        If GetPathTextBox().Text = String.Empty Then
+        If txtFSet2().Text = String.Empty Then
             _dt.DefaultView.RowFilter = String.Empty
         Else
             _dt.DefaultView.RowFilter = StringTable.GetString(609241575) & _
-                GetPathTextBox().Text.Replace(StringTable.GetString(609250616), String.Empty) & StringTable.GetString(609254296)
+                txtFSet2().Text.Replace(StringTable.GetString(609250616), String.Empty) & StringTable.GetString(609254296)
         End If
     End Sub
 
@@ -279,8 +279,8 @@ Partial Public Class frmMain
             Dim _dt As New DataTable
             _dt.Rows.Clear()
             _da.Fill(_dt)
-            GetThirdGrid().DataSource = _dt
-            GetThirdGrid().Columns(StringTable.GetString(609246701)).Visible = True
+            dgvNick().DataSource = _dt
+            dgvNick().Columns(StringTable.GetString(609246701)).Visible = True
         Else
             AppServices.Forms().TableImportForm().ShowDialog()
             If sender Is btnEdSet() Then
@@ -289,8 +289,8 @@ Partial Public Class frmMain
                 Dim _dt As New DataTable
                 _dt.Rows.Clear()
                 _da.Fill(_dt)
-                GetThirdGrid().DataSource = _dt
-                GetThirdGrid().Columns(StringTable.GetString(609246701)).Visible = True
+                dgvNick().DataSource = _dt
+                dgvNick().Columns(StringTable.GetString(609246701)).Visible = True
             ElseIf sender Is btnEdSet2() Then
                 AppHelpers.PendingText = StringTable.GetString(609225467)
                 Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
@@ -306,22 +306,22 @@ Partial Public Class frmMain
     Private Sub OnAddImageClick(ByVal sender As Object, ByVal e As System.EventArgs)
         ' An Id of 0 means no record is current, so add, delete, paste and edit all do nothing.
         If _currentId = 0 Then Exit Sub
-        Dim dr As DialogResult = GetFileDialog().ShowDialog
+        Dim dr As DialogResult = dlgOpen().ShowDialog
         Dim _strin As String = String.Empty
         If dr = Windows.Forms.DialogResult.OK Then
-            If GetFileDialog().FileName = String.Empty Then Exit Sub
+            If dlgOpen().FileName = String.Empty Then Exit Sub
             ' The upload folder is created on first use so File.Copy has a target.
             If Not Directory.Exists(AppHelpers.UploadRootPath & StringTable.GetString(609225401)) Then Directory.CreateDirectory(AppHelpers.UploadRootPath & StringTable.GetString(609225401))
             Try
                 _strin = AppHelpers.UploadRootPath & StringTable.GetString(609225352) & _currentId & StringTable.GetString(609236114) &
-                GetFileDialog().SafeFileName
+                dlgOpen().SafeFileName
                 ' Overwrite is on, so adding the same file name again for this record replaces the
                 ' copy on disk.
-                File.Copy(GetFileDialog().FileName, _strin, True)
+                File.Copy(dlgOpen().FileName, _strin, True)
                 ' The stored path has its quotes doubled for the SQL literal. The list receives
                 ' the undoubled path.
                 AppHelpers.ExecuteCommand(StringTable.GetString(609225318) & _currentId & StringTable.GetString(609247353) & _strin.Replace("'", "''") & StringTable.GetString(609247311))
-                AppHelpers.UpdateListBoxSelection(GetFirstListBox(), _strin, 0, -1, True)
+                AppHelpers.UpdateListBoxSelection(lstDocs(), _strin, 0, -1, True)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try
@@ -335,21 +335,21 @@ Partial Public Class frmMain
             Try
                 ' Image.FromFile keeps the file locked until the image is disposed, so the picture
                 ' is released here before File.Delete runs on the same path.
-                If GetLogoPictureBox().Image IsNot Nothing Then
-                    GetLogoPictureBox().Image.Dispose()
-                    GetLogoPictureBox().Image = Nothing
-                    GetLogoPictureBox().Invalidate()
+                If picPrev().Image IsNot Nothing Then
+                    picPrev().Image.Dispose()
+                    picPrev().Image = Nothing
+                    picPrev().Invalidate()
                 End If
             Catch imageError As Exception
 
             End Try
             ' The list text is the stored full path. It drives both the row delete and the file
             ' delete, and it is skipped when nothing is selected.
-            If GetFirstListBox().SelectedIndex >= 0 Then
-                AppHelpers.ExecuteCommand(StringTable.GetString(609225303) & _currentId & StringTable.GetString(609225266) & GetFirstListBox().Text.Replace("'", "''") & StringTable.GetString(609250616))
-                File.Delete(GetFirstListBox().Text)
+            If lstDocs().SelectedIndex >= 0 Then
+                AppHelpers.ExecuteCommand(StringTable.GetString(609225303) & _currentId & StringTable.GetString(609225266) & lstDocs().Text.Replace("'", "''") & StringTable.GetString(609250616))
+                File.Delete(lstDocs().Text)
             End If
-            AppHelpers.UpdateListBoxSelection(GetFirstListBox(), String.Empty, 0, GetFirstListBox().SelectedIndex, False)
+            AppHelpers.UpdateListBoxSelection(lstDocs(), String.Empty, 0, lstDocs().SelectedIndex, False)
         Catch ex As Exception
 
         End Try
@@ -358,7 +358,7 @@ Partial Public Class frmMain
 
     Private Sub OnOpenImageClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            System.Diagnostics.Process.Start(GetFirstListBox().Text)
+            System.Diagnostics.Process.Start(lstDocs().Text)
         Catch ex As Exception
 
         End Try
@@ -373,7 +373,7 @@ Partial Public Class frmMain
 
     Private Sub OnImageListDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Try
-            System.Diagnostics.Process.Start(GetFirstListBox().Text)
+            System.Diagnostics.Process.Start(lstDocs().Text)
         Catch ex As Exception
 
         End Try
@@ -382,15 +382,15 @@ Partial Public Class frmMain
     Private Sub OnImageSelected(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Everything from the last separator onward, lowercased, is compared against five accepted
         ' entries. With no separator, nothing is shown.
-        AppHelpers.RecordIndex = GetFirstListBox().Text.LastIndexOf(StringTable.GetString(609236131))
+        AppHelpers.RecordIndex = lstDocs().Text.LastIndexOf(StringTable.GetString(609236131))
         If AppHelpers.RecordIndex < 0 Then Exit Sub
-        Dim sExt As String = GetFirstListBox().Text.Substring(AppHelpers.RecordIndex, GetFirstListBox().Text.Length - AppHelpers.RecordIndex).ToLower
+        Dim sExt As String = lstDocs().Text.Substring(AppHelpers.RecordIndex, lstDocs().Text.Length - AppHelpers.RecordIndex).ToLower
         If sExt = StringTable.GetString(609225216) Or sExt = StringTable.GetString(609225237) Or sExt = StringTable.GetString(609225242) Or sExt = StringTable.GetString(609225711) Or sExt = StringTable.GetString(609225716) Then
-            GetLogoPictureBox().Image = Nothing
+            picPrev().Image = Nothing
             ' Any load failure is ignored. Because the image was set to Nothing first, a failed
             ' load leaves the box empty rather than showing the previous picture.
             On Error Resume Next
-            GetLogoPictureBox().Image = System.Drawing.Image.FromFile(GetFirstListBox().Text)
+            picPrev().Image = System.Drawing.Image.FromFile(lstDocs().Text)
         End If
     End Sub
 
@@ -404,25 +404,25 @@ Partial Public Class frmMain
         ' Each add button feeds its own list from its own combo. The list is updated before the
         ' insert, and a failed insert is ignored.
         If sender Is btnDxAdd() Then
-            AppHelpers.UpdateListBoxSelection(ItemListBox(), ThemeComboBox().Text, 0, -1, True)
+            AppHelpers.UpdateListBoxSelection(lstDx(), cmbDx().Text, 0, -1, True)
             _hasLoaded = True
             Try
-                AppHelpers.ExecuteCommand(StringTable.GetString(609225675) & ThemeComboBox().Text.Replace("'", "''") & StringTable.GetString(609247311))
+                AppHelpers.ExecuteCommand(StringTable.GetString(609225675) & cmbDx().Text.Replace("'", "''") & StringTable.GetString(609247311))
             Catch ex As Exception
 
             End Try
 
-            ThemeComboBox().Text = String.Empty
+            cmbDx().Text = String.Empty
         ElseIf sender Is btnDDAdd() Then
-            AppHelpers.UpdateListBoxSelection(GetItemsListBox(), GetModeComboBox().Text, 0, -1, True)
+            AppHelpers.UpdateListBoxSelection(lstDD(), cmbDD().Text, 0, -1, True)
             _hasLoaded = True
             Try
-                AppHelpers.ExecuteCommand(StringTable.GetString(609225675) & GetModeComboBox().Text.Replace("'", "''") & StringTable.GetString(609247311))
+                AppHelpers.ExecuteCommand(StringTable.GetString(609225675) & cmbDD().Text.Replace("'", "''") & StringTable.GetString(609247311))
             Catch ex As Exception
 
             End Try
 
-            GetModeComboBox().Text = String.Empty
+            cmbDD().Text = String.Empty
         End If
 
     End Sub
@@ -431,9 +431,9 @@ Partial Public Class frmMain
         If _currentId = 0 Then Exit Sub
         ' Removal only changes the list; no database command is sent here.
         If sender Is btnDxRem() Then
-            AppHelpers.UpdateListBoxSelection(ItemListBox(), String.Empty, 0, ItemListBox().SelectedIndex, False)
+            AppHelpers.UpdateListBoxSelection(lstDx(), String.Empty, 0, lstDx().SelectedIndex, False)
         ElseIf sender Is btnDDRem() Then
-            AppHelpers.UpdateListBoxSelection(GetItemsListBox(), String.Empty, 0, GetItemsListBox().SelectedIndex, False)
+            AppHelpers.UpdateListBoxSelection(lstDD(), String.Empty, 0, lstDD().SelectedIndex, False)
         End If
 
     End Sub
@@ -442,8 +442,8 @@ Partial Public Class frmMain
 
         ' RecordIndex and LastRecordIndex serve only as scratch coordinates here. The Y value adds
         ' a third sender property plus 1, so the menu opens one unit past that sum.
-        AppHelpers.RecordIndex = CInt(GetFirstTabControl().Left + GetFirstTabPage().Left + CallByName(sender, StringTable.GetString(609237191), CallType.Get))
-        AppHelpers.LastRecordIndex = CInt(GetFirstTabControl().Top + GetFirstTabPage().Top + CallByName(sender, StringTable.GetString(609237196), CallType.Get) + CallByName(sender, StringTable.GetString(609225650), CallType.Get) + 1)
+        AppHelpers.RecordIndex = CInt(GetFirstTabControl().Left + tabHist().Left + CallByName(sender, StringTable.GetString(609237191), CallType.Get))
+        AppHelpers.LastRecordIndex = CInt(GetFirstTabControl().Top + tabHist().Top + CallByName(sender, StringTable.GetString(609237196), CallType.Get) + CallByName(sender, StringTable.GetString(609225650), CallType.Get) + 1)
         mnHelp().Show(Me, New Point(AppHelpers.RecordIndex, AppHelpers.LastRecordIndex))
     End Sub
 
@@ -452,13 +452,13 @@ Partial Public Class frmMain
         ' Pending changes are confirmed first. If either section still holds text, answering No
         ' keeps it as it is.
         ConfirmSaveChanges()
-        If GetLevelGauge().GetContent() <> String.Empty Or GetProgressGauge().GetContent() <> String.Empty Then
+        If txtLPan().GetContent() <> String.Empty Or txtRPan().GetContent() <> String.Empty Then
             If MsgBox(StringTable.GetString(609225605), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Exit Sub
         End If
         ' Both sections are emptied before being refilled for the current pair of Ids.
-        GetLevelGauge().SetContent(String.Empty)
-        GetProgressGauge().SetContent(String.Empty)
-        AppHelpers.FillReportSectionsWithFlag(GetLevelGauge(), GetProgressGauge(), _currentId, _currentId2, False)
+        txtLPan().SetContent(String.Empty)
+        txtRPan().SetContent(String.Empty)
+        AppHelpers.FillReportSectionsWithFlag(txtLPan(), txtRPan(), _currentId, _currentId2, False)
     End Sub
 
     Private Sub OnEditClick(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -467,8 +467,8 @@ Partial Public Class frmMain
             ' Both sections are exported with quotes doubled and saved against _currentId2. The
             ' Ids and name are then handed through shared fields before the form opens. On failure
             ' the message is shown and the form does not open.
-            AppHelpers.ExecuteCommand(StringTable.GetString(609225573) & GetLevelGauge().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225543) & _
-                GetProgressGauge().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225559) & _currentId2)
+            AppHelpers.ExecuteCommand(StringTable.GetString(609225573) & txtLPan().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225543) & _
+                txtRPan().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225559) & _currentId2)
             AppHelpers.LastSequence = _currentId2
             AppHelpers.ReportSequence = _currentId
             AppHelpers.TempLabel = _currentName
@@ -483,23 +483,23 @@ Partial Public Class frmMain
 
     Private Sub OnSearchTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         ' An empty search removes the filter and leaves the list selection as it is.
-        If GetSearchTextBox().Text = String.Empty Then
+        If txtWord().Text = String.Empty Then
             _wordTable.DefaultView.RowFilter = String.Empty
             Exit Sub
         End If
         Try
             _wordTable.DefaultView.RowFilter = StringTable.GetString(609225508) & _
-                GetSearchTextBox().Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)) & StringTable.GetString(609254296)
+                txtWord().Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)) & StringTable.GetString(609254296)
             ' The first match is selected whenever the filter leaves any rows.
-            If GetFilterListBox().Items.Count > 0 Then GetFilterListBox().SelectedIndex = 0
+            If lstWord().Items.Count > 0 Then lstWord().SelectedIndex = 0
         Catch ex As Exception
 
         End Try
         ' A list shorter than 36 grows to twice its height plus 5, for example 30 becomes 65. Once
         ' it is 36 or taller it is never resized again here.
-        If GetFilterListBox().Height < 36 Then
-            AppHelpers.RecordIndex = GetFilterListBox().Height
-            GetFilterListBox().Height = AppHelpers.RecordIndex * 2 + 5
+        If lstWord().Height < 36 Then
+            AppHelpers.RecordIndex = lstWord().Height
+            lstWord().Height = AppHelpers.RecordIndex * 2 + 5
         End If
     End Sub
 

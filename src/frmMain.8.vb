@@ -78,13 +78,13 @@ Partial Public Class frmMain
             If itmLast >= 0 Then
                 e.SelectionStart = itmLast
                 e.SelectionLength = cAfter - itmLast
-                e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(GetFilterListBox().Text) & StringTable.GetString(609250616))
+                e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
                 Exit Sub
             End If
 
             Try
-                If GetFilterListBox().Text.Substring(0, 1) = StringTable.GetString(609242034) Then
-                    e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(GetFilterListBox().Text) & StringTable.GetString(609250616))
+                If lstWord().Text.Substring(0, 1) = StringTable.GetString(609242034) Then
+                    e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
                     Exit Sub
                 End If
             Catch ex As Exception
@@ -124,7 +124,7 @@ Partial Public Class frmMain
                 e.SelectionStart = 0
             End If
             e.SelectionLength = eTelm - e.SelectionStart
-            e.SelectedText = GetFilterListBox().Text
+            e.SelectedText = lstWord().Text
 
         Catch ex As Exception
             '１つも指定文字列が見つからない
@@ -141,15 +141,15 @@ Partial Public Class frmMain
 
         Select Case AppHelpers.Attempts
             Case 7
-                htb = GetFourthTextBox()
+                htb = txtPnt1()
             Case 8
-                htb = GetFifteenthTextBox()
+                htb = txtPnt2()
             Case 9
-                htb = GetThirdTextBox()
+                htb = txtPnt3()
             Case 10
-                htb = GetFifthTextBox()
+                htb = txtPnt4()
             Case 11
-                htb = GetSecondTextBox()
+                htb = txtPnt5()
             Case 100
                 htb = cmbIsbnClipboard()
         End Select
@@ -178,23 +178,23 @@ Partial Public Class frmMain
         _historyPosition = 0
 
         ''リスト表示 ON
-        Panel7().Visible = True
+        panAuto().Visible = True
 
         ''テキストボックス 編集
-        GetSearchTextBox().Text = GetCurrentLine(e)
+        txtWord().Text = GetCurrentLine(e)
 
         ''ENTER除去
-        If GetSearchTextBox().Text.IndexOf(ControlChars.Cr) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(ControlChars.Cr) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
-        If GetSearchTextBox().Text.IndexOf(ControlChars.Lf) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(ControlChars.Lf) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
         ''区切り文字除去
-        If GetSearchTextBox().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
     End Sub
@@ -207,10 +207,10 @@ Partial Public Class frmMain
         If _historyPosition > 3 Then
 
             ''ラベル 非表示
-            GetLabel1().Visible = False
+            lblMsg().Visible = False
 
             ''リスト 非表示
-            Panel7().Visible = False
+            panAuto().Visible = False
 
         End If
 
@@ -219,14 +219,14 @@ Partial Public Class frmMain
     Private Sub OnPanelLeave(ByVal e As Object, ByVal s As System.EventArgs)
 
         ''タイマ 停止
-        GetIdleTimer().Enabled = False
+        tmrAuto().Enabled = False
 
     End Sub
 
     Private Sub OnPanelEnter(ByVal e As Object, ByVal s As System.EventArgs)
 
         ''タイマ 動作
-        GetIdleTimer().Enabled = True
+        tmrAuto().Enabled = True
 
     End Sub
 
@@ -235,10 +235,10 @@ Partial Public Class frmMain
 
         If e.KeyCode = Keys.Delete Then
 
-            AppHelpers.ExecuteCommand(StringTable.GetString(609225523) & SqlText(GetFilterListBox().Text) & StringTable.GetString(609250616))
+            AppHelpers.ExecuteCommand(StringTable.GetString(609225523) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
 
-            Dim dTbl As DataTable = GetFilterListBox().DataSource
-            AppHelpers.CurrentRow = dTbl.DefaultView.Item(GetFilterListBox().SelectedIndex).Row
+            Dim dTbl As DataTable = lstWord().DataSource
+            AppHelpers.CurrentRow = dTbl.DefaultView.Item(lstWord().SelectedIndex).Row
             AppHelpers.CurrentRow.Delete()
 
         ElseIf e.KeyCode = Keys.Enter Then
@@ -249,15 +249,15 @@ Partial Public Class frmMain
 
             Select Case AppHelpers.Attempts
                 Case 7
-                    htb = GetFourthTextBox()
+                    htb = txtPnt1()
                 Case 8
-                    htb = GetFifteenthTextBox()
+                    htb = txtPnt2()
                 Case 9
-                    htb = GetThirdTextBox()
+                    htb = txtPnt3()
                 Case 10
-                    htb = GetFifthTextBox()
+                    htb = txtPnt4()
                 Case 11
-                    htb = GetSecondTextBox()
+                    htb = txtPnt5()
                 Case 100
                     htb = cmbIsbnClipboard()
             End Select
@@ -285,23 +285,23 @@ Partial Public Class frmMain
         _historyPosition = 0
 
         ''リスト表示 ON
-        Panel7().Visible = True
+        panAuto().Visible = True
 
         ''テキストボックス 編集
-        GetSearchTextBox().Text = GetCurrentLine(cmbIsbnClipboard())
+        txtWord().Text = GetCurrentLine(cmbIsbnClipboard())
 
         ''ENTER除去
-        If GetSearchTextBox().Text.IndexOf(ControlChars.Cr) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(ControlChars.Cr) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
-        If GetSearchTextBox().Text.IndexOf(ControlChars.Lf) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(ControlChars.Lf) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
         ''区切り文字除去
-        If GetSearchTextBox().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
     End Sub
@@ -313,14 +313,14 @@ Partial Public Class frmMain
         End If
 
         Me.Cursor = Cursors.WaitCursor
-        GetNextButton().Enabled = False
+        btnUpload().Enabled = False
 
         Dim strOut As String = String.Empty
-        AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609225501))
+        AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609225501))
 
         ''レポート文字列生成
         strOut = BuildReportText()
-        AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609224928))
+        AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609224928))
 
         ''出来上がりファイル名生成 → ファイル出力
         Dim tWrite As String = AppHelpers.ClientName & StringTable.GetString(609224947)
@@ -332,11 +332,11 @@ Partial Public Class frmMain
             If Not (hcret = StringTable.GetString(609239878)) Then
                 Throw New Exception(hcret)
             End If
-            AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609224904))
+            AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609224904))
 
             ''ﾌｧｲﾙ転送
             AppHelpers.UploadArchive(tWrite)
-            AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609224923))
+            AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609224923))
             AppHelpers.PauseMilliseconds(3)
 
             ''HPから Check用HTML 取得
@@ -352,8 +352,8 @@ Partial Public Class frmMain
         End Try
 
         Me.Cursor = Cursors.Default
-        GetNextButton().Enabled = True
-        AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609225210))
+        btnUpload().Enabled = True
+        AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609225210))
 
     End Sub
 
@@ -447,7 +447,7 @@ Partial Public Class frmMain
     Private Sub OnStartClick(ByVal e As System.Object, ByVal s As System.EventArgs)
 
         NativeMethods.StartMonitor()
-        GetAnimationTimer().Enabled = False
+        tmrBtoE().Enabled = False
 
     End Sub
 

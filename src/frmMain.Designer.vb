@@ -4,55 +4,55 @@ Partial Class frmMain
     <System.Diagnostics.DebuggerStepThrough()>
     Private Sub InitializeComponent()
         Me._components = New System.ComponentModel.Container()
-        Me.GetFirstTabPage = New System.Windows.Forms.TabPage()
-        Me.GetFirstTextBox = New System.Windows.Forms.TextBox()
-        Me.GetSecondTextBox = New System.Windows.Forms.TextBox()
-        Me.GetThirdTextBox = New System.Windows.Forms.TextBox()
-        Me.GetFourthTextBox = New System.Windows.Forms.TextBox()
-        Me.GetFifthTextBox = New System.Windows.Forms.TextBox()
+        Me.tabHist = New System.Windows.Forms.TabPage()
+        Me.txtFSet = New System.Windows.Forms.TextBox()
+        Me.txtPnt5 = New System.Windows.Forms.TextBox()
+        Me.txtPnt3 = New System.Windows.Forms.TextBox()
+        Me.txtPnt1 = New System.Windows.Forms.TextBox()
+        Me.txtPnt4 = New System.Windows.Forms.TextBox()
         Me.txtTemp = New System.Windows.Forms.TextBox()
         Me.txtBP = New System.Windows.Forms.TextBox()
         Me.txtWt = New System.Windows.Forms.TextBox()
-        Me.GetThirdGrid = New System.Windows.Forms.DataGridView()
-        Me.GetNinthTextBox = New System.Windows.Forms.TextBox()
+        Me.dgvNick = New System.Windows.Forms.DataGridView()
+        Me.txtNam = New System.Windows.Forms.TextBox()
         Me.lblID = New System.Windows.Forms.Label()
         Me.txtTk = New System.Windows.Forms.TextBox()
-        Me.GetFirstComboBox = New System.Windows.Forms.ComboBox()
+        Me.cmbAge = New System.Windows.Forms.ComboBox()
         Me.txtMob = New System.Windows.Forms.TextBox()
-        Me.GetNumberTextBox = New System.Windows.Forms.TextBox()
-        Me.GetThirteenthTextBox = New System.Windows.Forms.TextBox()
+        Me.txtAge = New System.Windows.Forms.TextBox()
+        Me.txtAddress = New System.Windows.Forms.TextBox()
         Me.txtMail = New System.Windows.Forms.TextBox()
-        Me.GetSecondComboBox = New System.Windows.Forms.ComboBox()
+        Me.cmbOccu = New System.Windows.Forms.ComboBox()
         Me.lblSex = New System.Windows.Forms.Label()
-        Me.GetSeventeenthLabel = New System.Windows.Forms.Label()
+        Me.lblVTyp = New System.Windows.Forms.Label()
         Me.btnDocRem = New System.Windows.Forms.Button()
         Me.btnDocAdd = New System.Windows.Forms.Button()
-        Me.GetFirstListBox = New System.Windows.Forms.ListBox()
+        Me.lstDocs = New System.Windows.Forms.ListBox()
         Me.lblTst = New System.Windows.Forms.Label()
-        Me.GetFileDialog = New System.Windows.Forms.OpenFileDialog()
-        Me.GetFirstRadioButton = New System.Windows.Forms.RadioButton()
+        Me.dlgOpen = New System.Windows.Forms.OpenFileDialog()
+        Me.optPnt5Lt = New System.Windows.Forms.RadioButton()
         Me.optPnt5Rt = New System.Windows.Forms.RadioButton()
         Me.btnDocShow = New System.Windows.Forms.Button()
-        Me.GetFifteenthTextBox = New System.Windows.Forms.TextBox()
-        Me.GetThirdComboBox = New System.Windows.Forms.ComboBox()
+        Me.txtPnt2 = New System.Windows.Forms.TextBox()
+        Me.cmbPntS5 = New System.Windows.Forms.ComboBox()
         Me.cmbPntS4 = New System.Windows.Forms.ComboBox()
-        Me.TargetComboBox = New System.Windows.Forms.ComboBox()
+        Me.cmbPntS3 = New System.Windows.Forms.ComboBox()
         Me.cmbPntS2 = New System.Windows.Forms.ComboBox()
-        Me.SortComboBox = New System.Windows.Forms.ComboBox()
+        Me.cmbPntS1 = New System.Windows.Forms.ComboBox()
         Me.cmbSex = New System.Windows.Forms.ComboBox()
-        Me.NameTextBox = New System.Windows.Forms.TextBox()
-        Me.ValueTextBox = New System.Windows.Forms.TextBox()
-        Me.DescriptionTextBox = New System.Windows.Forms.TextBox()
-        Me.PathTextBox = New System.Windows.Forms.TextBox()
-        Me.CommentTextBox = New System.Windows.Forms.TextBox()
+        Me.cmbPnt5 = New System.Windows.Forms.TextBox()
+        Me.cmbPnt4 = New System.Windows.Forms.TextBox()
+        Me.cmbPnt3 = New System.Windows.Forms.TextBox()
+        Me.cmbPnt2 = New System.Windows.Forms.TextBox()
+        Me.cmbPnt1 = New System.Windows.Forms.TextBox()
         Me.cmbVisit = New System.Windows.Forms.ComboBox()
-        Me.SearchTextBox = New System.Windows.Forms.TextBox()
-        Me.PreviewControl = New RichTextEditor()
+        Me.txtCO = New System.Windows.Forms.TextBox()
+        Me.txtNote = New RichTextEditor()
         Me.btnEdit = New System.Windows.Forms.Button()
         Me.btnDel = New System.Windows.Forms.Button()
-        Me.BrowseButton = New System.Windows.Forms.Button()
-        Me.cmdClearClipboard = New System.Windows.Forms.Button()
-        Me.ApplyButton = New System.Windows.Forms.Button()
+        Me.btnAdd = New System.Windows.Forms.Button()
+        Me.btnClear = New System.Windows.Forms.Button()
+        Me.btnChng = New System.Windows.Forms.Button()
         Me.clmnDid = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnvID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnForm = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -64,22 +64,22 @@ Partial Class frmMain
         Me.TypeSomethingInTheSearchTextBoxOnTheLeftSideToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SelectFundamentalDataEntryPrescriptionPointsToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.btnHelp2 = New System.Windows.Forms.Button()
-        Me.ThemeComboBox = New System.Windows.Forms.ComboBox()
+        Me.cmbDx = New System.Windows.Forms.ComboBox()
         Me.btnDxRem = New System.Windows.Forms.Button()
         Me.btnDxAdd = New System.Windows.Forms.Button()
-        Me.ItemListBox = New System.Windows.Forms.ListBox()
-        Me.GetEnableCheckBox = New System.Windows.Forms.CheckBox()
-        Me.GetModeComboBox = New System.Windows.Forms.ComboBox()
+        Me.lstDx = New System.Windows.Forms.ListBox()
+        Me.chkDx = New System.Windows.Forms.CheckBox()
+        Me.cmbDD = New System.Windows.Forms.ComboBox()
         Me.btnDDRem = New System.Windows.Forms.Button()
         Me.btnDDAdd = New System.Windows.Forms.Button()
-        Me.GetItemsListBox = New System.Windows.Forms.ListBox()
-        Me.GetOptionCheckBox = New System.Windows.Forms.CheckBox()
+        Me.lstDD = New System.Windows.Forms.ListBox()
+        Me.chkDD = New System.Windows.Forms.CheckBox()
         Me.btnGen = New System.Windows.Forms.Button()
         Me.btnPrevFinal = New System.Windows.Forms.Button()
         Me.Label20 = New System.Windows.Forms.Label()
         ' The panes go to AppHelpers.FillReportSectionsWithFlag, which takes RichTextEditorForm.
-        Me.GetProgressGauge = New RichTextEditorForm()
-        Me.GetLevelGauge = New RichTextEditorForm()
+        Me.txtRPan = New RichTextEditorForm()
+        Me.txtLPan = New RichTextEditorForm()
         Me.btnSet1 = New System.Windows.Forms.Button()
         Me.btnSet4 = New System.Windows.Forms.Button()
         Me.btnSet3 = New System.Windows.Forms.Button()
@@ -87,33 +87,33 @@ Partial Class frmMain
         Me.btnSet5 = New System.Windows.Forms.Button()
         Me.btnEdSet = New System.Windows.Forms.Button()
         Me.btnEdSet2 = New System.Windows.Forms.Button()
-        Me.Panel7 = New System.Windows.Forms.Panel()
-        Me.GetFilterListBox = New System.Windows.Forms.ListBox()
-        Me.GetSearchTextBox = New System.Windows.Forms.TextBox()
-        Me.GetIdleTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.panAuto = New System.Windows.Forms.Panel()
+        Me.lstWord = New System.Windows.Forms.ListBox()
+        Me.txtWord = New System.Windows.Forms.TextBox()
+        Me.tmrAuto = New System.Windows.Forms.Timer(Me._components)
         Me.btnRefSet = New System.Windows.Forms.Button()
-        Me.GetNextButton = New System.Windows.Forms.Button()
-        Me.GetPreviousButton = New System.Windows.Forms.Button()
-        Me.GetLinkLabel = New System.Windows.Forms.Label()
+        Me.btnUpload = New System.Windows.Forms.Button()
+        Me.btnCancel = New System.Windows.Forms.Button()
+        Me.lblGNam = New System.Windows.Forms.Label()
         Me.btnDSet = New System.Windows.Forms.Button()
-        Me.GetAnimationTimer = New System.Windows.Forms.Timer(Me._components)
+        Me.tmrBtoE = New System.Windows.Forms.Timer(Me._components)
         Me.tmrEtoB = New System.Windows.Forms.Timer(Me._components)
-        Me.GetPathTextBox = New System.Windows.Forms.TextBox()
-        Me.GetLogoPictureBox = New System.Windows.Forms.PictureBox()
+        Me.txtFSet2 = New System.Windows.Forms.TextBox()
+        Me.picPrev = New System.Windows.Forms.PictureBox()
         Me.clmnNickDet2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnfID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnNickDet = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnNick = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DegreeSymbolTypeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.GetLabel1 = New System.Windows.Forms.Label()
+        Me.lblMsg = New System.Windows.Forms.Label()
         Me.DataGridViewTextBoxColumn10 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmntID = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.GetPanel1 = New System.Windows.Forms.Panel()
+        Me.panForm = New System.Windows.Forms.Panel()
         Me.Label31 = New System.Windows.Forms.Label()
-        Me.GetLabel3 = New System.Windows.Forms.Label()
+        Me.lblPanForm = New System.Windows.Forms.Label()
         Me.dgvBrief = New System.Windows.Forms.DataGridView()
-        Me.GetRadio1 = New System.Windows.Forms.RadioButton()
-        Me.GetRadio2 = New System.Windows.Forms.RadioButton()
+        Me.rbTNam = New System.Windows.Forms.RadioButton()
+        Me.rbGNam = New System.Windows.Forms.RadioButton()
         Me.clmnNam = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnGen = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn3 = New System.Windows.Forms.DataGridViewTextBoxColumn()
@@ -121,12 +121,12 @@ Partial Class frmMain
         Me.clmnbDAdv = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnBTh = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.lblLit = New System.Windows.Forms.Label()
-        Me.GetTextBox1 = New System.Windows.Forms.TextBox()
+        Me.txtLit = New System.Windows.Forms.TextBox()
         Me.AvroKToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.GotoOptionsInAvroToolsMenuToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.SelectLocaleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.UncheckAutomaticallyChangeInputLocaleToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.GetGrid2 = New System.Windows.Forms.DataGridView()
+        Me.DGVview = New System.Windows.Forms.DataGridView()
         Me.clmnGNam = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnggID = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Label5 = New System.Windows.Forms.Label()
@@ -243,19 +243,19 @@ Partial Class frmMain
         Me.EgMenuItemOne = New System.Windows.Forms.ToolStripMenuItem()
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Panel7.SuspendLayout()
+        Me.panAuto.SuspendLayout()
         Me.GetFirstTabControl.SuspendLayout()
         Me.TabPage6.SuspendLayout()
-        Me.GetFirstTabPage.SuspendLayout()
+        Me.tabHist.SuspendLayout()
         Me.SearchTabPage.SuspendLayout()
         Me.TabPage7.SuspendLayout()
         Me.Panel1.SuspendLayout()
-        Me.GetPanel1.SuspendLayout()
+        Me.panForm.SuspendLayout()
         Me.TabControl1.SuspendLayout()
         Me.tabDrug.SuspendLayout()
         Me.tabSugg.SuspendLayout()
         Me.TabPage5.SuspendLayout()
-        CType(Me.GetThirdGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.dgvNick, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.GetFirstGrid, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgvBrief, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataGridView2, System.ComponentModel.ISupportInitialize).BeginInit()
@@ -263,9 +263,9 @@ Partial Class frmMain
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DGVGNam, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataGridView3, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetGrid2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DGVview, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DataGridView5, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetLogoPictureBox, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.picPrev, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         ' In the form
         Me.Button1.Location = New System.Drawing.Point(8, 8)
@@ -283,62 +283,62 @@ Partial Class frmMain
         Me.btnOpProf.Location = New System.Drawing.Point(354, 8)
         Me.btnOpProf.Size = New System.Drawing.Size(90, 26)
         Me.btnOpProf.Text = "Open profile"
-        Me.GetNextButton.Location = New System.Drawing.Point(448, 8)
-        Me.GetNextButton.Size = New System.Drawing.Size(80, 26)
-        Me.GetNextButton.Text = "Upload"
+        Me.btnUpload.Location = New System.Drawing.Point(448, 8)
+        Me.btnUpload.Size = New System.Drawing.Size(80, 26)
+        Me.btnUpload.Text = "Upload"
         Me.btnExit.Location = New System.Drawing.Point(532, 8)
         Me.btnExit.Size = New System.Drawing.Size(80, 26)
         Me.btnExit.Text = "Close"
-        Me.GetLabel1.Location = New System.Drawing.Point(620, 14)
-        Me.GetLabel1.Text = "Saved"
-        Me.GetLabel1.Visible = False
-        Me.GetLabel1.AutoSize = True
-        Me.Panel7.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label18, Me.GetSearchTextBox, Me.GetFilterListBox})
-        Me.Panel7.Location = New System.Drawing.Point(580, 530)
-        Me.Panel7.Size = New System.Drawing.Size(260, 120)
-        Me.Panel7.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.Panel7.Visible = False
-        ' In Panel7
+        Me.lblMsg.Location = New System.Drawing.Point(620, 14)
+        Me.lblMsg.Text = "Saved"
+        Me.lblMsg.Visible = False
+        Me.lblMsg.AutoSize = True
+        Me.panAuto.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label18, Me.txtWord, Me.lstWord})
+        Me.panAuto.Location = New System.Drawing.Point(580, 530)
+        Me.panAuto.Size = New System.Drawing.Size(260, 120)
+        Me.panAuto.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.panAuto.Visible = False
+        ' In panAuto
         Me.Label18.Location = New System.Drawing.Point(4, 4)
         Me.Label18.Text = "Words"
         Me.Label18.AutoSize = True
-        Me.GetSearchTextBox.Location = New System.Drawing.Point(4, 22)
-        Me.GetSearchTextBox.Size = New System.Drawing.Size(250, 20)
-        Me.GetFilterListBox.Location = New System.Drawing.Point(4, 48)
-        Me.GetFilterListBox.Size = New System.Drawing.Size(250, 30)
-        Me.GetFilterListBox.IntegralHeight = False
+        Me.txtWord.Location = New System.Drawing.Point(4, 22)
+        Me.txtWord.Size = New System.Drawing.Size(250, 20)
+        Me.lstWord.Location = New System.Drawing.Point(4, 48)
+        Me.lstWord.Size = New System.Drawing.Size(250, 30)
+        Me.lstWord.IntegralHeight = False
         ' In the form
-        Me.GetFirstTabControl.Controls.AddRange(New System.Windows.Forms.Control() {Me.TabPage6, Me.GetFirstTabPage, Me.SearchTabPage, Me.TabPage7})
+        Me.GetFirstTabControl.Controls.AddRange(New System.Windows.Forms.Control() {Me.TabPage6, Me.tabHist, Me.SearchTabPage, Me.TabPage7})
         Me.GetFirstTabControl.Location = New System.Drawing.Point(0, 40)
         Me.GetFirstTabControl.Size = New System.Drawing.Size(1100, 680)
         Me.GetFirstTabControl.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
         ' In GetFirstTabControl
-        Me.TabPage6.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label33, Me.GetNinthTextBox, Me.lblID, Me.Label13, Me.GetNumberTextBox, Me.GetFirstComboBox, Me.lblSex, Me.cmbSex, Me.Label11, Me.SearchTextBox, Me.Label29, Me.GetThirteenthTextBox, Me.Label14, Me.txtMob, Me.Label21, Me.txtMail, Me.Label12, Me.GetSecondComboBox, Me.Label27, Me.GetSeventeenthLabel, Me.Label42, Me.cmbVisit, Me.Label17, Me.txtTemp, Me.Label16, Me.txtBP, Me.Label8, Me.txtWt, Me.Label9, Me.txtTk, Me.Label7, Me.PreviewControl, Me.Label122, Me.GetFirstListBox, Me.btnDocAdd, Me.btnDocShow, Me.btnDocRem, Me.GetLogoPictureBox, Me.lblTst})
+        Me.TabPage6.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label33, Me.txtNam, Me.lblID, Me.Label13, Me.txtAge, Me.cmbAge, Me.lblSex, Me.cmbSex, Me.Label11, Me.txtCO, Me.Label29, Me.txtAddress, Me.Label14, Me.txtMob, Me.Label21, Me.txtMail, Me.Label12, Me.cmbOccu, Me.Label27, Me.lblVTyp, Me.Label42, Me.cmbVisit, Me.Label17, Me.txtTemp, Me.Label16, Me.txtBP, Me.Label8, Me.txtWt, Me.Label9, Me.txtTk, Me.Label7, Me.txtNote, Me.Label122, Me.lstDocs, Me.btnDocAdd, Me.btnDocShow, Me.btnDocRem, Me.picPrev, Me.lblTst})
         Me.TabPage6.Text = "Patient"
-        Me.GetFirstTabPage.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label6, Me.CommentTextBox, Me.SortComboBox, Me.btnSet1, Me.GetFourthTextBox, Me.PathTextBox, Me.cmbPntS2, Me.btnSet2, Me.GetFifteenthTextBox, Me.DescriptionTextBox, Me.TargetComboBox, Me.btnSet3, Me.GetThirdTextBox, Me.ValueTextBox, Me.cmbPntS4, Me.btnSet4, Me.GetFifthTextBox, Me.NameTextBox, Me.GetThirdComboBox, Me.btnSet5, Me.GetSecondTextBox, Me.GetFirstRadioButton, Me.optPnt5Rt, Me.Label25, Me.GetFirstTextBox, Me.btnRefSet, Me.btnEdSet, Me.btnHelp, Me.GetThirdGrid, Me.Panel1})
-        Me.GetFirstTabPage.Text = "History"
-        Me.SearchTabPage.Controls.AddRange(New System.Windows.Forms.Control() {Me.GetPanel1, Me.Label23, Me.ComboBox5, Me.brwTNam, Me.Label24, Me.ComboBox4, Me.Label22, Me.TextBox2, Me.lblDAdv, Me.cmbIsbnClipboard, Me.BrowseButton, Me.ApplyButton, Me.GetPreviousButton, Me.cmdClearClipboard, Me.btnEdit, Me.btnDel, Me.Button9, Me.Button8, Me.btnSvList, Me.btnOpList, Me.btnHelp2, Me.DataGridView2, Me.Label20, Me.GetPathTextBox, Me.btnDSet, Me.btnEdSet2, Me.GetSuggestionGrid, Me.TabControl1})
+        Me.tabHist.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label6, Me.cmbPnt1, Me.cmbPntS1, Me.btnSet1, Me.txtPnt1, Me.cmbPnt2, Me.cmbPntS2, Me.btnSet2, Me.txtPnt2, Me.cmbPnt3, Me.cmbPntS3, Me.btnSet3, Me.txtPnt3, Me.cmbPnt4, Me.cmbPntS4, Me.btnSet4, Me.txtPnt4, Me.cmbPnt5, Me.cmbPntS5, Me.btnSet5, Me.txtPnt5, Me.optPnt5Lt, Me.optPnt5Rt, Me.Label25, Me.txtFSet, Me.btnRefSet, Me.btnEdSet, Me.btnHelp, Me.dgvNick, Me.Panel1})
+        Me.tabHist.Text = "History"
+        Me.SearchTabPage.Controls.AddRange(New System.Windows.Forms.Control() {Me.panForm, Me.Label23, Me.ComboBox5, Me.brwTNam, Me.Label24, Me.ComboBox4, Me.Label22, Me.TextBox2, Me.lblDAdv, Me.cmbIsbnClipboard, Me.btnAdd, Me.btnChng, Me.btnCancel, Me.btnClear, Me.btnEdit, Me.btnDel, Me.Button9, Me.Button8, Me.btnSvList, Me.btnOpList, Me.btnHelp2, Me.DataGridView2, Me.Label20, Me.txtFSet2, Me.btnDSet, Me.btnEdSet2, Me.GetSuggestionGrid, Me.TabControl1})
         Me.SearchTabPage.Text = "Treatment"
-        Me.TabPage7.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnGen, Me.btnPrevFinal, Me.HintLabel, Me.Label26, Me.GetLevelGauge, Me.Label30, Me.GetProgressGauge})
+        Me.TabPage7.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnGen, Me.btnPrevFinal, Me.HintLabel, Me.Label26, Me.txtLPan, Me.Label30, Me.txtRPan})
         Me.TabPage7.Text = "Prescription"
         ' In TabPage6
         Me.Label33.Location = New System.Drawing.Point(8, 11)
         Me.Label33.Text = "Name"
         Me.Label33.AutoSize = True
-        Me.GetNinthTextBox.Location = New System.Drawing.Point(90, 8)
-        Me.GetNinthTextBox.Width = 250
+        Me.txtNam.Location = New System.Drawing.Point(90, 8)
+        Me.txtNam.Width = 250
         Me.lblID.Location = New System.Drawing.Point(350, 11)
         Me.lblID.Text = "ID"
         Me.lblID.AutoSize = True
         Me.Label13.Location = New System.Drawing.Point(8, 39)
         Me.Label13.Text = "Age"
         Me.Label13.AutoSize = True
-        Me.GetNumberTextBox.Location = New System.Drawing.Point(90, 36)
-        Me.GetNumberTextBox.Width = 60
-        Me.GetFirstComboBox.Location = New System.Drawing.Point(154, 36)
-        Me.GetFirstComboBox.Width = 96
-        Me.GetFirstComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetFirstComboBox.Items.AddRange(New Object() {"Years", "Months", "Days"})
+        Me.txtAge.Location = New System.Drawing.Point(90, 36)
+        Me.txtAge.Width = 60
+        Me.cmbAge.Location = New System.Drawing.Point(154, 36)
+        Me.cmbAge.Width = 96
+        Me.cmbAge.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbAge.Items.AddRange(New Object() {"Years", "Months", "Days"})
         Me.lblSex.Location = New System.Drawing.Point(8, 67)
         Me.lblSex.Text = "Sex"
         Me.lblSex.AutoSize = True
@@ -349,13 +349,13 @@ Partial Class frmMain
         Me.Label11.Location = New System.Drawing.Point(8, 95)
         Me.Label11.Text = "C/O"
         Me.Label11.AutoSize = True
-        Me.SearchTextBox.Location = New System.Drawing.Point(90, 92)
-        Me.SearchTextBox.Width = 250
+        Me.txtCO.Location = New System.Drawing.Point(90, 92)
+        Me.txtCO.Width = 250
         Me.Label29.Location = New System.Drawing.Point(8, 123)
         Me.Label29.Text = "Address"
         Me.Label29.AutoSize = True
-        Me.GetThirteenthTextBox.Location = New System.Drawing.Point(90, 120)
-        Me.GetThirteenthTextBox.Width = 250
+        Me.txtAddress.Location = New System.Drawing.Point(90, 120)
+        Me.txtAddress.Width = 250
         Me.Label14.Location = New System.Drawing.Point(8, 151)
         Me.Label14.Text = "Mobile"
         Me.Label14.AutoSize = True
@@ -369,14 +369,14 @@ Partial Class frmMain
         Me.Label12.Location = New System.Drawing.Point(8, 207)
         Me.Label12.Text = "Occupation"
         Me.Label12.AutoSize = True
-        Me.GetSecondComboBox.Location = New System.Drawing.Point(90, 204)
-        Me.GetSecondComboBox.Width = 250
-        Me.GetSecondComboBox.Items.AddRange(New Object() {"No Occupation", "Not Specified", "Answered N/A", "Assembly Line worker", "Bulldozer Operator", "Butcher", "Car Mechanic", "Car Washer", "Cleaner", "Cook", "Dish Washer", "Doctor", "Domestic Help", "Driver", "Farmer", "Guard", "Housewife", "Information Technology (IT)", "Jeweler", "Laboratoty Technician", "Laborer", "Licensed Practical Nurse", "Masseur", "N/A", "Nurse", "Nurse Aid", "Office Boy", "Plumber", "Researcher", "Shopkeeper", "Tailor", "Vendor"})
+        Me.cmbOccu.Location = New System.Drawing.Point(90, 204)
+        Me.cmbOccu.Width = 250
+        Me.cmbOccu.Items.AddRange(New Object() {"No Occupation", "Not Specified", "Answered N/A", "Assembly Line worker", "Bulldozer Operator", "Butcher", "Car Mechanic", "Car Washer", "Cleaner", "Cook", "Dish Washer", "Doctor", "Domestic Help", "Driver", "Farmer", "Guard", "Housewife", "Information Technology (IT)", "Jeweler", "Laboratoty Technician", "Laborer", "Licensed Practical Nurse", "Masseur", "N/A", "Nurse", "Nurse Aid", "Office Boy", "Plumber", "Researcher", "Shopkeeper", "Tailor", "Vendor"})
         Me.Label27.Location = New System.Drawing.Point(8, 235)
         Me.Label27.Text = "Visit type"
         Me.Label27.AutoSize = True
-        Me.GetSeventeenthLabel.Location = New System.Drawing.Point(90, 235)
-        Me.GetSeventeenthLabel.AutoSize = True
+        Me.lblVTyp.Location = New System.Drawing.Point(90, 235)
+        Me.lblVTyp.AutoSize = True
         Me.Label42.Location = New System.Drawing.Point(8, 263)
         Me.Label42.Text = "Visit"
         Me.Label42.AutoSize = True
@@ -405,13 +405,13 @@ Partial Class frmMain
         Me.Label7.Location = New System.Drawing.Point(8, 295)
         Me.Label7.Text = "Note"
         Me.Label7.AutoSize = True
-        Me.PreviewControl.Location = New System.Drawing.Point(90, 292)
-        Me.PreviewControl.Size = New System.Drawing.Size(450, 200)
+        Me.txtNote.Location = New System.Drawing.Point(90, 292)
+        Me.txtNote.Size = New System.Drawing.Size(450, 200)
         Me.Label122.Location = New System.Drawing.Point(600, 11)
         Me.Label122.Text = "Documents"
         Me.Label122.AutoSize = True
-        Me.GetFirstListBox.Location = New System.Drawing.Point(600, 30)
-        Me.GetFirstListBox.Size = New System.Drawing.Size(300, 160)
+        Me.lstDocs.Location = New System.Drawing.Point(600, 30)
+        Me.lstDocs.Size = New System.Drawing.Size(300, 160)
         Me.btnDocAdd.Location = New System.Drawing.Point(904, 30)
         Me.btnDocAdd.Size = New System.Drawing.Size(80, 26)
         Me.btnDocAdd.Text = "Add"
@@ -421,32 +421,32 @@ Partial Class frmMain
         Me.btnDocRem.Location = New System.Drawing.Point(904, 86)
         Me.btnDocRem.Size = New System.Drawing.Size(80, 26)
         Me.btnDocRem.Text = "Remove"
-        Me.GetLogoPictureBox.Location = New System.Drawing.Point(600, 196)
-        Me.GetLogoPictureBox.Size = New System.Drawing.Size(384, 280)
-        Me.GetLogoPictureBox.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.GetLogoPictureBox.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
+        Me.picPrev.Location = New System.Drawing.Point(600, 196)
+        Me.picPrev.Size = New System.Drawing.Size(384, 280)
+        Me.picPrev.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.picPrev.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.lblTst.Location = New System.Drawing.Point(600, 484)
         Me.lblTst.AutoSize = True
-        ' In GetFirstTabPage
+        ' In tabHist
         Me.Label6.Location = New System.Drawing.Point(8, 8)
         Me.Label6.Text = "Points"
         Me.Label6.AutoSize = True
-        Me.CommentTextBox.Location = New System.Drawing.Point(8, 28)
-        Me.CommentTextBox.Size = New System.Drawing.Size(200, 24)
-        Me.SortComboBox.Location = New System.Drawing.Point(212, 28)
-        Me.SortComboBox.Width = 130
-        Me.SortComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.SortComboBox.Items.AddRange(New Object() {"Heading and text", "Text only", "Not printed"})
-        Me.SortComboBox.SelectedIndex = 0
+        Me.cmbPnt1.Location = New System.Drawing.Point(8, 28)
+        Me.cmbPnt1.Size = New System.Drawing.Size(200, 24)
+        Me.cmbPntS1.Location = New System.Drawing.Point(212, 28)
+        Me.cmbPntS1.Width = 130
+        Me.cmbPntS1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbPntS1.Items.AddRange(New Object() {"Heading and text", "Text only", "Not printed"})
+        Me.cmbPntS1.SelectedIndex = 0
         Me.btnSet1.Location = New System.Drawing.Point(346, 27)
         Me.btnSet1.Size = New System.Drawing.Size(60, 26)
         Me.btnSet1.Text = "Set"
-        Me.GetFourthTextBox.Location = New System.Drawing.Point(8, 56)
-        Me.GetFourthTextBox.Size = New System.Drawing.Size(500, 66)
-        Me.GetFourthTextBox.Multiline = True
-        Me.GetFourthTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.PathTextBox.Location = New System.Drawing.Point(8, 128)
-        Me.PathTextBox.Size = New System.Drawing.Size(200, 24)
+        Me.txtPnt1.Location = New System.Drawing.Point(8, 56)
+        Me.txtPnt1.Size = New System.Drawing.Size(500, 66)
+        Me.txtPnt1.Multiline = True
+        Me.txtPnt1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.cmbPnt2.Location = New System.Drawing.Point(8, 128)
+        Me.cmbPnt2.Size = New System.Drawing.Size(200, 24)
         Me.cmbPntS2.Location = New System.Drawing.Point(212, 128)
         Me.cmbPntS2.Width = 130
         Me.cmbPntS2.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -455,26 +455,26 @@ Partial Class frmMain
         Me.btnSet2.Location = New System.Drawing.Point(346, 127)
         Me.btnSet2.Size = New System.Drawing.Size(60, 26)
         Me.btnSet2.Text = "Set"
-        Me.GetFifteenthTextBox.Location = New System.Drawing.Point(8, 156)
-        Me.GetFifteenthTextBox.Size = New System.Drawing.Size(500, 66)
-        Me.GetFifteenthTextBox.Multiline = True
-        Me.GetFifteenthTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.DescriptionTextBox.Location = New System.Drawing.Point(8, 228)
-        Me.DescriptionTextBox.Size = New System.Drawing.Size(200, 24)
-        Me.TargetComboBox.Location = New System.Drawing.Point(212, 228)
-        Me.TargetComboBox.Width = 130
-        Me.TargetComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.TargetComboBox.Items.AddRange(New Object() {"Heading and text", "Text only", "Not printed"})
-        Me.TargetComboBox.SelectedIndex = 0
+        Me.txtPnt2.Location = New System.Drawing.Point(8, 156)
+        Me.txtPnt2.Size = New System.Drawing.Size(500, 66)
+        Me.txtPnt2.Multiline = True
+        Me.txtPnt2.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.cmbPnt3.Location = New System.Drawing.Point(8, 228)
+        Me.cmbPnt3.Size = New System.Drawing.Size(200, 24)
+        Me.cmbPntS3.Location = New System.Drawing.Point(212, 228)
+        Me.cmbPntS3.Width = 130
+        Me.cmbPntS3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbPntS3.Items.AddRange(New Object() {"Heading and text", "Text only", "Not printed"})
+        Me.cmbPntS3.SelectedIndex = 0
         Me.btnSet3.Location = New System.Drawing.Point(346, 227)
         Me.btnSet3.Size = New System.Drawing.Size(60, 26)
         Me.btnSet3.Text = "Set"
-        Me.GetThirdTextBox.Location = New System.Drawing.Point(8, 256)
-        Me.GetThirdTextBox.Size = New System.Drawing.Size(500, 66)
-        Me.GetThirdTextBox.Multiline = True
-        Me.GetThirdTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.ValueTextBox.Location = New System.Drawing.Point(8, 328)
-        Me.ValueTextBox.Size = New System.Drawing.Size(200, 24)
+        Me.txtPnt3.Location = New System.Drawing.Point(8, 256)
+        Me.txtPnt3.Size = New System.Drawing.Size(500, 66)
+        Me.txtPnt3.Multiline = True
+        Me.txtPnt3.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.cmbPnt4.Location = New System.Drawing.Point(8, 328)
+        Me.cmbPnt4.Size = New System.Drawing.Size(200, 24)
         Me.cmbPntS4.Location = New System.Drawing.Point(212, 328)
         Me.cmbPntS4.Width = 130
         Me.cmbPntS4.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
@@ -483,36 +483,36 @@ Partial Class frmMain
         Me.btnSet4.Location = New System.Drawing.Point(346, 327)
         Me.btnSet4.Size = New System.Drawing.Size(60, 26)
         Me.btnSet4.Text = "Set"
-        Me.GetFifthTextBox.Location = New System.Drawing.Point(8, 356)
-        Me.GetFifthTextBox.Size = New System.Drawing.Size(500, 66)
-        Me.GetFifthTextBox.Multiline = True
-        Me.GetFifthTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.NameTextBox.Location = New System.Drawing.Point(8, 428)
-        Me.NameTextBox.Size = New System.Drawing.Size(200, 24)
-        Me.GetThirdComboBox.Location = New System.Drawing.Point(212, 428)
-        Me.GetThirdComboBox.Width = 130
-        Me.GetThirdComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetThirdComboBox.Items.AddRange(New Object() {"Heading and text", "Text only", "Not printed"})
-        Me.GetThirdComboBox.SelectedIndex = 0
+        Me.txtPnt4.Location = New System.Drawing.Point(8, 356)
+        Me.txtPnt4.Size = New System.Drawing.Size(500, 66)
+        Me.txtPnt4.Multiline = True
+        Me.txtPnt4.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.cmbPnt5.Location = New System.Drawing.Point(8, 428)
+        Me.cmbPnt5.Size = New System.Drawing.Size(200, 24)
+        Me.cmbPntS5.Location = New System.Drawing.Point(212, 428)
+        Me.cmbPntS5.Width = 130
+        Me.cmbPntS5.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbPntS5.Items.AddRange(New Object() {"Heading and text", "Text only", "Not printed"})
+        Me.cmbPntS5.SelectedIndex = 0
         Me.btnSet5.Location = New System.Drawing.Point(346, 427)
         Me.btnSet5.Size = New System.Drawing.Size(60, 26)
         Me.btnSet5.Text = "Set"
-        Me.GetSecondTextBox.Location = New System.Drawing.Point(8, 456)
-        Me.GetSecondTextBox.Size = New System.Drawing.Size(500, 66)
-        Me.GetSecondTextBox.Multiline = True
-        Me.GetSecondTextBox.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.GetFirstRadioButton.Location = New System.Drawing.Point(412, 430)
-        Me.GetFirstRadioButton.Size = New System.Drawing.Size(50, 20)
-        Me.GetFirstRadioButton.Text = "Left"
-        Me.GetFirstRadioButton.Checked = True
+        Me.txtPnt5.Location = New System.Drawing.Point(8, 456)
+        Me.txtPnt5.Size = New System.Drawing.Size(500, 66)
+        Me.txtPnt5.Multiline = True
+        Me.txtPnt5.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.optPnt5Lt.Location = New System.Drawing.Point(412, 430)
+        Me.optPnt5Lt.Size = New System.Drawing.Size(50, 20)
+        Me.optPnt5Lt.Text = "Left"
+        Me.optPnt5Lt.Checked = True
         Me.optPnt5Rt.Location = New System.Drawing.Point(462, 430)
         Me.optPnt5Rt.Size = New System.Drawing.Size(56, 20)
         Me.optPnt5Rt.Text = "Right"
         Me.Label25.Location = New System.Drawing.Point(520, 11)
         Me.Label25.Text = "Sets"
         Me.Label25.AutoSize = True
-        Me.GetFirstTextBox.Location = New System.Drawing.Point(560, 8)
-        Me.GetFirstTextBox.Width = 150
+        Me.txtFSet.Location = New System.Drawing.Point(560, 8)
+        Me.txtFSet.Width = 150
         Me.btnRefSet.Location = New System.Drawing.Point(714, 7)
         Me.btnRefSet.Size = New System.Drawing.Size(80, 26)
         Me.btnRefSet.Text = "Refresh"
@@ -522,63 +522,63 @@ Partial Class frmMain
         Me.btnHelp.Location = New System.Drawing.Point(882, 7)
         Me.btnHelp.Size = New System.Drawing.Size(30, 26)
         Me.btnHelp.Text = "?"
-        Me.GetThirdGrid.AllowUserToAddRows = False
-        Me.GetThirdGrid.ReadOnly = True
-        Me.GetThirdGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmnNick, Me.clmnNickDet, Me.clmnfID})
-        Me.GetThirdGrid.Location = New System.Drawing.Point(520, 36)
-        Me.GetThirdGrid.Size = New System.Drawing.Size(560, 250)
-        Me.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label10, Me.ThemeComboBox, Me.btnDxAdd, Me.btnDxRem, Me.ItemListBox, Me.GetEnableCheckBox, Me.Label15, Me.GetModeComboBox, Me.btnDDAdd, Me.btnDDRem, Me.GetItemsListBox, Me.GetOptionCheckBox})
+        Me.dgvNick.AllowUserToAddRows = False
+        Me.dgvNick.ReadOnly = True
+        Me.dgvNick.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmnNick, Me.clmnNickDet, Me.clmnfID})
+        Me.dgvNick.Location = New System.Drawing.Point(520, 36)
+        Me.dgvNick.Size = New System.Drawing.Size(560, 250)
+        Me.Panel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label10, Me.cmbDx, Me.btnDxAdd, Me.btnDxRem, Me.lstDx, Me.chkDx, Me.Label15, Me.cmbDD, Me.btnDDAdd, Me.btnDDRem, Me.lstDD, Me.chkDD})
         Me.Panel1.Location = New System.Drawing.Point(520, 292)
         Me.Panel1.Size = New System.Drawing.Size(560, 165)
         ' In Panel1
         Me.Label10.Location = New System.Drawing.Point(4, 7)
         Me.Label10.Text = "Dx"
         Me.Label10.AutoSize = True
-        Me.ThemeComboBox.Location = New System.Drawing.Point(30, 4)
-        Me.ThemeComboBox.Width = 150
+        Me.cmbDx.Location = New System.Drawing.Point(30, 4)
+        Me.cmbDx.Width = 150
         Me.btnDxAdd.Location = New System.Drawing.Point(184, 3)
         Me.btnDxAdd.Size = New System.Drawing.Size(40, 24)
         Me.btnDxAdd.Text = "+"
         Me.btnDxRem.Location = New System.Drawing.Point(228, 3)
         Me.btnDxRem.Size = New System.Drawing.Size(40, 24)
         Me.btnDxRem.Text = "-"
-        Me.ItemListBox.Location = New System.Drawing.Point(4, 30)
-        Me.ItemListBox.Size = New System.Drawing.Size(264, 108)
-        Me.GetEnableCheckBox.Location = New System.Drawing.Point(4, 142)
-        Me.GetEnableCheckBox.Size = New System.Drawing.Size(120, 20)
-        Me.GetEnableCheckBox.Text = "Not printed"
+        Me.lstDx.Location = New System.Drawing.Point(4, 30)
+        Me.lstDx.Size = New System.Drawing.Size(264, 108)
+        Me.chkDx.Location = New System.Drawing.Point(4, 142)
+        Me.chkDx.Size = New System.Drawing.Size(120, 20)
+        Me.chkDx.Text = "Not printed"
         Me.Label15.Location = New System.Drawing.Point(284, 7)
         Me.Label15.Text = "DD"
         Me.Label15.AutoSize = True
-        Me.GetModeComboBox.Location = New System.Drawing.Point(310, 4)
-        Me.GetModeComboBox.Width = 150
+        Me.cmbDD.Location = New System.Drawing.Point(310, 4)
+        Me.cmbDD.Width = 150
         Me.btnDDAdd.Location = New System.Drawing.Point(464, 3)
         Me.btnDDAdd.Size = New System.Drawing.Size(40, 24)
         Me.btnDDAdd.Text = "+"
         Me.btnDDRem.Location = New System.Drawing.Point(508, 3)
         Me.btnDDRem.Size = New System.Drawing.Size(40, 24)
         Me.btnDDRem.Text = "-"
-        Me.GetItemsListBox.Location = New System.Drawing.Point(284, 30)
-        Me.GetItemsListBox.Size = New System.Drawing.Size(264, 108)
-        Me.GetOptionCheckBox.Location = New System.Drawing.Point(284, 142)
-        Me.GetOptionCheckBox.Size = New System.Drawing.Size(120, 20)
-        Me.GetOptionCheckBox.Text = "Not printed"
+        Me.lstDD.Location = New System.Drawing.Point(284, 30)
+        Me.lstDD.Size = New System.Drawing.Size(264, 108)
+        Me.chkDD.Location = New System.Drawing.Point(284, 142)
+        Me.chkDD.Size = New System.Drawing.Size(120, 20)
+        Me.chkDD.Text = "Not printed"
         ' In SearchTabPage
-        Me.GetPanel1.Controls.AddRange(New System.Windows.Forms.Control() {Me.GetLabel3, Me.GetRadio1, Me.GetRadio2, Me.Label31, Me.GetFirstGrid, Me.dgvBrief})
-        Me.GetPanel1.Location = New System.Drawing.Point(45, 30)
-        Me.GetPanel1.Size = New System.Drawing.Size(620, 300)
-        Me.GetPanel1.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
-        Me.GetPanel1.Visible = False
-        ' In GetPanel1
-        Me.GetLabel3.Location = New System.Drawing.Point(4, 6)
-        Me.GetLabel3.AutoSize = True
-        Me.GetRadio1.Location = New System.Drawing.Point(400, 4)
-        Me.GetRadio1.Size = New System.Drawing.Size(96, 20)
-        Me.GetRadio1.Text = "Trade name"
-        Me.GetRadio1.Checked = True
-        Me.GetRadio2.Location = New System.Drawing.Point(500, 4)
-        Me.GetRadio2.Size = New System.Drawing.Size(110, 20)
-        Me.GetRadio2.Text = "Generic name"
+        Me.panForm.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblPanForm, Me.rbTNam, Me.rbGNam, Me.Label31, Me.GetFirstGrid, Me.dgvBrief})
+        Me.panForm.Location = New System.Drawing.Point(45, 30)
+        Me.panForm.Size = New System.Drawing.Size(620, 300)
+        Me.panForm.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
+        Me.panForm.Visible = False
+        ' In panForm
+        Me.lblPanForm.Location = New System.Drawing.Point(4, 6)
+        Me.lblPanForm.AutoSize = True
+        Me.rbTNam.Location = New System.Drawing.Point(400, 4)
+        Me.rbTNam.Size = New System.Drawing.Size(96, 20)
+        Me.rbTNam.Text = "Trade name"
+        Me.rbTNam.Checked = True
+        Me.rbGNam.Location = New System.Drawing.Point(500, 4)
+        Me.rbGNam.Size = New System.Drawing.Size(110, 20)
+        Me.rbGNam.Text = "Generic name"
         Me.Label31.Location = New System.Drawing.Point(4, 28)
         Me.Label31.Text = "Formulations"
         Me.Label31.AutoSize = True
@@ -618,20 +618,20 @@ Partial Class frmMain
         Me.cmbIsbnClipboard.Size = New System.Drawing.Size(620, 44)
         Me.cmbIsbnClipboard.Multiline = True
         Me.cmbIsbnClipboard.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
-        Me.BrowseButton.Location = New System.Drawing.Point(8, 86)
-        Me.BrowseButton.Size = New System.Drawing.Size(58, 26)
-        Me.BrowseButton.Text = "Add"
-        Me.ApplyButton.Location = New System.Drawing.Point(70, 86)
-        Me.ApplyButton.Size = New System.Drawing.Size(58, 26)
-        Me.ApplyButton.Text = "Update"
-        Me.ApplyButton.Enabled = False
-        Me.GetPreviousButton.Location = New System.Drawing.Point(132, 86)
-        Me.GetPreviousButton.Size = New System.Drawing.Size(58, 26)
-        Me.GetPreviousButton.Text = "Cancel"
-        Me.GetPreviousButton.Visible = False
-        Me.cmdClearClipboard.Location = New System.Drawing.Point(194, 86)
-        Me.cmdClearClipboard.Size = New System.Drawing.Size(58, 26)
-        Me.cmdClearClipboard.Text = "Clear"
+        Me.btnAdd.Location = New System.Drawing.Point(8, 86)
+        Me.btnAdd.Size = New System.Drawing.Size(58, 26)
+        Me.btnAdd.Text = "Add"
+        Me.btnChng.Location = New System.Drawing.Point(70, 86)
+        Me.btnChng.Size = New System.Drawing.Size(58, 26)
+        Me.btnChng.Text = "Update"
+        Me.btnChng.Enabled = False
+        Me.btnCancel.Location = New System.Drawing.Point(132, 86)
+        Me.btnCancel.Size = New System.Drawing.Size(58, 26)
+        Me.btnCancel.Text = "Cancel"
+        Me.btnCancel.Visible = False
+        Me.btnClear.Location = New System.Drawing.Point(194, 86)
+        Me.btnClear.Size = New System.Drawing.Size(58, 26)
+        Me.btnClear.Text = "Clear"
         Me.btnEdit.Location = New System.Drawing.Point(256, 86)
         Me.btnEdit.Size = New System.Drawing.Size(58, 26)
         Me.btnEdit.Text = "Edit"
@@ -662,8 +662,8 @@ Partial Class frmMain
         Me.Label20.Location = New System.Drawing.Point(8, 325)
         Me.Label20.Text = "Advice sets"
         Me.Label20.AutoSize = True
-        Me.GetPathTextBox.Location = New System.Drawing.Point(90, 322)
-        Me.GetPathTextBox.Width = 150
+        Me.txtFSet2.Location = New System.Drawing.Point(90, 322)
+        Me.txtFSet2.Width = 150
         Me.btnDSet.Location = New System.Drawing.Point(244, 321)
         Me.btnDSet.Size = New System.Drawing.Size(90, 26)
         Me.btnDSet.Text = "Save as set"
@@ -680,15 +680,15 @@ Partial Class frmMain
         Me.TabControl1.Size = New System.Drawing.Size(388, 636)
         Me.TabControl1.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
         ' In TabControl1
-        Me.tabDrug.Controls.AddRange(New System.Windows.Forms.Control() {Me.GetLinkLabel, Me.DataGridView1, Me.lblLit, Me.GetTextBox1})
+        Me.tabDrug.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblGNam, Me.DataGridView1, Me.lblLit, Me.txtLit})
         Me.tabDrug.Text = "Drug"
-        Me.tabSugg.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label32, Me.ComboBox1, Me.DGVGNam, Me.DataGridView3, Me.lblTh, Me.ComboBox2, Me.Label5, Me.GetGrid2, Me.DataGridView5})
+        Me.tabSugg.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label32, Me.ComboBox1, Me.DGVGNam, Me.DataGridView3, Me.lblTh, Me.ComboBox2, Me.Label5, Me.DGVview, Me.DataGridView5})
         Me.tabSugg.Text = "Suggestion"
         Me.TabPage5.Controls.AddRange(New System.Windows.Forms.Control() {Me.ComboBox3, Me.GetUrlTextBox, Me.GetGoButton, Me.btnGoog, Me.btnBack, Me.btnFwd, Me.btnFresh, Me.btnStp, Me.GetBrowserProgressBar, Me.WebBrowser1})
         Me.TabPage5.Text = "Browser"
         ' In tabDrug
-        Me.GetLinkLabel.Location = New System.Drawing.Point(8, 8)
-        Me.GetLinkLabel.AutoSize = True
+        Me.lblGNam.Location = New System.Drawing.Point(8, 8)
+        Me.lblGNam.AutoSize = True
         Me.DataGridView1.AllowUserToAddRows = False
         Me.DataGridView1.ReadOnly = True
         Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn10, Me.clmntID})
@@ -697,10 +697,10 @@ Partial Class frmMain
         Me.lblLit.Location = New System.Drawing.Point(8, 338)
         Me.lblLit.Text = "Literature"
         Me.lblLit.AutoSize = True
-        Me.GetTextBox1.Location = New System.Drawing.Point(8, 356)
-        Me.GetTextBox1.Size = New System.Drawing.Size(364, 240)
-        Me.GetTextBox1.Multiline = True
-        Me.GetTextBox1.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtLit.Location = New System.Drawing.Point(8, 356)
+        Me.txtLit.Size = New System.Drawing.Size(364, 240)
+        Me.txtLit.Multiline = True
+        Me.txtLit.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         ' In tabSugg
         Me.Label32.Location = New System.Drawing.Point(8, 11)
         Me.Label32.Text = "Generic"
@@ -725,11 +725,11 @@ Partial Class frmMain
         Me.Label5.Location = New System.Drawing.Point(8, 316)
         Me.Label5.Text = "Generics"
         Me.Label5.AutoSize = True
-        Me.GetGrid2.AllowUserToAddRows = False
-        Me.GetGrid2.ReadOnly = True
-        Me.GetGrid2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmnGNam, Me.clmnggID, Me.clmngfID})
-        Me.GetGrid2.Location = New System.Drawing.Point(8, 334)
-        Me.GetGrid2.Size = New System.Drawing.Size(364, 130)
+        Me.DGVview.AllowUserToAddRows = False
+        Me.DGVview.ReadOnly = True
+        Me.DGVview.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmnGNam, Me.clmnggID, Me.clmngfID})
+        Me.DGVview.Location = New System.Drawing.Point(8, 334)
+        Me.DGVview.Size = New System.Drawing.Size(364, 130)
         Me.DataGridView5.AllowUserToAddRows = False
         Me.DataGridView5.ReadOnly = True
         Me.DataGridView5.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn9})
@@ -778,13 +778,13 @@ Partial Class frmMain
         Me.Label26.Location = New System.Drawing.Point(8, 42)
         Me.Label26.Text = "Left"
         Me.Label26.AutoSize = True
-        Me.GetLevelGauge.Location = New System.Drawing.Point(8, 58)
-        Me.GetLevelGauge.Size = New System.Drawing.Size(530, 560)
+        Me.txtLPan.Location = New System.Drawing.Point(8, 58)
+        Me.txtLPan.Size = New System.Drawing.Size(530, 560)
         Me.Label30.Location = New System.Drawing.Point(548, 42)
         Me.Label30.Text = "Right"
         Me.Label30.AutoSize = True
-        Me.GetProgressGauge.Location = New System.Drawing.Point(548, 58)
-        Me.GetProgressGauge.Size = New System.Drawing.Size(530, 560)
+        Me.txtRPan.Location = New System.Drawing.Point(548, 58)
+        Me.txtRPan.Size = New System.Drawing.Size(530, 560)
         ' Columns of DataGridView2
         Me.clmnDid.HeaderText = "Id"
         Me.clmnDid.Name = "CertificateID"
@@ -813,7 +813,7 @@ Partial Class frmMain
         Me.clDose.Name = StringTable.GetString(609244743)
         Me.clAdv.HeaderText = "Advice"
         Me.clAdv.Name = StringTable.GetString(609244746)
-        ' Columns of GetThirdGrid
+        ' Columns of dgvNick
         Me.clmnNick.HeaderText = "Set"
         Me.clmnNick.Name = "clmnNick"
         Me.clmnNickDet.HeaderText = "Text"
@@ -848,7 +848,7 @@ Partial Class frmMain
         Me.DataGridViewTextBoxColumn2.Name = "DataGridViewTextBoxColumn2"
         Me.DataGridViewTextBoxColumn4.HeaderText = "Details"
         Me.DataGridViewTextBoxColumn4.Name = "DataGridViewTextBoxColumn4"
-        ' Columns of GetGrid2
+        ' Columns of DGVview
         Me.clmnGNam.HeaderText = "Generic"
         Me.clmnGNam.Name = StringTable.GetString(609243645)
         Me.clmnggID.HeaderText = "Id"
@@ -905,12 +905,12 @@ Partial Class frmMain
         Me.ToAddDrugAdviceHeadingToolStripMenuItem.Text = "To add drug advice heading"
         Me.TypeBeforeDrugAdviceToolStripMenuItem.Text = "Type before drug advice"
         Me.EgMenuItemOne.Text = "Eg menu item one"
-        Me.GetIdleTimer.Interval = 1000
-        Me.GetAnimationTimer.Interval = 200
+        Me.tmrAuto.Interval = 1000
+        Me.tmrBtoE.Interval = 200
         Me.tmrEtoB.Interval = 200
         ' frmMain
         Me.ClientSize = New System.Drawing.Size(1100, 720)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1, Me.btnOpen, Me.btnPreview, Me.btnSvProf, Me.btnOpProf, Me.GetNextButton, Me.btnExit, Me.GetLabel1, Me.Panel7, Me.GetFirstTabControl})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1, Me.btnOpen, Me.btnPreview, Me.btnSvProf, Me.btnOpProf, Me.btnUpload, Me.btnExit, Me.lblMsg, Me.panAuto, Me.GetFirstTabControl})
         Me.KeyPreview = True
         Me.Name = "frmMain"
         Me.Text = "Prescription"
@@ -918,11 +918,11 @@ Partial Class frmMain
         AddHandler Me.btnOpen.MouseMove, AddressOf OnSplitterMouseMove
         AddHandler Me.btnOpen.Click, AddressOf OnFormLoadOpenSettings
         AddHandler Me.btnExit.Click, AddressOf OnExitClicked
-        AddHandler Me.GetFourthTextBox.KeyDown, AddressOf HandleKeyDown
-        AddHandler Me.GetFifteenthTextBox.KeyDown, AddressOf HandleKeyDown
-        AddHandler Me.GetThirdTextBox.KeyDown, AddressOf HandleKeyDown
-        AddHandler Me.GetFifthTextBox.KeyDown, AddressOf HandleKeyDown
-        AddHandler Me.GetSecondTextBox.KeyDown, AddressOf HandleKeyDown
+        AddHandler Me.txtPnt1.KeyDown, AddressOf HandleKeyDown
+        AddHandler Me.txtPnt2.KeyDown, AddressOf HandleKeyDown
+        AddHandler Me.txtPnt3.KeyDown, AddressOf HandleKeyDown
+        AddHandler Me.txtPnt4.KeyDown, AddressOf HandleKeyDown
+        AddHandler Me.txtPnt5.KeyDown, AddressOf HandleKeyDown
         AddHandler Me.btnSet1.Click, AddressOf HandleSearchButtonClick
         AddHandler Me.btnSet2.Click, AddressOf HandleSearchButtonClick
         AddHandler Me.btnSet3.Click, AddressOf HandleSearchButtonClick
@@ -932,12 +932,12 @@ Partial Class frmMain
         AddHandler Me.GetSuggestionGrid.Leave, AddressOf ResizeResultGrid
         AddHandler Me.GetSuggestionGrid.CellMouseDoubleClick, AddressOf HandleCellMouseClick
         AddHandler Me.Button1.Click, AddressOf SaveRecord
-        AddHandler Me.BrowseButton.Click, AddressOf SaveButtonClick
-        AddHandler Me.ApplyButton.Click, AddressOf UpdateButtonClick
+        AddHandler Me.btnAdd.Click, AddressOf SaveButtonClick
+        AddHandler Me.btnChng.Click, AddressOf UpdateButtonClick
         AddHandler Me.btnEdit.Click, AddressOf EditCurrentRow
         AddHandler Me.DataGridView2.CellDoubleClick, AddressOf GridCellClick
-        AddHandler Me.GetPreviousButton.Click, AddressOf ClearInputs
-        AddHandler Me.cmdClearClipboard.Click, AddressOf ClearInputs
+        AddHandler Me.btnCancel.Click, AddressOf ClearInputs
+        AddHandler Me.btnClear.Click, AddressOf ClearInputs
         AddHandler Me.btnDel.Click, AddressOf DeleteRow
         AddHandler Me.Button9.Click, AddressOf MoveRow
         AddHandler Me.Button8.Click, AddressOf MoveRow
@@ -955,19 +955,19 @@ Partial Class frmMain
         AddHandler Me.GetFirstTabControl.SelectedIndexChanged, AddressOf HidePopup
         AddHandler Me.SearchTabPage.Click, AddressOf HidePopupAndSuggestions
         AddHandler Me.DataGridView2.Enter, AddressOf HidePanel
-        AddHandler Me.GetFilterListBox.Leave, AddressOf HideSuggestions
-        AddHandler Me.GetFirstTabPage.Click, AddressOf HidePopupAndReset
-        AddHandler Me.GetPanel1.Leave, AddressOf HidePanelOnLeave
+        AddHandler Me.lstWord.Leave, AddressOf HideSuggestions
+        AddHandler Me.tabHist.Click, AddressOf HidePopupAndReset
+        AddHandler Me.panForm.Leave, AddressOf HidePanelOnLeave
         AddHandler Me.GetFirstGrid.CellMouseDoubleClick, AddressOf FillDetailsFromRow
         AddHandler Me.ComboBox5.Leave, AddressOf SearchAndShow
         AddHandler Me.DataGridView3.CellDoubleClick, AddressOf OpenLinkInBrowser
         AddHandler Me.ComboBox5.TextChanged, AddressOf FilterByText
-        AddHandler Me.GetRadio1.CheckedChanged, AddressOf FilterBriefTable
+        AddHandler Me.rbTNam.CheckedChanged, AddressOf FilterBriefTable
         AddHandler Me.ComboBox5.SelectedIndexChanged, AddressOf OnTableComboChanged
         AddHandler Me.brwTNam.Click, AddressOf OnScanTablesClick
         AddHandler Me.txtTemp.KeyPress, AddressOf OnDecimalKeyPress
         AddHandler Me.txtWt.KeyPress, AddressOf OnDecimalKeyPress
-        AddHandler Me.GetNumberTextBox.KeyPress, AddressOf OnIntegerKeyPress
+        AddHandler Me.txtAge.KeyPress, AddressOf OnIntegerKeyPress
         AddHandler Me.txtTk.KeyPress, AddressOf OnIntegerKeyPress
         AddHandler Me.GetGoButton.Click, AddressOf OnBrowserButtonClick
         AddHandler Me.btnGoog.Click, AddressOf OnBrowserButtonClick
@@ -981,52 +981,52 @@ Partial Class frmMain
         AddHandler Me.ComboBox3.SelectedIndexChanged, AddressOf OnNavigateStyleClick
         AddHandler Me.ComboBox2.SelectedIndexChanged, AddressOf OnFieldComboChanged
         AddHandler Me.ComboBox1.SelectedIndexChanged, AddressOf OnTreeComboChanged
-        AddHandler Me.GetGrid2.CellDoubleClick, AddressOf OnGridCellDoubleClick
-        AddHandler Me.GetGrid2.CellClick, AddressOf LoadFieldGrid
-        AddHandler Me.GetNinthTextBox.Leave, AddressOf OnCapitalizeText
-        AddHandler Me.SearchTextBox.Leave, AddressOf OnCapitalizeText
-        AddHandler Me.GetThirteenthTextBox.Leave, AddressOf OnCapitalizeText
-        AddHandler Me.GetNinthTextBox.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.GetNumberTextBox.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.SearchTextBox.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.GetThirteenthTextBox.TextChanged, AddressOf OnMarkLoaded
+        AddHandler Me.DGVview.CellDoubleClick, AddressOf OnGridCellDoubleClick
+        AddHandler Me.DGVview.CellClick, AddressOf LoadFieldGrid
+        AddHandler Me.txtNam.Leave, AddressOf OnCapitalizeText
+        AddHandler Me.txtCO.Leave, AddressOf OnCapitalizeText
+        AddHandler Me.txtAddress.Leave, AddressOf OnCapitalizeText
+        AddHandler Me.txtNam.TextChanged, AddressOf OnMarkLoaded
+        AddHandler Me.txtAge.TextChanged, AddressOf OnMarkLoaded
+        AddHandler Me.txtCO.TextChanged, AddressOf OnMarkLoaded
+        AddHandler Me.txtAddress.TextChanged, AddressOf OnMarkLoaded
         AddHandler Me.txtMob.TextChanged, AddressOf OnMarkLoaded
         AddHandler Me.txtMail.TextChanged, AddressOf OnMarkLoaded
         AddHandler Me.txtTk.TextChanged, AddressOf OnMarkLoaded
         AddHandler Me.txtBP.TextChanged, AddressOf OnMarkLoaded
         AddHandler Me.txtTemp.TextChanged, AddressOf OnMarkLoaded
         AddHandler Me.txtWt.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.CommentTextBox.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.PathTextBox.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.DescriptionTextBox.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.ValueTextBox.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.NameTextBox.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.GetFirstComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPnt1.TextChanged, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPnt2.TextChanged, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPnt3.TextChanged, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPnt4.TextChanged, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPnt5.TextChanged, AddressOf OnMarkLoaded
+        AddHandler Me.cmbAge.SelectionChangeCommitted, AddressOf OnMarkLoaded
         AddHandler Me.cmbSex.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.GetSecondComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.SortComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.cmbOccu.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPntS1.SelectionChangeCommitted, AddressOf OnMarkLoaded
         AddHandler Me.cmbPntS2.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.TargetComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPntS3.SelectionChangeCommitted, AddressOf OnMarkLoaded
         AddHandler Me.cmbPntS4.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.GetThirdComboBox.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.GetFirstRadioButton.CheckedChanged, AddressOf OnMarkLoaded
-        AddHandler Me.GetEnableCheckBox.CheckedChanged, AddressOf OnMarkLoaded
-        AddHandler Me.GetOptionCheckBox.CheckedChanged, AddressOf OnMarkLoaded
+        AddHandler Me.cmbPntS5.SelectionChangeCommitted, AddressOf OnMarkLoaded
+        AddHandler Me.optPnt5Lt.CheckedChanged, AddressOf OnMarkLoaded
+        AddHandler Me.chkDx.CheckedChanged, AddressOf OnMarkLoaded
+        AddHandler Me.chkDD.CheckedChanged, AddressOf OnMarkLoaded
         AddHandler Me.DataGridView5.CellMouseClick, AddressOf OnFieldGridCellMouseMove
         AddHandler Me.DataGridView3.CellMouseClick, AddressOf OnTreeGridCellMouseMove
-        AddHandler Me.GetFirstTextBox.TextChanged, AddressOf FilterTableGrid
-        AddHandler Me.GetFirstTextBox.Enter, AddressOf OnQueryFilterChanged
-        AddHandler Me.GetPathTextBox.Enter, AddressOf OnQueryFilterChanged
-        AddHandler Me.GetPathTextBox.TextChanged, AddressOf FilterQueryGrid
+        AddHandler Me.txtFSet.TextChanged, AddressOf FilterTableGrid
+        AddHandler Me.txtFSet.Enter, AddressOf OnQueryFilterChanged
+        AddHandler Me.txtFSet2.Enter, AddressOf OnQueryFilterChanged
+        AddHandler Me.txtFSet2.TextChanged, AddressOf FilterQueryGrid
         AddHandler Me.btnRefSet.Click, AddressOf Refreshtablelist
         AddHandler Me.btnEdSet.Click, AddressOf Refreshtablelist
         AddHandler Me.btnEdSet2.Click, AddressOf Refreshtablelist
         AddHandler Me.btnDocAdd.Click, AddressOf OnAddImageClick
         AddHandler Me.btnDocRem.Click, AddressOf OnDeleteImageClick
         AddHandler Me.btnDocShow.Click, AddressOf OnOpenImageClick
-        AddHandler Me.GetFirstListBox.KeyUp, AddressOf OnImageListKeyUp
-        AddHandler Me.GetFirstListBox.MouseDoubleClick, AddressOf OnImageListDoubleClick
-        AddHandler Me.GetFirstListBox.SelectedIndexChanged, AddressOf OnImageSelected
+        AddHandler Me.lstDocs.KeyUp, AddressOf OnImageListKeyUp
+        AddHandler Me.lstDocs.MouseDoubleClick, AddressOf OnImageListDoubleClick
+        AddHandler Me.lstDocs.SelectedIndexChanged, AddressOf OnImageSelected
         AddHandler Me.btnDxAdd.Click, AddressOf OnAddItemClick
         AddHandler Me.btnDDAdd.Click, AddressOf OnAddItemClick
         AddHandler Me.btnDxRem.Click, AddressOf OnRemoveItemClick
@@ -1035,35 +1035,35 @@ Partial Class frmMain
         AddHandler Me.btnHelp2.Click, AddressOf ShowGridMenu
         AddHandler Me.btnGen.Click, AddressOf OnPasteClick
         AddHandler Me.btnPrevFinal.Click, AddressOf OnEditClick
-        AddHandler Me.GetSearchTextBox.TextChanged, AddressOf OnSearchTextChanged
-        AddHandler Me.GetFilterListBox.DoubleClick, AddressOf FocusActiveBox
-        AddHandler Me.GetFourthTextBox.TextChanged, AddressOf OnEditorTextChanged
-        AddHandler Me.GetFifteenthTextBox.TextChanged, AddressOf OnEditorTextChanged
-        AddHandler Me.GetThirdTextBox.TextChanged, AddressOf OnEditorTextChanged
-        AddHandler Me.GetFifthTextBox.TextChanged, AddressOf OnEditorTextChanged
-        AddHandler Me.GetSecondTextBox.TextChanged, AddressOf OnEditorTextChanged
-        AddHandler Me.GetIdleTimer.Tick, AddressOf OnIdleTick
-        AddHandler Me.GetFourthTextBox.Enter, AddressOf OnPanelEnter
-        AddHandler Me.GetFifteenthTextBox.Enter, AddressOf OnPanelEnter
-        AddHandler Me.GetThirdTextBox.Enter, AddressOf OnPanelEnter
-        AddHandler Me.GetFifthTextBox.Enter, AddressOf OnPanelEnter
-        AddHandler Me.GetSecondTextBox.Enter, AddressOf OnPanelEnter
+        AddHandler Me.txtWord.TextChanged, AddressOf OnSearchTextChanged
+        AddHandler Me.lstWord.DoubleClick, AddressOf FocusActiveBox
+        AddHandler Me.txtPnt1.TextChanged, AddressOf OnEditorTextChanged
+        AddHandler Me.txtPnt2.TextChanged, AddressOf OnEditorTextChanged
+        AddHandler Me.txtPnt3.TextChanged, AddressOf OnEditorTextChanged
+        AddHandler Me.txtPnt4.TextChanged, AddressOf OnEditorTextChanged
+        AddHandler Me.txtPnt5.TextChanged, AddressOf OnEditorTextChanged
+        AddHandler Me.tmrAuto.Tick, AddressOf OnIdleTick
+        AddHandler Me.txtPnt1.Enter, AddressOf OnPanelEnter
+        AddHandler Me.txtPnt2.Enter, AddressOf OnPanelEnter
+        AddHandler Me.txtPnt3.Enter, AddressOf OnPanelEnter
+        AddHandler Me.txtPnt4.Enter, AddressOf OnPanelEnter
+        AddHandler Me.txtPnt5.Enter, AddressOf OnPanelEnter
         AddHandler Me.cmbIsbnClipboard.Enter, AddressOf OnPanelEnter
-        AddHandler Me.GetFourthTextBox.Leave, AddressOf OnPanelLeave
-        AddHandler Me.GetFifteenthTextBox.Leave, AddressOf OnPanelLeave
-        AddHandler Me.GetThirdTextBox.Leave, AddressOf OnPanelLeave
-        AddHandler Me.GetFifthTextBox.Leave, AddressOf OnPanelLeave
-        AddHandler Me.GetSecondTextBox.Leave, AddressOf OnPanelLeave
+        AddHandler Me.txtPnt1.Leave, AddressOf OnPanelLeave
+        AddHandler Me.txtPnt2.Leave, AddressOf OnPanelLeave
+        AddHandler Me.txtPnt3.Leave, AddressOf OnPanelLeave
+        AddHandler Me.txtPnt4.Leave, AddressOf OnPanelLeave
+        AddHandler Me.txtPnt5.Leave, AddressOf OnPanelLeave
         AddHandler Me.cmbIsbnClipboard.Leave, AddressOf OnPanelLeave
-        AddHandler Me.GetFilterListBox.KeyDown, AddressOf OnEditorKeyDown2
+        AddHandler Me.lstWord.KeyDown, AddressOf OnEditorKeyDown2
         AddHandler Me.cmbIsbnClipboard.TextChanged, AddressOf OnEditorActivated
-        AddHandler Me.GetNextButton.Click, AddressOf OnExportClick
+        AddHandler Me.btnUpload.Click, AddressOf OnExportClick
         AddHandler Me.DataGridView2.KeyDown, AddressOf OnButtonKeyDown
-        AddHandler Me.GetAnimationTimer.Tick, AddressOf OnStartClick
+        AddHandler Me.tmrBtoE.Tick, AddressOf OnStartClick
         AddHandler Me.tmrEtoB.Tick, AddressOf OnStopClick
         AddHandler Me.GetFirstGrid.KeyDown, AddressOf OnGridKeyDown
         AddHandler Me.TextBox2.Leave, AddressOf OnCloseClick
-        CType(Me.GetThirdGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.dgvNick, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.GetFirstGrid, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dgvBrief, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataGridView2, System.ComponentModel.ISupportInitialize).EndInit()
@@ -1071,17 +1071,17 @@ Partial Class frmMain
         CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DGVGNam, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataGridView3, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetGrid2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DGVview, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DataGridView5, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetLogoPictureBox, System.ComponentModel.ISupportInitialize).EndInit()
-        Me.Panel7.ResumeLayout(False)
+        CType(Me.picPrev, System.ComponentModel.ISupportInitialize).EndInit()
+        Me.panAuto.ResumeLayout(False)
         Me.GetFirstTabControl.ResumeLayout(False)
         Me.TabPage6.ResumeLayout(False)
-        Me.GetFirstTabPage.ResumeLayout(False)
+        Me.tabHist.ResumeLayout(False)
         Me.SearchTabPage.ResumeLayout(False)
         Me.TabPage7.ResumeLayout(False)
         Me.Panel1.ResumeLayout(False)
-        Me.GetPanel1.ResumeLayout(False)
+        Me.panForm.ResumeLayout(False)
         Me.TabControl1.ResumeLayout(False)
         Me.tabDrug.ResumeLayout(False)
         Me.tabSugg.ResumeLayout(False)

@@ -14,64 +14,63 @@ Partial Public Class frmMain
     ''' edited. Put hand-written members outside it.
     ''' </summary>
     Private _components As System.ComponentModel.IContainer
-    Friend WithEvents GetFirstTabPage As TabPage
-    Friend WithEvents GetFirstTextBox As TextBox
-    Friend WithEvents GetSecondTextBox As TextBox
-    Friend WithEvents GetThirdTextBox As TextBox
-    Friend WithEvents GetFourthTextBox As TextBox
-    Friend WithEvents GetFifthTextBox As TextBox
+    Friend WithEvents tabHist As TabPage
+    Friend WithEvents txtFSet As TextBox
+    Friend WithEvents txtPnt5 As TextBox
+    Friend WithEvents txtPnt3 As TextBox
+    Friend WithEvents txtPnt1 As TextBox
+    Friend WithEvents txtPnt4 As TextBox
     Friend WithEvents txtTemp As TextBox
     Friend WithEvents txtBP As TextBox
     Friend WithEvents txtWt As TextBox
-    Friend WithEvents GetThirdGrid As DataGridView
-    Friend WithEvents GetNinthTextBox As TextBox
+    Friend WithEvents dgvNick As DataGridView
+    Friend WithEvents txtNam As TextBox
     Friend WithEvents lblID As Label
     Friend WithEvents txtTk As TextBox
-    Friend WithEvents GetFirstComboBox As ComboBox
+    Friend WithEvents cmbAge As ComboBox
     Friend WithEvents txtMob As TextBox
-    Friend WithEvents GetNumberTextBox As TextBox
-    Friend WithEvents GetThirteenthTextBox As TextBox
+    Friend WithEvents txtAge As TextBox
+    Friend WithEvents txtAddress As TextBox
     Friend WithEvents txtMail As TextBox
-    Friend WithEvents GetSecondComboBox As ComboBox
+    Friend WithEvents cmbOccu As ComboBox
     Friend WithEvents lblSex As Label
-    Friend WithEvents GetSeventeenthLabel As Label
+    Friend WithEvents lblVTyp As Label
     Friend WithEvents btnDocRem As Button
     Friend WithEvents btnDocAdd As Button
-    Friend WithEvents GetFirstListBox As ListBox
+    Friend WithEvents lstDocs As ListBox
     Friend WithEvents lblTst As Label
-    Friend WithEvents GetFileDialog As OpenFileDialog
+    Friend WithEvents dlgOpen As OpenFileDialog
     ''' <summary>
     ''' Radio buttons that share a parent container are mutually exclusive, so checking one of this
     ''' pair clears the other. Moving one into a different container breaks that coupling.
     ''' </summary>
-    Friend WithEvents GetFirstRadioButton As RadioButton
+    Friend WithEvents optPnt5Lt As RadioButton
     Friend WithEvents optPnt5Rt As RadioButton
     Friend WithEvents btnDocShow As Button
-    Friend WithEvents GetFifteenthTextBox As TextBox
-    Friend WithEvents GetThirdComboBox As ComboBox
+    Friend WithEvents txtPnt2 As TextBox
+    Friend WithEvents cmbPntS5 As ComboBox
     Friend WithEvents cmbPntS4 As ComboBox
-    Friend WithEvents TargetComboBox As ComboBox
+    Friend WithEvents cmbPntS3 As ComboBox
     Friend WithEvents cmbPntS2 As ComboBox
-    Friend WithEvents SortComboBox As ComboBox
+    Friend WithEvents cmbPntS1 As ComboBox
     Friend WithEvents cmbSex As ComboBox
     ''' <summary>
-    ''' These five headings are declared as TextBox, so they have no Items, SelectedIndex or
-    ''' SelectedItem. The matching drop-downs are SortComboBox, cmbPntS2, TargetComboBox, cmbPntS4
-    ''' and GetThirdComboBox.
+    ''' Despite the prefix, these five are declared as TextBox, so they have no Items, SelectedIndex
+    ''' or SelectedItem. The matching drop-downs are cmbPntS1 to cmbPntS5.
     ''' </summary>
-    Friend WithEvents NameTextBox As TextBox
-    Friend WithEvents ValueTextBox As TextBox
-    Friend WithEvents DescriptionTextBox As TextBox
-    Friend WithEvents PathTextBox As TextBox
-    Friend WithEvents CommentTextBox As TextBox
+    Friend WithEvents cmbPnt5 As TextBox
+    Friend WithEvents cmbPnt4 As TextBox
+    Friend WithEvents cmbPnt3 As TextBox
+    Friend WithEvents cmbPnt2 As TextBox
+    Friend WithEvents cmbPnt1 As TextBox
     Friend WithEvents cmbVisit As ComboBox
-    Friend WithEvents SearchTextBox As TextBox
-    Friend WithEvents PreviewControl As RichTextEditor
+    Friend WithEvents txtCO As TextBox
+    Friend WithEvents txtNote As RichTextEditor
     Friend WithEvents btnEdit As Button
     Friend WithEvents btnDel As Button
-    Friend WithEvents BrowseButton As Button
-    Friend WithEvents cmdClearClipboard As Button
-    Friend WithEvents ApplyButton As Button
+    Friend WithEvents btnAdd As Button
+    Friend WithEvents btnClear As Button
+    Friend WithEvents btnChng As Button
     Friend WithEvents clmnDid As DataGridViewTextBoxColumn
     Friend WithEvents clmnvID As DataGridViewTextBoxColumn
     Friend WithEvents clmnForm As DataGridViewTextBoxColumn
@@ -83,21 +82,21 @@ Partial Public Class frmMain
     Friend WithEvents TypeSomethingInTheSearchTextBoxOnTheLeftSideToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents SelectFundamentalDataEntryPrescriptionPointsToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents btnHelp2 As Button
-    Friend WithEvents ThemeComboBox As ComboBox
+    Friend WithEvents cmbDx As ComboBox
     Friend WithEvents btnDxRem As Button
     Friend WithEvents btnDxAdd As Button
-    Friend WithEvents ItemListBox As ListBox
-    Friend WithEvents GetEnableCheckBox As CheckBox
-    Friend WithEvents GetModeComboBox As ComboBox
+    Friend WithEvents lstDx As ListBox
+    Friend WithEvents chkDx As CheckBox
+    Friend WithEvents cmbDD As ComboBox
     Friend WithEvents btnDDRem As Button
     Friend WithEvents btnDDAdd As Button
-    Friend WithEvents GetItemsListBox As ListBox
-    Friend WithEvents GetOptionCheckBox As CheckBox
+    Friend WithEvents lstDD As ListBox
+    Friend WithEvents chkDD As CheckBox
     Friend WithEvents btnGen As Button
     Friend WithEvents btnPrevFinal As Button
     Friend WithEvents Label20 As Label
-    Friend WithEvents GetProgressGauge As RichTextEditor
-    Friend WithEvents GetLevelGauge As RichTextEditor
+    Friend WithEvents txtRPan As RichTextEditor
+    Friend WithEvents txtLPan As RichTextEditor
     Friend WithEvents btnSet1 As Button
     Friend WithEvents btnSet4 As Button
     Friend WithEvents btnSet3 As Button
@@ -105,37 +104,37 @@ Partial Public Class frmMain
     Friend WithEvents btnSet5 As Button
     Friend WithEvents btnEdSet As Button
     Friend WithEvents btnEdSet2 As Button
-    Friend WithEvents Panel7 As Panel
-    Friend WithEvents GetFilterListBox As ListBox
-    Friend WithEvents GetSearchTextBox As TextBox
-    Friend WithEvents GetIdleTimer As Timer
+    Friend WithEvents panAuto As Panel
+    Friend WithEvents lstWord As ListBox
+    Friend WithEvents txtWord As TextBox
+    Friend WithEvents tmrAuto As Timer
     Friend WithEvents btnRefSet As Button
-    Friend WithEvents GetNextButton As Button
-    Friend WithEvents GetPreviousButton As Button
-    Friend WithEvents GetLinkLabel As Label
+    Friend WithEvents btnUpload As Button
+    Friend WithEvents btnCancel As Button
+    Friend WithEvents lblGNam As Label
     Friend WithEvents btnDSet As Button
-    Friend WithEvents GetAnimationTimer As Timer
+    Friend WithEvents tmrBtoE As Timer
     Friend WithEvents tmrEtoB As Timer
-    Friend WithEvents GetPathTextBox As TextBox
-    Friend WithEvents GetLogoPictureBox As PictureBox
+    Friend WithEvents txtFSet2 As TextBox
+    Friend WithEvents picPrev As PictureBox
     Friend WithEvents clmnNickDet2 As DataGridViewTextBoxColumn
     Friend WithEvents clmnfID As DataGridViewTextBoxColumn
     Friend WithEvents clmnNickDet As DataGridViewTextBoxColumn
     Friend WithEvents clmnNick As DataGridViewTextBoxColumn
     Friend WithEvents DegreeSymbolTypeToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents GetLabel1 As Label
+    Friend WithEvents lblMsg As Label
     Friend WithEvents DataGridViewTextBoxColumn10 As DataGridViewTextBoxColumn
     Friend WithEvents clmntID As DataGridViewTextBoxColumn
-    Friend WithEvents GetPanel1 As Panel
+    Friend WithEvents panForm As Panel
     Friend WithEvents Label31 As Label
-    Friend WithEvents GetLabel3 As Label
+    Friend WithEvents lblPanForm As Label
     Friend WithEvents dgvBrief As DataGridView
     ''' <summary>
-    ''' Like GetFirstRadioButton and optPnt5Rt, this pair stays exclusive only while both sit in the same
+    ''' Like optPnt5Lt and optPnt5Rt, this pair stays exclusive only while both sit in the same
     ''' container.
     ''' </summary>
-    Friend WithEvents GetRadio1 As RadioButton
-    Friend WithEvents GetRadio2 As RadioButton
+    Friend WithEvents rbTNam As RadioButton
+    Friend WithEvents rbGNam As RadioButton
     Friend WithEvents clmnNam As DataGridViewTextBoxColumn
     Friend WithEvents clmnGen As DataGridViewTextBoxColumn
     Friend WithEvents DataGridViewTextBoxColumn3 As DataGridViewTextBoxColumn
@@ -143,12 +142,12 @@ Partial Public Class frmMain
     Friend WithEvents clmnbDAdv As DataGridViewTextBoxColumn
     Friend WithEvents clmnBTh As DataGridViewTextBoxColumn
     Friend WithEvents lblLit As Label
-    Friend WithEvents GetTextBox1 As TextBox
+    Friend WithEvents txtLit As TextBox
     Friend WithEvents AvroKToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents GotoOptionsInAvroToolsMenuToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents SelectLocaleToolStripMenuItem As ToolStripMenuItem
     Friend WithEvents UncheckAutomaticallyChangeInputLocaleToolStripMenuItem As ToolStripMenuItem
-    Friend WithEvents GetGrid2 As DataGridView
+    Friend WithEvents DGVview As DataGridView
     Friend WithEvents clmnGNam As DataGridViewTextBoxColumn
     Friend WithEvents clmnggID As DataGridViewTextBoxColumn
     Friend WithEvents Label5 As Label

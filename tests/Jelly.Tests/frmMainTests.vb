@@ -61,13 +61,13 @@ Public Class frmMainTests
         DrugList("Napa", "Seclo")
         Events.Raise(form.DataGridView2, "CellDoubleClick", New DataGridViewCellEventArgs(3, 1))
         Assert.Equal({"Seclo", "Tab", "1+0+1", "after meal 1"}, {form.ComboBox5.Text, form.ComboBox4.Text, form.TextBox2.Text, form.cmbIsbnClipboard.Text})
-        Assert.True(form.ApplyButton.Enabled)
+        Assert.True(form.btnChng.Enabled)
         Assert.False(form.TabControl1.Enabled)
 
-        Events.Raise(form.GetPreviousButton, "Click")
+        Events.Raise(form.btnCancel, "Click")
         Dim none As String = StringTable.GetString(609250638)
         Assert.Equal({none, none, "", ""}, {form.ComboBox5.Text, form.ComboBox4.Text, form.TextBox2.Text, form.cmbIsbnClipboard.Text})
-        Assert.False(form.ApplyButton.Enabled)
+        Assert.False(form.btnChng.Enabled)
         Assert.True(form.TabControl1.Enabled)
     End Sub
 
@@ -87,14 +87,14 @@ Public Class frmMainTests
     <Fact>
     Public Sub AddAsksForADrugAndSendsANewOneToFrmMQAdd()
         Member("_currentId").SetValue(form, 5)
-        Assert.Equal({"Zgjidhni shkollen dhe dërgueseun."}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.BrowseButton, "Click")))
+        Assert.Equal({"Zgjidhni shkollen dhe dërgueseun."}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
 
         form.ComboBox5.Text = "Napa Extra"
         form.ComboBox4.Text = "Tab"
         form.TextBox2.Text = "1+0+1"
         form.cmbIsbnClipboard.Text = "after meal"
         AppHelpers.ErrorCount = 0
-        Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.BrowseButton, "Click"))
+        Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnAdd, "Click"))
         Dim board = AppServices.Forms.NewBoardForm
         Assert.Equal({"Napa Extra", "Tab", "1+0+1", "after meal"}, {board.txtDNam.Text, board.txtForm.Text, board.txtDose.Text, board.txtAdv.Text})
         Assert.Equal({2, "Diçka shkoi keq."}, {said.Count, said.Last()})
@@ -114,7 +114,7 @@ Public Class frmMainTests
                                                                 Run(handler, Nothing, New DataGridViewCellEventArgs(0, -1))
                                                             Next
                                                         End Sub))
-        Assert.False(form.ApplyButton.Enabled)
+        Assert.False(form.btnChng.Enabled)
     End Sub
 
     ' The drug and form lists as the window's Load fills them: the empty choice first, then the
@@ -132,7 +132,7 @@ Public Class frmMainTests
         DrugChoices()
         form.ComboBox5.Text = ""
         form.cmbIsbnClipboard.Text = "after meal"
-        Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.BrowseButton, "Click")))
+        Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
         Assert.Equal({"after meal"}, table.Rows.Cast(Of DataRow).Select(Function(row) row("ISBN")))
 
         ' A form typed, not chosen from its list, can't be recorded with the drug: the user is told.
@@ -141,7 +141,7 @@ Public Class frmMainTests
         Member("_ignoreComboChange").SetValue(form, False)
         form.ComboBox4.Text = "Syrup"
         form.cmbIsbnClipboard.Text = "before meal"
-        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.BrowseButton, "Click")))
+        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
         Assert.Equal(2, table.Rows.Count)
     End Sub
 
@@ -152,7 +152,7 @@ Public Class frmMainTests
         form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
         form.ComboBox5.Text = ""
         form.cmbIsbnClipboard.Text = "after meal"
-        Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.ApplyButton, "Click"))
+        Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnChng, "Click"))
         Assert.Equal({0, 0}, {form.ComboBox5.SelectedIndex, form.ComboBox4.SelectedIndex})
     End Sub
 
@@ -184,25 +184,25 @@ Public Class frmMainTests
     <Fact>
     Public Sub DxAndDDRemoveTheirSelectedItem()
         Member("_currentId").SetValue(form, 5)
-        form.ItemListBox.Items.AddRange({"Typhoid", "Malaria"})
-        form.ItemListBox.SelectedIndex = 0
-        form.GetItemsListBox.Items.AddRange({"Dengue", "Flu"})
-        form.GetItemsListBox.SelectedIndex = 1
+        form.lstDx.Items.AddRange({"Typhoid", "Malaria"})
+        form.lstDx.SelectedIndex = 0
+        form.lstDD.Items.AddRange({"Dengue", "Flu"})
+        form.lstDD.SelectedIndex = 1
         Events.Raise(form.btnDxRem, "Click")
         Events.Raise(form.btnDDRem, "Click")
-        Assert.Equal({"Malaria"}, form.ItemListBox.Items.Cast(Of String)())
-        Assert.Equal({"Dengue"}, form.GetItemsListBox.Items.Cast(Of String)())
+        Assert.Equal({"Malaria"}, form.lstDx.Items.Cast(Of String)())
+        Assert.Equal({"Dengue"}, form.lstDD.Items.Cast(Of String)())
     End Sub
 
     <Fact>
     Public Sub TypingInAPointListsItsLineAndCtrlSpaceWritesTheChosenWordThere()
         Member("_currentId").SetValue(form, 5)
-        form.GetFilterListBox.Items.AddRange({"Paracetamol", "Pantoprazole"})
-        Dim box As TextBox = form.GetFourthTextBox
+        form.lstWord.Items.AddRange({"Paracetamol", "Pantoprazole"})
+        Dim box As TextBox = form.txtPnt1
         box.Text = "Fever" & vbLf & "Pan"
         box.SelectionStart = box.TextLength
         Events.Raise(box, "TextChanged")
-        Assert.Equal("Pan", form.GetSearchTextBox.Text)
+        Assert.Equal("Pan", form.txtWord.Text)
 
         Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Right))
         Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Right))
@@ -213,7 +213,7 @@ Public Class frmMainTests
         box.Text = "Fever" & vbCrLf & "Pan" & vbCrLf & "Cough"
         box.SelectionStart = 10
         Events.Raise(box, "TextChanged")
-        Assert.Equal("Pan", form.GetSearchTextBox.Text)
+        Assert.Equal("Pan", form.txtWord.Text)
         Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Control Or Keys.Space))
         Assert.Equal("Fever" & vbCrLf & "Pantoprazole" & vbCrLf & "Cough", box.Text)
     End Sub
@@ -222,7 +222,7 @@ Public Class frmMainTests
     Public Sub SaveAsksForTheAgeAndTheName()
         Member("_currentId").SetValue(form, 5)
         Assert.Equal({StringTable.GetString(609248144)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.Button1, "Click")))
-        form.GetNumberTextBox.Text = "40"
+        form.txtAge.Text = "40"
         Assert.Equal({StringTable.GetString(609248104)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.Button1, "Click")))
     End Sub
 
@@ -231,7 +231,7 @@ Public Class frmMainTests
         Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
         Member("_currentId").SetValue(form, 5)
         Assert.Empty(Dialogs.Answering(DialogResult.No, Sub() Events.Raise(form, "FormClosing", closing)))
-        form.GetNinthTextBox.Text = "Rahim"
+        form.txtNam.Text = "Rahim"
         Assert.Equal({StringTable.GetString(609230993)}, Dialogs.Answering(DialogResult.No, Sub() Events.Raise(form, "FormClosing", closing)))
     End Sub
 
