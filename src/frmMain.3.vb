@@ -32,23 +32,23 @@ Partial Public Class frmMain
         ' again before LoadFontsAndData runs.
         _ignoreComboChange = True
 
-        PopulateNamedValues(ComboBox5, StringTable.GetString(609238096), String.Empty, False)
-        PopulateNamedValues(ComboBox1, StringTable.GetString(609251528), String.Empty, False)
-        PopulateNamedValues(ComboBox2, StringTable.GetString(609251425), String.Empty, False)
+        PopulateNamedValues(cmbDrug, StringTable.GetString(609238096), String.Empty, False)
+        PopulateNamedValues(cmbVGNam, StringTable.GetString(609251528), String.Empty, False)
+        PopulateNamedValues(cmbView, StringTable.GetString(609251425), String.Empty, False)
 
-        PopulateNamedValues(ComboBox4, StringTable.GetString(609238031), String.Empty, False)
+        PopulateNamedValues(cmbForm, StringTable.GetString(609238031), String.Empty, False)
 
         PopulateListItems(cmbDx, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
         PopulateListItems(cmbDD, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
 
         ' The extra entry goes in at index 0, so selecting index 0 below picks it rather than the
         ' first loaded value.
-        ComboBox5.Items.Insert(0, StringTable.GetString(609250638))
+        cmbDrug.Items.Insert(0, StringTable.GetString(609250638))
 
-        ComboBox4.Items.Insert(0, StringTable.GetString(609250638))
+        cmbForm.Items.Insert(0, StringTable.GetString(609250638))
 
-        ComboBox4.SelectedIndex = 0
-        ComboBox5.SelectedIndex = 0
+        cmbForm.SelectedIndex = 0
+        cmbDrug.SelectedIndex = 0
 
 
         _ignoreComboChange = False
@@ -60,9 +60,9 @@ Partial Public Class frmMain
         ' Reparents the close button from its container onto the form itself.
         btnExit.Parent = Me
 
-        ToolTip1.SetToolTip(DataGridView5, StringTable.GetString(609238436))
-        ToolTip1.SetToolTip(DataGridView3, StringTable.GetString(609238436))
-        ToolTip1.SetToolTip(DGVview, StringTable.GetString(609238421))
+        ToolTip12.SetToolTip(DGVT2, StringTable.GetString(609238436))
+        ToolTip12.SetToolTip(DGVT1, StringTable.GetString(609238436))
+        ToolTip12.SetToolTip(DGVview, StringTable.GetString(609238421))
 
     End Sub
 
@@ -106,7 +106,7 @@ Partial Public Class frmMain
 
                 ' This runs the same handler as Ctrl+S. The form then waits one second before
                 ' going on.
-                Button1.PerformClick()
+                btnSaveAll.PerformClick()
                 PauseMilliseconds(1000)
 
             End If
@@ -162,10 +162,10 @@ Partial Public Class frmMain
 
         ' Only the keys are listed. The mapped values stay in _nicknameMap.
         For Each strReasonItem As String In _nicknameMap.Keys
-            ComboBox3.Items.Add(strReasonItem)
+            cmbAdd.Items.Add(strReasonItem)
         Next
 
-        SetupAutoComplete(TextBox2, StringTable.GetString(609251796), StringTable.GetString(609252666), _addSource)
+        SetupAutoComplete(txtDose, StringTable.GetString(609251796), StringTable.GetString(609252666), _addSource)
         SetupAutoComplete(txtAddress, StringTable.GetString(609247783), StringTable.GetString(609248449), _autoCompleteItems)
         SetupAutoComplete(txtCO, StringTable.GetString(609247764), StringTable.GetString(609248787), _autoCompleteHistory)
 
@@ -179,15 +179,15 @@ Partial Public Class frmMain
         txtPnt3.Font = New Font(ReportSubtitle, LargeFontSize)
         txtPnt4.Font = New Font(ReportSubtitle, LargeFontSize)
         txtPnt5.Font = New Font(ReportSubtitle, LargeFontSize)
-        cmbIsbnClipboard.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtDAdv.Font = New Font(ReportSubtitle, LargeFontSize)
 
         ' The filter list uses a fixed size of 10, not LargeFontSize.
         lstWord.Font = New Font(ReportSubtitle, 10)
         ' Columns are looked up by name. An unknown name throws and stops the rest of the load.
         dgvNick.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetSuggestionGrid.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        DataGridView2.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFirstGrid.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
+        DGVNick2.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
+        DGV.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
+        DGVForm.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
         txtNote.DropDownList.Font = New Font(ReportSubtitle, LargeFontSize)
 
         Dim daData As New OleDb.OleDbDataAdapter(StringTable.GetString(609238808), ConnectionString)
@@ -225,7 +225,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub OnShortcutKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Control = True And e.KeyCode = Keys.S Then
-            Button1.PerformClick()
+            btnSaveAll.PerformClick()
         End If
 
         If e.Control = True And e.KeyCode = Keys.O Then

@@ -111,7 +111,7 @@ Partial Public Class frmMain
         a.Fill(tbl)
 
         If i = -1 Then
-            GetSuggestionGrid.DataSource = tbl
+            DGVNick2.DataSource = tbl
         Else
             dgvNick.DataSource = tbl
         End If
@@ -146,21 +146,21 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub HandleSearchTextClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If cmbIsbnClipboard.SelectionLength > 2 Then
-            RunSearch(cmbIsbnClipboard.SelectedText, -1)
+        If txtDAdv.SelectionLength > 2 Then
+            RunSearch(txtDAdv.SelectedText, -1)
         Else
-            RunSearch(cmbIsbnClipboard.Text, -1)
+            RunSearch(txtDAdv.Text, -1)
         End If
     End Sub
 
     Private Sub ResizeResultGrid(ByVal sender As Object, ByVal e As System.EventArgs)
-        GetSuggestionGrid.Height = 165
+        DGVNick2.Height = 165
     End Sub
 
     Private Sub HandleCellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.RowIndex < 0 Then Exit Sub
         _isEditing = True
-        cmbIsbnClipboard.SelectedText = String.Empty & GetSuggestionGrid.Item(2, e.RowIndex).Value
+        txtDAdv.SelectedText = String.Empty & DGVNick2.Item(2, e.RowIndex).Value
         _isEditing = False
         _hasLoaded = True
     End Sub

@@ -18,14 +18,14 @@ Partial Public Class frmMain
         If _currentId = 0 Then Exit Sub
 
         'Remove the markers from both controls
-        cmbIsbnClipboard.Text = cmbIsbnClipboard.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace("No Selection", String.Empty).Trim
+        txtDAdv.Text = txtDAdv.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace("No Selection", String.Empty).Trim
 
         ' The marker is removed before the emptiness test below, so a control holding only the
         ' marker counts as empty.
-        ComboBox5.Text = ComboBox5.Text.Replace(StringTable.GetString(609250616), String.Empty)
+        cmbDrug.Text = cmbDrug.Text.Replace(StringTable.GetString(609250616), String.Empty)
 
         'If both controls are empty then ask the user to select or create a new board and board
-        If ComboBox5.Text.Trim = String.Empty And cmbIsbnClipboard.Text.Trim = String.Empty Then
+        If cmbDrug.Text.Trim = String.Empty And txtDAdv.Text.Trim = String.Empty Then
             MsgBox("Zgjidhni shkollen dhe dërgueseun.", vbInformation)
             Exit Sub
         End If
@@ -35,13 +35,13 @@ Partial Public Class frmMain
 
         ' Text that is not in the list and is longer than one character counts as a new board and
         ' opens NewBoardForm filled from the inputs.
-        If ComboBox5.SelectedIndex < 0 And ComboBox5.Text.Trim.Length > 1 Then
+        If cmbDrug.SelectedIndex < 0 And cmbDrug.Text.Trim.Length > 1 Then
 
             Me.Cursor = Cursors.WaitCursor
-            AppServices.Forms.NewBoardForm.txtDNam.Text = ComboBox5.Text
-            AppServices.Forms.NewBoardForm.txtForm.Text = ComboBox4.Text
-            AppServices.Forms.NewBoardForm.txtDose.Text = TextBox2.Text
-            AppServices.Forms.NewBoardForm.txtAdv.Text = cmbIsbnClipboard.Text
+            AppServices.Forms.NewBoardForm.txtDNam.Text = cmbDrug.Text
+            AppServices.Forms.NewBoardForm.txtForm.Text = cmbForm.Text
+            AppServices.Forms.NewBoardForm.txtDose.Text = txtDose.Text
+            AppServices.Forms.NewBoardForm.txtAdv.Text = txtDAdv.Text
 
             AppServices.Forms.NewBoardForm.ShowDialog()
             ' The value left in AppHelpers.ErrorCount after the dialog closes is used as the board
@@ -56,26 +56,26 @@ Partial Public Class frmMain
 
             ' The new board is added with its id so it can be picked from the list and
             ' autocompleted later.
-            ComboBox5.Items.Add(New ComboItem(value, ComboBox5.Text))
-            ComboBox5.AutoCompleteCustomSource.Add(ComboBox5.Text)
+            cmbDrug.Items.Add(New ComboItem(value, cmbDrug.Text))
+            cmbDrug.AutoCompleteCustomSource.Add(cmbDrug.Text)
 
-        ElseIf TypeOf ComboBox5.SelectedItem Is ComboItem Then
-            value = DirectCast(ComboBox5.SelectedItem, ComboItem).Id
+        ElseIf TypeOf cmbDrug.SelectedItem Is ComboItem Then
+            value = DirectCast(cmbDrug.SelectedItem, ComboItem).Id
         End If
 
         Try
 
-            Dim strSQL As String = String.Concat("INSERT INTO tblBill (NumriCertifikates,BordroID,KlasaID,SubjectID,ISBN,[Date],NoOfBook) VALUES (", CStr(_currentId2), ",'", SqlText(ComboBox5.Text.Trim), "','", SqlText(ComboBox4.Text.Trim), "','", SqlText(TextBox2.Text.Trim), "','", SqlText(cmbIsbnClipboard.Text), StringTable.GetString(609247311))
+            Dim strSQL As String = String.Concat("INSERT INTO tblBill (NumriCertifikates,BordroID,KlasaID,SubjectID,ISBN,[Date],NoOfBook) VALUES (", CStr(_currentId2), ",'", SqlText(cmbDrug.Text.Trim), "','", SqlText(cmbForm.Text.Trim), "','", SqlText(txtDose.Text.Trim), "','", SqlText(txtDAdv.Text), StringTable.GetString(609247311))
             ' The id returned by the insert becomes the row's CertificateID, and update, delete
             ' and move reach the database record only through that value.
             AppHelpers.PassIndex = CInt(AppHelpers.ExecuteInsertAndGetId(strSQL))
 
             'Sets the row field values into cell values
             AppHelpers.CurrentRow = _dataTable.NewRow
-            AppHelpers.CurrentRow("Board") = ComboBox4.Text.Trim
-            AppHelpers.CurrentRow("School") = ComboBox5.Text.Trim
-            AppHelpers.CurrentRow("Subject") = TextBox2.Text.Trim
-            AppHelpers.CurrentRow("ISBN") = cmbIsbnClipboard.Text
+            AppHelpers.CurrentRow("Board") = cmbForm.Text.Trim
+            AppHelpers.CurrentRow("School") = cmbDrug.Text.Trim
+            AppHelpers.CurrentRow("Subject") = txtDose.Text.Trim
+            AppHelpers.CurrentRow("ISBN") = txtDAdv.Text
             AppHelpers.CurrentRow("CountRow") = _currentId2
             AppHelpers.CurrentRow("CertificateID") = AppHelpers.PassIndex
 
@@ -85,7 +85,7 @@ Partial Public Class frmMain
             'Accept the changes in the table
             _dataTable.AcceptChanges()
 
-            Dim strBarCode As String = cmbIsbnClipboard.Text
+            Dim strBarCode As String = txtDAdv.Text
 
             'Check the barcode if it is a combination of barcode and quantity
             'Takes all the "-" and "/" out from the ISBN
@@ -127,21 +127,21 @@ Partial Public Class frmMain
             Next
 
             'If not subject or board is specified, no bils can be saved
-            If ComboBox5.Text.Trim = String.Empty Or value = 0 Or _
-            ComboBox4.Text.Trim = String.Empty Then GoTo SKIPBILINSERT
+            If cmbDrug.Text.Trim = String.Empty Or value = 0 Or _
+            cmbForm.Text.Trim = String.Empty Then GoTo SKIPBILINSERT
 
             '-- NOW saving into tbl Bordroja/Klasa
             Try
 
-                ' The lookup uses the board id, the class id from ComboBox4 and the TextBox2 text.
+                ' The lookup uses the board id, the class id from cmbForm and the txtDose text.
                 ' If it finds a match, the second command runs with the ISBN text and the same
                 ' three keys; otherwise a new row is inserted.
-                strSQL = String.Concat(StringTable.GetString(609236401), CStr(value), StringTable.GetString(609242505), CStr(DirectCast(ComboBox4.SelectedItem, ComboItem).Id), StringTable.GetString(609242521), SqlText(TextBox2.Text), StringTable.GetString(609250616))
+                strSQL = String.Concat(StringTable.GetString(609236401), CStr(value), StringTable.GetString(609242505), CStr(DirectCast(cmbForm.SelectedItem, ComboItem).Id), StringTable.GetString(609242521), SqlText(txtDose.Text), StringTable.GetString(609250616))
 
                 If Not AppHelpers.RecordExists(strSQL) Then
-                    AppHelpers.ExecuteCommand(String.Concat("INSERT INTO tblBordroja (BordroID,KlasaID,NrCertifikates) VALUES (", CStr(value), StringTable.GetString(609254666), CStr(DirectCast(ComboBox4.SelectedItem, ComboItem).Id), ",'", SqlText(TextBox2.Text), "','", SqlText(cmbIsbnClipboard.Text), StringTable.GetString(609236270)))
+                    AppHelpers.ExecuteCommand(String.Concat("INSERT INTO tblBordroja (BordroID,KlasaID,NrCertifikates) VALUES (", CStr(value), StringTable.GetString(609254666), CStr(DirectCast(cmbForm.SelectedItem, ComboItem).Id), ",'", SqlText(txtDose.Text), "','", SqlText(txtDAdv.Text), StringTable.GetString(609236270)))
                 Else
-                    AppHelpers.ExecuteCommand(String.Concat(StringTable.GetString(609236274), SqlText(cmbIsbnClipboard.Text), StringTable.GetString(609236241), CStr(value), StringTable.GetString(609242505), CStr(DirectCast(ComboBox4.SelectedItem, ComboItem).Id), StringTable.GetString(609242521), SqlText(TextBox2.Text), StringTable.GetString(609250616)))
+                    AppHelpers.ExecuteCommand(String.Concat(StringTable.GetString(609236274), SqlText(txtDAdv.Text), StringTable.GetString(609236241), CStr(value), StringTable.GetString(609242505), CStr(DirectCast(cmbForm.SelectedItem, ComboItem).Id), StringTable.GetString(609242521), SqlText(txtDose.Text), StringTable.GetString(609250616)))
                 End If
 
             Catch ex As Exception
@@ -159,11 +159,11 @@ SKIPBILINSERT:
         End Try
 
         'Reset the controls to the original state
-        ComboBox5.SelectedIndex = 0
+        cmbDrug.SelectedIndex = 0
         ' Setting SelectedIndex to 0 requires both lists to hold at least one item.
-        ComboBox4.SelectedIndex = 0
-        cmbIsbnClipboard.Text = String.Empty
-        TextBox2.Text = String.Empty
+        cmbForm.SelectedIndex = 0
+        txtDAdv.Text = String.Empty
+        txtDose.Text = String.Empty
         btnClear.Visible = False
     End Sub
 
@@ -174,15 +174,15 @@ SKIPBILINSERT:
     Private Sub UpdateButtonClick(ByVal sender As Object, ByVal e As EventArgs)
 
         'If there is no record in the grid then do not save
-        If DataGridView2.RowCount = 0 Then Exit Sub
+        If DGV.RowCount = 0 Then Exit Sub
 
         'Remove the markers from both controls
-        ComboBox5.Text = ComboBox5.Text.Replace(StringTable.GetString(609250616), String.Empty)
+        cmbDrug.Text = cmbDrug.Text.Replace(StringTable.GetString(609250616), String.Empty)
 
-        cmbIsbnClipboard.Text = cmbIsbnClipboard.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace("No Selection", String.Empty).Trim
+        txtDAdv.Text = txtDAdv.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace("No Selection", String.Empty).Trim
 
         'If both controls are empty then cancel the update
-        If ComboBox5.Text.Trim = String.Empty And cmbIsbnClipboard.Text.Trim = String.Empty Then
+        If cmbDrug.Text.Trim = String.Empty And txtDAdv.Text.Trim = String.Empty Then
 
             ' An empty update is abandoned by raising btnCancel's click, so whatever that
             ' button does on cancel happens here too.
@@ -195,13 +195,13 @@ SKIPBILINSERT:
 
         Dim value As Integer = 0
 
-        If ComboBox5.SelectedIndex < 0 And ComboBox5.Text.Trim.Length > 1 Then
+        If cmbDrug.SelectedIndex < 0 And cmbDrug.Text.Trim.Length > 1 Then
 
             Me.Cursor = Cursors.WaitCursor
-            AppServices.Forms.NewBoardForm.txtDNam.Text = ComboBox5.Text
-            AppServices.Forms.NewBoardForm.txtForm.Text = ComboBox4.Text
-            AppServices.Forms.NewBoardForm.txtDose.Text = TextBox2.Text
-            AppServices.Forms.NewBoardForm.txtAdv.Text = cmbIsbnClipboard.Text
+            AppServices.Forms.NewBoardForm.txtDNam.Text = cmbDrug.Text
+            AppServices.Forms.NewBoardForm.txtForm.Text = cmbForm.Text
+            AppServices.Forms.NewBoardForm.txtDose.Text = txtDose.Text
+            AppServices.Forms.NewBoardForm.txtAdv.Text = txtDAdv.Text
 
             AppServices.Forms.NewBoardForm.ShowDialog()
             value = AppHelpers.ErrorCount
@@ -212,31 +212,31 @@ SKIPBILINSERT:
                 Exit Sub
             End If
 
-            ComboBox5.Items.Add(New ComboItem(value, ComboBox5.Text))
-            ComboBox5.AutoCompleteCustomSource.Add(ComboBox5.Text)
+            cmbDrug.Items.Add(New ComboItem(value, cmbDrug.Text))
+            cmbDrug.AutoCompleteCustomSource.Add(cmbDrug.Text)
 
-        ElseIf TypeOf ComboBox5.SelectedItem Is ComboItem Then
-            value = DirectCast(ComboBox5.SelectedItem, ComboItem).Id
+        ElseIf TypeOf cmbDrug.SelectedItem Is ComboItem Then
+            value = DirectCast(cmbDrug.SelectedItem, ComboItem).Id
         End If
 
         Try
 
-            AppHelpers.ExecuteCommand(StringTable.GetString(609235699) & SqlText(ComboBox5.Text) & StringTable.GetString(609247347) & StringTable.GetString(609235669) & SqlText(ComboBox4.Text) & StringTable.GetString(609247347) & StringTable.GetString(609235673) & SqlText(TextBox2.Text) & StringTable.GetString(609247347) & StringTable.GetString(609235628) & SqlText(cmbIsbnClipboard.Text) & StringTable.GetString(609235632) & DataGridView2("CertificateID", DataGridView2.CurrentRow.Index).Value)
+            AppHelpers.ExecuteCommand(StringTable.GetString(609235699) & SqlText(cmbDrug.Text) & StringTable.GetString(609247347) & StringTable.GetString(609235669) & SqlText(cmbForm.Text) & StringTable.GetString(609247347) & StringTable.GetString(609235673) & SqlText(txtDose.Text) & StringTable.GetString(609247347) & StringTable.GetString(609235628) & SqlText(txtDAdv.Text) & StringTable.GetString(609235632) & DGV("CertificateID", DGV.CurrentRow.Index).Value)
 
             'Sets the row field values into cell values
-            AppHelpers.CurrentRow = _dataTable.DefaultView.Item(DataGridView2.CurrentRow.Index).Row
+            AppHelpers.CurrentRow = _dataTable.DefaultView.Item(DGV.CurrentRow.Index).Row
 
-            AppHelpers.CurrentRow("School") = ComboBox5.Text.Trim
-            AppHelpers.CurrentRow("Board") = ComboBox4.Text.Trim
-            AppHelpers.CurrentRow("Subject") = TextBox2.Text.Trim
-            AppHelpers.CurrentRow("ISBN") = cmbIsbnClipboard.Text.Trim
+            AppHelpers.CurrentRow("School") = cmbDrug.Text.Trim
+            AppHelpers.CurrentRow("Board") = cmbForm.Text.Trim
+            AppHelpers.CurrentRow("Subject") = txtDose.Text.Trim
+            AppHelpers.CurrentRow("ISBN") = txtDAdv.Text.Trim
 
             'Accept the changes in the table
             _dataTable.AcceptChanges()
 
             ' The barcode tokens are stored again on every update, even when the ISBN text did not
             ' change.
-            Dim strBarCode As String = cmbIsbnClipboard.Text
+            Dim strBarCode As String = txtDAdv.Text
 
             'Check the barcode if it is a combination of barcode and quantity
             'Takes all the "-" and "/" out from the ISBN
@@ -274,17 +274,17 @@ SKIPBILINSERT:
             Next
 
             'If not subject or board is specified, no bils can be saved
-            If ComboBox5.Text.Trim = String.Empty Or value = 0 Or ComboBox4.Text.Trim = String.Empty Then GoTo SKIPBILINSERT
+            If cmbDrug.Text.Trim = String.Empty Or value = 0 Or cmbForm.Text.Trim = String.Empty Then GoTo SKIPBILINSERT
 
             '-- NOW saving into tbl Bordroja/Klasa
             Try
 
-                Dim strSQL As String = String.Concat(StringTable.GetString(609236401), CStr(value), StringTable.GetString(609242505), CStr(DirectCast(ComboBox4.SelectedItem, ComboItem).Id), StringTable.GetString(609242521), SqlText(TextBox2.Text), StringTable.GetString(609250616))
+                Dim strSQL As String = String.Concat(StringTable.GetString(609236401), CStr(value), StringTable.GetString(609242505), CStr(DirectCast(cmbForm.SelectedItem, ComboItem).Id), StringTable.GetString(609242521), SqlText(txtDose.Text), StringTable.GetString(609250616))
 
                 If Not AppHelpers.RecordExists(strSQL) Then
-                    AppHelpers.ExecuteCommand(String.Concat("INSERT INTO tblBordroja (BordroID,KlasaID,NrCertifikates) VALUES (", CStr(value), StringTable.GetString(609254666), CStr(DirectCast(ComboBox4.SelectedItem, ComboItem).Id), ",'", SqlText(TextBox2.Text), "','", SqlText(cmbIsbnClipboard.Text), StringTable.GetString(609236270)))
+                    AppHelpers.ExecuteCommand(String.Concat("INSERT INTO tblBordroja (BordroID,KlasaID,NrCertifikates) VALUES (", CStr(value), StringTable.GetString(609254666), CStr(DirectCast(cmbForm.SelectedItem, ComboItem).Id), ",'", SqlText(txtDose.Text), "','", SqlText(txtDAdv.Text), StringTable.GetString(609236270)))
                 Else
-                    AppHelpers.ExecuteCommand(String.Concat(StringTable.GetString(609236274), SqlText(cmbIsbnClipboard.Text), StringTable.GetString(609236241), CStr(value), StringTable.GetString(609242505), CStr(DirectCast(ComboBox4.SelectedItem, ComboItem).Id), StringTable.GetString(609242521), SqlText(TextBox2.Text), StringTable.GetString(609250616)))
+                    AppHelpers.ExecuteCommand(String.Concat(StringTable.GetString(609236274), SqlText(txtDAdv.Text), StringTable.GetString(609236241), CStr(value), StringTable.GetString(609242505), CStr(DirectCast(cmbForm.SelectedItem, ComboItem).Id), StringTable.GetString(609242521), SqlText(txtDose.Text), StringTable.GetString(609250616)))
                 End If
 
             Catch ex As Exception
@@ -302,12 +302,12 @@ SKIPBILINSERT:
         btnChng.Enabled = False
         btnCancel.Visible = False
         btnAdd.Visible = True
-        TabControl1.Enabled = True
+        TabControl2.Enabled = True
 
-        ComboBox5.SelectedIndex = 0
-        ComboBox4.SelectedIndex = 0
-        cmbIsbnClipboard.Text = String.Empty
-        TextBox2.Text = String.Empty
+        cmbDrug.SelectedIndex = 0
+        cmbForm.SelectedIndex = 0
+        txtDAdv.Text = String.Empty
+        txtDose.Text = String.Empty
         btnClear.Visible = False
 
     End Sub
@@ -319,10 +319,10 @@ SKIPBILINSERT:
     Private Sub ShowRowForEdit(ByVal e As Integer)
 
         'Sets the content of each cell if not null else empty
-        ComboBox5.Text = String.Empty & DataGridView2("School", e).Value
-        ComboBox4.Text = String.Empty & DataGridView2("Board", e).Value
-        TextBox2.Text = String.Empty & DataGridView2("Subject", e).Value
-        cmbIsbnClipboard.Text = String.Empty & DataGridView2("ISBN", e).Value
+        cmbDrug.Text = String.Empty & DGV("School", e).Value
+        cmbForm.Text = String.Empty & DGV("Board", e).Value
+        txtDose.Text = String.Empty & DGV("Subject", e).Value
+        txtDAdv.Text = String.Empty & DGV("ISBN", e).Value
 
         'Enable the editing controls
         btnChng.Enabled = True
@@ -331,14 +331,14 @@ SKIPBILINSERT:
         'Hide the save button
         btnAdd.Visible = False
         'Disable the tabs while editing
-        TabControl1.Enabled = False
+        TabControl2.Enabled = False
 
     End Sub
 
 
     Private Sub EditCurrentRow(ByVal sender As Object, ByVal e As EventArgs)
         'Go to update mode
-        ShowRowForEdit(DataGridView2.CurrentRow.Index)
+        ShowRowForEdit(DGV.CurrentRow.Index)
     End Sub
 
     Private Sub GridCellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
@@ -348,33 +348,33 @@ SKIPBILINSERT:
 
     Private Sub ClearInputs(ByVal sender As System.Object, ByVal e As System.EventArgs)
         'Reset the controls
-        ComboBox5.Text = StringTable.GetString(609250638)
-        ComboBox4.Text = StringTable.GetString(609250638)
-        TextBox2.Text = String.Empty
-        cmbIsbnClipboard.Text = String.Empty
+        cmbDrug.Text = StringTable.GetString(609250638)
+        cmbForm.Text = StringTable.GetString(609250638)
+        txtDose.Text = String.Empty
+        txtDAdv.Text = String.Empty
         'Leave the update mode
         btnChng.Enabled = False
         btnCancel.Visible = False
         btnAdd.Visible = True
-        TabControl1.Enabled = True
+        TabControl2.Enabled = True
         btnClear.Visible = False
     End Sub
 
     Private Sub DeleteRow(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         'If there are no records in the grid then nothing is deleted
-        If DataGridView2.RowCount = 0 Then Exit Sub
+        If DGV.RowCount = 0 Then Exit Sub
 
         'Ask the user if he wants the row to be deleted, if not then exit the sub
-        If MsgBox("Jeni duke shkuar të fshini Bilendin nr. ." & DataGridView2("School", DataGridView2.CurrentRow.Index).Value & ". A jeni të sigurt?", vbYesNo Or vbInformation) = MsgBoxResult.No Then Exit Sub
+        If MsgBox("Jeni duke shkuar të fshini Bilendin nr. ." & DGV("School", DGV.CurrentRow.Index).Value & ". A jeni të sigurt?", vbYesNo Or vbInformation) = MsgBoxResult.No Then Exit Sub
 
         Try
 
             ' The database record is deleted first, so if that command raises, the grid row stays.
-            AppHelpers.ExecuteCommand(StringTable.GetString(609235521) & DataGridView2("CertificateID", DataGridView2.CurrentRow.Index).Value)
+            AppHelpers.ExecuteCommand(StringTable.GetString(609235521) & DGV("CertificateID", DGV.CurrentRow.Index).Value)
 
             'Sets the row field values into cell values
-            AppHelpers.CurrentRow = _dataTable.DefaultView.Item(DataGridView2.CurrentRow.Index).Row
+            AppHelpers.CurrentRow = _dataTable.DefaultView.Item(DGV.CurrentRow.Index).Row
 
             'Delete the row from the table
             AppHelpers.CurrentRow.Delete()
@@ -389,8 +389,8 @@ SKIPBILINSERT:
     End Sub
 
     ''' <summary>
-    ''' Swaps the field values of the current row with the row below for Button8 or the row above
-    ''' for Button9.
+    ''' Swaps the field values of the current row with the row below for btnDown or the row above
+    ''' for btnUp.
     ''' </summary>
     Private Sub MoveRow(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
@@ -399,16 +399,16 @@ SKIPBILINSERT:
         Try
 
             'Takes the current row and the row it is exchanged with, based on the button that is clicked
-            If sender Is Button8 Then
+            If sender Is btnDown Then
                 ' Rows.Count can stand for the view count because deletions are accepted at once
                 ' and the deleted rows leave the table.
-                If DataGridView2.CurrentRow.Index + 1 >= _dataTable.Rows.Count Then Exit Sub
-                drTempFill = _dataTable.DefaultView.Item(DataGridView2.CurrentRow.Index + 1).Row
-                AppHelpers.CurrentRow = _dataTable.DefaultView.Item(DataGridView2.CurrentRow.Index).Row
-            ElseIf sender Is Button9 Then
-                If DataGridView2.CurrentRow.Index = 0 Then Exit Sub
-                AppHelpers.CurrentRow = _dataTable.DefaultView.Item(DataGridView2.CurrentRow.Index - 1).Row
-                drTempFill = _dataTable.DefaultView.Item(DataGridView2.CurrentRow.Index).Row
+                If DGV.CurrentRow.Index + 1 >= _dataTable.Rows.Count Then Exit Sub
+                drTempFill = _dataTable.DefaultView.Item(DGV.CurrentRow.Index + 1).Row
+                AppHelpers.CurrentRow = _dataTable.DefaultView.Item(DGV.CurrentRow.Index).Row
+            ElseIf sender Is btnUp Then
+                If DGV.CurrentRow.Index = 0 Then Exit Sub
+                AppHelpers.CurrentRow = _dataTable.DefaultView.Item(DGV.CurrentRow.Index - 1).Row
+                drTempFill = _dataTable.DefaultView.Item(DGV.CurrentRow.Index).Row
             End If
 
             ' The current row's values are kept here before it is overwritten, because the second
@@ -455,14 +455,14 @@ SKIPBILINSERT:
         Try
             ' The current cell is moved so the highlight follows the moved content. It still moves
             ' when the swap above failed, and errors here are swallowed.
-            If sender Is Button8 Then
+            If sender Is btnDown Then
                 'Moves the current cell into the next row
-                DataGridView2.CurrentCell = DataGridView2.Rows.Item(DataGridView2.CurrentRow.Index + 1).Cells(3)
-                DataGridView2.Rows.Item(DataGridView2.CurrentRow.Index).Selected = True
-            ElseIf sender Is Button9 Then
+                DGV.CurrentCell = DGV.Rows.Item(DGV.CurrentRow.Index + 1).Cells(3)
+                DGV.Rows.Item(DGV.CurrentRow.Index).Selected = True
+            ElseIf sender Is btnUp Then
                 'Moves the current cell into the previous row
-                DataGridView2.CurrentCell = DataGridView2.Rows.Item(DataGridView2.CurrentRow.Index - 1).Cells(3)
-                DataGridView2.Rows.Item(DataGridView2.CurrentRow.Index).Selected = True
+                DGV.CurrentCell = DGV.Rows.Item(DGV.CurrentRow.Index - 1).Cells(3)
+                DGV.Rows.Item(DGV.CurrentRow.Index).Selected = True
             End If
         Catch ex As Exception
         End Try

@@ -23,7 +23,7 @@ Partial Public Class frmMain
             MsgBox(StringTable.GetString(609242074), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             Return
         End If
-        If DataGridView2.RowCount = 0 Then
+        If DGV.RowCount = 0 Then
             MsgBox(StringTable.GetString(609235946), MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
             Return
         End If
@@ -178,15 +178,15 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ApplyCellEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-        If DataGridView2.RowCount = 0 Then
+        If DGV.RowCount = 0 Then
             MsgBox(StringTable.GetString(609226386), MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
             Return
         End If
         If e.RowIndex < 0 Then Return
         Try
-            AppHelpers.CurrentRow = _dataTable.DefaultView(DataGridView2.CurrentRow.Index).Row
-            AppHelpers.ExecuteCommand(StringTable.GetString(609235699) & SqlText("" & DataGridView1(0, e.RowIndex).Value) & StringTable.GetString(609235632) & AppHelpers.CurrentRow(StringTable.GetString(609245712)))
-            AppHelpers.CurrentRow(StringTable.GetString(609255256)) = "" & DataGridView1(0, e.RowIndex).Value
+            AppHelpers.CurrentRow = _dataTable.DefaultView(DGV.CurrentRow.Index).Row
+            AppHelpers.ExecuteCommand(StringTable.GetString(609235699) & SqlText("" & DGVBrand(0, e.RowIndex).Value) & StringTable.GetString(609235632) & AppHelpers.CurrentRow(StringTable.GetString(609245712)))
+            AppHelpers.CurrentRow(StringTable.GetString(609255256)) = "" & DGVBrand(0, e.RowIndex).Value
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -197,14 +197,14 @@ Partial Public Class frmMain
         Try
             Dim Vendor As New DataTable
             Vendor.Rows.Clear()
-            Dim adapter1 As New OleDb.OleDbDataAdapter(StringTable.GetString(609226352) & SqlText("" & DataGridView2.Item(StringTable.GetString(609246193), e.RowIndex).Value) & StringTable.GetString(609250616), AppHelpers.ConnectionString)
+            Dim adapter1 As New OleDb.OleDbDataAdapter(StringTable.GetString(609226352) & SqlText("" & DGV.Item(StringTable.GetString(609246193), e.RowIndex).Value) & StringTable.GetString(609250616), AppHelpers.ConnectionString)
             adapter1.Fill(Vendor)
-            DataGridView1.DataSource = Vendor
+            DGVBrand.DataSource = Vendor
         Catch ex As Exception
 
         End Try
 
-        ToolTip1.SetToolTip(DataGridView1, StringTable.GetString(609226679))
+        ToolTip12.SetToolTip(DGVBrand, StringTable.GetString(609226679))
     End Sub
 
     Private Sub OpenEditor(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -225,24 +225,24 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ShowPopup(ByVal sender As Object, ByVal e As System.EventArgs)
-        panForm.Parent = SearchTabPage
+        panForm.Parent = tabTreat
         panForm.Location = New Point(45, 30)
         panForm.Visible = True
         panForm.BringToFront()
         Panel1.Height = 165
         tmrBtoE.Enabled = True
-        lblPanForm.Text = StringTable.GetString(609226654) & ComboBox5.Text
+        lblPanForm.Text = StringTable.GetString(609226654) & cmbDrug.Text
     End Sub
 
     Private Sub ShowPopupIfText(ByVal sender As Object, ByVal e As System.EventArgs)
-        panForm.Parent = SearchTabPage
+        panForm.Parent = tabTreat
         panForm.Location = New Point(45, 30)
         Panel1.Height = 165
-        If ComboBox5.Text.Trim = String.Empty Then Return
+        If cmbDrug.Text.Trim = String.Empty Then Return
         panForm.Visible = True
         panForm.BringToFront()
         tmrBtoE.Enabled = True
-        lblPanForm.Text = StringTable.GetString(609226654) & ComboBox5.Text
+        lblPanForm.Text = StringTable.GetString(609226654) & cmbDrug.Text
     End Sub
 
     Private Sub HidePopup(ByVal sender As System.Object, ByVal e As System.EventArgs)
@@ -277,37 +277,37 @@ Partial Public Class frmMain
 
     Private Sub FillDetailsFromRow(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.RowIndex < 0 Then Return
-        ComboBox4.Text = "" & GetFirstGrid(StringTable.GetString(609244787), e.RowIndex).Value
-        TextBox2.Text = "" & GetFirstGrid(StringTable.GetString(609244743), e.RowIndex).Value
+        cmbForm.Text = "" & DGVForm(StringTable.GetString(609244787), e.RowIndex).Value
+        txtDose.Text = "" & DGVForm(StringTable.GetString(609244743), e.RowIndex).Value
         _isEditing = True
-        cmbIsbnClipboard.Text = "" & GetFirstGrid(StringTable.GetString(609244746), e.RowIndex).Value
+        txtDAdv.Text = "" & DGVForm(StringTable.GetString(609244746), e.RowIndex).Value
         _isEditing = False
         panForm.Visible = False
         btnAdd.Focus()
     End Sub
 
     Private Sub SearchAndShow(ByVal sender As Object, ByVal e As System.EventArgs)
-        AppHelpers.CapitalizeWords(ComboBox5)
-        lblPanForm.Text = StringTable.GetString(609226654) & ComboBox5.Text
+        AppHelpers.CapitalizeWords(cmbDrug)
+        lblPanForm.Text = StringTable.GetString(609226654) & cmbDrug.Text
     End Sub
 
     Private Sub OpenLinkInBrowser(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If e.RowIndex < 0 Or e.ColumnIndex < 0 Then Return
-        AppHelpers.PendingText = CStr(DataGridView3(e.ColumnIndex, e.RowIndex).Value)
+        AppHelpers.PendingText = CStr(DGVT1(e.ColumnIndex, e.RowIndex).Value)
         System.Diagnostics.Process.Start(StringTable.GetString(609253065) & AppHelpers.PendingText)
     End Sub
 
     Private Sub FilterByText(ByVal sender As Object, ByVal e As System.EventArgs)
         If panForm.Visible = False Then Return
         If _ignoreComboChange = True Then Return
-        If ComboBox5.Text.Trim = String.Empty Then
+        If cmbDrug.Text.Trim = String.Empty Then
             _briefTable.DefaultView.RowFilter = String.Empty
         Else
             Dim rowFilter As String = String.Empty
             If rbGNam.Checked = True Then
-                rowFilter = StringTable.GetString(609226575) & ComboBox5.Text.Replace(StringTable.GetString(609250616), "").Replace(StringTable.GetString(609226588), "") & StringTable.GetString(609254296)
+                rowFilter = StringTable.GetString(609226575) & cmbDrug.Text.Replace(StringTable.GetString(609250616), "").Replace(StringTable.GetString(609226588), "") & StringTable.GetString(609254296)
             ElseIf rbTNam.Checked = True Then
-                rowFilter = StringTable.GetString(609226532) & ComboBox5.Text.Replace(StringTable.GetString(609250616), "").Replace(StringTable.GetString(609226588), "") & StringTable.GetString(609254296)
+                rowFilter = StringTable.GetString(609226532) & cmbDrug.Text.Replace(StringTable.GetString(609250616), "").Replace(StringTable.GetString(609226588), "") & StringTable.GetString(609254296)
             End If
             _briefTable.DefaultView.RowFilter = rowFilter
         End If

@@ -10,7 +10,7 @@ Partial Public Class frmMain
         If _ignoreComboChange Then Exit Sub
 
         ' Text that is blank or whitespace-only clears the filter and shows every row.
-        If ComboBox5().Text.Trim = String.Empty Then
+        If cmbDrug().Text.Trim = String.Empty Then
             _briefTable.DefaultView.RowFilter = String.Empty
         Else
             Dim str As String = String.Empty
@@ -18,10 +18,10 @@ Partial Public Class frmMain
             If rbGNam().Checked Then
                 ' The characters given by these two entries are stripped from the typed text
                 ' before it is placed inside the filter expression.
-                str = StringTable.GetString(609226575) & ComboBox5().Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609226588), String.Empty) & _
+                str = StringTable.GetString(609226575) & cmbDrug().Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609226588), String.Empty) & _
                     StringTable.GetString(609254296)
             ElseIf rbTNam().Checked Then
-                str = StringTable.GetString(609226532) & ComboBox5().Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609226588), String.Empty) & _
+                str = StringTable.GetString(609226532) & cmbDrug().Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609226588), String.Empty) & _
                     StringTable.GetString(609254296)
             End If
             _briefTable.DefaultView.RowFilter = str
@@ -30,30 +30,30 @@ Partial Public Class frmMain
 
     Private Sub OnTableComboChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _ignoreComboChange Then Exit Sub
-        If ComboBox5().Text = StringTable.GetString(609250638) Then
+        If cmbDrug().Text = StringTable.GetString(609250638) Then
             lblGNam().Text = String.Empty
             Exit Sub
         End If
 
-        lblPanForm().Text = StringTable.GetString(609226654) & ComboBox5().Text
-        ' This needs a ComboItem selected in ComboBox5, because its Id is appended to the query.
-        AppHelpers.PendingText = StringTable.GetString(609226545) & CType(ComboBox5().SelectedItem, ComboItem).Id & StringTable.GetString(609225903)
+        lblPanForm().Text = StringTable.GetString(609226654) & cmbDrug().Text
+        ' This needs a ComboItem selected in cmbDrug, because its Id is appended to the query.
+        AppHelpers.PendingText = StringTable.GetString(609226545) & CType(cmbDrug().SelectedItem, ComboItem).Id & StringTable.GetString(609225903)
         Dim _dta As OleDbDataAdapter
         Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
         Dim _dt As New DataTable
         _dt.Rows.Clear()
         _da.Fill(_dt)
-        GetFirstGrid().DataSource = _dt
-        ComboBox1().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609255227), StringTable.GetString(609225859), StringTable.GetString(609242981) & CType(ComboBox5().SelectedItem, ComboItem).Id)
-        lblGNam().Text = ComboBox1().Text
-        txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(ComboBox5().SelectedItem, ComboItem).Id)
+        DGVForm().DataSource = _dt
+        cmbVGNam().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609255227), StringTable.GetString(609225859), StringTable.GetString(609242981) & CType(cmbDrug().SelectedItem, ComboItem).Id)
+        lblGNam().Text = cmbVGNam().Text
+        txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(cmbDrug().SelectedItem, ComboItem).Id)
         Dim _dtt As New DataTable
         _dtt.Rows.Clear()
         ' Single quotes are doubled so a name containing one stays a single SQL literal; ab'c
         ' becomes ab''c.
-        _dta = New OleDbDataAdapter(StringTable.GetString(609226352) & ComboBox5().Text.Replace("'", "''") & StringTable.GetString(609250616), AppHelpers.ConnectionString)
+        _dta = New OleDbDataAdapter(StringTable.GetString(609226352) & cmbDrug().Text.Replace("'", "''") & StringTable.GetString(609250616), AppHelpers.ConnectionString)
         _dta.Fill(_dtt)
-        DataGridView1().DataSource = _dtt
+        DGVBrand().DataSource = _dtt
 
         _da.Dispose()
         _dt.Dispose()
@@ -62,37 +62,37 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OnScanTablesClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        AppHelpers.StatusText = ComboBox5().Text
-        AppHelpers.FieldBuffer(0) = ComboBox4().Text
-        AppHelpers.FieldBuffer(1) = TextBox2().Text
+        AppHelpers.StatusText = cmbDrug().Text
+        AppHelpers.FieldBuffer(0) = cmbForm().Text
+        AppHelpers.FieldBuffer(1) = txtDose().Text
         ' The list is locked to DropDownList while the dialog is open. Both the failure path and
         ' the success path set it back to DropDown.
-        ComboBox5().DropDownStyle = ComboBoxStyle.DropDownList
+        cmbDrug().DropDownStyle = ComboBoxStyle.DropDownList
         Try
             AppServices.Forms().ScanTablesForm().ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
-            ComboBox5().DropDownStyle = ComboBoxStyle.DropDown
+            cmbDrug().DropDownStyle = ComboBoxStyle.DropDown
             Exit Sub
         End Try
         ' While this flag is set, the combo change handlers return at once, so rebuilding the item
         ' list does not fire a query for every inserted item. It is cleared before the text is
         ' assigned below, so that assignment does trigger a normal load.
         _ignoreComboChange = True
-        AppHelpers.PopulateRecordItems(ComboBox5(), StringTable.GetString(609225879), False)
+        AppHelpers.PopulateRecordItems(cmbDrug(), StringTable.GetString(609225879), False)
         ' The entry at index 0 is the same string OnTableComboChanged treats as no table: picking
         ' it clears the link label and loads nothing.
-        ComboBox5().Items.Insert(0, StringTable.GetString(609250638))
-        ComboBox5().DropDownStyle = ComboBoxStyle.DropDown
+        cmbDrug().Items.Insert(0, StringTable.GetString(609250638))
+        cmbDrug().DropDownStyle = ComboBoxStyle.DropDown
         _ignoreComboChange = False
         ' If StatusText is still non-empty after the dialog, the previous table name is restored
         ' and the field is cleared so a later scan does not reuse it. Otherwise the placeholder
         ' entry is selected.
         If AppHelpers.StatusText <> String.Empty Then
-            ComboBox5().Text = AppHelpers.StatusText
+            cmbDrug().Text = AppHelpers.StatusText
             AppHelpers.StatusText = String.Empty
         Else
-            ComboBox5().SelectedIndex = 0
+            cmbDrug().SelectedIndex = 0
         End If
 
     End Sub
@@ -106,24 +106,24 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OnBrowserButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim _url As String = GetUrlTextBox().Text
+        Dim _url As String = txtAdd().Text
         Try
             ' One handler serves six buttons, chosen by sender. Every branch, and an unmatched
             ' sender, still shows the progress bar. OnBrowserDocumentCompleted hides it again.
-            If sender Is GetGoButton() Then
-                WebBrowser1().Navigate(_url)
+            If sender Is btnGo() Then
+                WB().Navigate(_url)
             ElseIf sender Is btnGoog() Then
-                WebBrowser1().Navigate(StringTable.GetString(609253065) & _url)
+                WB().Navigate(StringTable.GetString(609253065) & _url)
             ElseIf sender Is btnBack() Then
-                WebBrowser1().GoBack()
+                WB().GoBack()
             ElseIf sender Is btnFwd() Then
-                WebBrowser1().GoForward()
+                WB().GoForward()
             ElseIf sender Is btnFresh() Then
-                WebBrowser1().Refresh()
+                WB().Refresh()
             ElseIf sender Is btnStp() Then
-                WebBrowser1().Stop()
+                WB().Stop()
             End If
-            GetBrowserProgressBar().Visible = True
+            Prg1().Visible = True
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -132,48 +132,48 @@ Partial Public Class frmMain
     Private Sub OnBrowserProgressChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserProgressChangedEventArgs)
         ' Maximum is set before Value because a ProgressBar rejects a value outside Minimum to
         ' Maximum.
-        GetBrowserProgressBar().Maximum = CInt(e.MaximumProgress)
-        GetBrowserProgressBar().Minimum = 0
-        GetBrowserProgressBar().Value = CInt(e.CurrentProgress)
+        Prg1().Maximum = CInt(e.MaximumProgress)
+        Prg1().Minimum = 0
+        Prg1().Value = CInt(e.CurrentProgress)
     End Sub
 
     Private Sub OnBrowserDocumentCompleted(ByVal sender As Object, ByVal e As System.Windows.Forms.WebBrowserDocumentCompletedEventArgs)
-        GetUrlTextBox().Text = e.Url.ToString
-        GetBrowserProgressBar().Visible = False
+        txtAdd().Text = e.Url.ToString
+        Prg1().Visible = False
     End Sub
 
     Private Sub OnUrlKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Enter Then
             ' Enter in the address box follows the same path as the Go button.
-            GetGoButton().PerformClick()
+            btnGo().PerformClick()
         End If
     End Sub
 
     Private Sub OnNavigateStyleClick(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
-            ' A ComboBox3 text missing from the map throws. The empty Catch below absorbs it, so
+            ' A cmbAdd text missing from the map throws. The empty Catch below absorbs it, so
             ' no navigation happens.
-            AppHelpers.PendingText = _nicknameMap(ComboBox3().Text)
+            AppHelpers.PendingText = _nicknameMap(cmbAdd().Text)
             ' Index 0 appends the looked-up value to the base text, and index 1 substitutes it for
             ' a token. Any other index navigates to the base text unchanged.
-            If ComboBox3().SelectedIndex = 0 Then
-                AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609225792) & CType(ComboBox5().SelectedItem, ComboItem).Id)
+            If cmbAdd().SelectedIndex = 0 Then
+                AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609225792) & CType(cmbDrug().SelectedItem, ComboItem).Id)
                 If AppHelpers.Reader.HasRows Then
                     AppHelpers.Reader.Read()
                     AppHelpers.PendingText &= AppHelpers.Reader.Item(StringTable.GetString(609255227))
                 End If
                 ' The shared reader is closed in each branch before anything else reuses it.
                 AppHelpers.Reader.Close()
-            ElseIf ComboBox3().SelectedIndex = 1 Then
-                AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609225792) & CType(ComboBox5().SelectedItem, ComboItem).Id)
+            ElseIf cmbAdd().SelectedIndex = 1 Then
+                AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609225792) & CType(cmbDrug().SelectedItem, ComboItem).Id)
                 If AppHelpers.Reader.HasRows Then
                     AppHelpers.Reader.Read()
                     AppHelpers.PendingText = AppHelpers.PendingText.Replace(StringTable.GetString(609225768), AppHelpers.Reader.Item(StringTable.GetString(609255227)))
                 End If
                 AppHelpers.Reader.Close()
             End If
-            GetUrlTextBox().Text = AppHelpers.PendingText
-            GetGoButton().PerformClick()
+            txtAdd().Text = AppHelpers.PendingText
+            btnGo().PerformClick()
         Catch ex As Exception
 
         End Try
@@ -183,32 +183,32 @@ Partial Public Class frmMain
     Private Sub OnFieldComboChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _ignoreComboChange Then Exit Sub
         Dim _da As New OleDbDataAdapter(StringTable.GetString(609225790) &
-                    CType(ComboBox2().SelectedItem, ComboItem).Id & StringTable.GetString(609226157), AppHelpers.ConnectionString)
+                    CType(cmbView().SelectedItem, ComboItem).Id & StringTable.GetString(609226157), AppHelpers.ConnectionString)
         Dim _dt As New DataTable
         _da.Fill(_dt)
         DGVview().DataSource = _dt
-        ToolTip1().SetToolTip(DGVview(), StringTable.GetString(609238421))
+        ToolTip12().SetToolTip(DGVview(), StringTable.GetString(609238421))
     End Sub
 
     Private Sub OnTreeComboChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _ignoreComboChange Then Exit Sub
-        Dim _da As New OleDbDataAdapter(StringTable.GetString(609242938) & CType(ComboBox1().SelectedItem, ComboItem).Id, AppHelpers.ConnectionString)
+        Dim _da As New OleDbDataAdapter(StringTable.GetString(609242938) & CType(cmbVGNam().SelectedItem, ComboItem).Id, AppHelpers.ConnectionString)
         Dim _dta As OleDbDataAdapter
         Dim _dt As New DataTable
         _da.Fill(_dt)
         DGVGNam().DataSource = _dt
 
-        _dta = New OleDbDataAdapter(StringTable.GetString(609226114) & CType(ComboBox1().SelectedItem, ComboItem).Id & StringTable.GetString(609225447), AppHelpers.ConnectionString)
+        _dta = New OleDbDataAdapter(StringTable.GetString(609226114) & CType(cmbVGNam().SelectedItem, ComboItem).Id & StringTable.GetString(609225447), AppHelpers.ConnectionString)
         Dim _dtt As New DataTable
         _dta.Fill(_dtt)
-        DataGridView3().DataSource = _dtt
-        txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(ComboBox1().SelectedItem, ComboItem).Id)
+        DGVT1().DataSource = _dtt
+        txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(cmbVGNam().SelectedItem, ComboItem).Id)
     End Sub
 
     Private Sub OnGridCellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-        ' A double-click copies the row's cell into ComboBox1's text.
+        ' A double-click copies the row's cell into cmbVGNam's text.
         If e.RowIndex < 0 Then Exit Sub
-        ComboBox1().Text = DGVview().Item(StringTable.GetString(609243645), e.RowIndex).Value
+        cmbVGNam().Text = DGVview().Item(StringTable.GetString(609243645), e.RowIndex).Value
     End Sub
 
     Private Sub LoadFieldGrid(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
@@ -217,7 +217,7 @@ Partial Public Class frmMain
             Dim _da As New OleDbDataAdapter(StringTable.GetString(609226114) & DGVview().Item(StringTable.GetString(609243598), e.RowIndex).Value & StringTable.GetString(609225447), AppHelpers.ConnectionString)
             Dim _dt As New DataTable
             _da.Fill(_dt)
-            DataGridView5().DataSource = _dt
+            DGVT2().DataSource = _dt
             txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & DGVview().Item(StringTable.GetString(609243598), e.RowIndex).Value)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
@@ -235,12 +235,12 @@ Partial Public Class frmMain
 
     Private Sub OnFieldGridCellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.RowIndex < 0 Then Exit Sub
-        ComboBox5().Text = String.Empty & DataGridView5().Item(0, e.RowIndex).Value
+        cmbDrug().Text = String.Empty & DGVT2().Item(0, e.RowIndex).Value
     End Sub
 
     Private Sub OnTreeGridCellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.RowIndex < 0 Then Exit Sub
-        ComboBox5().Text = String.Empty & DataGridView3().Item(0, e.RowIndex).Value
+        cmbDrug().Text = String.Empty & DGVT1().Item(0, e.RowIndex).Value
     End Sub
 
     Private Sub FilterTableGrid(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -260,7 +260,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub FilterQueryGrid(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim _dt As DataTable = CType(GetSuggestionGrid().DataSource, DataTable)
+        Dim _dt As DataTable = CType(DGVNick2().DataSource, DataTable)
         If txtFSet2().Text = String.Empty Then
             _dt.DefaultView.RowFilter = String.Empty
         Else
@@ -297,7 +297,7 @@ Partial Public Class frmMain
                 Dim _dt As New DataTable
                 _dt.Rows.Clear()
                 _da.Fill(_dt)
-                GetSuggestionGrid().DataSource = _dt
+                DGVNick2().DataSource = _dt
 
             End If
         End If
@@ -442,8 +442,8 @@ Partial Public Class frmMain
 
         ' RecordIndex and LastRecordIndex serve only as scratch coordinates here. The Y value adds
         ' a third sender property plus 1, so the menu opens one unit past that sum.
-        AppHelpers.RecordIndex = CInt(GetFirstTabControl().Left + tabHist().Left + CallByName(sender, StringTable.GetString(609237191), CallType.Get))
-        AppHelpers.LastRecordIndex = CInt(GetFirstTabControl().Top + tabHist().Top + CallByName(sender, StringTable.GetString(609237196), CallType.Get) + CallByName(sender, StringTable.GetString(609225650), CallType.Get) + 1)
+        AppHelpers.RecordIndex = CInt(TabControl12().Left + tabHist().Left + CallByName(sender, StringTable.GetString(609237191), CallType.Get))
+        AppHelpers.LastRecordIndex = CInt(TabControl12().Top + tabHist().Top + CallByName(sender, StringTable.GetString(609237196), CallType.Get) + CallByName(sender, StringTable.GetString(609225650), CallType.Get) + 1)
         mnHelp().Show(Me, New Point(AppHelpers.RecordIndex, AppHelpers.LastRecordIndex))
     End Sub
 

@@ -151,7 +151,7 @@ Partial Public Class frmMain
             Case 11
                 htb = txtPnt5()
             Case 100
-                htb = cmbIsbnClipboard()
+                htb = txtDAdv()
         End Select
 
         Try
@@ -259,7 +259,7 @@ Partial Public Class frmMain
                 Case 11
                     htb = txtPnt5()
                 Case 100
-                    htb = cmbIsbnClipboard()
+                    htb = txtDAdv()
             End Select
 
             Try
@@ -288,7 +288,7 @@ Partial Public Class frmMain
         panAuto().Visible = True
 
         ''テキストボックス 編集
-        txtWord().Text = GetCurrentLine(cmbIsbnClipboard())
+        txtWord().Text = GetCurrentLine(txtDAdv())
 
         ''ENTER除去
         If txtWord().Text.IndexOf(ControlChars.Cr) >= 0 Then
@@ -462,25 +462,25 @@ Partial Public Class frmMain
 
         If e.KeyCode = Keys.Delete Then
 
-            If GetFirstGrid().Rows.Count = 0 Then Exit Sub
+            If DGVForm().Rows.Count = 0 Then Exit Sub
 
             If MsgBox(StringTable.GetString(609224321), vbYesNo + vbInformation) = vbNo Then Exit Sub
-            AppHelpers.ExecuteCommand(StringTable.GetString(609241810) & GetFirstGrid().Item(0, GetFirstGrid().CurrentRow.Index).Value)
+            AppHelpers.ExecuteCommand(StringTable.GetString(609241810) & DGVForm().Item(0, DGVForm().CurrentRow.Index).Value)
 
             MsgBox(StringTable.GetString(609241786), MsgBoxStyle.Information)
 
-            AppHelpers.PendingText = StringTable.GetString(609226545) & CType(ComboBox5.SelectedItem, ComboItem).Id
+            AppHelpers.PendingText = StringTable.GetString(609226545) & CType(cmbDrug.SelectedItem, ComboItem).Id
 
             Dim APData As OleDbDataAdapter = New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
             Dim tAto As DataTable = New DataTable()
 
             APData.Fill(tAto)
-            GetFirstGrid().DataSource = tAto
+            DGVForm().DataSource = tAto
         End If
 
     End Sub
 
     Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AppHelpers.CleanTextBoxText(TextBox2)
+        AppHelpers.CleanTextBoxText(txtDose)
     End Sub
 End Class

@@ -134,58 +134,58 @@ Partial Class frmMain
         Me.clFrm = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clDose = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clAdv = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.Button1 = New System.Windows.Forms.Button()
+        Me.btnSaveAll = New System.Windows.Forms.Button()
         Me.btnExit = New System.Windows.Forms.Button()
         Me.btnSvProf = New System.Windows.Forms.Button()
         Me.btnOpProf = New System.Windows.Forms.Button()
         Me.btnPreview = New System.Windows.Forms.Button()
-        Me.ToolTip1 = New System.Windows.Forms.ToolTip(Me._components)
+        Me.ToolTip12 = New System.Windows.Forms.ToolTip(Me._components)
         Me.btnOpen = New System.Windows.Forms.Button()
-        Me.SearchTabPage = New System.Windows.Forms.TabPage()
-        Me.cmbIsbnClipboard = New System.Windows.Forms.TextBox()
-        Me.TextBox2 = New System.Windows.Forms.TextBox()
-        Me.TabControl1 = New System.Windows.Forms.TabControl()
+        Me.tabTreat = New System.Windows.Forms.TabPage()
+        Me.txtDAdv = New System.Windows.Forms.TextBox()
+        Me.txtDose = New System.Windows.Forms.TextBox()
+        Me.TabControl2 = New System.Windows.Forms.TabControl()
         Me.tabDrug = New System.Windows.Forms.TabPage()
-        Me.DataGridView1 = New System.Windows.Forms.DataGridView()
+        Me.DGVBrand = New System.Windows.Forms.DataGridView()
         Me.btnSvList = New System.Windows.Forms.Button()
-        Me.Button8 = New System.Windows.Forms.Button()
-        Me.Button9 = New System.Windows.Forms.Button()
+        Me.btnDown = New System.Windows.Forms.Button()
+        Me.btnUp = New System.Windows.Forms.Button()
         Me.btnOpList = New System.Windows.Forms.Button()
-        Me.DataGridView2 = New System.Windows.Forms.DataGridView()
+        Me.DGV = New System.Windows.Forms.DataGridView()
         Me.tabSugg = New System.Windows.Forms.TabPage()
-        Me.DataGridView5 = New System.Windows.Forms.DataGridView()
+        Me.DGVT2 = New System.Windows.Forms.DataGridView()
         Me.DGVGNam = New System.Windows.Forms.DataGridView()
-        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.cmbVGNam = New System.Windows.Forms.ComboBox()
         Me.Label32 = New System.Windows.Forms.Label()
-        Me.DataGridView3 = New System.Windows.Forms.DataGridView()
-        Me.ComboBox2 = New System.Windows.Forms.ComboBox()
+        Me.DGVT1 = New System.Windows.Forms.DataGridView()
+        Me.cmbView = New System.Windows.Forms.ComboBox()
         Me.lblTh = New System.Windows.Forms.Label()
         Me.TabPage5 = New System.Windows.Forms.TabPage()
         Me.btnGoog = New System.Windows.Forms.Button()
-        Me.GetBrowserProgressBar = New System.Windows.Forms.ProgressBar()
+        Me.Prg1 = New System.Windows.Forms.ProgressBar()
         Me.btnFresh = New System.Windows.Forms.Button()
         Me.btnStp = New System.Windows.Forms.Button()
-        Me.GetUrlTextBox = New System.Windows.Forms.TextBox()
-        Me.WebBrowser1 = New System.Windows.Forms.WebBrowser()
-        Me.GetGoButton = New System.Windows.Forms.Button()
-        Me.ComboBox3 = New System.Windows.Forms.ComboBox()
+        Me.txtAdd = New System.Windows.Forms.TextBox()
+        Me.WB = New System.Windows.Forms.WebBrowser()
+        Me.btnGo = New System.Windows.Forms.Button()
+        Me.cmbAdd = New System.Windows.Forms.ComboBox()
         Me.btnBack = New System.Windows.Forms.Button()
         Me.btnFwd = New System.Windows.Forms.Button()
         Me.brwTNam = New System.Windows.Forms.Button()
         Me.lblDAdv = New System.Windows.Forms.Label()
-        Me.ComboBox4 = New System.Windows.Forms.ComboBox()
-        Me.ComboBox5 = New System.Windows.Forms.ComboBox()
+        Me.cmbForm = New System.Windows.Forms.ComboBox()
+        Me.cmbDrug = New System.Windows.Forms.ComboBox()
         Me.Label24 = New System.Windows.Forms.Label()
         Me.Label23 = New System.Windows.Forms.Label()
         Me.Label22 = New System.Windows.Forms.Label()
-        Me.GetFirstGrid = New System.Windows.Forms.DataGridView()
-        Me.GetSuggestionGrid = New System.Windows.Forms.DataGridView()
+        Me.DGVForm = New System.Windows.Forms.DataGridView()
+        Me.DGVNick2 = New System.Windows.Forms.DataGridView()
         Me.Label17 = New System.Windows.Forms.Label()
         Me.Label16 = New System.Windows.Forms.Label()
         Me.Label8 = New System.Windows.Forms.Label()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.Label7 = New System.Windows.Forms.Label()
-        Me.GetFirstTabControl = New System.Windows.Forms.TabControl()
+        Me.TabControl12 = New System.Windows.Forms.TabControl()
         Me.TabPage6 = New System.Windows.Forms.TabPage()
         Me.Label33 = New System.Windows.Forms.Label()
         Me.Label13 = New System.Windows.Forms.Label()
@@ -244,33 +244,33 @@ Partial Class frmMain
         Me.DataGridViewTextBoxColumn1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.DataGridViewTextBoxColumn6 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.panAuto.SuspendLayout()
-        Me.GetFirstTabControl.SuspendLayout()
+        Me.TabControl12.SuspendLayout()
         Me.TabPage6.SuspendLayout()
         Me.tabHist.SuspendLayout()
-        Me.SearchTabPage.SuspendLayout()
+        Me.tabTreat.SuspendLayout()
         Me.TabPage7.SuspendLayout()
         Me.Panel1.SuspendLayout()
         Me.panForm.SuspendLayout()
-        Me.TabControl1.SuspendLayout()
+        Me.TabControl2.SuspendLayout()
         Me.tabDrug.SuspendLayout()
         Me.tabSugg.SuspendLayout()
         Me.TabPage5.SuspendLayout()
         CType(Me.dgvNick, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetFirstGrid, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DGVForm, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgvBrief, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DataGridView2, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.GetSuggestionGrid, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DGV, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DGVNick2, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DGVBrand, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DGVGNam, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DataGridView3, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DGVT1, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.DGVview, System.ComponentModel.ISupportInitialize).BeginInit()
-        CType(Me.DataGridView5, System.ComponentModel.ISupportInitialize).BeginInit()
+        CType(Me.DGVT2, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.picPrev, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
         ' In the form
-        Me.Button1.Location = New System.Drawing.Point(8, 8)
-        Me.Button1.Size = New System.Drawing.Size(80, 26)
-        Me.Button1.Text = "Save"
+        Me.btnSaveAll.Location = New System.Drawing.Point(8, 8)
+        Me.btnSaveAll.Size = New System.Drawing.Size(80, 26)
+        Me.btnSaveAll.Text = "Save"
         Me.btnOpen.Location = New System.Drawing.Point(92, 8)
         Me.btnOpen.Size = New System.Drawing.Size(80, 26)
         Me.btnOpen.Text = "Open"
@@ -308,17 +308,17 @@ Partial Class frmMain
         Me.lstWord.Size = New System.Drawing.Size(250, 30)
         Me.lstWord.IntegralHeight = False
         ' In the form
-        Me.GetFirstTabControl.Controls.AddRange(New System.Windows.Forms.Control() {Me.TabPage6, Me.tabHist, Me.SearchTabPage, Me.TabPage7})
-        Me.GetFirstTabControl.Location = New System.Drawing.Point(0, 40)
-        Me.GetFirstTabControl.Size = New System.Drawing.Size(1100, 680)
-        Me.GetFirstTabControl.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
-        ' In GetFirstTabControl
+        Me.TabControl12.Controls.AddRange(New System.Windows.Forms.Control() {Me.TabPage6, Me.tabHist, Me.tabTreat, Me.TabPage7})
+        Me.TabControl12.Location = New System.Drawing.Point(0, 40)
+        Me.TabControl12.Size = New System.Drawing.Size(1100, 680)
+        Me.TabControl12.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
+        ' In TabControl12
         Me.TabPage6.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label33, Me.txtNam, Me.lblID, Me.Label13, Me.txtAge, Me.cmbAge, Me.lblSex, Me.cmbSex, Me.Label11, Me.txtCO, Me.Label29, Me.txtAddress, Me.Label14, Me.txtMob, Me.Label21, Me.txtMail, Me.Label12, Me.cmbOccu, Me.Label27, Me.lblVTyp, Me.Label42, Me.cmbVisit, Me.Label17, Me.txtTemp, Me.Label16, Me.txtBP, Me.Label8, Me.txtWt, Me.Label9, Me.txtTk, Me.Label7, Me.txtNote, Me.Label122, Me.lstDocs, Me.btnDocAdd, Me.btnDocShow, Me.btnDocRem, Me.picPrev, Me.lblTst})
         Me.TabPage6.Text = "Patient"
         Me.tabHist.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label6, Me.cmbPnt1, Me.cmbPntS1, Me.btnSet1, Me.txtPnt1, Me.cmbPnt2, Me.cmbPntS2, Me.btnSet2, Me.txtPnt2, Me.cmbPnt3, Me.cmbPntS3, Me.btnSet3, Me.txtPnt3, Me.cmbPnt4, Me.cmbPntS4, Me.btnSet4, Me.txtPnt4, Me.cmbPnt5, Me.cmbPntS5, Me.btnSet5, Me.txtPnt5, Me.optPnt5Lt, Me.optPnt5Rt, Me.Label25, Me.txtFSet, Me.btnRefSet, Me.btnEdSet, Me.btnHelp, Me.dgvNick, Me.Panel1})
         Me.tabHist.Text = "History"
-        Me.SearchTabPage.Controls.AddRange(New System.Windows.Forms.Control() {Me.panForm, Me.Label23, Me.ComboBox5, Me.brwTNam, Me.Label24, Me.ComboBox4, Me.Label22, Me.TextBox2, Me.lblDAdv, Me.cmbIsbnClipboard, Me.btnAdd, Me.btnChng, Me.btnCancel, Me.btnClear, Me.btnEdit, Me.btnDel, Me.Button9, Me.Button8, Me.btnSvList, Me.btnOpList, Me.btnHelp2, Me.DataGridView2, Me.Label20, Me.txtFSet2, Me.btnDSet, Me.btnEdSet2, Me.GetSuggestionGrid, Me.TabControl1})
-        Me.SearchTabPage.Text = "Treatment"
+        Me.tabTreat.Controls.AddRange(New System.Windows.Forms.Control() {Me.panForm, Me.Label23, Me.cmbDrug, Me.brwTNam, Me.Label24, Me.cmbForm, Me.Label22, Me.txtDose, Me.lblDAdv, Me.txtDAdv, Me.btnAdd, Me.btnChng, Me.btnCancel, Me.btnClear, Me.btnEdit, Me.btnDel, Me.btnUp, Me.btnDown, Me.btnSvList, Me.btnOpList, Me.btnHelp2, Me.DGV, Me.Label20, Me.txtFSet2, Me.btnDSet, Me.btnEdSet2, Me.DGVNick2, Me.TabControl2})
+        Me.tabTreat.Text = "Treatment"
         Me.TabPage7.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnGen, Me.btnPrevFinal, Me.HintLabel, Me.Label26, Me.txtLPan, Me.Label30, Me.txtRPan})
         Me.TabPage7.Text = "Prescription"
         ' In TabPage6
@@ -563,8 +563,8 @@ Partial Class frmMain
         Me.chkDD.Location = New System.Drawing.Point(284, 142)
         Me.chkDD.Size = New System.Drawing.Size(120, 20)
         Me.chkDD.Text = "Not printed"
-        ' In SearchTabPage
-        Me.panForm.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblPanForm, Me.rbTNam, Me.rbGNam, Me.Label31, Me.GetFirstGrid, Me.dgvBrief})
+        ' In tabTreat
+        Me.panForm.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblPanForm, Me.rbTNam, Me.rbGNam, Me.Label31, Me.DGVForm, Me.dgvBrief})
         Me.panForm.Location = New System.Drawing.Point(45, 30)
         Me.panForm.Size = New System.Drawing.Size(620, 300)
         Me.panForm.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
@@ -582,42 +582,42 @@ Partial Class frmMain
         Me.Label31.Location = New System.Drawing.Point(4, 28)
         Me.Label31.Text = "Formulations"
         Me.Label31.AutoSize = True
-        Me.GetFirstGrid.AllowUserToAddRows = False
-        Me.GetFirstGrid.ReadOnly = True
-        Me.GetFirstGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clFrm, Me.clDose, Me.clAdv})
-        Me.GetFirstGrid.Location = New System.Drawing.Point(4, 46)
-        Me.GetFirstGrid.Size = New System.Drawing.Size(610, 120)
+        Me.DGVForm.AllowUserToAddRows = False
+        Me.DGVForm.ReadOnly = True
+        Me.DGVForm.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clFrm, Me.clDose, Me.clAdv})
+        Me.DGVForm.Location = New System.Drawing.Point(4, 46)
+        Me.DGVForm.Size = New System.Drawing.Size(610, 120)
         Me.dgvBrief.AllowUserToAddRows = False
         Me.dgvBrief.ReadOnly = True
         Me.dgvBrief.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmnNam, Me.clmnGen, Me.DataGridViewTextBoxColumn3, Me.clmnCNam, Me.clmnbDAdv, Me.clmnBTh})
         Me.dgvBrief.Location = New System.Drawing.Point(4, 170)
         Me.dgvBrief.Size = New System.Drawing.Size(610, 124)
-        ' In SearchTabPage
+        ' In tabTreat
         Me.Label23.Location = New System.Drawing.Point(8, 11)
         Me.Label23.Text = "Drug"
         Me.Label23.AutoSize = True
-        Me.ComboBox5.Location = New System.Drawing.Point(60, 8)
-        Me.ComboBox5.Width = 220
+        Me.cmbDrug.Location = New System.Drawing.Point(60, 8)
+        Me.cmbDrug.Width = 220
         Me.brwTNam.Location = New System.Drawing.Point(284, 7)
         Me.brwTNam.Size = New System.Drawing.Size(26, 24)
         Me.brwTNam.Text = "..."
         Me.Label24.Location = New System.Drawing.Point(318, 11)
         Me.Label24.Text = "Form"
         Me.Label24.AutoSize = True
-        Me.ComboBox4.Location = New System.Drawing.Point(360, 8)
-        Me.ComboBox4.Width = 120
+        Me.cmbForm.Location = New System.Drawing.Point(360, 8)
+        Me.cmbForm.Width = 120
         Me.Label22.Location = New System.Drawing.Point(488, 11)
         Me.Label22.Text = "Dose"
         Me.Label22.AutoSize = True
-        Me.TextBox2.Location = New System.Drawing.Point(530, 8)
-        Me.TextBox2.Width = 150
+        Me.txtDose.Location = New System.Drawing.Point(530, 8)
+        Me.txtDose.Width = 150
         Me.lblDAdv.Location = New System.Drawing.Point(8, 39)
         Me.lblDAdv.Text = "Advice"
         Me.lblDAdv.AutoSize = True
-        Me.cmbIsbnClipboard.Location = New System.Drawing.Point(60, 36)
-        Me.cmbIsbnClipboard.Size = New System.Drawing.Size(620, 44)
-        Me.cmbIsbnClipboard.Multiline = True
-        Me.cmbIsbnClipboard.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
+        Me.txtDAdv.Location = New System.Drawing.Point(60, 36)
+        Me.txtDAdv.Size = New System.Drawing.Size(620, 44)
+        Me.txtDAdv.Multiline = True
+        Me.txtDAdv.ScrollBars = System.Windows.Forms.ScrollBars.Vertical
         Me.btnAdd.Location = New System.Drawing.Point(8, 86)
         Me.btnAdd.Size = New System.Drawing.Size(58, 26)
         Me.btnAdd.Text = "Add"
@@ -638,12 +638,12 @@ Partial Class frmMain
         Me.btnDel.Location = New System.Drawing.Point(318, 86)
         Me.btnDel.Size = New System.Drawing.Size(58, 26)
         Me.btnDel.Text = "Delete"
-        Me.Button9.Location = New System.Drawing.Point(380, 86)
-        Me.Button9.Size = New System.Drawing.Size(58, 26)
-        Me.Button9.Text = "Up"
-        Me.Button8.Location = New System.Drawing.Point(442, 86)
-        Me.Button8.Size = New System.Drawing.Size(58, 26)
-        Me.Button8.Text = "Down"
+        Me.btnUp.Location = New System.Drawing.Point(380, 86)
+        Me.btnUp.Size = New System.Drawing.Size(58, 26)
+        Me.btnUp.Text = "Up"
+        Me.btnDown.Location = New System.Drawing.Point(442, 86)
+        Me.btnDown.Size = New System.Drawing.Size(58, 26)
+        Me.btnDown.Text = "Down"
         Me.btnSvList.Location = New System.Drawing.Point(504, 86)
         Me.btnSvList.Size = New System.Drawing.Size(58, 26)
         Me.btnSvList.Text = "Save set"
@@ -653,12 +653,12 @@ Partial Class frmMain
         Me.btnHelp2.Location = New System.Drawing.Point(628, 86)
         Me.btnHelp2.Size = New System.Drawing.Size(30, 26)
         Me.btnHelp2.Text = "?"
-        Me.DataGridView2.AllowUserToAddRows = False
-        Me.DataGridView2.ReadOnly = True
-        Me.DataGridView2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmnDid, Me.clmnvID, Me.clmnForm, Me.clmnTNam, Me.clmnDose, Me.clmnAdv})
-        Me.DataGridView2.Location = New System.Drawing.Point(8, 116)
-        Me.DataGridView2.Size = New System.Drawing.Size(680, 200)
-        Me.DataGridView2.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
+        Me.DGV.AllowUserToAddRows = False
+        Me.DGV.ReadOnly = True
+        Me.DGV.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmnDid, Me.clmnvID, Me.clmnForm, Me.clmnTNam, Me.clmnDose, Me.clmnAdv})
+        Me.DGV.Location = New System.Drawing.Point(8, 116)
+        Me.DGV.Size = New System.Drawing.Size(680, 200)
+        Me.DGV.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.Label20.Location = New System.Drawing.Point(8, 325)
         Me.Label20.Text = "Advice sets"
         Me.Label20.AutoSize = True
@@ -670,30 +670,30 @@ Partial Class frmMain
         Me.btnEdSet2.Location = New System.Drawing.Point(338, 321)
         Me.btnEdSet2.Size = New System.Drawing.Size(90, 26)
         Me.btnEdSet2.Text = "Edit sets"
-        Me.GetSuggestionGrid.AllowUserToAddRows = False
-        Me.GetSuggestionGrid.ReadOnly = True
-        Me.GetSuggestionGrid.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn6, Me.clmnNickDet2})
-        Me.GetSuggestionGrid.Location = New System.Drawing.Point(8, 350)
-        Me.GetSuggestionGrid.Size = New System.Drawing.Size(680, 165)
-        Me.TabControl1.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabDrug, Me.tabSugg, Me.TabPage5})
-        Me.TabControl1.Location = New System.Drawing.Point(696, 8)
-        Me.TabControl1.Size = New System.Drawing.Size(388, 636)
-        Me.TabControl1.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
-        ' In TabControl1
-        Me.tabDrug.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblGNam, Me.DataGridView1, Me.lblLit, Me.txtLit})
+        Me.DGVNick2.AllowUserToAddRows = False
+        Me.DGVNick2.ReadOnly = True
+        Me.DGVNick2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn1, Me.DataGridViewTextBoxColumn6, Me.clmnNickDet2})
+        Me.DGVNick2.Location = New System.Drawing.Point(8, 350)
+        Me.DGVNick2.Size = New System.Drawing.Size(680, 165)
+        Me.TabControl2.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabDrug, Me.tabSugg, Me.TabPage5})
+        Me.TabControl2.Location = New System.Drawing.Point(696, 8)
+        Me.TabControl2.Size = New System.Drawing.Size(388, 636)
+        Me.TabControl2.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
+        ' In TabControl2
+        Me.tabDrug.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblGNam, Me.DGVBrand, Me.lblLit, Me.txtLit})
         Me.tabDrug.Text = "Drug"
-        Me.tabSugg.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label32, Me.ComboBox1, Me.DGVGNam, Me.DataGridView3, Me.lblTh, Me.ComboBox2, Me.Label5, Me.DGVview, Me.DataGridView5})
+        Me.tabSugg.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label32, Me.cmbVGNam, Me.DGVGNam, Me.DGVT1, Me.lblTh, Me.cmbView, Me.Label5, Me.DGVview, Me.DGVT2})
         Me.tabSugg.Text = "Suggestion"
-        Me.TabPage5.Controls.AddRange(New System.Windows.Forms.Control() {Me.ComboBox3, Me.GetUrlTextBox, Me.GetGoButton, Me.btnGoog, Me.btnBack, Me.btnFwd, Me.btnFresh, Me.btnStp, Me.GetBrowserProgressBar, Me.WebBrowser1})
+        Me.TabPage5.Controls.AddRange(New System.Windows.Forms.Control() {Me.cmbAdd, Me.txtAdd, Me.btnGo, Me.btnGoog, Me.btnBack, Me.btnFwd, Me.btnFresh, Me.btnStp, Me.Prg1, Me.WB})
         Me.TabPage5.Text = "Browser"
         ' In tabDrug
         Me.lblGNam.Location = New System.Drawing.Point(8, 8)
         Me.lblGNam.AutoSize = True
-        Me.DataGridView1.AllowUserToAddRows = False
-        Me.DataGridView1.ReadOnly = True
-        Me.DataGridView1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn10, Me.clmntID})
-        Me.DataGridView1.Location = New System.Drawing.Point(8, 30)
-        Me.DataGridView1.Size = New System.Drawing.Size(364, 300)
+        Me.DGVBrand.AllowUserToAddRows = False
+        Me.DGVBrand.ReadOnly = True
+        Me.DGVBrand.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn10, Me.clmntID})
+        Me.DGVBrand.Location = New System.Drawing.Point(8, 30)
+        Me.DGVBrand.Size = New System.Drawing.Size(364, 300)
         Me.lblLit.Location = New System.Drawing.Point(8, 338)
         Me.lblLit.Text = "Literature"
         Me.lblLit.AutoSize = True
@@ -705,23 +705,23 @@ Partial Class frmMain
         Me.Label32.Location = New System.Drawing.Point(8, 11)
         Me.Label32.Text = "Generic"
         Me.Label32.AutoSize = True
-        Me.ComboBox1.Location = New System.Drawing.Point(70, 8)
-        Me.ComboBox1.Width = 300
+        Me.cmbVGNam.Location = New System.Drawing.Point(70, 8)
+        Me.cmbVGNam.Width = 300
         Me.DGVGNam.AllowUserToAddRows = False
         Me.DGVGNam.ReadOnly = True
         Me.DGVGNam.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn2, Me.DataGridViewTextBoxColumn4})
         Me.DGVGNam.Location = New System.Drawing.Point(8, 36)
         Me.DGVGNam.Size = New System.Drawing.Size(364, 110)
-        Me.DataGridView3.AllowUserToAddRows = False
-        Me.DataGridView3.ReadOnly = True
-        Me.DataGridView3.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn15})
-        Me.DataGridView3.Location = New System.Drawing.Point(8, 150)
-        Me.DataGridView3.Size = New System.Drawing.Size(364, 130)
+        Me.DGVT1.AllowUserToAddRows = False
+        Me.DGVT1.ReadOnly = True
+        Me.DGVT1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn5, Me.DataGridViewTextBoxColumn15})
+        Me.DGVT1.Location = New System.Drawing.Point(8, 150)
+        Me.DGVT1.Size = New System.Drawing.Size(364, 130)
         Me.lblTh.Location = New System.Drawing.Point(8, 291)
         Me.lblTh.Text = "Class"
         Me.lblTh.AutoSize = True
-        Me.ComboBox2.Location = New System.Drawing.Point(70, 288)
-        Me.ComboBox2.Width = 300
+        Me.cmbView.Location = New System.Drawing.Point(70, 288)
+        Me.cmbView.Width = 300
         Me.Label5.Location = New System.Drawing.Point(8, 316)
         Me.Label5.Text = "Generics"
         Me.Label5.AutoSize = True
@@ -730,20 +730,20 @@ Partial Class frmMain
         Me.DGVview.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.clmnGNam, Me.clmnggID, Me.clmngfID})
         Me.DGVview.Location = New System.Drawing.Point(8, 334)
         Me.DGVview.Size = New System.Drawing.Size(364, 130)
-        Me.DataGridView5.AllowUserToAddRows = False
-        Me.DataGridView5.ReadOnly = True
-        Me.DataGridView5.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn9})
-        Me.DataGridView5.Location = New System.Drawing.Point(8, 470)
-        Me.DataGridView5.Size = New System.Drawing.Size(364, 130)
+        Me.DGVT2.AllowUserToAddRows = False
+        Me.DGVT2.ReadOnly = True
+        Me.DGVT2.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.DataGridViewTextBoxColumn7, Me.DataGridViewTextBoxColumn9})
+        Me.DGVT2.Location = New System.Drawing.Point(8, 470)
+        Me.DGVT2.Size = New System.Drawing.Size(364, 130)
         ' In TabPage5
-        Me.ComboBox3.Location = New System.Drawing.Point(8, 8)
-        Me.ComboBox3.Width = 120
-        Me.ComboBox3.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetUrlTextBox.Location = New System.Drawing.Point(132, 8)
-        Me.GetUrlTextBox.Width = 240
-        Me.GetGoButton.Location = New System.Drawing.Point(8, 34)
-        Me.GetGoButton.Size = New System.Drawing.Size(58, 26)
-        Me.GetGoButton.Text = "Go"
+        Me.cmbAdd.Location = New System.Drawing.Point(8, 8)
+        Me.cmbAdd.Width = 120
+        Me.cmbAdd.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.txtAdd.Location = New System.Drawing.Point(132, 8)
+        Me.txtAdd.Width = 240
+        Me.btnGo.Location = New System.Drawing.Point(8, 34)
+        Me.btnGo.Size = New System.Drawing.Size(58, 26)
+        Me.btnGo.Text = "Go"
         Me.btnGoog.Location = New System.Drawing.Point(69, 34)
         Me.btnGoog.Size = New System.Drawing.Size(58, 26)
         Me.btnGoog.Text = "Search"
@@ -759,12 +759,12 @@ Partial Class frmMain
         Me.btnStp.Location = New System.Drawing.Point(313, 34)
         Me.btnStp.Size = New System.Drawing.Size(58, 26)
         Me.btnStp.Text = "Stop"
-        Me.GetBrowserProgressBar.Location = New System.Drawing.Point(8, 64)
-        Me.GetBrowserProgressBar.Size = New System.Drawing.Size(364, 10)
-        Me.GetBrowserProgressBar.Visible = False
-        Me.WebBrowser1.Location = New System.Drawing.Point(8, 78)
-        Me.WebBrowser1.Size = New System.Drawing.Size(364, 520)
-        Me.WebBrowser1.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
+        Me.Prg1.Location = New System.Drawing.Point(8, 64)
+        Me.Prg1.Size = New System.Drawing.Size(364, 10)
+        Me.Prg1.Visible = False
+        Me.WB.Location = New System.Drawing.Point(8, 78)
+        Me.WB.Size = New System.Drawing.Size(364, 520)
+        Me.WB.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
         ' In TabPage7
         Me.btnGen.Location = New System.Drawing.Point(8, 8)
         Me.btnGen.Size = New System.Drawing.Size(90, 26)
@@ -785,7 +785,7 @@ Partial Class frmMain
         Me.Label30.AutoSize = True
         Me.txtRPan.Location = New System.Drawing.Point(548, 58)
         Me.txtRPan.Size = New System.Drawing.Size(530, 560)
-        ' Columns of DataGridView2
+        ' Columns of DGV
         Me.clmnDid.HeaderText = "Id"
         Me.clmnDid.Name = "CertificateID"
         Me.clmnDid.DataPropertyName = "CertificateID"
@@ -806,7 +806,7 @@ Partial Class frmMain
         Me.clmnAdv.HeaderText = "Advice"
         Me.clmnAdv.Name = "ISBN"
         Me.clmnAdv.DataPropertyName = "ISBN"
-        ' Columns of GetFirstGrid
+        ' Columns of DGVForm
         Me.clFrm.HeaderText = "Form"
         Me.clFrm.Name = StringTable.GetString(609244787)
         Me.clDose.HeaderText = "Dose"
@@ -821,24 +821,24 @@ Partial Class frmMain
         Me.clmnfID.HeaderText = "Point"
         Me.clmnfID.Name = StringTable.GetString(609246701)
         Me.clmnfID.Visible = False
-        ' Columns of GetSuggestionGrid
+        ' Columns of DGVNick2
         Me.DataGridViewTextBoxColumn1.HeaderText = "Set"
         Me.DataGridViewTextBoxColumn1.Name = "DataGridViewTextBoxColumn1"
         Me.DataGridViewTextBoxColumn6.HeaderText = "Point"
         Me.DataGridViewTextBoxColumn6.Name = "DataGridViewTextBoxColumn6"
         Me.clmnNickDet2.HeaderText = "Text"
         Me.clmnNickDet2.Name = StringTable.GetString(609245338)
-        ' Columns of DataGridView1
+        ' Columns of DGVBrand
         Me.DataGridViewTextBoxColumn10.HeaderText = "Brand"
         Me.DataGridViewTextBoxColumn10.Name = "DataGridViewTextBoxColumn10"
         Me.clmntID.HeaderText = "Id"
         Me.clmntID.Name = "clmntID"
-        ' Columns of DataGridView3
+        ' Columns of DGVT1
         Me.DataGridViewTextBoxColumn5.HeaderText = "Trade name"
         Me.DataGridViewTextBoxColumn5.Name = "DataGridViewTextBoxColumn5"
         Me.DataGridViewTextBoxColumn15.HeaderText = "Company"
         Me.DataGridViewTextBoxColumn15.Name = "DataGridViewTextBoxColumn15"
-        ' Columns of DataGridView5
+        ' Columns of DGVT2
         Me.DataGridViewTextBoxColumn7.HeaderText = "Trade name"
         Me.DataGridViewTextBoxColumn7.Name = "DataGridViewTextBoxColumn7"
         Me.DataGridViewTextBoxColumn9.HeaderText = "Company"
@@ -910,7 +910,7 @@ Partial Class frmMain
         Me.tmrEtoB.Interval = 200
         ' frmMain
         Me.ClientSize = New System.Drawing.Size(1100, 720)
-        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.Button1, Me.btnOpen, Me.btnPreview, Me.btnSvProf, Me.btnOpProf, Me.btnUpload, Me.btnExit, Me.lblMsg, Me.panAuto, Me.GetFirstTabControl})
+        Me.Controls.AddRange(New System.Windows.Forms.Control() {Me.btnSaveAll, Me.btnOpen, Me.btnPreview, Me.btnSvProf, Me.btnOpProf, Me.btnUpload, Me.btnExit, Me.lblMsg, Me.panAuto, Me.TabControl12})
         Me.KeyPreview = True
         Me.Name = "frmMain"
         Me.Text = "Prescription"
@@ -929,58 +929,58 @@ Partial Class frmMain
         AddHandler Me.btnSet4.Click, AddressOf HandleSearchButtonClick
         AddHandler Me.btnSet5.Click, AddressOf HandleSearchButtonClick
         AddHandler Me.btnDSet.Click, AddressOf HandleSearchTextClick
-        AddHandler Me.GetSuggestionGrid.Leave, AddressOf ResizeResultGrid
-        AddHandler Me.GetSuggestionGrid.CellMouseDoubleClick, AddressOf HandleCellMouseClick
-        AddHandler Me.Button1.Click, AddressOf SaveRecord
+        AddHandler Me.DGVNick2.Leave, AddressOf ResizeResultGrid
+        AddHandler Me.DGVNick2.CellMouseDoubleClick, AddressOf HandleCellMouseClick
+        AddHandler Me.btnSaveAll.Click, AddressOf SaveRecord
         AddHandler Me.btnAdd.Click, AddressOf SaveButtonClick
         AddHandler Me.btnChng.Click, AddressOf UpdateButtonClick
         AddHandler Me.btnEdit.Click, AddressOf EditCurrentRow
-        AddHandler Me.DataGridView2.CellDoubleClick, AddressOf GridCellClick
+        AddHandler Me.DGV.CellDoubleClick, AddressOf GridCellClick
         AddHandler Me.btnCancel.Click, AddressOf ClearInputs
         AddHandler Me.btnClear.Click, AddressOf ClearInputs
         AddHandler Me.btnDel.Click, AddressOf DeleteRow
-        AddHandler Me.Button9.Click, AddressOf MoveRow
-        AddHandler Me.Button8.Click, AddressOf MoveRow
+        AddHandler Me.btnUp.Click, AddressOf MoveRow
+        AddHandler Me.btnDown.Click, AddressOf MoveRow
         AddHandler Me.btnSvList.Click, AddressOf AddEntry
         AddHandler Me.btnOpList.Click, AddressOf CopyRecords
         AddHandler Me.btnSvProf.Click, AddressOf SaveRecord2
         AddHandler Me.btnOpProf.Click, AddressOf LoadRecord
-        AddHandler Me.DataGridView1.CellDoubleClick, AddressOf ApplyCellEdit
-        AddHandler Me.DataGridView2.CellClick, AddressOf RefreshGrid
+        AddHandler Me.DGVBrand.CellDoubleClick, AddressOf ApplyCellEdit
+        AddHandler Me.DGV.CellClick, AddressOf RefreshGrid
         AddHandler Me.btnPreview.Click, AddressOf OpenEditor
-        AddHandler Me.ComboBox4.Enter, AddressOf EnableActionButtons
-        AddHandler Me.TextBox2.Enter, AddressOf EnableActionButtons
-        AddHandler Me.ComboBox5.Enter, AddressOf ShowPopup
-        AddHandler Me.ComboBox5.TextChanged, AddressOf ShowPopupIfText
-        AddHandler Me.GetFirstTabControl.SelectedIndexChanged, AddressOf HidePopup
-        AddHandler Me.SearchTabPage.Click, AddressOf HidePopupAndSuggestions
-        AddHandler Me.DataGridView2.Enter, AddressOf HidePanel
+        AddHandler Me.cmbForm.Enter, AddressOf EnableActionButtons
+        AddHandler Me.txtDose.Enter, AddressOf EnableActionButtons
+        AddHandler Me.cmbDrug.Enter, AddressOf ShowPopup
+        AddHandler Me.cmbDrug.TextChanged, AddressOf ShowPopupIfText
+        AddHandler Me.TabControl12.SelectedIndexChanged, AddressOf HidePopup
+        AddHandler Me.tabTreat.Click, AddressOf HidePopupAndSuggestions
+        AddHandler Me.DGV.Enter, AddressOf HidePanel
         AddHandler Me.lstWord.Leave, AddressOf HideSuggestions
         AddHandler Me.tabHist.Click, AddressOf HidePopupAndReset
         AddHandler Me.panForm.Leave, AddressOf HidePanelOnLeave
-        AddHandler Me.GetFirstGrid.CellMouseDoubleClick, AddressOf FillDetailsFromRow
-        AddHandler Me.ComboBox5.Leave, AddressOf SearchAndShow
-        AddHandler Me.DataGridView3.CellDoubleClick, AddressOf OpenLinkInBrowser
-        AddHandler Me.ComboBox5.TextChanged, AddressOf FilterByText
+        AddHandler Me.DGVForm.CellMouseDoubleClick, AddressOf FillDetailsFromRow
+        AddHandler Me.cmbDrug.Leave, AddressOf SearchAndShow
+        AddHandler Me.DGVT1.CellDoubleClick, AddressOf OpenLinkInBrowser
+        AddHandler Me.cmbDrug.TextChanged, AddressOf FilterByText
         AddHandler Me.rbTNam.CheckedChanged, AddressOf FilterBriefTable
-        AddHandler Me.ComboBox5.SelectedIndexChanged, AddressOf OnTableComboChanged
+        AddHandler Me.cmbDrug.SelectedIndexChanged, AddressOf OnTableComboChanged
         AddHandler Me.brwTNam.Click, AddressOf OnScanTablesClick
         AddHandler Me.txtTemp.KeyPress, AddressOf OnDecimalKeyPress
         AddHandler Me.txtWt.KeyPress, AddressOf OnDecimalKeyPress
         AddHandler Me.txtAge.KeyPress, AddressOf OnIntegerKeyPress
         AddHandler Me.txtTk.KeyPress, AddressOf OnIntegerKeyPress
-        AddHandler Me.GetGoButton.Click, AddressOf OnBrowserButtonClick
+        AddHandler Me.btnGo.Click, AddressOf OnBrowserButtonClick
         AddHandler Me.btnGoog.Click, AddressOf OnBrowserButtonClick
         AddHandler Me.btnBack.Click, AddressOf OnBrowserButtonClick
         AddHandler Me.btnFwd.Click, AddressOf OnBrowserButtonClick
         AddHandler Me.btnFresh.Click, AddressOf OnBrowserButtonClick
         AddHandler Me.btnStp.Click, AddressOf OnBrowserButtonClick
-        AddHandler Me.WebBrowser1.ProgressChanged, AddressOf OnBrowserProgressChanged
-        AddHandler Me.WebBrowser1.DocumentCompleted, AddressOf OnBrowserDocumentCompleted
-        AddHandler Me.GetUrlTextBox.KeyUp, AddressOf OnUrlKeyUp
-        AddHandler Me.ComboBox3.SelectedIndexChanged, AddressOf OnNavigateStyleClick
-        AddHandler Me.ComboBox2.SelectedIndexChanged, AddressOf OnFieldComboChanged
-        AddHandler Me.ComboBox1.SelectedIndexChanged, AddressOf OnTreeComboChanged
+        AddHandler Me.WB.ProgressChanged, AddressOf OnBrowserProgressChanged
+        AddHandler Me.WB.DocumentCompleted, AddressOf OnBrowserDocumentCompleted
+        AddHandler Me.txtAdd.KeyUp, AddressOf OnUrlKeyUp
+        AddHandler Me.cmbAdd.SelectedIndexChanged, AddressOf OnNavigateStyleClick
+        AddHandler Me.cmbView.SelectedIndexChanged, AddressOf OnFieldComboChanged
+        AddHandler Me.cmbVGNam.SelectedIndexChanged, AddressOf OnTreeComboChanged
         AddHandler Me.DGVview.CellDoubleClick, AddressOf OnGridCellDoubleClick
         AddHandler Me.DGVview.CellClick, AddressOf LoadFieldGrid
         AddHandler Me.txtNam.Leave, AddressOf OnCapitalizeText
@@ -1012,8 +1012,8 @@ Partial Class frmMain
         AddHandler Me.optPnt5Lt.CheckedChanged, AddressOf OnMarkLoaded
         AddHandler Me.chkDx.CheckedChanged, AddressOf OnMarkLoaded
         AddHandler Me.chkDD.CheckedChanged, AddressOf OnMarkLoaded
-        AddHandler Me.DataGridView5.CellMouseClick, AddressOf OnFieldGridCellMouseMove
-        AddHandler Me.DataGridView3.CellMouseClick, AddressOf OnTreeGridCellMouseMove
+        AddHandler Me.DGVT2.CellMouseClick, AddressOf OnFieldGridCellMouseMove
+        AddHandler Me.DGVT1.CellMouseClick, AddressOf OnTreeGridCellMouseMove
         AddHandler Me.txtFSet.TextChanged, AddressOf FilterTableGrid
         AddHandler Me.txtFSet.Enter, AddressOf OnQueryFilterChanged
         AddHandler Me.txtFSet2.Enter, AddressOf OnQueryFilterChanged
@@ -1048,88 +1048,88 @@ Partial Class frmMain
         AddHandler Me.txtPnt3.Enter, AddressOf OnPanelEnter
         AddHandler Me.txtPnt4.Enter, AddressOf OnPanelEnter
         AddHandler Me.txtPnt5.Enter, AddressOf OnPanelEnter
-        AddHandler Me.cmbIsbnClipboard.Enter, AddressOf OnPanelEnter
+        AddHandler Me.txtDAdv.Enter, AddressOf OnPanelEnter
         AddHandler Me.txtPnt1.Leave, AddressOf OnPanelLeave
         AddHandler Me.txtPnt2.Leave, AddressOf OnPanelLeave
         AddHandler Me.txtPnt3.Leave, AddressOf OnPanelLeave
         AddHandler Me.txtPnt4.Leave, AddressOf OnPanelLeave
         AddHandler Me.txtPnt5.Leave, AddressOf OnPanelLeave
-        AddHandler Me.cmbIsbnClipboard.Leave, AddressOf OnPanelLeave
+        AddHandler Me.txtDAdv.Leave, AddressOf OnPanelLeave
         AddHandler Me.lstWord.KeyDown, AddressOf OnEditorKeyDown2
-        AddHandler Me.cmbIsbnClipboard.TextChanged, AddressOf OnEditorActivated
+        AddHandler Me.txtDAdv.TextChanged, AddressOf OnEditorActivated
         AddHandler Me.btnUpload.Click, AddressOf OnExportClick
-        AddHandler Me.DataGridView2.KeyDown, AddressOf OnButtonKeyDown
+        AddHandler Me.DGV.KeyDown, AddressOf OnButtonKeyDown
         AddHandler Me.tmrBtoE.Tick, AddressOf OnStartClick
         AddHandler Me.tmrEtoB.Tick, AddressOf OnStopClick
-        AddHandler Me.GetFirstGrid.KeyDown, AddressOf OnGridKeyDown
-        AddHandler Me.TextBox2.Leave, AddressOf OnCloseClick
+        AddHandler Me.DGVForm.KeyDown, AddressOf OnGridKeyDown
+        AddHandler Me.txtDose.Leave, AddressOf OnCloseClick
         CType(Me.dgvNick, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetFirstGrid, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DGVForm, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dgvBrief, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DataGridView2, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.GetSuggestionGrid, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DataGridView1, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DGV, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DGVNick2, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DGVBrand, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DGVGNam, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DataGridView3, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DGVT1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DGVview, System.ComponentModel.ISupportInitialize).EndInit()
-        CType(Me.DataGridView5, System.ComponentModel.ISupportInitialize).EndInit()
+        CType(Me.DGVT2, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picPrev, System.ComponentModel.ISupportInitialize).EndInit()
         Me.panAuto.ResumeLayout(False)
-        Me.GetFirstTabControl.ResumeLayout(False)
+        Me.TabControl12.ResumeLayout(False)
         Me.TabPage6.ResumeLayout(False)
         Me.tabHist.ResumeLayout(False)
-        Me.SearchTabPage.ResumeLayout(False)
+        Me.tabTreat.ResumeLayout(False)
         Me.TabPage7.ResumeLayout(False)
         Me.Panel1.ResumeLayout(False)
         Me.panForm.ResumeLayout(False)
-        Me.TabControl1.ResumeLayout(False)
+        Me.TabControl2.ResumeLayout(False)
         Me.tabDrug.ResumeLayout(False)
         Me.tabSugg.ResumeLayout(False)
         Me.TabPage5.ResumeLayout(False)
         Me.ResumeLayout(False)
     End Sub
 
-    Friend WithEvents Button1 As System.Windows.Forms.Button
+    Friend WithEvents btnSaveAll As System.Windows.Forms.Button
     Friend WithEvents btnExit As System.Windows.Forms.Button
     Friend WithEvents btnSvProf As System.Windows.Forms.Button
     Friend WithEvents btnOpProf As System.Windows.Forms.Button
     Friend WithEvents btnPreview As System.Windows.Forms.Button
-    Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip
+    Friend WithEvents ToolTip12 As System.Windows.Forms.ToolTip
     Friend WithEvents btnOpen As System.Windows.Forms.Button
-    Friend WithEvents SearchTabPage As System.Windows.Forms.TabPage
-    Friend WithEvents cmbIsbnClipboard As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox2 As System.Windows.Forms.TextBox
-    Friend WithEvents TabControl1 As System.Windows.Forms.TabControl
+    Friend WithEvents tabTreat As System.Windows.Forms.TabPage
+    Friend WithEvents txtDAdv As System.Windows.Forms.TextBox
+    Friend WithEvents txtDose As System.Windows.Forms.TextBox
+    Friend WithEvents TabControl2 As System.Windows.Forms.TabControl
     Friend WithEvents tabDrug As System.Windows.Forms.TabPage
-    Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
+    Friend WithEvents DGVBrand As System.Windows.Forms.DataGridView
     Friend WithEvents btnSvList As System.Windows.Forms.Button
-    Friend WithEvents Button8 As System.Windows.Forms.Button
-    Friend WithEvents Button9 As System.Windows.Forms.Button
+    Friend WithEvents btnDown As System.Windows.Forms.Button
+    Friend WithEvents btnUp As System.Windows.Forms.Button
     Friend WithEvents btnOpList As System.Windows.Forms.Button
-    Friend WithEvents DataGridView2 As System.Windows.Forms.DataGridView
+    Friend WithEvents DGV As System.Windows.Forms.DataGridView
     Friend WithEvents tabSugg As System.Windows.Forms.TabPage
-    Friend WithEvents DataGridView5 As System.Windows.Forms.DataGridView
+    Friend WithEvents DGVT2 As System.Windows.Forms.DataGridView
     Friend WithEvents DGVGNam As System.Windows.Forms.DataGridView
-    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbVGNam As System.Windows.Forms.ComboBox
     Friend WithEvents Label32 As System.Windows.Forms.Label
-    Friend WithEvents DataGridView3 As System.Windows.Forms.DataGridView
-    Friend WithEvents ComboBox2 As System.Windows.Forms.ComboBox
+    Friend WithEvents DGVT1 As System.Windows.Forms.DataGridView
+    Friend WithEvents cmbView As System.Windows.Forms.ComboBox
     Friend WithEvents lblTh As System.Windows.Forms.Label
     Friend WithEvents TabPage5 As System.Windows.Forms.TabPage
     Friend WithEvents btnGoog As System.Windows.Forms.Button
-    Friend WithEvents GetBrowserProgressBar As System.Windows.Forms.ProgressBar
+    Friend WithEvents Prg1 As System.Windows.Forms.ProgressBar
     Friend WithEvents btnFresh As System.Windows.Forms.Button
     Friend WithEvents btnStp As System.Windows.Forms.Button
-    Friend WithEvents GetUrlTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents WebBrowser1 As System.Windows.Forms.WebBrowser
-    Friend WithEvents GetGoButton As System.Windows.Forms.Button
-    Friend WithEvents ComboBox3 As System.Windows.Forms.ComboBox
+    Friend WithEvents txtAdd As System.Windows.Forms.TextBox
+    Friend WithEvents WB As System.Windows.Forms.WebBrowser
+    Friend WithEvents btnGo As System.Windows.Forms.Button
+    Friend WithEvents cmbAdd As System.Windows.Forms.ComboBox
     Friend WithEvents btnBack As System.Windows.Forms.Button
     Friend WithEvents btnFwd As System.Windows.Forms.Button
     Friend WithEvents brwTNam As System.Windows.Forms.Button
     Friend WithEvents lblDAdv As System.Windows.Forms.Label
-    Friend WithEvents ComboBox4 As System.Windows.Forms.ComboBox
-    Friend WithEvents ComboBox5 As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbForm As System.Windows.Forms.ComboBox
+    Friend WithEvents cmbDrug As System.Windows.Forms.ComboBox
     Friend WithEvents Label24 As System.Windows.Forms.Label
     Friend WithEvents Label23 As System.Windows.Forms.Label
 End Class

@@ -158,14 +158,14 @@ Partial Public Class frmMain
 #End Region
 
     ''' <summary>
-    ''' Fills _dataTable with the open visit's drug list and shows it in DataGridView2, with the
+    ''' Fills _dataTable with the open visit's drug list and shows it in DGV, with the
     ''' statement AppHelpers.FillReportSectionsWithFlag reads the same rows with.
     ''' </summary>
     Private Sub LoadGrid()
         _dataAdapter = New OleDbDataAdapter(StringTable.GetString(609237897) & _currentId2 & StringTable.GetString(609237876), ConnectionString)
         _dataTable = New DataTable
         _dataAdapter.Fill(_dataTable)
-        DataGridView2.DataSource = _dataTable
+        DGV.DataSource = _dataTable
     End Sub
 
     ''' <summary>

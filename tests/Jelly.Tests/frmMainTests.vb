@@ -36,7 +36,7 @@ Public Class frmMainTests
             table.Rows.Add(index + 1, 70, "Tab", drugs(index), "1+0+1", "after meal " & index)
         Next
         Member("_dataTable").SetValue(form, table)
-        form.DataGridView2.DataSource = table
+        form.DGV.DataSource = table
         Return table
     End Function
 
@@ -53,32 +53,32 @@ Public Class frmMainTests
         Next
         Assert.True(form.KeyPreview)
         Assert.Equal({"SaveRecord", "OnFormLoadOpenSettings", "OpenEditor", "AddEntry", "CopyRecords", "SaveRecord2", "LoadRecord"},
-                     {form.Button1, form.btnOpen, form.btnPreview, form.btnSvList, form.btnOpList, form.btnSvProf, form.btnOpProf}.Select(Function(b) clickOf(b).Method.Name))
+                     {form.btnSaveAll, form.btnOpen, form.btnPreview, form.btnSvList, form.btnOpList, form.btnSvProf, form.btnOpProf}.Select(Function(b) clickOf(b).Method.Name))
     End Sub
 
     <Fact>
     Public Sub EditFillsTheInputsFromTheRowAndCancelLeavesEditMode()
         DrugList("Napa", "Seclo")
-        Events.Raise(form.DataGridView2, "CellDoubleClick", New DataGridViewCellEventArgs(3, 1))
-        Assert.Equal({"Seclo", "Tab", "1+0+1", "after meal 1"}, {form.ComboBox5.Text, form.ComboBox4.Text, form.TextBox2.Text, form.cmbIsbnClipboard.Text})
+        Events.Raise(form.DGV, "CellDoubleClick", New DataGridViewCellEventArgs(3, 1))
+        Assert.Equal({"Seclo", "Tab", "1+0+1", "after meal 1"}, {form.cmbDrug.Text, form.cmbForm.Text, form.txtDose.Text, form.txtDAdv.Text})
         Assert.True(form.btnChng.Enabled)
-        Assert.False(form.TabControl1.Enabled)
+        Assert.False(form.TabControl2.Enabled)
 
         Events.Raise(form.btnCancel, "Click")
         Dim none As String = StringTable.GetString(609250638)
-        Assert.Equal({none, none, "", ""}, {form.ComboBox5.Text, form.ComboBox4.Text, form.TextBox2.Text, form.cmbIsbnClipboard.Text})
+        Assert.Equal({none, none, "", ""}, {form.cmbDrug.Text, form.cmbForm.Text, form.txtDose.Text, form.txtDAdv.Text})
         Assert.False(form.btnChng.Enabled)
-        Assert.True(form.TabControl1.Enabled)
+        Assert.True(form.TabControl2.Enabled)
     End Sub
 
     <Fact>
     Public Sub MoveStopsAtTheEndsOfTheList()
         Dim table As DataTable = DrugList("Napa", "Seclo")
         Dim said = Dialogs.Answering(DialogResult.OK, Sub()
-                                                          form.DataGridView2.CurrentCell = form.DataGridView2(3, 1)
-                                                          Events.Raise(form.Button8, "Click")
-                                                          form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
-                                                          Events.Raise(form.Button9, "Click")
+                                                          form.DGV.CurrentCell = form.DGV(3, 1)
+                                                          Events.Raise(form.btnDown, "Click")
+                                                          form.DGV.CurrentCell = form.DGV(3, 0)
+                                                          Events.Raise(form.btnUp, "Click")
                                                       End Sub)
         Assert.Empty(said)
         Assert.Equal({"Napa", "Seclo"}, table.Rows.Cast(Of DataRow).Select(Function(row) row("School")))
@@ -89,10 +89,10 @@ Public Class frmMainTests
         Member("_currentId").SetValue(form, 5)
         Assert.Equal({"Zgjidhni shkollen dhe dërgueseun."}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
 
-        form.ComboBox5.Text = "Napa Extra"
-        form.ComboBox4.Text = "Tab"
-        form.TextBox2.Text = "1+0+1"
-        form.cmbIsbnClipboard.Text = "after meal"
+        form.cmbDrug.Text = "Napa Extra"
+        form.cmbForm.Text = "Tab"
+        form.txtDose.Text = "1+0+1"
+        form.txtDAdv.Text = "after meal"
         AppHelpers.ErrorCount = 0
         Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnAdd, "Click"))
         Dim board = AppServices.Forms.NewBoardForm
@@ -121,8 +121,8 @@ Public Class frmMainTests
     ' list's entries.
     Private Sub DrugChoices()
         Dim none As String = StringTable.GetString(609250638)
-        form.ComboBox5.Items.AddRange({none, New ComboItem(3, "Napa")})
-        form.ComboBox4.Items.AddRange({none, New ComboItem(1, "Tab")})
+        form.cmbDrug.Items.AddRange({none, New ComboItem(3, "Napa")})
+        form.cmbForm.Items.AddRange({none, New ComboItem(1, "Tab")})
     End Sub
 
     <Fact>
@@ -130,17 +130,17 @@ Public Class frmMainTests
         Member("_currentId").SetValue(form, 5)
         Dim table As DataTable = DrugList()
         DrugChoices()
-        form.ComboBox5.Text = ""
-        form.cmbIsbnClipboard.Text = "after meal"
+        form.cmbDrug.Text = ""
+        form.txtDAdv.Text = "after meal"
         Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
         Assert.Equal({"after meal"}, table.Rows.Cast(Of DataRow).Select(Function(row) row("ISBN")))
 
         ' A form typed, not chosen from its list, can't be recorded with the drug: the user is told.
         Member("_ignoreComboChange").SetValue(form, True)
-        form.ComboBox5.SelectedIndex = 1
+        form.cmbDrug.SelectedIndex = 1
         Member("_ignoreComboChange").SetValue(form, False)
-        form.ComboBox4.Text = "Syrup"
-        form.cmbIsbnClipboard.Text = "before meal"
+        form.cmbForm.Text = "Syrup"
+        form.txtDAdv.Text = "before meal"
         Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
         Assert.Equal(2, table.Rows.Count)
     End Sub
@@ -149,22 +149,22 @@ Public Class frmMainTests
     Public Sub UpdateGoesOnWithNoDrugChosen()
         DrugList("Napa")
         DrugChoices()
-        form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
-        form.ComboBox5.Text = ""
-        form.cmbIsbnClipboard.Text = "after meal"
+        form.DGV.CurrentCell = form.DGV(3, 0)
+        form.cmbDrug.Text = ""
+        form.txtDAdv.Text = "after meal"
         Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnChng, "Click"))
-        Assert.Equal({0, 0}, {form.ComboBox5.SelectedIndex, form.ComboBox4.SelectedIndex})
+        Assert.Equal({0, 0}, {form.cmbDrug.SelectedIndex, form.cmbForm.SelectedIndex})
     End Sub
 
     <Fact>
     Public Sub ChoosingADrugsEntryTellsWhenItIsNotWritten()
         Dim table As DataTable = DrugList("Napa")
-        form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
+        form.DGV.CurrentCell = form.DGV(3, 0)
         Dim entries As New DataTable
         entries.Columns.Add("Name")
         entries.Rows.Add("Napa Extra")
-        form.DataGridView1.DataSource = entries
-        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.DataGridView1, "CellDoubleClick", New DataGridViewCellEventArgs(0, 0))))
+        form.DGVBrand.DataSource = entries
+        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.DGVBrand, "CellDoubleClick", New DataGridViewCellEventArgs(0, 0))))
         Assert.Equal("Napa", table.Rows(0)("School"))
     End Sub
 
@@ -221,9 +221,9 @@ Public Class frmMainTests
     <Fact>
     Public Sub SaveAsksForTheAgeAndTheName()
         Member("_currentId").SetValue(form, 5)
-        Assert.Equal({StringTable.GetString(609248144)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.Button1, "Click")))
+        Assert.Equal({StringTable.GetString(609248144)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSaveAll, "Click")))
         form.txtAge.Text = "40"
-        Assert.Equal({StringTable.GetString(609248104)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.Button1, "Click")))
+        Assert.Equal({StringTable.GetString(609248104)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSaveAll, "Click")))
     End Sub
 
     <Fact>
