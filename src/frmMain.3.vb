@@ -10,7 +10,7 @@ Partial Public Class frmMain
     ''' A pointer more than 58 pixels from the left edge sets ErrorCount to 1. Anywhere else resets
     ''' it to 0, so the value follows the last mouse move only.
     ''' </summary>
-    Private Sub OnSplitterMouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnOpenButtonMouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
         If e.X > 58 Then
             ErrorCount = 1
         Else
@@ -68,7 +68,7 @@ Partial Public Class frmMain
 
 #Region "FORM CLOSING"
 
-    Private Sub OnFormLoadOpenSettings(ByVal sender As System.Object, _
+    Private Sub OpenVisit(ByVal sender As System.Object, _
                                         ByVal e As System.EventArgs)
 
         ' When the limit is reached, the form closes instead of opening the dialog.
@@ -117,7 +117,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub SelectWindowMenuItem(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
+    Private Sub CheckWindowButton(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
 
         ' If no window button has this key, tBtn is Nothing and the failed Checked assignment is
         ' skipped.

@@ -4,7 +4,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub HandleKeyDown(ByVal sender As Object, ByVal ee As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnPointKeyDown(ByVal sender As Object, ByVal ee As System.Windows.Forms.KeyEventArgs)
         If _currentId = 0 Then Exit Sub
         If ee.KeyCode = Keys.F11 Then
             CallByName(sender, StringTable.GetString(609237037), CallType.Set, String.Empty)
@@ -25,9 +25,9 @@ Partial Public Class frmMain
             End If
 
             If CallByName(sender, StringTable.GetString(609241233), CallType.Get) > 2 Then
-                RunSearch(CStr(CallByName(sender, StringTable.GetString(609237042), CallType.Get)), AppHelpers.PassIndex)
+                SaveSet(CStr(CallByName(sender, StringTable.GetString(609237042), CallType.Get)), AppHelpers.PassIndex)
             Else
-                RunSearch(CStr(CallByName(sender, StringTable.GetString(609237007), CallType.Get)), AppHelpers.PassIndex)
+                SaveSet(CStr(CallByName(sender, StringTable.GetString(609237007), CallType.Get)), AppHelpers.PassIndex)
             End If
         End If
 
@@ -75,7 +75,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub RunSearch(ByVal S As String, ByVal i As Integer)
+    Private Sub SaveSet(ByVal S As String, ByVal i As Integer)
         S = S.Replace(StringTable.GetString(609250616), String.Empty)
 
         Dim a As OleDbDataAdapter
@@ -119,7 +119,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub HandleSearchButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnSetButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim box As TextBox
         If sender Is btnSet1 Then
             AppHelpers.PassIndex = LookupId(cmbPnt1.Text, True)
@@ -139,17 +139,17 @@ Partial Public Class frmMain
         End If
 
         If box.SelectionLength > 2 Then
-            RunSearch(box.SelectedText, AppHelpers.PassIndex)
+            SaveSet(box.SelectedText, AppHelpers.PassIndex)
         Else
-            RunSearch(box.Text, AppHelpers.PassIndex)
+            SaveSet(box.Text, AppHelpers.PassIndex)
         End If
     End Sub
 
-    Private Sub HandleSearchTextClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnAdviceSetClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If txtDAdv.SelectionLength > 2 Then
-            RunSearch(txtDAdv.SelectedText, -1)
+            SaveSet(txtDAdv.SelectedText, -1)
         Else
-            RunSearch(txtDAdv.Text, -1)
+            SaveSet(txtDAdv.Text, -1)
         End If
     End Sub
 
@@ -157,7 +157,7 @@ Partial Public Class frmMain
         DGVNick2.Height = 165
     End Sub
 
-    Private Sub HandleCellMouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub InsertAdviceSet(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.RowIndex < 0 Then Exit Sub
         _isEditing = True
         txtDAdv.SelectedText = String.Empty & DGVNick2.Item(2, e.RowIndex).Value
@@ -165,7 +165,7 @@ Partial Public Class frmMain
         _hasLoaded = True
     End Sub
 
-    Private Sub SaveRecord(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub SaveVisit(ByVal sender As Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then
             MsgBox(StringTable.GetString(609237289), MsgBoxStyle.Information)
             Exit Sub

@@ -12,7 +12,7 @@ Partial Public Class frmMain
     ''' Saves the inputs as a new row in tblBill and in the grid, stores the barcode tokens, then
     ''' records the board and class in tblBordroja.
     ''' </summary>
-    Private Sub SaveButtonClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub AddDrug(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         'If there is no current record then do not save
         If _currentId = 0 Then Exit Sub
@@ -171,7 +171,7 @@ SKIPBILINSERT:
     ''' Writes the inputs back to the grid's current row and to its database record, which is
     ''' addressed by CertificateID.
     ''' </summary>
-    Private Sub UpdateButtonClick(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub UpdateDrug(ByVal sender As Object, ByVal e As EventArgs)
 
         'If there is no record in the grid then do not save
         If DGV.RowCount = 0 Then Exit Sub
@@ -341,7 +341,7 @@ SKIPBILINSERT:
         ShowRowForEdit(DGV.CurrentRow.Index)
     End Sub
 
-    Private Sub GridCellClick(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub EditDoubleClickedRow(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
         If e.RowIndex < 0 Then Exit Sub
         ShowRowForEdit(e.RowIndex)
     End Sub

@@ -915,27 +915,27 @@ Partial Class frmMain
         Me.Name = "frmMain"
         Me.Text = "Prescription"
         ' Handlers the code files name without a Handles clause.
-        AddHandler Me.btnOpen.MouseMove, AddressOf OnSplitterMouseMove
-        AddHandler Me.btnOpen.Click, AddressOf OnFormLoadOpenSettings
+        AddHandler Me.btnOpen.MouseMove, AddressOf OnOpenButtonMouseMove
+        AddHandler Me.btnOpen.Click, AddressOf OpenVisit
         AddHandler Me.btnExit.Click, AddressOf OnExitClicked
-        AddHandler Me.txtPnt1.KeyDown, AddressOf HandleKeyDown
-        AddHandler Me.txtPnt2.KeyDown, AddressOf HandleKeyDown
-        AddHandler Me.txtPnt3.KeyDown, AddressOf HandleKeyDown
-        AddHandler Me.txtPnt4.KeyDown, AddressOf HandleKeyDown
-        AddHandler Me.txtPnt5.KeyDown, AddressOf HandleKeyDown
-        AddHandler Me.btnSet1.Click, AddressOf HandleSearchButtonClick
-        AddHandler Me.btnSet2.Click, AddressOf HandleSearchButtonClick
-        AddHandler Me.btnSet3.Click, AddressOf HandleSearchButtonClick
-        AddHandler Me.btnSet4.Click, AddressOf HandleSearchButtonClick
-        AddHandler Me.btnSet5.Click, AddressOf HandleSearchButtonClick
-        AddHandler Me.btnDSet.Click, AddressOf HandleSearchTextClick
+        AddHandler Me.txtPnt1.KeyDown, AddressOf OnPointKeyDown
+        AddHandler Me.txtPnt2.KeyDown, AddressOf OnPointKeyDown
+        AddHandler Me.txtPnt3.KeyDown, AddressOf OnPointKeyDown
+        AddHandler Me.txtPnt4.KeyDown, AddressOf OnPointKeyDown
+        AddHandler Me.txtPnt5.KeyDown, AddressOf OnPointKeyDown
+        AddHandler Me.btnSet1.Click, AddressOf OnSetButtonClick
+        AddHandler Me.btnSet2.Click, AddressOf OnSetButtonClick
+        AddHandler Me.btnSet3.Click, AddressOf OnSetButtonClick
+        AddHandler Me.btnSet4.Click, AddressOf OnSetButtonClick
+        AddHandler Me.btnSet5.Click, AddressOf OnSetButtonClick
+        AddHandler Me.btnDSet.Click, AddressOf OnAdviceSetClick
         AddHandler Me.DGVNick2.Leave, AddressOf ResizeResultGrid
-        AddHandler Me.DGVNick2.CellMouseDoubleClick, AddressOf HandleCellMouseClick
-        AddHandler Me.btnSaveAll.Click, AddressOf SaveRecord
-        AddHandler Me.btnAdd.Click, AddressOf SaveButtonClick
-        AddHandler Me.btnChng.Click, AddressOf UpdateButtonClick
+        AddHandler Me.DGVNick2.CellMouseDoubleClick, AddressOf InsertAdviceSet
+        AddHandler Me.btnSaveAll.Click, AddressOf SaveVisit
+        AddHandler Me.btnAdd.Click, AddressOf AddDrug
+        AddHandler Me.btnChng.Click, AddressOf UpdateDrug
         AddHandler Me.btnEdit.Click, AddressOf EditCurrentRow
-        AddHandler Me.DGV.CellDoubleClick, AddressOf GridCellClick
+        AddHandler Me.DGV.CellDoubleClick, AddressOf EditDoubleClickedRow
         AddHandler Me.btnCancel.Click, AddressOf ClearInputs
         AddHandler Me.btnClear.Click, AddressOf ClearInputs
         AddHandler Me.btnDel.Click, AddressOf DeleteRow

@@ -181,7 +181,7 @@ Partial Public Class frmMain
 
     ''' <summary>
     ''' The id of a point heading, from the heading list frmNickEdit lists them by. A heading not
-    ''' there yet is added first (create) with SaveRecord's heading statement.
+    ''' there yet is added first (create) with SaveVisit's heading statement.
     ''' </summary>
     Private Function LookupId(ByVal heading As String, ByVal create As Boolean) As Integer
         Dim ids As New Dictionary(Of String, String)
