@@ -87,7 +87,7 @@ Partial Public Class frmMain
                 _currentId = ReportSequence
                 _currentId2 = LastSequence
                 _currentName = TempLabel
-                LoadRecord(sender, e)
+                LoadProfile(sender, e)
             Else
                 Exit Sub
             End If

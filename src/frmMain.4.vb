@@ -50,7 +50,7 @@ Partial Public Class frmMain
 
         If ee.Control And ee.KeyCode = Keys.Space Then
             _isEditing = True
-            SelectCurrentLine(sender)
+            WriteChosenWord(sender)
             _isEditing = False
         End If
 

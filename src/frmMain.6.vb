@@ -16,7 +16,7 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub AddEntry(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveDrugList(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Dim Vendor As String = "" & InputBox(StringTable.GetString(609235502), StringTable.GetString(609235482), "")
         Vendor = Vendor.Replace(StringTable.GetString(609250616), "")
         If Vendor.Length < 2 Or Vendor.Length > 20 Then
@@ -40,7 +40,7 @@ Partial Public Class frmMain
         Next
     End Sub
 
-    Private Sub CopyRecords(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OpenDrugList(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Return
         AppHelpers.StatusText = String.Empty
         AppServices.Forms.AddVendor.ShowDialog()
@@ -65,7 +65,7 @@ Partial Public Class frmMain
         LoadGrid()
     End Sub
 
-    Private Sub SaveRecord2(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SaveProfile(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Return
         Dim VendorPNRa As String
         Dim VendorRa As String
@@ -117,7 +117,7 @@ Partial Public Class frmMain
         MsgBox(StringTable.GetString(609226467), MsgBoxStyle.Information)
     End Sub
 
-    Private Sub LoadRecord(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub LoadProfile(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Return
         AppHelpers.StatusText = String.Empty
         AppServices.Forms.LoadVendor.ShowDialog()
@@ -177,7 +177,7 @@ Partial Public Class frmMain
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub ApplyCellEdit(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub ReplaceDrugByBrand(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If DGV.RowCount = 0 Then
             MsgBox(StringTable.GetString(609226386), MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
             Return
@@ -192,7 +192,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub RefreshGrid(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub LoadBrands(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If _currentId = 0 Then Return
         Try
             Dim Vendor As New DataTable
@@ -207,7 +207,7 @@ Partial Public Class frmMain
         ToolTip12.SetToolTip(DGVBrand, StringTable.GetString(609226679))
     End Sub
 
-    Private Sub OpenEditor(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub ShowPreview(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Return
 
         ConfirmSaveChanges()
@@ -220,7 +220,7 @@ Partial Public Class frmMain
         AppServices.Forms.ExportItems.Show()
     End Sub
 
-    Private Sub EnableActionButtons(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnFormOrDoseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)
         tmrBtoE.Enabled = True
     End Sub
 
@@ -286,7 +286,7 @@ Partial Public Class frmMain
         btnAdd.Focus()
     End Sub
 
-    Private Sub SearchAndShow(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDrugLeave(ByVal sender As Object, ByVal e As System.EventArgs)
         AppHelpers.CapitalizeWords(cmbDrug)
         lblPanForm.Text = StringTable.GetString(609226654) & cmbDrug.Text
     End Sub

@@ -28,7 +28,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnTableComboChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDrugChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _ignoreComboChange Then Exit Sub
         If cmbDrug().Text = StringTable.GetString(609250638) Then
             lblGNam().Text = String.Empty
@@ -61,7 +61,7 @@ Partial Public Class frmMain
         _dta.Dispose()
     End Sub
 
-    Private Sub OnScanTablesClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnBrowseDrugClick(ByVal sender As Object, ByVal e As System.EventArgs)
         AppHelpers.StatusText = cmbDrug().Text
         AppHelpers.FieldBuffer(0) = cmbForm().Text
         AppHelpers.FieldBuffer(1) = txtDose().Text
@@ -80,13 +80,13 @@ Partial Public Class frmMain
         ' assigned below, so that assignment does trigger a normal load.
         _ignoreComboChange = True
         AppHelpers.PopulateRecordItems(cmbDrug(), StringTable.GetString(609225879), False)
-        ' The entry at index 0 is the same string OnTableComboChanged treats as no table: picking
-        ' it clears the link label and loads nothing.
+        ' The entry at index 0 is the same string OnDrugChanged treats as no drug: picking
+        ' it clears the generic label and loads nothing.
         cmbDrug().Items.Insert(0, StringTable.GetString(609250638))
         cmbDrug().DropDownStyle = ComboBoxStyle.DropDown
         _ignoreComboChange = False
-        ' If StatusText is still non-empty after the dialog, the previous table name is restored
-        ' and the field is cleared so a later scan does not reuse it. Otherwise the placeholder
+        ' If StatusText is still non-empty after the dialog, the previous drug name is restored
+        ' and the field is cleared so a later browse does not reuse it. Otherwise the placeholder
         ' entry is selected.
         If AppHelpers.StatusText <> String.Empty Then
             cmbDrug().Text = AppHelpers.StatusText
@@ -149,7 +149,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnNavigateStyleClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSiteChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             ' A cmbAdd text missing from the map throws. The empty Catch below absorbs it, so
             ' no navigation happens.
@@ -180,7 +180,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnFieldComboChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnClassChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _ignoreComboChange Then Exit Sub
         Dim _da As New OleDbDataAdapter(StringTable.GetString(609225790) &
                     CType(cmbView().SelectedItem, ComboItem).Id & StringTable.GetString(609226157), AppHelpers.ConnectionString)
@@ -190,7 +190,7 @@ Partial Public Class frmMain
         ToolTip12().SetToolTip(DGVview(), StringTable.GetString(609238421))
     End Sub
 
-    Private Sub OnTreeComboChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnGenericChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _ignoreComboChange Then Exit Sub
         Dim _da As New OleDbDataAdapter(StringTable.GetString(609242938) & CType(cmbVGNam().SelectedItem, ComboItem).Id, AppHelpers.ConnectionString)
         Dim _dta As OleDbDataAdapter
@@ -205,13 +205,13 @@ Partial Public Class frmMain
         txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(cmbVGNam().SelectedItem, ComboItem).Id)
     End Sub
 
-    Private Sub OnGridCellDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub PickGeneric(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         ' A double-click copies the row's cell into cmbVGNam's text.
         If e.RowIndex < 0 Then Exit Sub
         cmbVGNam().Text = DGVview().Item(StringTable.GetString(609243645), e.RowIndex).Value
     End Sub
 
-    Private Sub LoadFieldGrid(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub LoadGenericBrands(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If e.RowIndex < 0 Then Exit Sub
         Try
             Dim _da As New OleDbDataAdapter(StringTable.GetString(609226114) & DGVview().Item(StringTable.GetString(609243598), e.RowIndex).Value & StringTable.GetString(609225447), AppHelpers.ConnectionString)
@@ -229,22 +229,22 @@ Partial Public Class frmMain
         AppHelpers.CapitalizeWords(sender)
     End Sub
 
-    Private Sub OnMarkLoaded(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub MarkChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         _hasLoaded = True
     End Sub
 
-    Private Sub OnFieldGridCellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub PickClassBrand(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.RowIndex < 0 Then Exit Sub
         cmbDrug().Text = String.Empty & DGVT2().Item(0, e.RowIndex).Value
     End Sub
 
-    Private Sub OnTreeGridCellMouseMove(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
+    Private Sub PickGenericBrand(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
         If e.RowIndex < 0 Then Exit Sub
         cmbDrug().Text = String.Empty & DGVT1().Item(0, e.RowIndex).Value
     End Sub
 
-    Private Sub FilterTableGrid(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' This assumes the grid is bound to a DataTable. Refreshtablelist binds it that way.
+    Private Sub FilterSets(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' This assumes the grid is bound to a DataTable. RefreshSets binds it that way.
         Dim _dt As DataTable = CType(dgvNick().DataSource, DataTable)
         If txtFSet().Text = String.Empty Then
             _dt.DefaultView.RowFilter = String.Empty
@@ -254,12 +254,12 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnQueryFilterChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnSetFilterEnter(ByVal sender As Object, ByVal e As System.EventArgs)
         ' No filtering is done here; only the timer is enabled.
         tmrBtoE().Enabled = True
     End Sub
 
-    Private Sub FilterQueryGrid(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FilterAdviceSets(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim _dt As DataTable = CType(DGVNick2().DataSource, DataTable)
         If txtFSet2().Text = String.Empty Then
             _dt.DefaultView.RowFilter = String.Empty
@@ -269,10 +269,10 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub Refreshtablelist(ByVal sender As Object, ByVal e As System.EventArgs)
-        ' The clear button reloads the table list without a dialog. Every other sender shows the
-        ' import dialog first, and after it the close button reloads the table list while the exit
-        ' button reloads the query grid.
+    Private Sub RefreshSets(ByVal sender As Object, ByVal e As System.EventArgs)
+        ' The refresh button reloads the nickname list without a dialog. Every other sender shows the
+        ' nickname editor first; after it the btnEdSet button reloads the nickname list and the btnEdSet2
+        ' button reloads the advice grid.
         If sender Is btnRefSet() Then
             AppHelpers.PendingText = StringTable.GetString(609237158)
             Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
@@ -303,7 +303,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnAddImageClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub AddDocument(ByVal sender As Object, ByVal e As System.EventArgs)
         ' An Id of 0 means no record is current, so add, delete, paste and edit all do nothing.
         If _currentId = 0 Then Exit Sub
         Dim dr As DialogResult = dlgOpen().ShowDialog
@@ -329,7 +329,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Private Sub OnDeleteImageClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub RemoveDocument(ByVal sender As Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Exit Sub
         Try
             Try
@@ -356,7 +356,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnOpenImageClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowDocument(ByVal sender As Object, ByVal e As System.EventArgs)
         Try
             System.Diagnostics.Process.Start(lstDocs().Text)
         Catch ex As Exception
@@ -365,13 +365,13 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnImageListKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnDocumentKeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         ' Enter opens the selected file and Delete removes it, both through their buttons.
         If e.KeyCode = Keys.Enter Then btnDocShow().PerformClick()
         If e.KeyCode = Keys.Delete Then btnDocRem().PerformClick()
     End Sub
 
-    Private Sub OnImageListDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnDocumentDoubleClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
         Try
             System.Diagnostics.Process.Start(lstDocs().Text)
         Catch ex As Exception
@@ -379,7 +379,7 @@ Partial Public Class frmMain
         End Try
     End Sub
 
-    Private Sub OnImageSelected(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnDocumentSelected(ByVal sender As Object, ByVal e As System.EventArgs)
         ' Everything from the last separator onward, lowercased, is compared against five accepted
         ' entries. With no separator, nothing is shown.
         AppHelpers.RecordIndex = lstDocs().Text.LastIndexOf(StringTable.GetString(609236131))
@@ -438,7 +438,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub ShowGridMenu(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub ShowHelpMenu(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ' RecordIndex and LastRecordIndex serve only as scratch coordinates here. The Y value adds
         ' a third sender property plus 1, so the menu opens one unit past that sum.
@@ -447,7 +447,7 @@ Partial Public Class frmMain
         mnHelp().Show(Me, New Point(AppHelpers.RecordIndex, AppHelpers.LastRecordIndex))
     End Sub
 
-    Private Sub OnPasteClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub GeneratePrescription(ByVal sender As Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Exit Sub
         ' Pending changes are confirmed first. If either section still holds text, answering No
         ' keeps it as it is.
@@ -461,7 +461,7 @@ Partial Public Class frmMain
         AppHelpers.FillReportSectionsWithFlag(txtLPan(), txtRPan(), _currentId, _currentId2, False)
     End Sub
 
-    Private Sub OnEditClick(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub PreviewPrescription(ByVal sender As Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Exit Sub
         Try
             ' Both sections are exported with quotes doubled and saved against _currentId2. The
@@ -481,7 +481,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnSearchTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub FilterWords(ByVal sender As Object, ByVal e As System.EventArgs)
         ' An empty search removes the filter and leaves the list selection as it is.
         If txtWord().Text = String.Empty Then
             _wordTable.DefaultView.RowFilter = String.Empty

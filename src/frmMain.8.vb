@@ -60,7 +60,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub SelectCurrentLine(ByVal e As TextBox)
+    Private Sub WriteChosenWord(ByVal e As TextBox)
 
         Try
             Dim eTxt As String
@@ -132,7 +132,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub FocusActiveBox(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnWordDoubleClick(ByVal e As Object, ByVal s As System.EventArgs)
 
         'テキストチェンジイベント 解除
         _isEditing = True
@@ -155,7 +155,7 @@ Partial Public Class frmMain
         End Select
 
         Try
-            SelectCurrentLine(htb)
+            WriteChosenWord(htb)
 
             htb.Focus()
         Catch ex As Exception
@@ -167,7 +167,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnEditorTextChanged(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnPointTextChanged(ByVal e As Object, ByVal s As System.EventArgs)
 
         _hasLoaded = True
 
@@ -216,14 +216,14 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnPanelLeave(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnCompletionBoxLeave(ByVal e As Object, ByVal s As System.EventArgs)
 
         ''タイマ 停止
         tmrAuto().Enabled = False
 
     End Sub
 
-    Private Sub OnPanelEnter(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnCompletionBoxEnter(ByVal e As Object, ByVal s As System.EventArgs)
 
         ''タイマ 動作
         tmrAuto().Enabled = True
@@ -231,7 +231,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub OnEditorKeyDown2(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnWordListKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If e.KeyCode = Keys.Delete Then
 
@@ -263,7 +263,7 @@ Partial Public Class frmMain
             End Select
 
             Try
-                SelectCurrentLine(htb)
+                WriteChosenWord(htb)
 
                 htb.Focus()
             Catch ex As Exception
@@ -276,7 +276,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnEditorActivated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAdviceTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ''テキストチェンジ 有効?
         If _isEditing Then Exit Sub
@@ -306,7 +306,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnExportClick(ByVal e As System.Object, ByVal s As System.EventArgs)
+    Private Sub OnUploadClick(ByVal e As System.Object, ByVal s As System.EventArgs)
 
         If _currentId = 0 Then
             Exit Sub
@@ -432,7 +432,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub OnButtonKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnDrugGridKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If e.KeyCode = Keys.Delete Then
             btnDel.PerformClick()
@@ -444,21 +444,21 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnStartClick(ByVal e As System.Object, ByVal s As System.EventArgs)
+    Private Sub SwitchToEnglishKeyboard(ByVal e As System.Object, ByVal s As System.EventArgs)
 
         NativeMethods.StartMonitor()
         tmrBtoE().Enabled = False
 
     End Sub
 
-    Private Sub OnStopClick(ByVal e As System.Object, ByVal s As System.EventArgs)
+    Private Sub SwitchBackKeyboard(ByVal e As System.Object, ByVal s As System.EventArgs)
 
         NativeMethods.StopMonitor()
         tmrEtoB().Enabled = False
 
     End Sub
 
-    Private Sub OnGridKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnFormGridKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If e.KeyCode = Keys.Delete Then
 
@@ -480,7 +480,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub OnDoseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
         AppHelpers.CleanTextBoxText(txtDose)
     End Sub
 End Class

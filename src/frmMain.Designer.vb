@@ -941,15 +941,15 @@ Partial Class frmMain
         AddHandler Me.btnDel.Click, AddressOf DeleteRow
         AddHandler Me.btnUp.Click, AddressOf MoveRow
         AddHandler Me.btnDown.Click, AddressOf MoveRow
-        AddHandler Me.btnSvList.Click, AddressOf AddEntry
-        AddHandler Me.btnOpList.Click, AddressOf CopyRecords
-        AddHandler Me.btnSvProf.Click, AddressOf SaveRecord2
-        AddHandler Me.btnOpProf.Click, AddressOf LoadRecord
-        AddHandler Me.DGVBrand.CellDoubleClick, AddressOf ApplyCellEdit
-        AddHandler Me.DGV.CellClick, AddressOf RefreshGrid
-        AddHandler Me.btnPreview.Click, AddressOf OpenEditor
-        AddHandler Me.cmbForm.Enter, AddressOf EnableActionButtons
-        AddHandler Me.txtDose.Enter, AddressOf EnableActionButtons
+        AddHandler Me.btnSvList.Click, AddressOf SaveDrugList
+        AddHandler Me.btnOpList.Click, AddressOf OpenDrugList
+        AddHandler Me.btnSvProf.Click, AddressOf SaveProfile
+        AddHandler Me.btnOpProf.Click, AddressOf LoadProfile
+        AddHandler Me.DGVBrand.CellDoubleClick, AddressOf ReplaceDrugByBrand
+        AddHandler Me.DGV.CellClick, AddressOf LoadBrands
+        AddHandler Me.btnPreview.Click, AddressOf ShowPreview
+        AddHandler Me.cmbForm.Enter, AddressOf OnFormOrDoseEnter
+        AddHandler Me.txtDose.Enter, AddressOf OnFormOrDoseEnter
         AddHandler Me.cmbDrug.Enter, AddressOf ShowPopup
         AddHandler Me.cmbDrug.TextChanged, AddressOf ShowPopupIfText
         AddHandler Me.TabControl12.SelectedIndexChanged, AddressOf HidePopup
@@ -959,12 +959,12 @@ Partial Class frmMain
         AddHandler Me.tabHist.Click, AddressOf HidePopupAndReset
         AddHandler Me.panForm.Leave, AddressOf HidePanelOnLeave
         AddHandler Me.DGVForm.CellMouseDoubleClick, AddressOf FillDetailsFromRow
-        AddHandler Me.cmbDrug.Leave, AddressOf SearchAndShow
+        AddHandler Me.cmbDrug.Leave, AddressOf OnDrugLeave
         AddHandler Me.DGVT1.CellDoubleClick, AddressOf OpenLinkInBrowser
         AddHandler Me.cmbDrug.TextChanged, AddressOf FilterByText
         AddHandler Me.rbTNam.CheckedChanged, AddressOf FilterBriefTable
-        AddHandler Me.cmbDrug.SelectedIndexChanged, AddressOf OnTableComboChanged
-        AddHandler Me.brwTNam.Click, AddressOf OnScanTablesClick
+        AddHandler Me.cmbDrug.SelectedIndexChanged, AddressOf OnDrugChanged
+        AddHandler Me.brwTNam.Click, AddressOf OnBrowseDrugClick
         AddHandler Me.txtTemp.KeyPress, AddressOf OnDecimalKeyPress
         AddHandler Me.txtWt.KeyPress, AddressOf OnDecimalKeyPress
         AddHandler Me.txtAge.KeyPress, AddressOf OnIntegerKeyPress
@@ -978,91 +978,91 @@ Partial Class frmMain
         AddHandler Me.WB.ProgressChanged, AddressOf OnBrowserProgressChanged
         AddHandler Me.WB.DocumentCompleted, AddressOf OnBrowserDocumentCompleted
         AddHandler Me.txtAdd.KeyUp, AddressOf OnUrlKeyUp
-        AddHandler Me.cmbAdd.SelectedIndexChanged, AddressOf OnNavigateStyleClick
-        AddHandler Me.cmbView.SelectedIndexChanged, AddressOf OnFieldComboChanged
-        AddHandler Me.cmbVGNam.SelectedIndexChanged, AddressOf OnTreeComboChanged
-        AddHandler Me.DGVview.CellDoubleClick, AddressOf OnGridCellDoubleClick
-        AddHandler Me.DGVview.CellClick, AddressOf LoadFieldGrid
+        AddHandler Me.cmbAdd.SelectedIndexChanged, AddressOf OnSiteChanged
+        AddHandler Me.cmbView.SelectedIndexChanged, AddressOf OnClassChanged
+        AddHandler Me.cmbVGNam.SelectedIndexChanged, AddressOf OnGenericChanged
+        AddHandler Me.DGVview.CellDoubleClick, AddressOf PickGeneric
+        AddHandler Me.DGVview.CellClick, AddressOf LoadGenericBrands
         AddHandler Me.txtNam.Leave, AddressOf OnCapitalizeText
         AddHandler Me.txtCO.Leave, AddressOf OnCapitalizeText
         AddHandler Me.txtAddress.Leave, AddressOf OnCapitalizeText
-        AddHandler Me.txtNam.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.txtAge.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.txtCO.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.txtAddress.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.txtMob.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.txtMail.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.txtTk.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.txtBP.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.txtTemp.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.txtWt.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPnt1.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPnt2.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPnt3.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPnt4.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPnt5.TextChanged, AddressOf OnMarkLoaded
-        AddHandler Me.cmbAge.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.cmbSex.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.cmbOccu.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPntS1.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPntS2.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPntS3.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPntS4.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.cmbPntS5.SelectionChangeCommitted, AddressOf OnMarkLoaded
-        AddHandler Me.optPnt5Lt.CheckedChanged, AddressOf OnMarkLoaded
-        AddHandler Me.chkDx.CheckedChanged, AddressOf OnMarkLoaded
-        AddHandler Me.chkDD.CheckedChanged, AddressOf OnMarkLoaded
-        AddHandler Me.DGVT2.CellMouseClick, AddressOf OnFieldGridCellMouseMove
-        AddHandler Me.DGVT1.CellMouseClick, AddressOf OnTreeGridCellMouseMove
-        AddHandler Me.txtFSet.TextChanged, AddressOf FilterTableGrid
-        AddHandler Me.txtFSet.Enter, AddressOf OnQueryFilterChanged
-        AddHandler Me.txtFSet2.Enter, AddressOf OnQueryFilterChanged
-        AddHandler Me.txtFSet2.TextChanged, AddressOf FilterQueryGrid
-        AddHandler Me.btnRefSet.Click, AddressOf Refreshtablelist
-        AddHandler Me.btnEdSet.Click, AddressOf Refreshtablelist
-        AddHandler Me.btnEdSet2.Click, AddressOf Refreshtablelist
-        AddHandler Me.btnDocAdd.Click, AddressOf OnAddImageClick
-        AddHandler Me.btnDocRem.Click, AddressOf OnDeleteImageClick
-        AddHandler Me.btnDocShow.Click, AddressOf OnOpenImageClick
-        AddHandler Me.lstDocs.KeyUp, AddressOf OnImageListKeyUp
-        AddHandler Me.lstDocs.MouseDoubleClick, AddressOf OnImageListDoubleClick
-        AddHandler Me.lstDocs.SelectedIndexChanged, AddressOf OnImageSelected
+        AddHandler Me.txtNam.TextChanged, AddressOf MarkChanged
+        AddHandler Me.txtAge.TextChanged, AddressOf MarkChanged
+        AddHandler Me.txtCO.TextChanged, AddressOf MarkChanged
+        AddHandler Me.txtAddress.TextChanged, AddressOf MarkChanged
+        AddHandler Me.txtMob.TextChanged, AddressOf MarkChanged
+        AddHandler Me.txtMail.TextChanged, AddressOf MarkChanged
+        AddHandler Me.txtTk.TextChanged, AddressOf MarkChanged
+        AddHandler Me.txtBP.TextChanged, AddressOf MarkChanged
+        AddHandler Me.txtTemp.TextChanged, AddressOf MarkChanged
+        AddHandler Me.txtWt.TextChanged, AddressOf MarkChanged
+        AddHandler Me.cmbPnt1.TextChanged, AddressOf MarkChanged
+        AddHandler Me.cmbPnt2.TextChanged, AddressOf MarkChanged
+        AddHandler Me.cmbPnt3.TextChanged, AddressOf MarkChanged
+        AddHandler Me.cmbPnt4.TextChanged, AddressOf MarkChanged
+        AddHandler Me.cmbPnt5.TextChanged, AddressOf MarkChanged
+        AddHandler Me.cmbAge.SelectionChangeCommitted, AddressOf MarkChanged
+        AddHandler Me.cmbSex.SelectionChangeCommitted, AddressOf MarkChanged
+        AddHandler Me.cmbOccu.SelectionChangeCommitted, AddressOf MarkChanged
+        AddHandler Me.cmbPntS1.SelectionChangeCommitted, AddressOf MarkChanged
+        AddHandler Me.cmbPntS2.SelectionChangeCommitted, AddressOf MarkChanged
+        AddHandler Me.cmbPntS3.SelectionChangeCommitted, AddressOf MarkChanged
+        AddHandler Me.cmbPntS4.SelectionChangeCommitted, AddressOf MarkChanged
+        AddHandler Me.cmbPntS5.SelectionChangeCommitted, AddressOf MarkChanged
+        AddHandler Me.optPnt5Lt.CheckedChanged, AddressOf MarkChanged
+        AddHandler Me.chkDx.CheckedChanged, AddressOf MarkChanged
+        AddHandler Me.chkDD.CheckedChanged, AddressOf MarkChanged
+        AddHandler Me.DGVT2.CellMouseClick, AddressOf PickClassBrand
+        AddHandler Me.DGVT1.CellMouseClick, AddressOf PickGenericBrand
+        AddHandler Me.txtFSet.TextChanged, AddressOf FilterSets
+        AddHandler Me.txtFSet.Enter, AddressOf OnSetFilterEnter
+        AddHandler Me.txtFSet2.Enter, AddressOf OnSetFilterEnter
+        AddHandler Me.txtFSet2.TextChanged, AddressOf FilterAdviceSets
+        AddHandler Me.btnRefSet.Click, AddressOf RefreshSets
+        AddHandler Me.btnEdSet.Click, AddressOf RefreshSets
+        AddHandler Me.btnEdSet2.Click, AddressOf RefreshSets
+        AddHandler Me.btnDocAdd.Click, AddressOf AddDocument
+        AddHandler Me.btnDocRem.Click, AddressOf RemoveDocument
+        AddHandler Me.btnDocShow.Click, AddressOf ShowDocument
+        AddHandler Me.lstDocs.KeyUp, AddressOf OnDocumentKeyUp
+        AddHandler Me.lstDocs.MouseDoubleClick, AddressOf OnDocumentDoubleClick
+        AddHandler Me.lstDocs.SelectedIndexChanged, AddressOf OnDocumentSelected
         AddHandler Me.btnDxAdd.Click, AddressOf OnAddItemClick
         AddHandler Me.btnDDAdd.Click, AddressOf OnAddItemClick
         AddHandler Me.btnDxRem.Click, AddressOf OnRemoveItemClick
         AddHandler Me.btnDDRem.Click, AddressOf OnRemoveItemClick
-        AddHandler Me.btnHelp.Click, AddressOf ShowGridMenu
-        AddHandler Me.btnHelp2.Click, AddressOf ShowGridMenu
-        AddHandler Me.btnGen.Click, AddressOf OnPasteClick
-        AddHandler Me.btnPrevFinal.Click, AddressOf OnEditClick
-        AddHandler Me.txtWord.TextChanged, AddressOf OnSearchTextChanged
-        AddHandler Me.lstWord.DoubleClick, AddressOf FocusActiveBox
-        AddHandler Me.txtPnt1.TextChanged, AddressOf OnEditorTextChanged
-        AddHandler Me.txtPnt2.TextChanged, AddressOf OnEditorTextChanged
-        AddHandler Me.txtPnt3.TextChanged, AddressOf OnEditorTextChanged
-        AddHandler Me.txtPnt4.TextChanged, AddressOf OnEditorTextChanged
-        AddHandler Me.txtPnt5.TextChanged, AddressOf OnEditorTextChanged
+        AddHandler Me.btnHelp.Click, AddressOf ShowHelpMenu
+        AddHandler Me.btnHelp2.Click, AddressOf ShowHelpMenu
+        AddHandler Me.btnGen.Click, AddressOf GeneratePrescription
+        AddHandler Me.btnPrevFinal.Click, AddressOf PreviewPrescription
+        AddHandler Me.txtWord.TextChanged, AddressOf FilterWords
+        AddHandler Me.lstWord.DoubleClick, AddressOf OnWordDoubleClick
+        AddHandler Me.txtPnt1.TextChanged, AddressOf OnPointTextChanged
+        AddHandler Me.txtPnt2.TextChanged, AddressOf OnPointTextChanged
+        AddHandler Me.txtPnt3.TextChanged, AddressOf OnPointTextChanged
+        AddHandler Me.txtPnt4.TextChanged, AddressOf OnPointTextChanged
+        AddHandler Me.txtPnt5.TextChanged, AddressOf OnPointTextChanged
         AddHandler Me.tmrAuto.Tick, AddressOf OnIdleTick
-        AddHandler Me.txtPnt1.Enter, AddressOf OnPanelEnter
-        AddHandler Me.txtPnt2.Enter, AddressOf OnPanelEnter
-        AddHandler Me.txtPnt3.Enter, AddressOf OnPanelEnter
-        AddHandler Me.txtPnt4.Enter, AddressOf OnPanelEnter
-        AddHandler Me.txtPnt5.Enter, AddressOf OnPanelEnter
-        AddHandler Me.txtDAdv.Enter, AddressOf OnPanelEnter
-        AddHandler Me.txtPnt1.Leave, AddressOf OnPanelLeave
-        AddHandler Me.txtPnt2.Leave, AddressOf OnPanelLeave
-        AddHandler Me.txtPnt3.Leave, AddressOf OnPanelLeave
-        AddHandler Me.txtPnt4.Leave, AddressOf OnPanelLeave
-        AddHandler Me.txtPnt5.Leave, AddressOf OnPanelLeave
-        AddHandler Me.txtDAdv.Leave, AddressOf OnPanelLeave
-        AddHandler Me.lstWord.KeyDown, AddressOf OnEditorKeyDown2
-        AddHandler Me.txtDAdv.TextChanged, AddressOf OnEditorActivated
-        AddHandler Me.btnUpload.Click, AddressOf OnExportClick
-        AddHandler Me.DGV.KeyDown, AddressOf OnButtonKeyDown
-        AddHandler Me.tmrBtoE.Tick, AddressOf OnStartClick
-        AddHandler Me.tmrEtoB.Tick, AddressOf OnStopClick
-        AddHandler Me.DGVForm.KeyDown, AddressOf OnGridKeyDown
-        AddHandler Me.txtDose.Leave, AddressOf OnCloseClick
+        AddHandler Me.txtPnt1.Enter, AddressOf OnCompletionBoxEnter
+        AddHandler Me.txtPnt2.Enter, AddressOf OnCompletionBoxEnter
+        AddHandler Me.txtPnt3.Enter, AddressOf OnCompletionBoxEnter
+        AddHandler Me.txtPnt4.Enter, AddressOf OnCompletionBoxEnter
+        AddHandler Me.txtPnt5.Enter, AddressOf OnCompletionBoxEnter
+        AddHandler Me.txtDAdv.Enter, AddressOf OnCompletionBoxEnter
+        AddHandler Me.txtPnt1.Leave, AddressOf OnCompletionBoxLeave
+        AddHandler Me.txtPnt2.Leave, AddressOf OnCompletionBoxLeave
+        AddHandler Me.txtPnt3.Leave, AddressOf OnCompletionBoxLeave
+        AddHandler Me.txtPnt4.Leave, AddressOf OnCompletionBoxLeave
+        AddHandler Me.txtPnt5.Leave, AddressOf OnCompletionBoxLeave
+        AddHandler Me.txtDAdv.Leave, AddressOf OnCompletionBoxLeave
+        AddHandler Me.lstWord.KeyDown, AddressOf OnWordListKeyDown
+        AddHandler Me.txtDAdv.TextChanged, AddressOf OnAdviceTextChanged
+        AddHandler Me.btnUpload.Click, AddressOf OnUploadClick
+        AddHandler Me.DGV.KeyDown, AddressOf OnDrugGridKeyDown
+        AddHandler Me.tmrBtoE.Tick, AddressOf SwitchToEnglishKeyboard
+        AddHandler Me.tmrEtoB.Tick, AddressOf SwitchBackKeyboard
+        AddHandler Me.DGVForm.KeyDown, AddressOf OnFormGridKeyDown
+        AddHandler Me.txtDose.Leave, AddressOf OnDoseLeave
         CType(Me.dgvNick, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.DGVForm, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.dgvBrief, System.ComponentModel.ISupportInitialize).EndInit()

@@ -52,7 +52,7 @@ Public Class frmMainTests
             If TypeOf value Is Button Then Assert.True(clickOf(value) IsNot Nothing AndAlso clickOf(value).Target Is form, field.Name)
         Next
         Assert.True(form.KeyPreview)
-        Assert.Equal({"SaveVisit", "OpenVisit", "OpenEditor", "AddEntry", "CopyRecords", "SaveRecord2", "LoadRecord"},
+        Assert.Equal({"SaveVisit", "OpenVisit", "ShowPreview", "SaveDrugList", "OpenDrugList", "SaveProfile", "LoadProfile"},
                      {form.btnSaveAll, form.btnOpen, form.btnPreview, form.btnSvList, form.btnOpList, form.btnSvProf, form.btnOpProf}.Select(Function(b) clickOf(b).Method.Name))
     End Sub
 
@@ -107,10 +107,10 @@ Public Class frmMainTests
         DrugList("Napa")
         Dim header As New DataGridViewCellMouseEventArgs(0, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
         Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub()
-                                                            For Each handler As String In {"InsertAdviceSet", "FillDetailsFromRow", "OnFieldGridCellMouseMove", "OnTreeGridCellMouseMove"}
+                                                            For Each handler As String In {"InsertAdviceSet", "FillDetailsFromRow", "PickClassBrand", "PickGenericBrand"}
                                                                 Run(handler, Nothing, header)
                                                             Next
-                                                            For Each handler As String In {"EditDoubleClickedRow", "OnGridCellDoubleClick", "OpenLinkInBrowser", "LoadFieldGrid", "ApplyCellEdit"}
+                                                            For Each handler As String In {"EditDoubleClickedRow", "PickGeneric", "OpenLinkInBrowser", "LoadGenericBrands", "ReplaceDrugByBrand"}
                                                                 Run(handler, Nothing, New DataGridViewCellEventArgs(0, -1))
                                                             Next
                                                         End Sub))
@@ -240,7 +240,7 @@ Public Class frmMainTests
         AppHelpers.ReportSequence = 7
         AppHelpers.LastSequence = 70
         AppHelpers.TempLabel = "14/12/2026"
-        ' frmNew, then the profile list LoadRecord opens for the visit (frmSOpt).
+        ' frmNew, then the profile list LoadProfile opens for the visit (frmSOpt).
         Assert.Equal(2, Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnOpen, "Click")).Count)
         Assert.Equal({7, 70}, {Member("_currentId").GetValue(form), Member("_currentId2").GetValue(form)})
     End Sub
