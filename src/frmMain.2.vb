@@ -7,18 +7,18 @@ Partial Public Class frmMain
     Private _ignoreComboChange As Boolean = False
     Private _isAutoComplete As Boolean = True
     Private _isFiltering As Boolean = True
-    Private _hasLoaded As Boolean = False
-    Private _nicknameMap As New Dictionary(Of String, String)
-    Private _autoCompleteItems As New AutoCompleteStringCollection
-    Private _addSource As New AutoCompleteStringCollection
-    Private _autoCompleteHistory As New AutoCompleteStringCollection
+    Private _hasChanges As Boolean = False
+    Private _siteUrls As New Dictionary(Of String, String)
+    Private _addressSource As New AutoCompleteStringCollection
+    Private _doseSource As New AutoCompleteStringCollection
+    Private _complaintSource As New AutoCompleteStringCollection
     Private _currentTab As Byte = 0
-    Private _currentId As Integer = 0
-    Private _currentId2 As Integer = 0
-    Private _currentName As String = String.Empty
+    Private _patientId As Integer = 0
+    Private _visitId As Integer = 0
+    Private _visitDate As String = String.Empty
     Private _wordTable As New DataTable
     Private _isEditing As Boolean = False
-    Private _historyPosition As Integer = 0
+    Private _idleTicks As Integer = 0
     Private _briefTable As New DataTable
 #End Region
 

@@ -84,9 +84,9 @@ Partial Public Class frmMain
 
             ' A ReportSequence of 0 means nothing was chosen, so the current record stays loaded.
             If ReportSequence <> 0 Then
-                _currentId = ReportSequence
-                _currentId2 = LastSequence
-                _currentName = TempLabel
+                _patientId = ReportSequence
+                _visitId = LastSequence
+                _visitDate = TempLabel
                 LoadProfile(sender, e)
             Else
                 Exit Sub
@@ -100,7 +100,7 @@ Partial Public Class frmMain
 
 
         ' Only prompts once a record has loaded and its id is positive. A fresh form never asks.
-        If _hasLoaded And _currentId > 0 Then
+        If _hasChanges And _patientId > 0 Then
 
             If MsgBox(StringTable.GetString(609230993), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
 
@@ -148,26 +148,26 @@ Partial Public Class frmMain
 
     Private Sub LoadFontsAndData()
 
-        _nicknameMap.Add(StringTable.GetString(609230916), StringTable.GetString(609253065))
-        _nicknameMap.Add(StringTable.GetString(609230881), StringTable.GetString(609230861))
-        _nicknameMap.Add(StringTable.GetString(609231313), StringTable.GetString(609231265))
-        _nicknameMap.Add(StringTable.GetString(609231241), StringTable.GetString(609231211))
-        _nicknameMap.Add(StringTable.GetString(609231178), StringTable.GetString(609231159))
-        _nicknameMap.Add(StringTable.GetString(609238779), StringTable.GetString(609238693))
-        _nicknameMap.Add(StringTable.GetString(609238657), StringTable.GetString(609238681))
-        _nicknameMap.Add(StringTable.GetString(609238648), StringTable.GetString(609238623))
-        _nicknameMap.Add(StringTable.GetString(609238549), StringTable.GetString(609239039))
-        _nicknameMap.Add(StringTable.GetString(609239006), StringTable.GetString(609238970))
-        _nicknameMap.Add(StringTable.GetString(609238909), StringTable.GetString(609238872))
+        _siteUrls.Add(StringTable.GetString(609230916), StringTable.GetString(609253065))
+        _siteUrls.Add(StringTable.GetString(609230881), StringTable.GetString(609230861))
+        _siteUrls.Add(StringTable.GetString(609231313), StringTable.GetString(609231265))
+        _siteUrls.Add(StringTable.GetString(609231241), StringTable.GetString(609231211))
+        _siteUrls.Add(StringTable.GetString(609231178), StringTable.GetString(609231159))
+        _siteUrls.Add(StringTable.GetString(609238779), StringTable.GetString(609238693))
+        _siteUrls.Add(StringTable.GetString(609238657), StringTable.GetString(609238681))
+        _siteUrls.Add(StringTable.GetString(609238648), StringTable.GetString(609238623))
+        _siteUrls.Add(StringTable.GetString(609238549), StringTable.GetString(609239039))
+        _siteUrls.Add(StringTable.GetString(609239006), StringTable.GetString(609238970))
+        _siteUrls.Add(StringTable.GetString(609238909), StringTable.GetString(609238872))
 
-        ' Only the keys are listed. The mapped values stay in _nicknameMap.
-        For Each strReasonItem As String In _nicknameMap.Keys
+        ' Only the keys are listed. The mapped values stay in _siteUrls.
+        For Each strReasonItem As String In _siteUrls.Keys
             cmbAdd.Items.Add(strReasonItem)
         Next
 
-        SetupAutoComplete(txtDose, StringTable.GetString(609251796), StringTable.GetString(609252666), _addSource)
-        SetupAutoComplete(txtAddress, StringTable.GetString(609247783), StringTable.GetString(609248449), _autoCompleteItems)
-        SetupAutoComplete(txtCO, StringTable.GetString(609247764), StringTable.GetString(609248787), _autoCompleteHistory)
+        SetupAutoComplete(txtDose, StringTable.GetString(609251796), StringTable.GetString(609252666), _doseSource)
+        SetupAutoComplete(txtAddress, StringTable.GetString(609247783), StringTable.GetString(609248449), _addressSource)
+        SetupAutoComplete(txtCO, StringTable.GetString(609247764), StringTable.GetString(609248787), _complaintSource)
 
         cmbPnt1.Font = New Font(ReportSubtitle, LargeFontSize)
         cmbPnt2.Font = New Font(ReportSubtitle, LargeFontSize)

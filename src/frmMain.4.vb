@@ -5,10 +5,10 @@ Partial Public Class frmMain
 
 
     Private Sub OnPointKeyDown(ByVal sender As Object, ByVal ee As System.Windows.Forms.KeyEventArgs)
-        If _currentId = 0 Then Exit Sub
+        If _patientId = 0 Then Exit Sub
         If ee.KeyCode = Keys.F11 Then
             CallByName(sender, StringTable.GetString(609237037), CallType.Set, String.Empty)
-            _hasLoaded = True
+            _hasChanges = True
         End If
 
         If ee.KeyCode = Keys.F5 Then
@@ -58,7 +58,7 @@ Partial Public Class frmMain
         If ee.KeyCode = Keys.Right Then
             Try
                 lstWord.SelectedIndex = lstWord.SelectedIndex + 1
-                _historyPosition = -3
+                _idleTicks = -3
             Catch o As Exception
 
             End Try
@@ -67,7 +67,7 @@ Partial Public Class frmMain
         If ee.KeyCode = Keys.Left Then
             Try
                 lstWord.SelectedIndex = lstWord.SelectedIndex - 1
-                _historyPosition = -3
+                _idleTicks = -3
             Catch o As Exception
 
             End Try
@@ -162,11 +162,11 @@ Partial Public Class frmMain
         _isEditing = True
         txtDAdv.SelectedText = String.Empty & DGVNick2.Item(2, e.RowIndex).Value
         _isEditing = False
-        _hasLoaded = True
+        _hasChanges = True
     End Sub
 
     Private Sub SaveVisit(ByVal sender As Object, ByVal e As System.EventArgs)
-        If _currentId = 0 Then
+        If _patientId = 0 Then
             MsgBox(StringTable.GetString(609237289), MsgBoxStyle.Information)
             Exit Sub
         End If
@@ -201,7 +201,7 @@ Partial Public Class frmMain
                 & StringTable.GetString(609247691) & SqlText(txtAddress.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609242828), String.Empty)) _
                 & StringTable.GetString(609247707) & SqlText(txtMob.Text) & StringTable.GetString(609236651) & SqlText(txtMail.Text) _
                 & StringTable.GetString(609247679) & SqlText(cmbOccu.Text) & StringTable.GetString(609236667) & SqlText(txtNote.GetDisplayText(True)) _
-                & StringTable.GetString(609236618) & _currentId)
+                & StringTable.GetString(609236618) & _patientId)
 
             AppHelpers.ExecuteCommand(StringTable.GetString(609236583) & Val(txtTk.Text) & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236603) & SqlText(txtBP.Text) & StringTable.GetString(609247347) _
@@ -230,7 +230,7 @@ Partial Public Class frmMain
                 & StringTable.GetString(609236780) & SqlText(txtLPan.GetDisplayText(True)) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236799) & SqlText(txtRPan.GetDisplayText(True)) _
                 & StringTable.GetString(609236738) & t1 & StringTable.GetString(609236755) & t2 _
-                & StringTable.GetString(609236197) & _currentId2)
+                & StringTable.GetString(609236197) & _visitId)
 
             Dim C1 As New Dictionary(Of String, String)
 
@@ -299,9 +299,9 @@ Partial Public Class frmMain
 
             Next
 
-            _hasLoaded = False
+            _hasChanges = False
             lblMsg.Visible = True
-            _historyPosition = 1
+            _idleTicks = 1
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)

@@ -15,7 +15,7 @@ Partial Public Class frmMain
     Private Sub AddDrug(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         'If there is no current record then do not save
-        If _currentId = 0 Then Exit Sub
+        If _patientId = 0 Then Exit Sub
 
         'Remove the markers from both controls
         txtDAdv.Text = txtDAdv.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace("No Selection", String.Empty).Trim
@@ -65,7 +65,7 @@ Partial Public Class frmMain
 
         Try
 
-            Dim strSQL As String = String.Concat("INSERT INTO tblBill (NumriCertifikates,BordroID,KlasaID,SubjectID,ISBN,[Date],NoOfBook) VALUES (", CStr(_currentId2), ",'", SqlText(cmbDrug.Text.Trim), "','", SqlText(cmbForm.Text.Trim), "','", SqlText(txtDose.Text.Trim), "','", SqlText(txtDAdv.Text), StringTable.GetString(609247311))
+            Dim strSQL As String = String.Concat("INSERT INTO tblBill (NumriCertifikates,BordroID,KlasaID,SubjectID,ISBN,[Date],NoOfBook) VALUES (", CStr(_visitId), ",'", SqlText(cmbDrug.Text.Trim), "','", SqlText(cmbForm.Text.Trim), "','", SqlText(txtDose.Text.Trim), "','", SqlText(txtDAdv.Text), StringTable.GetString(609247311))
             ' The id returned by the insert becomes the row's CertificateID, and update, delete
             ' and move reach the database record only through that value.
             AppHelpers.PassIndex = CInt(AppHelpers.ExecuteInsertAndGetId(strSQL))
@@ -76,7 +76,7 @@ Partial Public Class frmMain
             AppHelpers.CurrentRow("School") = cmbDrug.Text.Trim
             AppHelpers.CurrentRow("Subject") = txtDose.Text.Trim
             AppHelpers.CurrentRow("ISBN") = txtDAdv.Text
-            AppHelpers.CurrentRow("CountRow") = _currentId2
+            AppHelpers.CurrentRow("CountRow") = _visitId
             AppHelpers.CurrentRow("CertificateID") = AppHelpers.PassIndex
 
             'Add the row to the table

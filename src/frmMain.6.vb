@@ -41,18 +41,18 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OpenDrugList(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If _currentId = 0 Then Return
+        If _patientId = 0 Then Return
         AppHelpers.StatusText = String.Empty
         AppServices.Forms.AddVendor.ShowDialog()
         If AppHelpers.StatusText = String.Empty Then Return
         If _dataTable.Rows.Count > 0 Then
-            If MsgBox(StringTable.GetString(609235173), MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then AppHelpers.ExecuteCommand(StringTable.GetString(609235156) & CStr(_currentId2))
+            If MsgBox(StringTable.GetString(609235173), MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then AppHelpers.ExecuteCommand(StringTable.GetString(609235156) & CStr(_visitId))
         End If
         Dim adapter1 As New OleDb.OleDbDataAdapter(StringTable.GetString(609235121) & AppHelpers.StatusText & StringTable.GetString(609250616), AppHelpers.ConnectionString)
         Dim tb1 As New DataTable
         adapter1.Fill(tb1)
         For Each AppHelpers.CurrentRow In tb1.Rows
-            AppHelpers.ExecuteCommand(StringTable.GetString(609236456) & CStr(_currentId2) & StringTable.GetString(609254666) & StringTable.GetString(609250616) &
+            AppHelpers.ExecuteCommand(StringTable.GetString(609236456) & CStr(_visitId) & StringTable.GetString(609254666) & StringTable.GetString(609250616) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609254146))) & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609255256))) & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609252666))) & StringTable.GetString(609247342) &
@@ -66,7 +66,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub SaveProfile(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If _currentId = 0 Then Return
+        If _patientId = 0 Then Return
         Dim VendorPNRa As String
         Dim VendorRa As String
         Dim VendorLP As String = "" & InputBox(StringTable.GetString(609235014), StringTable.GetString(609235482), "")
@@ -118,7 +118,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LoadProfile(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If _currentId = 0 Then Return
+        If _patientId = 0 Then Return
         AppHelpers.StatusText = String.Empty
         AppServices.Forms.LoadVendor.ShowDialog()
         If AppHelpers.StatusText = String.Empty Then Return
@@ -154,7 +154,7 @@ Partial Public Class frmMain
         End If
         AppHelpers.Reader.Close()
         If _dataTable.Rows.Count > 0 Then
-            If MsgBox(StringTable.GetString(609235173), MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then AppHelpers.ExecuteCommand(StringTable.GetString(609235156) & CStr(_currentId2))
+            If MsgBox(StringTable.GetString(609235173), MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then AppHelpers.ExecuteCommand(StringTable.GetString(609235156) & CStr(_visitId))
         End If
         Dim adapter1 As OleDb.OleDbDataAdapter
         Dim tb1 As DataTable
@@ -162,7 +162,7 @@ Partial Public Class frmMain
         tb1 = New DataTable
         adapter1.Fill(tb1)
         For Each AppHelpers.CurrentRow In tb1.Rows
-            AppHelpers.ExecuteCommand(StringTable.GetString(609236456) & CStr(_currentId2) & StringTable.GetString(609254666) & StringTable.GetString(609250616) &
+            AppHelpers.ExecuteCommand(StringTable.GetString(609236456) & CStr(_visitId) & StringTable.GetString(609254666) & StringTable.GetString(609250616) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609254146))) & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609255256))) & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609252666))) & StringTable.GetString(609247342) &
@@ -173,7 +173,7 @@ Partial Public Class frmMain
         adapter1.Dispose()
         tb1.Dispose()
         LoadGrid()
-        _hasLoaded = True
+        _hasChanges = True
         Me.Cursor = Cursors.Default
     End Sub
 
@@ -193,7 +193,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub LoadBrands(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
-        If _currentId = 0 Then Return
+        If _patientId = 0 Then Return
         Try
             Dim Vendor As New DataTable
             Vendor.Rows.Clear()
@@ -208,13 +208,13 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub ShowPreview(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If _currentId = 0 Then Return
+        If _patientId = 0 Then Return
 
         ConfirmSaveChanges()
 
-        AppHelpers.LastSequence = _currentId2
-        AppHelpers.ReportSequence = _currentId
-        AppHelpers.TempLabel = _currentName
+        AppHelpers.LastSequence = _visitId
+        AppHelpers.ReportSequence = _patientId
+        AppHelpers.TempLabel = _visitDate
 
         AppHelpers.IsReprint = False
         AppServices.Forms.ExportItems.Show()

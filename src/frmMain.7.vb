@@ -153,7 +153,7 @@ Partial Public Class frmMain
         Try
             ' A cmbAdd text missing from the map throws. The empty Catch below absorbs it, so
             ' no navigation happens.
-            AppHelpers.PendingText = _nicknameMap(cmbAdd().Text)
+            AppHelpers.PendingText = _siteUrls(cmbAdd().Text)
             ' Index 0 appends the looked-up value to the base text, and index 1 substitutes it for
             ' a token. Any other index navigates to the base text unchanged.
             If cmbAdd().SelectedIndex = 0 Then
@@ -230,7 +230,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub MarkChanged(ByVal sender As Object, ByVal e As System.EventArgs)
-        _hasLoaded = True
+        _hasChanges = True
     End Sub
 
     Private Sub PickClassBrand(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellMouseEventArgs)
@@ -305,7 +305,7 @@ Partial Public Class frmMain
 
     Private Sub AddDocument(ByVal sender As Object, ByVal e As System.EventArgs)
         ' An Id of 0 means no record is current, so add, delete, paste and edit all do nothing.
-        If _currentId = 0 Then Exit Sub
+        If _patientId = 0 Then Exit Sub
         Dim dr As DialogResult = dlgOpen().ShowDialog
         Dim _strin As String = String.Empty
         If dr = Windows.Forms.DialogResult.OK Then
@@ -313,14 +313,14 @@ Partial Public Class frmMain
             ' The upload folder is created on first use so File.Copy has a target.
             If Not Directory.Exists(AppHelpers.UploadRootPath & StringTable.GetString(609225401)) Then Directory.CreateDirectory(AppHelpers.UploadRootPath & StringTable.GetString(609225401))
             Try
-                _strin = AppHelpers.UploadRootPath & StringTable.GetString(609225352) & _currentId & StringTable.GetString(609236114) &
+                _strin = AppHelpers.UploadRootPath & StringTable.GetString(609225352) & _patientId & StringTable.GetString(609236114) &
                 dlgOpen().SafeFileName
                 ' Overwrite is on, so adding the same file name again for this record replaces the
                 ' copy on disk.
                 File.Copy(dlgOpen().FileName, _strin, True)
                 ' The stored path has its quotes doubled for the SQL literal. The list receives
                 ' the undoubled path.
-                AppHelpers.ExecuteCommand(StringTable.GetString(609225318) & _currentId & StringTable.GetString(609247353) & _strin.Replace("'", "''") & StringTable.GetString(609247311))
+                AppHelpers.ExecuteCommand(StringTable.GetString(609225318) & _patientId & StringTable.GetString(609247353) & _strin.Replace("'", "''") & StringTable.GetString(609247311))
                 AppHelpers.UpdateListBoxSelection(lstDocs(), _strin, 0, -1, True)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -330,7 +330,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub RemoveDocument(ByVal sender As Object, ByVal e As System.EventArgs)
-        If _currentId = 0 Then Exit Sub
+        If _patientId = 0 Then Exit Sub
         Try
             Try
                 ' Image.FromFile keeps the file locked until the image is disposed, so the picture
@@ -346,7 +346,7 @@ Partial Public Class frmMain
             ' The list text is the stored full path. It drives both the row delete and the file
             ' delete, and it is skipped when nothing is selected.
             If lstDocs().SelectedIndex >= 0 Then
-                AppHelpers.ExecuteCommand(StringTable.GetString(609225303) & _currentId & StringTable.GetString(609225266) & lstDocs().Text.Replace("'", "''") & StringTable.GetString(609250616))
+                AppHelpers.ExecuteCommand(StringTable.GetString(609225303) & _patientId & StringTable.GetString(609225266) & lstDocs().Text.Replace("'", "''") & StringTable.GetString(609250616))
                 File.Delete(lstDocs().Text)
             End If
             AppHelpers.UpdateListBoxSelection(lstDocs(), String.Empty, 0, lstDocs().SelectedIndex, False)
@@ -396,7 +396,7 @@ Partial Public Class frmMain
 
     Private Sub OnAddItemClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        If _currentId = 0 Then Exit Sub
+        If _patientId = 0 Then Exit Sub
         ' A property of a property of the sender is read by name and must be at least 2. Otherwise
         ' nothing is added.
         If CallByName(CallByName(sender, StringTable.GetString(609237007), CallType.Get), StringTable.GetString(609225720), CallType.Get) < 2 Then Exit Sub
@@ -405,7 +405,7 @@ Partial Public Class frmMain
         ' insert, and a failed insert is ignored.
         If sender Is btnDxAdd() Then
             AppHelpers.UpdateListBoxSelection(lstDx(), cmbDx().Text, 0, -1, True)
-            _hasLoaded = True
+            _hasChanges = True
             Try
                 AppHelpers.ExecuteCommand(StringTable.GetString(609225675) & cmbDx().Text.Replace("'", "''") & StringTable.GetString(609247311))
             Catch ex As Exception
@@ -415,7 +415,7 @@ Partial Public Class frmMain
             cmbDx().Text = String.Empty
         ElseIf sender Is btnDDAdd() Then
             AppHelpers.UpdateListBoxSelection(lstDD(), cmbDD().Text, 0, -1, True)
-            _hasLoaded = True
+            _hasChanges = True
             Try
                 AppHelpers.ExecuteCommand(StringTable.GetString(609225675) & cmbDD().Text.Replace("'", "''") & StringTable.GetString(609247311))
             Catch ex As Exception
@@ -428,7 +428,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OnRemoveItemClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        If _currentId = 0 Then Exit Sub
+        If _patientId = 0 Then Exit Sub
         ' Removal only changes the list; no database command is sent here.
         If sender Is btnDxRem() Then
             AppHelpers.UpdateListBoxSelection(lstDx(), String.Empty, 0, lstDx().SelectedIndex, False)
@@ -448,7 +448,7 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub GeneratePrescription(ByVal sender As Object, ByVal e As System.EventArgs)
-        If _currentId = 0 Then Exit Sub
+        If _patientId = 0 Then Exit Sub
         ' Pending changes are confirmed first. If either section still holds text, answering No
         ' keeps it as it is.
         ConfirmSaveChanges()
@@ -458,20 +458,20 @@ Partial Public Class frmMain
         ' Both sections are emptied before being refilled for the current pair of Ids.
         txtLPan().SetContent(String.Empty)
         txtRPan().SetContent(String.Empty)
-        AppHelpers.FillReportSectionsWithFlag(txtLPan(), txtRPan(), _currentId, _currentId2, False)
+        AppHelpers.FillReportSectionsWithFlag(txtLPan(), txtRPan(), _patientId, _visitId, False)
     End Sub
 
     Private Sub PreviewPrescription(ByVal sender As Object, ByVal e As System.EventArgs)
-        If _currentId = 0 Then Exit Sub
+        If _patientId = 0 Then Exit Sub
         Try
-            ' Both sections are exported with quotes doubled and saved against _currentId2. The
+            ' Both sections are exported with quotes doubled and saved against _visitId. The
             ' Ids and name are then handed through shared fields before the form opens. On failure
             ' the message is shown and the form does not open.
             AppHelpers.ExecuteCommand(StringTable.GetString(609225573) & txtLPan().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225543) & _
-                txtRPan().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225559) & _currentId2)
-            AppHelpers.LastSequence = _currentId2
-            AppHelpers.ReportSequence = _currentId
-            AppHelpers.TempLabel = _currentName
+                txtRPan().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225559) & _visitId)
+            AppHelpers.LastSequence = _visitId
+            AppHelpers.ReportSequence = _patientId
+            AppHelpers.TempLabel = _visitDate
             AppHelpers.IsReprint = True
             AppServices.Forms().ReplaceCodeForm().Show()
         Catch ex As Exception

@@ -169,13 +169,13 @@ Partial Public Class frmMain
 
     Private Sub OnPointTextChanged(ByVal e As Object, ByVal s As System.EventArgs)
 
-        _hasLoaded = True
+        _hasChanges = True
 
         ''テキストチェンジ 有効?
         If _isEditing Then Exit Sub
 
         ''カウンタ リセット
-        _historyPosition = 0
+        _idleTicks = 0
 
         ''リスト表示 ON
         panAuto().Visible = True
@@ -201,10 +201,10 @@ Partial Public Class frmMain
 
     Private Sub OnIdleTick(ByVal e As Object, ByVal s As System.EventArgs)
 
-        _historyPosition = _historyPosition + 1
+        _idleTicks = _idleTicks + 1
 
         ''表示カウンタ
-        If _historyPosition > 3 Then
+        If _idleTicks > 3 Then
 
             ''ラベル 非表示
             lblMsg().Visible = False
@@ -282,7 +282,7 @@ Partial Public Class frmMain
         If _isEditing Then Exit Sub
 
         ''カウンタ リセット
-        _historyPosition = 0
+        _idleTicks = 0
 
         ''リスト表示 ON
         panAuto().Visible = True
@@ -308,7 +308,7 @@ Partial Public Class frmMain
 
     Private Sub OnUploadClick(ByVal e As System.Object, ByVal s As System.EventArgs)
 
-        If _currentId = 0 Then
+        If _patientId = 0 Then
             Exit Sub
         End If
 
@@ -361,7 +361,7 @@ Partial Public Class frmMain
 
         Dim strHT(2) As String
 
-        Dim stHT As String = StringTable.GetString(609225165) & _currentId2
+        Dim stHT As String = StringTable.GetString(609225165) & _visitId
         AppHelpers.Reader = AppHelpers.ExecuteReader(stHT)
 
         If AppHelpers.Reader.HasRows = False Then
@@ -383,7 +383,7 @@ Partial Public Class frmMain
                 & StringTable.GetString(609224976)
             AppHelpers.Reader.Close()
 
-            stHT = StringTable.GetString(609224417) & _currentId2
+            stHT = StringTable.GetString(609224417) & _visitId
             AppHelpers.Reader = AppHelpers.ExecuteReader(stHT)
             AppHelpers.Reader.Read()
 
@@ -411,7 +411,7 @@ Partial Public Class frmMain
                 & StringTable.GetString(609224414)
             AppHelpers.Reader.Close()
 
-            stHT = StringTable.GetString(609237897) & _currentId2
+            stHT = StringTable.GetString(609237897) & _visitId
             AppHelpers.Reader = AppHelpers.ExecuteReader(stHT)
 
             strHT(2) = StringTable.GetString(609224366)

@@ -162,7 +162,7 @@ Partial Public Class frmMain
     ''' statement AppHelpers.FillReportSectionsWithFlag reads the same rows with.
     ''' </summary>
     Private Sub LoadGrid()
-        _dataAdapter = New OleDbDataAdapter(StringTable.GetString(609237897) & _currentId2 & StringTable.GetString(609237876), ConnectionString)
+        _dataAdapter = New OleDbDataAdapter(StringTable.GetString(609237897) & _visitId & StringTable.GetString(609237876), ConnectionString)
         _dataTable = New DataTable
         _dataAdapter.Fill(_dataTable)
         DGV.DataSource = _dataTable

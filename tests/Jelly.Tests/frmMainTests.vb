@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Runtime.CompilerServices
 
 ' frmMain, the prescription window, created as frmAbout opens it, on the tests' connection. Its
-' Load stops at a hidden string, so the jobs run on the created form; the open visit (_currentId)
+' Load stops at a hidden string, so the jobs run on the created form; the open visit (_patientId)
 ' is set as opening one sets it.
 Public Class frmMainTests
     Implements IDisposable
@@ -86,7 +86,7 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub AddAsksForADrugAndSendsANewOneToFrmMQAdd()
-        Member("_currentId").SetValue(form, 5)
+        Member("_patientId").SetValue(form, 5)
         Assert.Equal({"Zgjidhni shkollen dhe dërgueseun."}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
 
         form.cmbDrug.Text = "Napa Extra"
@@ -127,7 +127,7 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub AddGoesOnWithNoDrugChosenAndTellsWhenTheFormIsNotRecorded()
-        Member("_currentId").SetValue(form, 5)
+        Member("_patientId").SetValue(form, 5)
         Dim table As DataTable = DrugList()
         DrugChoices()
         form.cmbDrug.Text = ""
@@ -183,7 +183,7 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub DxAndDDRemoveTheirSelectedItem()
-        Member("_currentId").SetValue(form, 5)
+        Member("_patientId").SetValue(form, 5)
         form.lstDx.Items.AddRange({"Typhoid", "Malaria"})
         form.lstDx.SelectedIndex = 0
         form.lstDD.Items.AddRange({"Dengue", "Flu"})
@@ -196,7 +196,7 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub TypingInAPointListsItsLineAndCtrlSpaceWritesTheChosenWordThere()
-        Member("_currentId").SetValue(form, 5)
+        Member("_patientId").SetValue(form, 5)
         form.lstWord.Items.AddRange({"Paracetamol", "Pantoprazole"})
         Dim box As TextBox = form.txtPnt1
         box.Text = "Fever" & vbLf & "Pan"
@@ -220,7 +220,7 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub SaveAsksForTheAgeAndTheName()
-        Member("_currentId").SetValue(form, 5)
+        Member("_patientId").SetValue(form, 5)
         Assert.Equal({StringTable.GetString(609248144)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSaveAll, "Click")))
         form.txtAge.Text = "40"
         Assert.Equal({StringTable.GetString(609248104)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSaveAll, "Click")))
@@ -229,7 +229,7 @@ Public Class frmMainTests
     <Fact>
     Public Sub ClosingAsksToSaveOnlyAChangedOpenVisit()
         Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
-        Member("_currentId").SetValue(form, 5)
+        Member("_patientId").SetValue(form, 5)
         Assert.Empty(Dialogs.Answering(DialogResult.No, Sub() Events.Raise(form, "FormClosing", closing)))
         form.txtNam.Text = "Rahim"
         Assert.Equal({StringTable.GetString(609230993)}, Dialogs.Answering(DialogResult.No, Sub() Events.Raise(form, "FormClosing", closing)))
@@ -242,12 +242,12 @@ Public Class frmMainTests
         AppHelpers.TempLabel = "14/12/2026"
         ' frmNew, then the profile list LoadProfile opens for the visit (frmSOpt).
         Assert.Equal(2, Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnOpen, "Click")).Count)
-        Assert.Equal({7, 70}, {Member("_currentId").GetValue(form), Member("_currentId2").GetValue(form)})
+        Assert.Equal({7, 70}, {Member("_patientId").GetValue(form), Member("_visitId").GetValue(form)})
     End Sub
 
     <Fact>
     Public Sub SetAndProfileOpenTheirLists()
-        Member("_currentId").SetValue(form, 7)
+        Member("_patientId").SetValue(form, 7)
         Assert.Equal(2, Dialogs.Answering(DialogResult.Cancel, Sub()
                                                                    Events.Raise(form.btnOpList, "Click")
                                                                    Events.Raise(form.btnOpProf, "Click")
@@ -256,9 +256,9 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub PreviewHandsTheVisitToThePrintPreview()
-        Member("_currentId").SetValue(form, 7)
-        Member("_currentId2").SetValue(form, 70)
-        Member("_currentName").SetValue(form, "14/12/2026")
+        Member("_patientId").SetValue(form, 7)
+        Member("_visitId").SetValue(form, 70)
+        Member("_visitDate").SetValue(form, "14/12/2026")
         Events.Raise(form.btnPreview, "Click")
         Dim preview As Form = AppServices.Forms.ExportItems
         Assert.True(preview.Visible)
