@@ -89,7 +89,7 @@ CREATE TABLE SifCNTG (
     TGrID INT
 );
 
--- frmMain.5.vb. The name of its key column is only in hidden strings; the new row's id comes
+-- frmMain.DrugList.vb. The name of its key column is only in hidden strings; the new row's id comes
 -- from SQLite's rowid.
 CREATE TABLE tblBill (
     NumriCertifikates INT,
@@ -101,7 +101,7 @@ CREATE TABLE tblBill (
     NoOfBook INT
 );
 
--- frmMain.5.vb
+-- frmMain.DrugList.vb
 CREATE TABLE tblBordroja (
     BordroID INT,
     KlasaID INT,

@@ -26,7 +26,7 @@ Public Class frmMainTests
         Return GetType(frmMain).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, args)
     End Function
 
-    ' The visit's drug list as frmMain.5 names its columns, bound to the grid.
+    ' The visit's drug list as frmMain.DrugList.vb names its columns, bound to the grid.
     Private Function DrugList(ParamArray drugs() As String) As DataTable
         Dim table As New DataTable
         For Each column As String In {"CertificateID", "CountRow", "Board", "School", "Subject", "ISBN"}
