@@ -121,7 +121,7 @@ Partial Public Class frmMain
                         AppHelpers.ExecuteCommand("Barcode '" & SqlText(AppHelpers.PendingText) & StringTable.GetString(609247311))
 
                     End If
-                Catch generatedExceptionName As Exception
+                Catch tokenError As Exception
                 End Try
 
             Next
@@ -268,7 +268,7 @@ SKIPBILINSERT:
                         AppHelpers.ExecuteCommand("Barcode '" & SqlText(AppHelpers.PendingText) & StringTable.GetString(609247311))
 
                     End If
-                Catch generatedExceptionName As Exception
+                Catch tokenError As Exception
                 End Try
 
             Next

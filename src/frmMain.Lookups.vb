@@ -38,27 +38,27 @@ Partial Public Class frmMain
         lblPanForm().Text = StringTable.GetString(609226654) & cmbDrug().Text
         ' This needs a ComboItem selected in cmbDrug, because its Id is appended to the query.
         AppHelpers.PendingText = StringTable.GetString(609226545) & CType(cmbDrug().SelectedItem, ComboItem).Id & StringTable.GetString(609225903)
-        Dim _dta As OleDbDataAdapter
-        Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
-        Dim _dt As New DataTable
-        _dt.Rows.Clear()
-        _da.Fill(_dt)
-        DGVForm().DataSource = _dt
+        Dim brandAdapter As OleDbDataAdapter
+        Dim formAdapter As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
+        Dim formRows As New DataTable
+        formRows.Rows.Clear()
+        formAdapter.Fill(formRows)
+        DGVForm().DataSource = formRows
         cmbVGNam().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609255227), StringTable.GetString(609225859), StringTable.GetString(609242981) & CType(cmbDrug().SelectedItem, ComboItem).Id)
         lblGNam().Text = cmbVGNam().Text
         txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(cmbDrug().SelectedItem, ComboItem).Id)
-        Dim _dtt As New DataTable
-        _dtt.Rows.Clear()
+        Dim brandRows As New DataTable
+        brandRows.Rows.Clear()
         ' Single quotes are doubled so a name containing one stays a single SQL literal; ab'c
         ' becomes ab''c.
-        _dta = New OleDbDataAdapter(StringTable.GetString(609226352) & cmbDrug().Text.Replace("'", "''") & StringTable.GetString(609250616), AppHelpers.ConnectionString)
-        _dta.Fill(_dtt)
-        DGVBrand().DataSource = _dtt
+        brandAdapter = New OleDbDataAdapter(StringTable.GetString(609226352) & cmbDrug().Text.Replace("'", "''") & StringTable.GetString(609250616), AppHelpers.ConnectionString)
+        brandAdapter.Fill(brandRows)
+        DGVBrand().DataSource = brandRows
 
-        _da.Dispose()
-        _dt.Dispose()
-        _dtt.Dispose()
-        _dta.Dispose()
+        formAdapter.Dispose()
+        formRows.Dispose()
+        brandRows.Dispose()
+        brandAdapter.Dispose()
     End Sub
 
     Private Sub OnBrowseDrugClick(ByVal sender As Object, ByVal e As System.EventArgs)
@@ -106,14 +106,14 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub OnBrowserButtonClick(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim _url As String = txtAdd().Text
+        Dim url As String = txtAdd().Text
         Try
             ' One handler serves six buttons, chosen by sender. Every branch, and an unmatched
             ' sender, still shows the progress bar. OnBrowserDocumentCompleted hides it again.
             If sender Is btnGo() Then
-                WB().Navigate(_url)
+                WB().Navigate(url)
             ElseIf sender Is btnGoog() Then
-                WB().Navigate(StringTable.GetString(609253065) & _url)
+                WB().Navigate(StringTable.GetString(609253065) & url)
             ElseIf sender Is btnBack() Then
                 WB().GoBack()
             ElseIf sender Is btnFwd() Then
@@ -182,26 +182,26 @@ Partial Public Class frmMain
 
     Private Sub OnClassChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _ignoreComboChange Then Exit Sub
-        Dim _da As New OleDbDataAdapter(StringTable.GetString(609225790) &
+        Dim adapter As New OleDbDataAdapter(StringTable.GetString(609225790) &
                     CType(cmbView().SelectedItem, ComboItem).Id & StringTable.GetString(609226157), AppHelpers.ConnectionString)
-        Dim _dt As New DataTable
-        _da.Fill(_dt)
-        DGVview().DataSource = _dt
+        Dim generics As New DataTable
+        adapter.Fill(generics)
+        DGVview().DataSource = generics
         ToolTip12().SetToolTip(DGVview(), StringTable.GetString(609238421))
     End Sub
 
     Private Sub OnGenericChanged(ByVal sender As Object, ByVal e As System.EventArgs)
         If _ignoreComboChange Then Exit Sub
-        Dim _da As New OleDbDataAdapter(StringTable.GetString(609242938) & CType(cmbVGNam().SelectedItem, ComboItem).Id, AppHelpers.ConnectionString)
-        Dim _dta As OleDbDataAdapter
-        Dim _dt As New DataTable
-        _da.Fill(_dt)
-        DGVGNam().DataSource = _dt
+        Dim adapter As New OleDbDataAdapter(StringTable.GetString(609242938) & CType(cmbVGNam().SelectedItem, ComboItem).Id, AppHelpers.ConnectionString)
+        Dim brandAdapter As OleDbDataAdapter
+        Dim generics As New DataTable
+        adapter.Fill(generics)
+        DGVGNam().DataSource = generics
 
-        _dta = New OleDbDataAdapter(StringTable.GetString(609226114) & CType(cmbVGNam().SelectedItem, ComboItem).Id & StringTable.GetString(609225447), AppHelpers.ConnectionString)
-        Dim _dtt As New DataTable
-        _dta.Fill(_dtt)
-        DGVT1().DataSource = _dtt
+        brandAdapter = New OleDbDataAdapter(StringTable.GetString(609226114) & CType(cmbVGNam().SelectedItem, ComboItem).Id & StringTable.GetString(609225447), AppHelpers.ConnectionString)
+        Dim brandRows As New DataTable
+        brandAdapter.Fill(brandRows)
+        DGVT1().DataSource = brandRows
         txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & CType(cmbVGNam().SelectedItem, ComboItem).Id)
     End Sub
 
@@ -214,10 +214,10 @@ Partial Public Class frmMain
     Private Sub LoadGenericBrands(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If e.RowIndex < 0 Then Exit Sub
         Try
-            Dim _da As New OleDbDataAdapter(StringTable.GetString(609226114) & DGVview().Item(StringTable.GetString(609243598), e.RowIndex).Value & StringTable.GetString(609225447), AppHelpers.ConnectionString)
-            Dim _dt As New DataTable
-            _da.Fill(_dt)
-            DGVT2().DataSource = _dt
+            Dim adapter As New OleDbDataAdapter(StringTable.GetString(609226114) & DGVview().Item(StringTable.GetString(609243598), e.RowIndex).Value & StringTable.GetString(609225447), AppHelpers.ConnectionString)
+            Dim brandRows As New DataTable
+            adapter.Fill(brandRows)
+            DGVT2().DataSource = brandRows
             txtLit().Text = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609242565), StringTable.GetString(609242571), StringTable.GetString(609242981) & DGVview().Item(StringTable.GetString(609243598), e.RowIndex).Value)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
@@ -245,11 +245,11 @@ Partial Public Class frmMain
 
     Private Sub FilterSets(ByVal sender As Object, ByVal e As System.EventArgs)
         ' This assumes the grid is bound to a DataTable. RefreshSets binds it that way.
-        Dim _dt As DataTable = CType(dgvNick().DataSource, DataTable)
+        Dim sets As DataTable = CType(dgvNick().DataSource, DataTable)
         If txtFSet().Text = String.Empty Then
-            _dt.DefaultView.RowFilter = String.Empty
+            sets.DefaultView.RowFilter = String.Empty
         Else
-            _dt.DefaultView.RowFilter = StringTable.GetString(609241575) & _
+            sets.DefaultView.RowFilter = StringTable.GetString(609241575) & _
                 txtFSet().Text.Replace(StringTable.GetString(609250616), String.Empty) & StringTable.GetString(609254296)
         End If
     End Sub
@@ -260,11 +260,11 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub FilterAdviceSets(ByVal sender As Object, ByVal e As System.EventArgs)
-        Dim _dt As DataTable = CType(DGVNick2().DataSource, DataTable)
+        Dim sets As DataTable = CType(DGVNick2().DataSource, DataTable)
         If txtFSet2().Text = String.Empty Then
-            _dt.DefaultView.RowFilter = String.Empty
+            sets.DefaultView.RowFilter = String.Empty
         Else
-            _dt.DefaultView.RowFilter = StringTable.GetString(609241575) & _
+            sets.DefaultView.RowFilter = StringTable.GetString(609241575) & _
                 txtFSet2().Text.Replace(StringTable.GetString(609250616), String.Empty) & StringTable.GetString(609254296)
         End If
     End Sub
@@ -275,29 +275,29 @@ Partial Public Class frmMain
         ' button reloads the advice grid.
         If sender Is btnRefSet() Then
             AppHelpers.PendingText = StringTable.GetString(609237158)
-            Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
-            Dim _dt As New DataTable
-            _dt.Rows.Clear()
-            _da.Fill(_dt)
-            dgvNick().DataSource = _dt
+            Dim adapter As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
+            Dim sets As New DataTable
+            sets.Rows.Clear()
+            adapter.Fill(sets)
+            dgvNick().DataSource = sets
             dgvNick().Columns(StringTable.GetString(609246701)).Visible = True
         Else
             AppServices.Forms().TableImportForm().ShowDialog()
             If sender Is btnEdSet() Then
                 AppHelpers.PendingText = StringTable.GetString(609237158)
-                Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
-                Dim _dt As New DataTable
-                _dt.Rows.Clear()
-                _da.Fill(_dt)
-                dgvNick().DataSource = _dt
+                Dim adapter As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
+                Dim sets As New DataTable
+                sets.Rows.Clear()
+                adapter.Fill(sets)
+                dgvNick().DataSource = sets
                 dgvNick().Columns(StringTable.GetString(609246701)).Visible = True
             ElseIf sender Is btnEdSet2() Then
                 AppHelpers.PendingText = StringTable.GetString(609225467)
-                Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
-                Dim _dt As New DataTable
-                _dt.Rows.Clear()
-                _da.Fill(_dt)
-                DGVNick2().DataSource = _dt
+                Dim adapter As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
+                Dim sets As New DataTable
+                sets.Rows.Clear()
+                adapter.Fill(sets)
+                DGVNick2().DataSource = sets
 
             End If
         End If
@@ -307,21 +307,21 @@ Partial Public Class frmMain
         ' An Id of 0 means no record is current, so add, delete, paste and edit all do nothing.
         If _patientId = 0 Then Exit Sub
         Dim dr As DialogResult = dlgOpen().ShowDialog
-        Dim _strin As String = String.Empty
+        Dim copyPath As String = String.Empty
         If dr = Windows.Forms.DialogResult.OK Then
             If dlgOpen().FileName = String.Empty Then Exit Sub
             ' The upload folder is created on first use so File.Copy has a target.
             If Not Directory.Exists(AppHelpers.UploadRootPath & StringTable.GetString(609225401)) Then Directory.CreateDirectory(AppHelpers.UploadRootPath & StringTable.GetString(609225401))
             Try
-                _strin = AppHelpers.UploadRootPath & StringTable.GetString(609225352) & _patientId & StringTable.GetString(609236114) &
+                copyPath = AppHelpers.UploadRootPath & StringTable.GetString(609225352) & _patientId & StringTable.GetString(609236114) &
                 dlgOpen().SafeFileName
                 ' Overwrite is on, so adding the same file name again for this record replaces the
                 ' copy on disk.
-                File.Copy(dlgOpen().FileName, _strin, True)
+                File.Copy(dlgOpen().FileName, copyPath, True)
                 ' The stored path has its quotes doubled for the SQL literal. The list receives
                 ' the undoubled path.
-                AppHelpers.ExecuteCommand(StringTable.GetString(609225318) & _patientId & StringTable.GetString(609247353) & _strin.Replace("'", "''") & StringTable.GetString(609247311))
-                AppHelpers.UpdateListBoxSelection(lstDocs(), _strin, 0, -1, True)
+                AppHelpers.ExecuteCommand(StringTable.GetString(609225318) & _patientId & StringTable.GetString(609247353) & copyPath.Replace("'", "''") & StringTable.GetString(609247311))
+                AppHelpers.UpdateListBoxSelection(lstDocs(), copyPath, 0, -1, True)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
             End Try

@@ -4,14 +4,14 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
 
-    Private Sub OnPointKeyDown(ByVal sender As Object, ByVal ee As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnPointKeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If _patientId = 0 Then Exit Sub
-        If ee.KeyCode = Keys.F11 Then
+        If e.KeyCode = Keys.F11 Then
             CallByName(sender, StringTable.GetString(609237037), CallType.Set, String.Empty)
             _hasChanges = True
         End If
 
-        If ee.KeyCode = Keys.F5 Then
+        If e.KeyCode = Keys.F5 Then
             If sender Is txtPnt1 Then
                 AppHelpers.PassIndex = LookupId(cmbPnt1.Text, True)
             ElseIf sender Is txtPnt2 Then
@@ -32,30 +32,30 @@ Partial Public Class frmMain
         End If
 
 
-        If Not ee.Control AndAlso (ee.KeyCode = Keys.Back Or _
-                                ee.KeyCode = Keys.Space Or _
-                                ee.KeyCode = Keys.Delete Or _
-                                ee.KeyCode = Keys.Up Or _
-                                ee.KeyCode = Keys.Down Or _
-                                ee.KeyCode = Keys.Decimal Or _
-                                ee.KeyCode = Keys.PrintScreen Or _
-                                ee.KeyCode = Keys.Enter Or _
-                                ee.KeyCode = Keys.Tab Or _
-                                ee.KeyCode = Keys.PageDown Or _
-                                ee.KeyCode = Keys.PageUp) Then
+        If Not e.Control AndAlso (e.KeyCode = Keys.Back Or _
+                                e.KeyCode = Keys.Space Or _
+                                e.KeyCode = Keys.Delete Or _
+                                e.KeyCode = Keys.Up Or _
+                                e.KeyCode = Keys.Down Or _
+                                e.KeyCode = Keys.Decimal Or _
+                                e.KeyCode = Keys.PrintScreen Or _
+                                e.KeyCode = Keys.Enter Or _
+                                e.KeyCode = Keys.Tab Or _
+                                e.KeyCode = Keys.PageDown Or _
+                                e.KeyCode = Keys.PageUp) Then
             _isEditing = True
             txtWord.Text = String.Empty
             _isEditing = False
         End If
 
-        If ee.Control And ee.KeyCode = Keys.Space Then
+        If e.Control And e.KeyCode = Keys.Space Then
             _isEditing = True
             WriteChosenWord(sender)
             _isEditing = False
         End If
 
 
-        If ee.KeyCode = Keys.Right Then
+        If e.KeyCode = Keys.Right Then
             Try
                 lstWord.SelectedIndex = lstWord.SelectedIndex + 1
                 _idleTicks = -3
@@ -64,7 +64,7 @@ Partial Public Class frmMain
             End Try
         End If
 
-        If ee.KeyCode = Keys.Left Then
+        If e.KeyCode = Keys.Left Then
             Try
                 lstWord.SelectedIndex = lstWord.SelectedIndex - 1
                 _idleTicks = -3
@@ -75,45 +75,45 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub SaveSet(ByVal S As String, ByVal i As Integer)
-        S = S.Replace(StringTable.GetString(609250616), String.Empty)
+    Private Sub SaveSet(ByVal setText As String, ByVal headingId As Integer)
+        setText = setText.Replace(StringTable.GetString(609250616), String.Empty)
 
-        Dim a As OleDbDataAdapter
+        Dim adapter As OleDbDataAdapter
 
-        Dim dtx As String = String.Empty & InputBox(StringTable.GetString(609237012), StringTable.GetString(609242057), String.Empty)
-        dtx = dtx.Replace(StringTable.GetString(609250616), String.Empty)
+        Dim nickname As String = String.Empty & InputBox(StringTable.GetString(609237012), StringTable.GetString(609242057), String.Empty)
+        nickname = nickname.Replace(StringTable.GetString(609250616), String.Empty)
 
-        If dtx.Length <= 1 Or dtx.Length > 15 Then
+        If nickname.Length <= 1 Or nickname.Length > 15 Then
             MsgBox(StringTable.GetString(609242074), MsgBoxStyle.Critical)
             Exit Sub
         End If
 
-        If dtx.Substring(0, 1) <> StringTable.GetString(609242034) Then dtx = StringTable.GetString(609242034) & dtx
+        If nickname.Substring(0, 1) <> StringTable.GetString(609242034) Then nickname = StringTable.GetString(609242034) & nickname
 
-        Dim tbl As DataTable
-        If S.Length > 0 Then
+        Dim sets As DataTable
+        If setText.Length > 0 Then
             Try
-                AppHelpers.ExecuteCommand(StringTable.GetString(609237446) & i & StringTable.GetString(609247353) & dtx & StringTable.GetString(609247342) & S & StringTable.GetString(609247311))
+                AppHelpers.ExecuteCommand(StringTable.GetString(609237446) & headingId & StringTable.GetString(609247353) & nickname & StringTable.GetString(609247342) & setText & StringTable.GetString(609247311))
             Catch ex As Exception
                 If ex.Message.ToLower.IndexOf(StringTable.GetString(609254101)) >= 0 Then
                     If MsgBox(StringTable.GetString(609237428) & AppHelpers.LineBreak & StringTable.GetString(609241928), MsgBoxStyle.Information Or MsgBoxStyle.YesNo) = MsgBoxResult.Yes Then
-                        AppHelpers.ExecuteCommand(StringTable.GetString(609241898) & S & StringTable.GetString(609237405) & i & StringTable.GetString(609237359) & dtx & StringTable.GetString(609250616))
+                        AppHelpers.ExecuteCommand(StringTable.GetString(609241898) & setText & StringTable.GetString(609237405) & headingId & StringTable.GetString(609237359) & nickname & StringTable.GetString(609250616))
                     End If
                 End If
             End Try
         End If
 
         AppHelpers.PauseMilliseconds(500)
-        AppHelpers.PendingText = StringTable.GetString(609237371) & i & StringTable.GetString(609237074)
-        a = New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
-        tbl = New DataTable
-        tbl.Rows.Clear()
-        a.Fill(tbl)
+        AppHelpers.PendingText = StringTable.GetString(609237371) & headingId & StringTable.GetString(609237074)
+        adapter = New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
+        sets = New DataTable
+        sets.Rows.Clear()
+        adapter.Fill(sets)
 
-        If i = -1 Then
-            DGVNick2.DataSource = tbl
+        If headingId = -1 Then
+            DGVNick2.DataSource = sets
         Else
-            dgvNick.DataSource = tbl
+            dgvNick.DataSource = sets
         End If
 
     End Sub
@@ -185,8 +185,8 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        Dim PreText As String = JoinListItems(lstDx)
-        Dim SLink As String = JoinListItems(lstDD)
+        Dim dxText As String = JoinListItems(lstDx)
+        Dim ddText As String = JoinListItems(lstDD)
 
         Dim t1 As Integer = CInt(IIf(lblVTyp.Text.IndexOf(StringTable.GetString(609253250)) = 0, 1, 0))
         Dim t2 As Integer = CInt(IIf(lblVTyp.Text.IndexOf(StringTable.GetString(609236704)) = 0, 1, 0))
@@ -223,47 +223,47 @@ Partial Public Class frmMain
                 & StringTable.GetString(609236885) & txtPnt4.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236839) & txtPnt5.Text.Replace(StringTable.GetString(609250616), StringTable.GetString(609236906)).Replace(StringTable.GetString(609242828), String.Empty) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236841) & IIf(optPnt5Lt.Checked, 0, 1) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236858) & SqlText(PreText) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236858) & SqlText(dxText) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236815) & IIf(chkDx.Checked, 1, 0) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236819) & SqlText(SLink) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236819) & SqlText(ddText) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236824) & IIf(chkDD.Checked, 1, 0) & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236780) & SqlText(txtLPan.GetDisplayText(True)) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236799) & SqlText(txtRPan.GetDisplayText(True)) _
                 & StringTable.GetString(609236738) & t1 & StringTable.GetString(609236755) & t2 _
                 & StringTable.GetString(609236197) & _visitId)
 
-            Dim C1 As New Dictionary(Of String, String)
+            Dim headings As New Dictionary(Of String, String)
 
-            AppHelpers.LoadKeyedDictionary(C1, StringTable.GetString(609236211))
+            AppHelpers.LoadKeyedDictionary(headings, StringTable.GetString(609236211))
 
             Try
 
                 If cmbPnt1.Text.Length > 1 Then
-                    If Not C1.ContainsKey(cmbPnt1.Text) Then
+                    If Not headings.ContainsKey(cmbPnt1.Text) Then
                         AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt1.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
                 If cmbPnt2.Text.Length > 1 Then
-                    If Not C1.ContainsKey(cmbPnt2.Text) Then
+                    If Not headings.ContainsKey(cmbPnt2.Text) Then
                         AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt2.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
                 If cmbPnt3.Text.Length > 1 Then
-                    If Not C1.ContainsKey(cmbPnt3.Text) Then
+                    If Not headings.ContainsKey(cmbPnt3.Text) Then
                         AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt3.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
                 If cmbPnt4.Text.Length > 1 Then
-                    If Not C1.ContainsKey(cmbPnt4.Text) Then
+                    If Not headings.ContainsKey(cmbPnt4.Text) Then
                         AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt4.Text) & StringTable.GetString(609247311))
                     End If
                 End If
 
                 If cmbPnt5.Text.Length > 1 Then
-                    If Not C1.ContainsKey(cmbPnt5.Text) Then
+                    If Not headings.ContainsKey(cmbPnt5.Text) Then
                         AppHelpers.ExecuteCommand(StringTable.GetString(609237779) & SqlText(cmbPnt5.Text) & StringTable.GetString(609247311))
                     End If
                 End If
@@ -275,15 +275,15 @@ Partial Public Class frmMain
 
 
 
-            Dim yx As String = txtPnt1.Text & StringTable.GetString(609250638) & txtPnt2.Text & StringTable.GetString(609250638) & txtPnt3.Text & StringTable.GetString(609250638) & txtPnt4.Text & StringTable.GetString(609250638) & txtPnt5.Text
-            yx = yx.Replace(StringTable.GetString(609236179), String.Empty).Replace(StringTable.GetString(609236187), String.Empty).Replace(StringTable.GetString(609236131), String.Empty).Replace(StringTable.GetString(609236139), String.Empty).Replace(StringTable.GetString(609250616), StringTable.GetString(609236906))
-            yx = yx.Replace(AppHelpers.LineBreak, StringTable.GetString(609250638)).Replace(StringTable.GetString(609236147), String.Empty).Replace(StringTable.GetString(609254673), String.Empty).Replace(StringTable.GetString(609236155), String.Empty).Replace(StringTable.GetString(609236099), String.Empty)
-            yx = yx.Replace(StringTable.GetString(609236106), String.Empty).Replace(StringTable.GetString(609236114), String.Empty).Replace(StringTable.GetString(609236122), String.Empty)
+            Dim pointText As String = txtPnt1.Text & StringTable.GetString(609250638) & txtPnt2.Text & StringTable.GetString(609250638) & txtPnt3.Text & StringTable.GetString(609250638) & txtPnt4.Text & StringTable.GetString(609250638) & txtPnt5.Text
+            pointText = pointText.Replace(StringTable.GetString(609236179), String.Empty).Replace(StringTable.GetString(609236187), String.Empty).Replace(StringTable.GetString(609236131), String.Empty).Replace(StringTable.GetString(609236139), String.Empty).Replace(StringTable.GetString(609250616), StringTable.GetString(609236906))
+            pointText = pointText.Replace(AppHelpers.LineBreak, StringTable.GetString(609250638)).Replace(StringTable.GetString(609236147), String.Empty).Replace(StringTable.GetString(609254673), String.Empty).Replace(StringTable.GetString(609236155), String.Empty).Replace(StringTable.GetString(609236099), String.Empty)
+            pointText = pointText.Replace(StringTable.GetString(609236106), String.Empty).Replace(StringTable.GetString(609236114), String.Empty).Replace(StringTable.GetString(609236122), String.Empty)
 
-            Dim bbb() As String = yx.Split(" "c)
+            Dim words() As String = pointText.Split(" "c)
 
             Dim word As String
-            For Each word In bbb
+            For Each word In words
                 AppHelpers.PendingText = word
 
                 Try
@@ -310,18 +310,18 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Function JoinListItems(ByVal lstSomeText As ListBox) As String
-        If lstSomeText.Items.Count = 0 Then
+    Private Function JoinListItems(ByVal list As ListBox) As String
+        If list.Items.Count = 0 Then
             Return String.Empty
         End If
 
-        Dim Str As String = String.Empty
-        Dim itm As String
-        For Each itm In lstSomeText.Items
-            Str = Str & StringTable.GetString(609236179) & itm
+        Dim joined As String = String.Empty
+        Dim item As String
+        For Each item In list.Items
+            joined = joined & StringTable.GetString(609236179) & item
         Next
-        Str = Str.Substring(1)
-        Return Str
+        joined = joined.Substring(1)
+        Return joined
 
     End Function
 

@@ -17,9 +17,9 @@ Partial Public Class frmMain
 
 
     Private Sub SaveDrugList(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        Dim Vendor As String = "" & InputBox(StringTable.GetString(609235502), StringTable.GetString(609235482), "")
-        Vendor = Vendor.Replace(StringTable.GetString(609250616), "")
-        If Vendor.Length < 2 Or Vendor.Length > 20 Then
+        Dim listName As String = "" & InputBox(StringTable.GetString(609235502), StringTable.GetString(609235482), "")
+        listName = listName.Replace(StringTable.GetString(609250616), "")
+        If listName.Length < 2 Or listName.Length > 20 Then
             MsgBox(StringTable.GetString(609242074), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             Return
         End If
@@ -27,12 +27,12 @@ Partial Public Class frmMain
             MsgBox(StringTable.GetString(609235946), MsgBoxStyle.Information + MsgBoxStyle.OkOnly)
             Return
         End If
-        If AppHelpers.RecordExists(StringTable.GetString(609235918) & Vendor & StringTable.GetString(609250616)) Then
+        If AppHelpers.RecordExists(StringTable.GetString(609235918) & listName & StringTable.GetString(609250616)) Then
             If MsgBox(StringTable.GetString(609235897) & AppHelpers.LineBreak & StringTable.GetString(609241928), MsgBoxStyle.Information + MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Return
-            AppHelpers.ExecuteCommand(StringTable.GetString(609235866) & Vendor & StringTable.GetString(609250616))
+            AppHelpers.ExecuteCommand(StringTable.GetString(609235866) & listName & StringTable.GetString(609250616))
         End If
         For Each AppHelpers.CurrentRow In _dataTable.Rows
-            AppHelpers.ExecuteCommand(StringTable.GetString(609235777) & Vendor & StringTable.GetString(609247342) &
+            AppHelpers.ExecuteCommand(StringTable.GetString(609235777) & listName & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609254146))) & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609255256))) & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609252666))) & StringTable.GetString(609247342) &
@@ -67,23 +67,23 @@ Partial Public Class frmMain
 
     Private Sub SaveProfile(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _patientId = 0 Then Return
-        Dim VendorPNRa As String
-        Dim VendorRa As String
-        Dim VendorLP As String = "" & InputBox(StringTable.GetString(609235014), StringTable.GetString(609235482), "")
-        VendorLP = VendorLP.Replace(StringTable.GetString(609250616), "")
-        If VendorLP.Length < 2 Or VendorLP.Length > 20 Then
+        Dim ddText As String
+        Dim dxText As String
+        Dim profileName As String = "" & InputBox(StringTable.GetString(609235014), StringTable.GetString(609235482), "")
+        profileName = profileName.Replace(StringTable.GetString(609250616), "")
+        If profileName.Length < 2 Or profileName.Length > 20 Then
             MsgBox(StringTable.GetString(609242074), MsgBoxStyle.Critical + MsgBoxStyle.OkOnly)
             Return
         End If
-        If AppHelpers.RecordExists(StringTable.GetString(609234996) & VendorLP & StringTable.GetString(609250616)) Then
+        If AppHelpers.RecordExists(StringTable.GetString(609234996) & profileName & StringTable.GetString(609250616)) Then
             If MsgBox(StringTable.GetString(609235437) & AppHelpers.LineBreak & StringTable.GetString(609241928), MsgBoxStyle.Information + MsgBoxStyle.YesNo) <> MsgBoxResult.Yes Then Return
-            AppHelpers.ExecuteCommand(StringTable.GetString(609235403) & VendorLP & StringTable.GetString(609250616))
-            AppHelpers.ExecuteCommand(StringTable.GetString(609235866) & VendorLP & StringTable.GetString(609236114) & VendorLP & StringTable.GetString(609250616))
+            AppHelpers.ExecuteCommand(StringTable.GetString(609235403) & profileName & StringTable.GetString(609250616))
+            AppHelpers.ExecuteCommand(StringTable.GetString(609235866) & profileName & StringTable.GetString(609236114) & profileName & StringTable.GetString(609250616))
         End If
-        VendorRa = JoinListItems(lstDx)
-        VendorPNRa = JoinListItems(lstDD)
+        dxText = JoinListItems(lstDx)
+        ddText = JoinListItems(lstDD)
 
-        AppHelpers.ExecuteCommand(StringTable.GetString(609235376) & VendorLP & StringTable.GetString(609247342) &
+        AppHelpers.ExecuteCommand(StringTable.GetString(609235376) & profileName & StringTable.GetString(609247342) &
             cmbPnt1.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
             cmbPnt2.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
             cmbPnt3.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
@@ -100,15 +100,15 @@ Partial Public Class frmMain
             txtPnt4.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247342) &
             txtPnt5.Text.Replace(StringTable.GetString(609250616), "") & StringTable.GetString(609247347) &
             IIf(optPnt5Lt.Checked, 0, 1) & StringTable.GetString(609247353) &
-            SqlText(VendorRa) & StringTable.GetString(609247347) &
+            SqlText(dxText) & StringTable.GetString(609247347) &
             IIf(chkDx.Checked, 1, 0) & StringTable.GetString(609247353) &
-            SqlText(VendorPNRa) & StringTable.GetString(609247347) &
+            SqlText(ddText) & StringTable.GetString(609247347) &
             IIf(chkDD.Checked, 1, 0) & StringTable.GetString(609247353) &
             SqlText(txtLPan.ValueText(True)) & StringTable.GetString(609247342) &
             SqlText(txtRPan.ValueText(True)) & StringTable.GetString(609247311))
 
         For Each AppHelpers.CurrentRow In _dataTable.Rows
-            AppHelpers.ExecuteCommand(StringTable.GetString(609235777) & VendorLP & StringTable.GetString(609236114) & VendorLP & StringTable.GetString(609247342) &
+            AppHelpers.ExecuteCommand(StringTable.GetString(609235777) & profileName & StringTable.GetString(609236114) & profileName & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609254146))) & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609255256))) & StringTable.GetString(609247342) &
                 SqlText("" & AppHelpers.CurrentRow(StringTable.GetString(609252666))) & StringTable.GetString(609247342) &
@@ -195,11 +195,11 @@ Partial Public Class frmMain
     Private Sub LoadBrands(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
         If _patientId = 0 Then Return
         Try
-            Dim Vendor As New DataTable
-            Vendor.Rows.Clear()
+            Dim brands As New DataTable
+            brands.Rows.Clear()
             Dim adapter1 As New OleDb.OleDbDataAdapter(StringTable.GetString(609226352) & SqlText("" & DGV.Item(StringTable.GetString(609246193), e.RowIndex).Value) & StringTable.GetString(609250616), AppHelpers.ConnectionString)
-            adapter1.Fill(Vendor)
-            DGVBrand.DataSource = Vendor
+            adapter1.Fill(brands)
+            DGVBrand.DataSource = brands
         Catch ex As Exception
 
         End Try

@@ -161,8 +161,8 @@ Partial Public Class frmMain
         _siteUrls.Add(StringTable.GetString(609238909), StringTable.GetString(609238872))
 
         ' Only the keys are listed. The mapped values stay in _siteUrls.
-        For Each strReasonItem As String In _siteUrls.Keys
-            cmbAdd.Items.Add(strReasonItem)
+        For Each siteName As String In _siteUrls.Keys
+            cmbAdd.Items.Add(siteName)
         Next
 
         SetupAutoComplete(txtDose, StringTable.GetString(609251796), StringTable.GetString(609252666), _doseSource)

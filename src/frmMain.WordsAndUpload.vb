@@ -4,12 +4,12 @@ Imports System.IO
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Function GetCurrentLine(ByVal e As TextBox) As String
+    Private Function GetCurrentLine(ByVal box As TextBox) As String
         Dim cAfter As Integer
         Dim strTmp As String
 
-        strTmp = e.Text
-        cAfter = e.SelectionStart
+        strTmp = box.Text
+        cAfter = box.SelectionStart
 
         Try
             '検索を開始する位置 現在のカーソル位置から前方向へ検索する
@@ -60,7 +60,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub WriteChosenWord(ByVal e As TextBox)
+    Private Sub WriteChosenWord(ByVal box As TextBox)
 
         Try
             Dim eTxt As String
@@ -71,20 +71,20 @@ Partial Public Class frmMain
             Dim eTelm As Integer
             Dim eTci As Integer
 
-            eTxt = e.Text
-            cAfter = e.SelectionStart
+            eTxt = box.Text
+            cAfter = box.SelectionStart
             itmLast = eTxt.LastIndexOf(StringTable.GetString(609242034), cAfter)
 
             If itmLast >= 0 Then
-                e.SelectionStart = itmLast
-                e.SelectionLength = cAfter - itmLast
-                e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
+                box.SelectionStart = itmLast
+                box.SelectionLength = cAfter - itmLast
+                box.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
                 Exit Sub
             End If
 
             Try
                 If lstWord().Text.Substring(0, 1) = StringTable.GetString(609242034) Then
-                    e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
+                    box.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
                     Exit Sub
                 End If
             Catch ex As Exception
@@ -119,12 +119,12 @@ Partial Public Class frmMain
             End If
             '見つかった
             If tTelm > 0 Then
-                e.SelectionStart = tTelm + 1
+                box.SelectionStart = tTelm + 1
             Else
-                e.SelectionStart = 0
+                box.SelectionStart = 0
             End If
-            e.SelectionLength = eTelm - e.SelectionStart
-            e.SelectedText = lstWord().Text
+            box.SelectionLength = eTelm - box.SelectionStart
+            box.SelectedText = lstWord().Text
 
         Catch ex As Exception
             '１つも指定文字列が見つからない
@@ -132,7 +132,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnWordDoubleClick(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnWordDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         'テキストチェンジイベント 解除
         _isEditing = True
@@ -167,7 +167,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnPointTextChanged(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnPointTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         _hasChanges = True
 
@@ -181,7 +181,7 @@ Partial Public Class frmMain
         panAuto().Visible = True
 
         ''テキストボックス 編集
-        txtWord().Text = GetCurrentLine(e)
+        txtWord().Text = GetCurrentLine(sender)
 
         ''ENTER除去
         If txtWord().Text.IndexOf(ControlChars.Cr) >= 0 Then
@@ -199,7 +199,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnIdleTick(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnIdleTick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         _idleTicks = _idleTicks + 1
 
@@ -216,14 +216,14 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnCompletionBoxLeave(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnCompletionBoxLeave(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ''タイマ 停止
         tmrAuto().Enabled = False
 
     End Sub
 
-    Private Sub OnCompletionBoxEnter(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnCompletionBoxEnter(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ''タイマ 動作
         tmrAuto().Enabled = True
@@ -306,7 +306,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnUploadClick(ByVal e As System.Object, ByVal s As System.EventArgs)
+    Private Sub OnUploadClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         If _patientId = 0 Then
             Exit Sub
@@ -444,14 +444,14 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub SwitchToEnglishKeyboard(ByVal e As System.Object, ByVal s As System.EventArgs)
+    Private Sub SwitchToEnglishKeyboard(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         NativeMethods.StartMonitor()
         tmrBtoE().Enabled = False
 
     End Sub
 
-    Private Sub SwitchBackKeyboard(ByVal e As System.Object, ByVal s As System.EventArgs)
+    Private Sub SwitchBackKeyboard(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         NativeMethods.StopMonitor()
         tmrEtoB().Enabled = False
