@@ -95,9 +95,8 @@ Partial Public Class frmMain
             strBarCode = strBarCode.Replace(AppHelpers.LineBreak, StringTable.GetString(609250638)).Replace("SET EN", String.Empty).Replace("ENTIRE SET", String.Empty).Replace("SET ENTIRE", String.Empty)
 
             'Get all the values for each different space, so ISBN and quantity separate
-            Dim strValue As String = strBarCode
             ' Only the space character separates tokens.
-            Dim arrSplit() As String = strValue.Split(" "c)
+            Dim arrSplit() As String = strBarCode.Split(" "c)
 
             'str holds the value for each field.
             For Each str As String In arrSplit
@@ -246,8 +245,7 @@ SKIPBILINSERT:
             strBarCode = strBarCode.Replace(AppHelpers.LineBreak, StringTable.GetString(609250638)).Replace("SET EN", String.Empty).Replace("ENTIRE SET", String.Empty).Replace("SET ENTIRE", String.Empty)
 
             'Get all the values for each different space, so ISBN and quantity separate
-            Dim strValue As String = strBarCode
-            Dim arrSplit() As String = strValue.Split(" "c)
+            Dim arrSplit() As String = strBarCode.Split(" "c)
 
             'str holds the value for each field.
             For Each str As String In arrSplit
