@@ -8,7 +8,7 @@ Partial Public Class frmMQAdd
     ''' While True, cmbGen_SelectedIndexChanged skips its lookup, so filling or resetting the combos
     ''' from code does not overwrite cmbTh1.
     ''' </summary>
-    Private logUI21 As Boolean = False
+    Private ignoreComboChange As Boolean = False
 
 #Region "- Form Events -"
     Public Sub New()
@@ -16,8 +16,8 @@ Partial Public Class frmMQAdd
         InitializeComponent()
     End Sub
 
-    Private Sub frmInitEvent(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        logUI21 = True
+    Private Sub frmMQAdd_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        ignoreComboChange = True
         AppHelpers.PopulateNamedValues(cmbGen, StringTable.GetString(609251528), String.Empty, False)
         AppHelpers.PopulateNamedValues(cmbTh1, StringTable.GetString(609251425), String.Empty, False)
         AppHelpers.PopulateNamedValues(cmbCNam, StringTable.GetString(609229727), String.Empty, False)
@@ -25,17 +25,17 @@ Partial Public Class frmMQAdd
         cmbCNam.Text = "Ostali"
         cmbTh1.Text = "Ostali"
         txtAdv.Font = New Font(AppHelpers.ReportSubtitle, CSng(AppHelpers.LargeFontSize))
-        logUI21 = False
+        ignoreComboChange = False
     End Sub
 #End Region
 
 #Region "- cmbGet_Events -"
-    Private Sub LoadComboBox_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCNam.LostFocus, cmbTh1.LostFocus, cmbGen.LostFocus
+    Private Sub Combo_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCNam.LostFocus, cmbTh1.LostFocus, cmbGen.LostFocus
         AppHelpers.CapitalizeWords(sender)
     End Sub
 
     Private Sub cmbGen_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbGen.SelectedIndexChanged
-        If logUI21 = True Then Exit Sub
+        If ignoreComboChange = True Then Exit Sub
         Dim objAdapter As New OleDbDataAdapter("SELECT * FROM DataTakenTemp WHERE GGr=" & CType(cmbGen.SelectedItem, ComboItem).Id & ";", AppHelpers.ConnectionString)
         Dim tblTT1 As New DataTable()
         objAdapter.Fill(tblTT1)
@@ -162,12 +162,12 @@ Partial Public Class frmMQAdd
         AppHelpers.ErrorCount = GenID
         MsgBox("Unos novog šifarnika obavljen!", MsgBoxStyle.Information)
         ' Guarded as in Load while the fields are reset.
-        logUI21 = True
+        ignoreComboChange = True
         txtDNam.Text = String.Empty
         cmbGen.Text = String.Empty
         cmbCNam.Text = "Ostali"
         cmbTh1.Text = "Ostali"
-        logUI21 = False
+        ignoreComboChange = False
 
         Me.Close()
     End Sub
