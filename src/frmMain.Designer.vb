@@ -311,7 +311,7 @@ Partial Class frmMain
         Me.TabControl12.Controls.AddRange(New System.Windows.Forms.Control() {Me.TabPage6, Me.tabHist, Me.tabTreat, Me.TabPage7})
         Me.TabControl12.Location = New System.Drawing.Point(0, 40)
         Me.TabControl12.Size = New System.Drawing.Size(1100, 680)
-        Me.TabControl12.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
+        Me.TabControl12.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
         ' In TabControl12
         Me.TabPage6.Controls.AddRange(New System.Windows.Forms.Control() {Me.Label33, Me.txtNam, Me.lblID, Me.Label13, Me.txtAge, Me.cmbAge, Me.lblSex, Me.cmbSex, Me.Label11, Me.txtCO, Me.Label29, Me.txtAddress, Me.Label14, Me.txtMob, Me.Label21, Me.txtMail, Me.Label12, Me.cmbOccu, Me.Label27, Me.lblVTyp, Me.Label42, Me.cmbVisit, Me.Label17, Me.txtTemp, Me.Label16, Me.txtBP, Me.Label8, Me.txtWt, Me.Label9, Me.txtTk, Me.Label7, Me.txtNote, Me.Label122, Me.lstDocs, Me.btnDocAdd, Me.btnDocShow, Me.btnDocRem, Me.picPrev, Me.lblTst})
         Me.TabPage6.Text = "Patient"
@@ -678,7 +678,7 @@ Partial Class frmMain
         Me.TabControl2.Controls.AddRange(New System.Windows.Forms.Control() {Me.tabDrug, Me.tabSugg, Me.TabPage5})
         Me.TabControl2.Location = New System.Drawing.Point(696, 8)
         Me.TabControl2.Size = New System.Drawing.Size(388, 636)
-        Me.TabControl2.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
+        Me.TabControl2.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
         ' In TabControl2
         Me.tabDrug.Controls.AddRange(New System.Windows.Forms.Control() {Me.lblGNam, Me.DGVBrand, Me.lblLit, Me.txtLit})
         Me.tabDrug.Text = "Drug"
@@ -764,7 +764,7 @@ Partial Class frmMain
         Me.Prg1.Visible = False
         Me.WB.Location = New System.Drawing.Point(8, 78)
         Me.WB.Size = New System.Drawing.Size(364, 520)
-        Me.WB.Anchor = CType(15, System.Windows.Forms.AnchorStyles)
+        Me.WB.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left Or System.Windows.Forms.AnchorStyles.Right
         ' In TabPage7
         Me.btnGen.Location = New System.Drawing.Point(8, 8)
         Me.btnGen.Size = New System.Drawing.Size(90, 26)
