@@ -9,6 +9,7 @@ Partial Public Class frmMain
     ''' <summary>
     ''' A pointer more than 58 pixels from the left edge sets ErrorCount to 1. Anywhere else resets
     ''' it to 0, so the value follows the last mouse move only.
+    ''' frmNew, which a click on the button opens, shows the tab of that index on its Load.
     ''' </summary>
     Private Sub OnOpenButtonMouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
         If e.X > 58 Then
