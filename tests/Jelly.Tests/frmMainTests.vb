@@ -3,7 +3,7 @@ Imports System.Reflection
 Imports System.Runtime.CompilerServices
 
 ' frmMain, the prescription window, created as frmAbout opens it, on the tests' connection. Its
-' Load stops at a hidden string, so the jobs run on the created form; the open visit (_currentId)
+' Load stops at a hidden string, so the jobs run on the created form; the open visit (_patientId)
 ' is set as opening one sets it.
 Public Class frmMainTests
     Implements IDisposable
@@ -26,7 +26,7 @@ Public Class frmMainTests
         Return GetType(frmMain).GetMethod(name, BindingFlags.Instance Or BindingFlags.NonPublic).Invoke(form, args)
     End Function
 
-    ' The visit's drug list as frmMain.5 names its columns, bound to the grid.
+    ' The visit's drug list as frmMain.DrugList.vb names its columns, bound to the grid.
     Private Function DrugList(ParamArray drugs() As String) As DataTable
         Dim table As New DataTable
         For Each column As String In {"CertificateID", "CountRow", "Board", "School", "Subject", "ISBN"}
@@ -36,7 +36,7 @@ Public Class frmMainTests
             table.Rows.Add(index + 1, 70, "Tab", drugs(index), "1+0+1", "after meal " & index)
         Next
         Member("_dataTable").SetValue(form, table)
-        form.DataGridView2.DataSource = table
+        form.DGV.DataSource = table
         Return table
     End Function
 
@@ -52,33 +52,33 @@ Public Class frmMainTests
             If TypeOf value Is Button Then Assert.True(clickOf(value) IsNot Nothing AndAlso clickOf(value).Target Is form, field.Name)
         Next
         Assert.True(form.KeyPreview)
-        Assert.Equal({"SaveRecord", "OnFormLoadOpenSettings", "OpenEditor", "AddEntry", "CopyRecords", "SaveRecord2", "LoadRecord"},
-                     {form.Button1, form.btnOpen, form.btnPreview, form.btnSvList, form.btnOpList, form.btnSvProf, form.btnOpProf}.Select(Function(b) clickOf(b).Method.Name))
+        Assert.Equal({"SaveVisit", "OpenVisit", "ShowPreview", "SaveDrugList", "OpenDrugList", "SaveProfile", "LoadProfile"},
+                     {form.btnSaveAll, form.btnOpen, form.btnPreview, form.btnSvList, form.btnOpList, form.btnSvProf, form.btnOpProf}.Select(Function(b) clickOf(b).Method.Name))
     End Sub
 
     <Fact>
     Public Sub EditFillsTheInputsFromTheRowAndCancelLeavesEditMode()
         DrugList("Napa", "Seclo")
-        Events.Raise(form.DataGridView2, "CellDoubleClick", New DataGridViewCellEventArgs(3, 1))
-        Assert.Equal({"Seclo", "Tab", "1+0+1", "after meal 1"}, {form.ComboBox5.Text, form.ComboBox4.Text, form.TextBox2.Text, form.cmbIsbnClipboard.Text})
-        Assert.True(form.ApplyButton.Enabled)
-        Assert.False(form.TabControl1.Enabled)
+        Events.Raise(form.DGV, "CellDoubleClick", New DataGridViewCellEventArgs(3, 1))
+        Assert.Equal({"Seclo", "Tab", "1+0+1", "after meal 1"}, {form.cmbDrug.Text, form.cmbForm.Text, form.txtDose.Text, form.txtDAdv.Text})
+        Assert.True(form.btnChng.Enabled)
+        Assert.False(form.TabControl2.Enabled)
 
-        Events.Raise(form.GetPreviousButton, "Click")
+        Events.Raise(form.btnCancel, "Click")
         Dim none As String = StringTable.GetString(609250638)
-        Assert.Equal({none, none, "", ""}, {form.ComboBox5.Text, form.ComboBox4.Text, form.TextBox2.Text, form.cmbIsbnClipboard.Text})
-        Assert.False(form.ApplyButton.Enabled)
-        Assert.True(form.TabControl1.Enabled)
+        Assert.Equal({none, none, "", ""}, {form.cmbDrug.Text, form.cmbForm.Text, form.txtDose.Text, form.txtDAdv.Text})
+        Assert.False(form.btnChng.Enabled)
+        Assert.True(form.TabControl2.Enabled)
     End Sub
 
     <Fact>
     Public Sub MoveStopsAtTheEndsOfTheList()
         Dim table As DataTable = DrugList("Napa", "Seclo")
         Dim said = Dialogs.Answering(DialogResult.OK, Sub()
-                                                          form.DataGridView2.CurrentCell = form.DataGridView2(3, 1)
-                                                          Events.Raise(form.Button8, "Click")
-                                                          form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
-                                                          Events.Raise(form.Button9, "Click")
+                                                          form.DGV.CurrentCell = form.DGV(3, 1)
+                                                          Events.Raise(form.btnDown, "Click")
+                                                          form.DGV.CurrentCell = form.DGV(3, 0)
+                                                          Events.Raise(form.btnUp, "Click")
                                                       End Sub)
         Assert.Empty(said)
         Assert.Equal({"Napa", "Seclo"}, table.Rows.Cast(Of DataRow).Select(Function(row) row("School")))
@@ -86,15 +86,15 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub AddAsksForADrugAndSendsANewOneToFrmMQAdd()
-        Member("_currentId").SetValue(form, 5)
-        Assert.Equal({"Zgjidhni shkollen dhe dërgueseun."}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.BrowseButton, "Click")))
+        Member("_patientId").SetValue(form, 5)
+        Assert.Equal({"Zgjidhni shkollen dhe dërgueseun."}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
 
-        form.ComboBox5.Text = "Napa Extra"
-        form.ComboBox4.Text = "Tab"
-        form.TextBox2.Text = "1+0+1"
-        form.cmbIsbnClipboard.Text = "after meal"
+        form.cmbDrug.Text = "Napa Extra"
+        form.cmbForm.Text = "Tab"
+        form.txtDose.Text = "1+0+1"
+        form.txtDAdv.Text = "after meal"
         AppHelpers.ErrorCount = 0
-        Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.BrowseButton, "Click"))
+        Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnAdd, "Click"))
         Dim board = AppServices.Forms.NewBoardForm
         Assert.Equal({"Napa Extra", "Tab", "1+0+1", "after meal"}, {board.txtDNam.Text, board.txtForm.Text, board.txtDose.Text, board.txtAdv.Text})
         Assert.Equal({2, "Diçka shkoi keq."}, {said.Count, said.Last()})
@@ -107,41 +107,41 @@ Public Class frmMainTests
         DrugList("Napa")
         Dim header As New DataGridViewCellMouseEventArgs(0, -1, 0, 0, New MouseEventArgs(MouseButtons.Left, 2, 0, 0, 0))
         Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub()
-                                                            For Each handler As String In {"HandleCellMouseClick", "FillDetailsFromRow", "OnFieldGridCellMouseMove", "OnTreeGridCellMouseMove"}
+                                                            For Each handler As String In {"InsertAdviceSet", "FillDetailsFromRow", "PickClassBrand", "PickGenericBrand"}
                                                                 Run(handler, Nothing, header)
                                                             Next
-                                                            For Each handler As String In {"GridCellClick", "OnGridCellDoubleClick", "OpenLinkInBrowser", "LoadFieldGrid", "ApplyCellEdit"}
+                                                            For Each handler As String In {"EditDoubleClickedRow", "PickGeneric", "OpenLinkInBrowser", "LoadGenericBrands", "ReplaceDrugByBrand"}
                                                                 Run(handler, Nothing, New DataGridViewCellEventArgs(0, -1))
                                                             Next
                                                         End Sub))
-        Assert.False(form.ApplyButton.Enabled)
+        Assert.False(form.btnChng.Enabled)
     End Sub
 
     ' The drug and form lists as the window's Load fills them: the empty choice first, then the
     ' list's entries.
     Private Sub DrugChoices()
         Dim none As String = StringTable.GetString(609250638)
-        form.ComboBox5.Items.AddRange({none, New ComboItem(3, "Napa")})
-        form.ComboBox4.Items.AddRange({none, New ComboItem(1, "Tab")})
+        form.cmbDrug.Items.AddRange({none, New ComboItem(3, "Napa")})
+        form.cmbForm.Items.AddRange({none, New ComboItem(1, "Tab")})
     End Sub
 
     <Fact>
     Public Sub AddGoesOnWithNoDrugChosenAndTellsWhenTheFormIsNotRecorded()
-        Member("_currentId").SetValue(form, 5)
+        Member("_patientId").SetValue(form, 5)
         Dim table As DataTable = DrugList()
         DrugChoices()
-        form.ComboBox5.Text = ""
-        form.cmbIsbnClipboard.Text = "after meal"
-        Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.BrowseButton, "Click")))
+        form.cmbDrug.Text = ""
+        form.txtDAdv.Text = "after meal"
+        Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
         Assert.Equal({"after meal"}, table.Rows.Cast(Of DataRow).Select(Function(row) row("ISBN")))
 
         ' A form typed, not chosen from its list, can't be recorded with the drug: the user is told.
         Member("_ignoreComboChange").SetValue(form, True)
-        form.ComboBox5.SelectedIndex = 1
+        form.cmbDrug.SelectedIndex = 1
         Member("_ignoreComboChange").SetValue(form, False)
-        form.ComboBox4.Text = "Syrup"
-        form.cmbIsbnClipboard.Text = "before meal"
-        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.BrowseButton, "Click")))
+        form.cmbForm.Text = "Syrup"
+        form.txtDAdv.Text = "before meal"
+        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
         Assert.Equal(2, table.Rows.Count)
     End Sub
 
@@ -149,22 +149,22 @@ Public Class frmMainTests
     Public Sub UpdateGoesOnWithNoDrugChosen()
         DrugList("Napa")
         DrugChoices()
-        form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
-        form.ComboBox5.Text = ""
-        form.cmbIsbnClipboard.Text = "after meal"
-        Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.ApplyButton, "Click"))
-        Assert.Equal({0, 0}, {form.ComboBox5.SelectedIndex, form.ComboBox4.SelectedIndex})
+        form.DGV.CurrentCell = form.DGV(3, 0)
+        form.cmbDrug.Text = ""
+        form.txtDAdv.Text = "after meal"
+        Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnChng, "Click"))
+        Assert.Equal({0, 0}, {form.cmbDrug.SelectedIndex, form.cmbForm.SelectedIndex})
     End Sub
 
     <Fact>
     Public Sub ChoosingADrugsEntryTellsWhenItIsNotWritten()
         Dim table As DataTable = DrugList("Napa")
-        form.DataGridView2.CurrentCell = form.DataGridView2(3, 0)
+        form.DGV.CurrentCell = form.DGV(3, 0)
         Dim entries As New DataTable
         entries.Columns.Add("Name")
         entries.Rows.Add("Napa Extra")
-        form.DataGridView1.DataSource = entries
-        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.DataGridView1, "CellDoubleClick", New DataGridViewCellEventArgs(0, 0))))
+        form.DGVBrand.DataSource = entries
+        Assert.Single(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.DGVBrand, "CellDoubleClick", New DataGridViewCellEventArgs(0, 0))))
         Assert.Equal("Napa", table.Rows(0)("School"))
     End Sub
 
@@ -183,26 +183,26 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub DxAndDDRemoveTheirSelectedItem()
-        Member("_currentId").SetValue(form, 5)
-        form.ItemListBox.Items.AddRange({"Typhoid", "Malaria"})
-        form.ItemListBox.SelectedIndex = 0
-        form.GetItemsListBox.Items.AddRange({"Dengue", "Flu"})
-        form.GetItemsListBox.SelectedIndex = 1
+        Member("_patientId").SetValue(form, 5)
+        form.lstDx.Items.AddRange({"Typhoid", "Malaria"})
+        form.lstDx.SelectedIndex = 0
+        form.lstDD.Items.AddRange({"Dengue", "Flu"})
+        form.lstDD.SelectedIndex = 1
         Events.Raise(form.btnDxRem, "Click")
         Events.Raise(form.btnDDRem, "Click")
-        Assert.Equal({"Malaria"}, form.ItemListBox.Items.Cast(Of String)())
-        Assert.Equal({"Dengue"}, form.GetItemsListBox.Items.Cast(Of String)())
+        Assert.Equal({"Malaria"}, form.lstDx.Items.Cast(Of String)())
+        Assert.Equal({"Dengue"}, form.lstDD.Items.Cast(Of String)())
     End Sub
 
     <Fact>
     Public Sub TypingInAPointListsItsLineAndCtrlSpaceWritesTheChosenWordThere()
-        Member("_currentId").SetValue(form, 5)
-        form.GetFilterListBox.Items.AddRange({"Paracetamol", "Pantoprazole"})
-        Dim box As TextBox = form.GetFourthTextBox
+        Member("_patientId").SetValue(form, 5)
+        form.lstWord.Items.AddRange({"Paracetamol", "Pantoprazole"})
+        Dim box As TextBox = form.txtPnt1
         box.Text = "Fever" & vbLf & "Pan"
         box.SelectionStart = box.TextLength
         Events.Raise(box, "TextChanged")
-        Assert.Equal("Pan", form.GetSearchTextBox.Text)
+        Assert.Equal("Pan", form.txtWord.Text)
 
         Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Right))
         Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Right))
@@ -213,25 +213,25 @@ Public Class frmMainTests
         box.Text = "Fever" & vbCrLf & "Pan" & vbCrLf & "Cough"
         box.SelectionStart = 10
         Events.Raise(box, "TextChanged")
-        Assert.Equal("Pan", form.GetSearchTextBox.Text)
+        Assert.Equal("Pan", form.txtWord.Text)
         Events.Raise(box, "KeyDown", New KeyEventArgs(Keys.Control Or Keys.Space))
         Assert.Equal("Fever" & vbCrLf & "Pantoprazole" & vbCrLf & "Cough", box.Text)
     End Sub
 
     <Fact>
     Public Sub SaveAsksForTheAgeAndTheName()
-        Member("_currentId").SetValue(form, 5)
-        Assert.Equal({StringTable.GetString(609248144)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.Button1, "Click")))
-        form.GetNumberTextBox.Text = "40"
-        Assert.Equal({StringTable.GetString(609248104)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.Button1, "Click")))
+        Member("_patientId").SetValue(form, 5)
+        Assert.Equal({StringTable.GetString(609248144)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSaveAll, "Click")))
+        form.txtAge.Text = "40"
+        Assert.Equal({StringTable.GetString(609248104)}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSaveAll, "Click")))
     End Sub
 
     <Fact>
     Public Sub ClosingAsksToSaveOnlyAChangedOpenVisit()
         Dim closing As New FormClosingEventArgs(CloseReason.UserClosing, False)
-        Member("_currentId").SetValue(form, 5)
+        Member("_patientId").SetValue(form, 5)
         Assert.Empty(Dialogs.Answering(DialogResult.No, Sub() Events.Raise(form, "FormClosing", closing)))
-        form.GetNinthTextBox.Text = "Rahim"
+        form.txtNam.Text = "Rahim"
         Assert.Equal({StringTable.GetString(609230993)}, Dialogs.Answering(DialogResult.No, Sub() Events.Raise(form, "FormClosing", closing)))
     End Sub
 
@@ -240,14 +240,14 @@ Public Class frmMainTests
         AppHelpers.ReportSequence = 7
         AppHelpers.LastSequence = 70
         AppHelpers.TempLabel = "14/12/2026"
-        ' frmNew, then the profile list LoadRecord opens for the visit (frmSOpt).
+        ' frmNew, then the profile list LoadProfile opens for the visit (frmSOpt).
         Assert.Equal(2, Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnOpen, "Click")).Count)
-        Assert.Equal({7, 70}, {Member("_currentId").GetValue(form), Member("_currentId2").GetValue(form)})
+        Assert.Equal({7, 70}, {Member("_patientId").GetValue(form), Member("_visitId").GetValue(form)})
     End Sub
 
     <Fact>
     Public Sub SetAndProfileOpenTheirLists()
-        Member("_currentId").SetValue(form, 7)
+        Member("_patientId").SetValue(form, 7)
         Assert.Equal(2, Dialogs.Answering(DialogResult.Cancel, Sub()
                                                                    Events.Raise(form.btnOpList, "Click")
                                                                    Events.Raise(form.btnOpProf, "Click")
@@ -256,9 +256,9 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub PreviewHandsTheVisitToThePrintPreview()
-        Member("_currentId").SetValue(form, 7)
-        Member("_currentId2").SetValue(form, 70)
-        Member("_currentName").SetValue(form, "14/12/2026")
+        Member("_patientId").SetValue(form, 7)
+        Member("_visitId").SetValue(form, 70)
+        Member("_visitDate").SetValue(form, "14/12/2026")
         Events.Raise(form.btnPreview, "Click")
         Dim preview As Form = AppServices.Forms.ExportItems
         Assert.True(preview.Visible)

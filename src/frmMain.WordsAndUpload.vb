@@ -4,12 +4,12 @@ Imports System.IO
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
-    Private Function GetCurrentLine(ByVal e As TextBox) As String
+    Private Function GetCurrentLine(ByVal box As TextBox) As String
         Dim cAfter As Integer
         Dim strTmp As String
 
-        strTmp = e.Text
-        cAfter = e.SelectionStart
+        strTmp = box.Text
+        cAfter = box.SelectionStart
 
         Try
             '検索を開始する位置 現在のカーソル位置から前方向へ検索する
@@ -60,7 +60,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub SelectCurrentLine(ByVal e As TextBox)
+    Private Sub WriteChosenWord(ByVal box As TextBox)
 
         Try
             Dim eTxt As String
@@ -71,20 +71,20 @@ Partial Public Class frmMain
             Dim eTelm As Integer
             Dim eTci As Integer
 
-            eTxt = e.Text
-            cAfter = e.SelectionStart
+            eTxt = box.Text
+            cAfter = box.SelectionStart
             itmLast = eTxt.LastIndexOf(StringTable.GetString(609242034), cAfter)
 
             If itmLast >= 0 Then
-                e.SelectionStart = itmLast
-                e.SelectionLength = cAfter - itmLast
-                e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(GetFilterListBox().Text) & StringTable.GetString(609250616))
+                box.SelectionStart = itmLast
+                box.SelectionLength = cAfter - itmLast
+                box.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
                 Exit Sub
             End If
 
             Try
-                If GetFilterListBox().Text.Substring(0, 1) = StringTable.GetString(609242034) Then
-                    e.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(GetFilterListBox().Text) & StringTable.GetString(609250616))
+                If lstWord().Text.Substring(0, 1) = StringTable.GetString(609242034) Then
+                    box.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
                     Exit Sub
                 End If
             Catch ex As Exception
@@ -119,12 +119,12 @@ Partial Public Class frmMain
             End If
             '見つかった
             If tTelm > 0 Then
-                e.SelectionStart = tTelm + 1
+                box.SelectionStart = tTelm + 1
             Else
-                e.SelectionStart = 0
+                box.SelectionStart = 0
             End If
-            e.SelectionLength = eTelm - e.SelectionStart
-            e.SelectedText = GetFilterListBox().Text
+            box.SelectionLength = eTelm - box.SelectionStart
+            box.SelectedText = lstWord().Text
 
         Catch ex As Exception
             '１つも指定文字列が見つからない
@@ -132,7 +132,7 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub FocusActiveBox(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnWordDoubleClick(ByVal sender As Object, ByVal e As System.EventArgs)
 
         'テキストチェンジイベント 解除
         _isEditing = True
@@ -141,21 +141,21 @@ Partial Public Class frmMain
 
         Select Case AppHelpers.Attempts
             Case 7
-                htb = GetFourthTextBox()
+                htb = txtPnt1()
             Case 8
-                htb = GetFifteenthTextBox()
+                htb = txtPnt2()
             Case 9
-                htb = GetThirdTextBox()
+                htb = txtPnt3()
             Case 10
-                htb = GetFifthTextBox()
+                htb = txtPnt4()
             Case 11
-                htb = GetSecondTextBox()
+                htb = txtPnt5()
             Case 100
-                htb = cmbIsbnClipboard()
+                htb = txtDAdv()
         End Select
 
         Try
-            SelectCurrentLine(htb)
+            WriteChosenWord(htb)
 
             htb.Focus()
         Catch ex As Exception
@@ -167,78 +167,78 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnEditorTextChanged(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnPointTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        _hasLoaded = True
+        _hasChanges = True
 
         ''テキストチェンジ 有効?
         If _isEditing Then Exit Sub
 
         ''カウンタ リセット
-        _historyPosition = 0
+        _idleTicks = 0
 
         ''リスト表示 ON
-        Panel7().Visible = True
+        panAuto().Visible = True
 
         ''テキストボックス 編集
-        GetSearchTextBox().Text = GetCurrentLine(e)
+        txtWord().Text = GetCurrentLine(sender)
 
         ''ENTER除去
-        If GetSearchTextBox().Text.IndexOf(ControlChars.Cr) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(ControlChars.Cr) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
-        If GetSearchTextBox().Text.IndexOf(ControlChars.Lf) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(ControlChars.Lf) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
         ''区切り文字除去
-        If GetSearchTextBox().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
     End Sub
 
-    Private Sub OnIdleTick(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnIdleTick(ByVal sender As Object, ByVal e As System.EventArgs)
 
-        _historyPosition = _historyPosition + 1
+        _idleTicks = _idleTicks + 1
 
         ''表示カウンタ
-        If _historyPosition > 3 Then
+        If _idleTicks > 3 Then
 
             ''ラベル 非表示
-            GetLabel1().Visible = False
+            lblMsg().Visible = False
 
             ''リスト 非表示
-            Panel7().Visible = False
+            panAuto().Visible = False
 
         End If
 
     End Sub
 
-    Private Sub OnPanelLeave(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnCompletionBoxLeave(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ''タイマ 停止
-        GetIdleTimer().Enabled = False
+        tmrAuto().Enabled = False
 
     End Sub
 
-    Private Sub OnPanelEnter(ByVal e As Object, ByVal s As System.EventArgs)
+    Private Sub OnCompletionBoxEnter(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ''タイマ 動作
-        GetIdleTimer().Enabled = True
+        tmrAuto().Enabled = True
 
     End Sub
 
 
-    Private Sub OnEditorKeyDown2(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnWordListKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If e.KeyCode = Keys.Delete Then
 
-            AppHelpers.ExecuteCommand(StringTable.GetString(609225523) & SqlText(GetFilterListBox().Text) & StringTable.GetString(609250616))
+            AppHelpers.ExecuteCommand(StringTable.GetString(609225523) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
 
-            Dim dTbl As DataTable = GetFilterListBox().DataSource
-            AppHelpers.CurrentRow = dTbl.DefaultView.Item(GetFilterListBox().SelectedIndex).Row
+            Dim dTbl As DataTable = lstWord().DataSource
+            AppHelpers.CurrentRow = dTbl.DefaultView.Item(lstWord().SelectedIndex).Row
             AppHelpers.CurrentRow.Delete()
 
         ElseIf e.KeyCode = Keys.Enter Then
@@ -249,21 +249,21 @@ Partial Public Class frmMain
 
             Select Case AppHelpers.Attempts
                 Case 7
-                    htb = GetFourthTextBox()
+                    htb = txtPnt1()
                 Case 8
-                    htb = GetFifteenthTextBox()
+                    htb = txtPnt2()
                 Case 9
-                    htb = GetThirdTextBox()
+                    htb = txtPnt3()
                 Case 10
-                    htb = GetFifthTextBox()
+                    htb = txtPnt4()
                 Case 11
-                    htb = GetSecondTextBox()
+                    htb = txtPnt5()
                 Case 100
-                    htb = cmbIsbnClipboard()
+                    htb = txtDAdv()
             End Select
 
             Try
-                SelectCurrentLine(htb)
+                WriteChosenWord(htb)
 
                 htb.Focus()
             Catch ex As Exception
@@ -276,51 +276,51 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnEditorActivated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub OnAdviceTextChanged(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ''テキストチェンジ 有効?
         If _isEditing Then Exit Sub
 
         ''カウンタ リセット
-        _historyPosition = 0
+        _idleTicks = 0
 
         ''リスト表示 ON
-        Panel7().Visible = True
+        panAuto().Visible = True
 
         ''テキストボックス 編集
-        GetSearchTextBox().Text = GetCurrentLine(cmbIsbnClipboard())
+        txtWord().Text = GetCurrentLine(txtDAdv())
 
         ''ENTER除去
-        If GetSearchTextBox().Text.IndexOf(ControlChars.Cr) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(ControlChars.Cr) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
-        If GetSearchTextBox().Text.IndexOf(ControlChars.Lf) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(ControlChars.Lf) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
         ''区切り文字除去
-        If GetSearchTextBox().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
-            GetSearchTextBox().Text = String.Empty
+        If txtWord().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
+            txtWord().Text = String.Empty
         End If
 
     End Sub
 
-    Private Sub OnExportClick(ByVal e As System.Object, ByVal s As System.EventArgs)
+    Private Sub OnUploadClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        If _currentId = 0 Then
+        If _patientId = 0 Then
             Exit Sub
         End If
 
         Me.Cursor = Cursors.WaitCursor
-        GetNextButton().Enabled = False
+        btnUpload().Enabled = False
 
         Dim strOut As String = String.Empty
-        AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609225501))
+        AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609225501))
 
         ''レポート文字列生成
         strOut = BuildReportText()
-        AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609224928))
+        AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609224928))
 
         ''出来上がりファイル名生成 → ファイル出力
         Dim tWrite As String = AppHelpers.ClientName & StringTable.GetString(609224947)
@@ -332,11 +332,11 @@ Partial Public Class frmMain
             If Not (hcret = StringTable.GetString(609239878)) Then
                 Throw New Exception(hcret)
             End If
-            AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609224904))
+            AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609224904))
 
             ''ﾌｧｲﾙ転送
             AppHelpers.UploadArchive(tWrite)
-            AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609224923))
+            AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609224923))
             AppHelpers.PauseMilliseconds(3)
 
             ''HPから Check用HTML 取得
@@ -352,8 +352,8 @@ Partial Public Class frmMain
         End Try
 
         Me.Cursor = Cursors.Default
-        GetNextButton().Enabled = True
-        AppHelpers.AssignTextAndRefresh(GetNextButton(), StringTable.GetString(609225210))
+        btnUpload().Enabled = True
+        AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609225210))
 
     End Sub
 
@@ -361,7 +361,7 @@ Partial Public Class frmMain
 
         Dim strHT(2) As String
 
-        Dim stHT As String = StringTable.GetString(609225165) & _currentId2
+        Dim stHT As String = StringTable.GetString(609225165) & _visitId
         AppHelpers.Reader = AppHelpers.ExecuteReader(stHT)
 
         If AppHelpers.Reader.HasRows = False Then
@@ -383,7 +383,7 @@ Partial Public Class frmMain
                 & StringTable.GetString(609224976)
             AppHelpers.Reader.Close()
 
-            stHT = StringTable.GetString(609224417) & _currentId2
+            stHT = StringTable.GetString(609224417) & _visitId
             AppHelpers.Reader = AppHelpers.ExecuteReader(stHT)
             AppHelpers.Reader.Read()
 
@@ -411,7 +411,7 @@ Partial Public Class frmMain
                 & StringTable.GetString(609224414)
             AppHelpers.Reader.Close()
 
-            stHT = StringTable.GetString(609237897) & _currentId2
+            stHT = StringTable.GetString(609237897) & _visitId
             AppHelpers.Reader = AppHelpers.ExecuteReader(stHT)
 
             strHT(2) = StringTable.GetString(609224366)
@@ -432,7 +432,7 @@ Partial Public Class frmMain
 
     End Function
 
-    Private Sub OnButtonKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnDrugGridKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If e.KeyCode = Keys.Delete Then
             btnDel.PerformClick()
@@ -444,43 +444,43 @@ Partial Public Class frmMain
 
     End Sub
 
-    Private Sub OnStartClick(ByVal e As System.Object, ByVal s As System.EventArgs)
+    Private Sub SwitchToEnglishKeyboard(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         NativeMethods.StartMonitor()
-        GetAnimationTimer().Enabled = False
+        tmrBtoE().Enabled = False
 
     End Sub
 
-    Private Sub OnStopClick(ByVal e As System.Object, ByVal s As System.EventArgs)
+    Private Sub SwitchBackKeyboard(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         NativeMethods.StopMonitor()
         tmrEtoB().Enabled = False
 
     End Sub
 
-    Private Sub OnGridKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub OnFormGridKeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
 
         If e.KeyCode = Keys.Delete Then
 
-            If GetFirstGrid().Rows.Count = 0 Then Exit Sub
+            If DGVForm().Rows.Count = 0 Then Exit Sub
 
             If MsgBox(StringTable.GetString(609224321), vbYesNo + vbInformation) = vbNo Then Exit Sub
-            AppHelpers.ExecuteCommand(StringTable.GetString(609241810) & GetFirstGrid().Item(0, GetFirstGrid().CurrentRow.Index).Value)
+            AppHelpers.ExecuteCommand(StringTable.GetString(609241810) & DGVForm().Item(0, DGVForm().CurrentRow.Index).Value)
 
             MsgBox(StringTable.GetString(609241786), MsgBoxStyle.Information)
 
-            AppHelpers.PendingText = StringTable.GetString(609226545) & CType(ComboBox5.SelectedItem, ComboItem).Id
+            AppHelpers.PendingText = StringTable.GetString(609226545) & CType(cmbDrug.SelectedItem, ComboItem).Id
 
             Dim APData As OleDbDataAdapter = New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
             Dim tAto As DataTable = New DataTable()
 
             APData.Fill(tAto)
-            GetFirstGrid().DataSource = tAto
+            DGVForm().DataSource = tAto
         End If
 
     End Sub
 
-    Private Sub OnCloseClick(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        AppHelpers.CleanTextBoxText(TextBox2)
+    Private Sub OnDoseLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        AppHelpers.CleanTextBoxText(txtDose)
     End Sub
 End Class

@@ -9,8 +9,9 @@ Partial Public Class frmMain
     ''' <summary>
     ''' A pointer more than 58 pixels from the left edge sets ErrorCount to 1. Anywhere else resets
     ''' it to 0, so the value follows the last mouse move only.
+    ''' frmNew, which a click on the button opens, shows the tab of that index on its Load.
     ''' </summary>
-    Private Sub OnSplitterMouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
+    Private Sub OnOpenButtonMouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
         If e.X > 58 Then
             ErrorCount = 1
         Else
@@ -25,50 +26,50 @@ Partial Public Class frmMain
 
         ' These two selections are made before _ignoreComboChange is raised, so they are not
         ' masked by it.
-        GetSecondComboBox.SelectedIndex = 0
-        GetFirstComboBox.SelectedIndex = 0
+        cmbOccu.SelectedIndex = 0
+        cmbAge.SelectedIndex = 0
 
         ' The flag stays raised while the combo boxes are filled and preselected. It is cleared
         ' again before LoadFontsAndData runs.
         _ignoreComboChange = True
 
-        PopulateNamedValues(ComboBox5, StringTable.GetString(609238096), String.Empty, False)
-        PopulateNamedValues(ComboBox1, StringTable.GetString(609251528), String.Empty, False)
-        PopulateNamedValues(ComboBox2, StringTable.GetString(609251425), String.Empty, False)
+        PopulateNamedValues(cmbDrug, StringTable.GetString(609238096), String.Empty, False)
+        PopulateNamedValues(cmbVGNam, StringTable.GetString(609251528), String.Empty, False)
+        PopulateNamedValues(cmbView, StringTable.GetString(609251425), String.Empty, False)
 
-        PopulateNamedValues(ComboBox4, StringTable.GetString(609238031), String.Empty, False)
+        PopulateNamedValues(cmbForm, StringTable.GetString(609238031), String.Empty, False)
 
-        PopulateListItems(ThemeComboBox, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
-        PopulateListItems(GetModeComboBox, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
+        PopulateListItems(cmbDx, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
+        PopulateListItems(cmbDD, StringTable.GetString(609238512), String.Empty, False, False, Nothing)
 
         ' The extra entry goes in at index 0, so selecting index 0 below picks it rather than the
         ' first loaded value.
-        ComboBox5.Items.Insert(0, StringTable.GetString(609250638))
+        cmbDrug.Items.Insert(0, StringTable.GetString(609250638))
 
-        ComboBox4.Items.Insert(0, StringTable.GetString(609250638))
+        cmbForm.Items.Insert(0, StringTable.GetString(609250638))
 
-        ComboBox4.SelectedIndex = 0
-        ComboBox5.SelectedIndex = 0
+        cmbForm.SelectedIndex = 0
+        cmbDrug.SelectedIndex = 0
 
 
         _ignoreComboChange = False
 
         LoadFontsAndData()
-        GetLevelGauge.Body.Visible = False
-        GetProgressGauge.Body.Visible = False
+        txtLPan.Body.Visible = False
+        txtRPan.Body.Visible = False
 
         ' Reparents the close button from its container onto the form itself.
         btnExit.Parent = Me
 
-        ToolTip1.SetToolTip(DataGridView5, StringTable.GetString(609238436))
-        ToolTip1.SetToolTip(DataGridView3, StringTable.GetString(609238436))
-        ToolTip1.SetToolTip(GetGrid2, StringTable.GetString(609238421))
+        ToolTip12.SetToolTip(DGVT2, StringTable.GetString(609238436))
+        ToolTip12.SetToolTip(DGVT1, StringTable.GetString(609238436))
+        ToolTip12.SetToolTip(DGVview, StringTable.GetString(609238421))
 
     End Sub
 
 #Region "FORM CLOSING"
 
-    Private Sub OnFormLoadOpenSettings(ByVal sender As System.Object, _
+    Private Sub OpenVisit(ByVal sender As System.Object, _
                                         ByVal e As System.EventArgs)
 
         ' When the limit is reached, the form closes instead of opening the dialog.
@@ -84,10 +85,10 @@ Partial Public Class frmMain
 
             ' A ReportSequence of 0 means nothing was chosen, so the current record stays loaded.
             If ReportSequence <> 0 Then
-                _currentId = ReportSequence
-                _currentId2 = LastSequence
-                _currentName = TempLabel
-                LoadRecord(sender, e)
+                _patientId = ReportSequence
+                _visitId = LastSequence
+                _visitDate = TempLabel
+                LoadProfile(sender, e)
             Else
                 Exit Sub
             End If
@@ -100,13 +101,13 @@ Partial Public Class frmMain
 
 
         ' Only prompts once a record has loaded and its id is positive. A fresh form never asks.
-        If _hasLoaded And _currentId > 0 Then
+        If _hasChanges And _patientId > 0 Then
 
             If MsgBox(StringTable.GetString(609230993), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.Yes Then
 
                 ' This runs the same handler as Ctrl+S. The form then waits one second before
                 ' going on.
-                Button1.PerformClick()
+                btnSaveAll.PerformClick()
                 PauseMilliseconds(1000)
 
             End If
@@ -117,7 +118,7 @@ Partial Public Class frmMain
     End Sub
 
 
-    Private Sub SelectWindowMenuItem(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
+    Private Sub CheckWindowButton(ByVal sender As Object, ByVal e As EventArgs) Handles Me.Activated
 
         ' If no window button has this key, tBtn is Nothing and the failed Checked assignment is
         ' skipped.
@@ -148,47 +149,47 @@ Partial Public Class frmMain
 
     Private Sub LoadFontsAndData()
 
-        _nicknameMap.Add(StringTable.GetString(609230916), StringTable.GetString(609253065))
-        _nicknameMap.Add(StringTable.GetString(609230881), StringTable.GetString(609230861))
-        _nicknameMap.Add(StringTable.GetString(609231313), StringTable.GetString(609231265))
-        _nicknameMap.Add(StringTable.GetString(609231241), StringTable.GetString(609231211))
-        _nicknameMap.Add(StringTable.GetString(609231178), StringTable.GetString(609231159))
-        _nicknameMap.Add(StringTable.GetString(609238779), StringTable.GetString(609238693))
-        _nicknameMap.Add(StringTable.GetString(609238657), StringTable.GetString(609238681))
-        _nicknameMap.Add(StringTable.GetString(609238648), StringTable.GetString(609238623))
-        _nicknameMap.Add(StringTable.GetString(609238549), StringTable.GetString(609239039))
-        _nicknameMap.Add(StringTable.GetString(609239006), StringTable.GetString(609238970))
-        _nicknameMap.Add(StringTable.GetString(609238909), StringTable.GetString(609238872))
+        _siteUrls.Add(StringTable.GetString(609230916), StringTable.GetString(609253065))
+        _siteUrls.Add(StringTable.GetString(609230881), StringTable.GetString(609230861))
+        _siteUrls.Add(StringTable.GetString(609231313), StringTable.GetString(609231265))
+        _siteUrls.Add(StringTable.GetString(609231241), StringTable.GetString(609231211))
+        _siteUrls.Add(StringTable.GetString(609231178), StringTable.GetString(609231159))
+        _siteUrls.Add(StringTable.GetString(609238779), StringTable.GetString(609238693))
+        _siteUrls.Add(StringTable.GetString(609238657), StringTable.GetString(609238681))
+        _siteUrls.Add(StringTable.GetString(609238648), StringTable.GetString(609238623))
+        _siteUrls.Add(StringTable.GetString(609238549), StringTable.GetString(609239039))
+        _siteUrls.Add(StringTable.GetString(609239006), StringTable.GetString(609238970))
+        _siteUrls.Add(StringTable.GetString(609238909), StringTable.GetString(609238872))
 
-        ' Only the keys are listed. The mapped values stay in _nicknameMap.
-        For Each strReasonItem As String In _nicknameMap.Keys
-            ComboBox3.Items.Add(strReasonItem)
+        ' Only the keys are listed. The mapped values stay in _siteUrls.
+        For Each siteName As String In _siteUrls.Keys
+            cmbAdd.Items.Add(siteName)
         Next
 
-        SetupAutoComplete(TextBox2, StringTable.GetString(609251796), StringTable.GetString(609252666), _addSource)
-        SetupAutoComplete(GetThirteenthTextBox, StringTable.GetString(609247783), StringTable.GetString(609248449), _autoCompleteItems)
-        SetupAutoComplete(SearchTextBox, StringTable.GetString(609247764), StringTable.GetString(609248787), _autoCompleteHistory)
+        SetupAutoComplete(txtDose, StringTable.GetString(609251796), StringTable.GetString(609252666), _doseSource)
+        SetupAutoComplete(txtAddress, StringTable.GetString(609247783), StringTable.GetString(609248449), _addressSource)
+        SetupAutoComplete(txtCO, StringTable.GetString(609247764), StringTable.GetString(609248787), _complaintSource)
 
-        CommentTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        PathTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        DescriptionTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        ValueTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        NameTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFourthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFifteenthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetThirdTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFifthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetSecondTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        cmbIsbnClipboard.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt1.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt2.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt3.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt4.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt5.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt1.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt2.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt3.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt4.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtPnt5.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtDAdv.Font = New Font(ReportSubtitle, LargeFontSize)
 
         ' The filter list uses a fixed size of 10, not LargeFontSize.
-        GetFilterListBox.Font = New Font(ReportSubtitle, 10)
+        lstWord.Font = New Font(ReportSubtitle, 10)
         ' Columns are looked up by name. An unknown name throws and stops the rest of the load.
-        GetThirdGrid.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetSuggestionGrid.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        DataGridView2.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFirstGrid.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        PreviewControl.DropDownList.Font = New Font(ReportSubtitle, LargeFontSize)
+        dgvNick.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
+        DGVNick2.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
+        DGV.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
+        DGVForm.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
+        txtNote.DropDownList.Font = New Font(ReportSubtitle, LargeFontSize)
 
         Dim daData As New OleDb.OleDbDataAdapter(StringTable.GetString(609238808), ConnectionString)
         daData.Fill(_wordTable)
@@ -211,8 +212,8 @@ Partial Public Class frmMain
         End While
 
         ' Bound after the merge, so the list shows both the adapter rows and the reader rows.
-        GetFilterListBox.DataSource = _wordTable
-        GetFilterListBox.DisplayMember = StringTable.GetString(609238176)
+        lstWord.DataSource = _wordTable
+        lstWord.DisplayMember = StringTable.GetString(609238176)
 
         Dim daData2 As New OleDb.OleDbDataAdapter(StringTable.GetString(609238198), ConnectionString)
         daData2.Fill(_briefTable)
@@ -225,7 +226,7 @@ Partial Public Class frmMain
     ''' </summary>
     Private Sub OnShortcutKeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.Control = True And e.KeyCode = Keys.S Then
-            Button1.PerformClick()
+            btnSaveAll.PerformClick()
         End If
 
         If e.Control = True And e.KeyCode = Keys.O Then
