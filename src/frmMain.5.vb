@@ -38,12 +38,12 @@ Partial Public Class frmMain
         If ComboBox5.SelectedIndex < 0 And ComboBox5.Text.Trim.Length > 1 Then
 
             Me.Cursor = Cursors.WaitCursor
-            AppServices.Forms.NewBoardForm.txtDNam.Text = ComboBox5.Text
-            AppServices.Forms.NewBoardForm.txtForm.Text = ComboBox4.Text
-            AppServices.Forms.NewBoardForm.txtDose.Text = TextBox2.Text
-            AppServices.Forms.NewBoardForm.txtAdv.Text = cmbIsbnClipboard.Text
+            My.Forms.frmMQAdd.txtDNam.Text = ComboBox5.Text
+            My.Forms.frmMQAdd.txtForm.Text = ComboBox4.Text
+            My.Forms.frmMQAdd.txtDose.Text = TextBox2.Text
+            My.Forms.frmMQAdd.txtAdv.Text = cmbIsbnClipboard.Text
 
-            AppServices.Forms.NewBoardForm.ShowDialog()
+            My.Forms.frmMQAdd.ShowDialog()
             ' The value left in AppHelpers.ErrorCount after the dialog closes is used as the board
             ' id, and zero or less counts as failure.
             value = AppHelpers.ErrorCount
@@ -198,12 +198,12 @@ SKIPBILINSERT:
         If ComboBox5.SelectedIndex < 0 And ComboBox5.Text.Trim.Length > 1 Then
 
             Me.Cursor = Cursors.WaitCursor
-            AppServices.Forms.NewBoardForm.txtDNam.Text = ComboBox5.Text
-            AppServices.Forms.NewBoardForm.txtForm.Text = ComboBox4.Text
-            AppServices.Forms.NewBoardForm.txtDose.Text = TextBox2.Text
-            AppServices.Forms.NewBoardForm.txtAdv.Text = cmbIsbnClipboard.Text
+            My.Forms.frmMQAdd.txtDNam.Text = ComboBox5.Text
+            My.Forms.frmMQAdd.txtForm.Text = ComboBox4.Text
+            My.Forms.frmMQAdd.txtDose.Text = TextBox2.Text
+            My.Forms.frmMQAdd.txtAdv.Text = cmbIsbnClipboard.Text
 
-            AppServices.Forms.NewBoardForm.ShowDialog()
+            My.Forms.frmMQAdd.ShowDialog()
             value = AppHelpers.ErrorCount
             Me.Cursor = Cursors.Default
 

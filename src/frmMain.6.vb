@@ -43,7 +43,7 @@ Partial Public Class frmMain
     Private Sub CopyRecords(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Return
         AppHelpers.StatusText = String.Empty
-        AppServices.Forms.AddVendor.ShowDialog()
+        My.Forms.frmNickDList.ShowDialog()
         If AppHelpers.StatusText = String.Empty Then Return
         If _dataTable.Rows.Count > 0 Then
             If MsgBox(StringTable.GetString(609235173), MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then AppHelpers.ExecuteCommand(StringTable.GetString(609235156) & CStr(_currentId2))
@@ -120,7 +120,7 @@ Partial Public Class frmMain
     Private Sub LoadRecord(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _currentId = 0 Then Return
         AppHelpers.StatusText = String.Empty
-        AppServices.Forms.LoadVendor.ShowDialog()
+        My.Forms.frmSOpt.ShowDialog()
         If AppHelpers.StatusText = String.Empty Then Return
         Me.Cursor = Cursors.WaitCursor
         AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609226433) & AppHelpers.StatusText & StringTable.GetString(609250616))
@@ -217,7 +217,7 @@ Partial Public Class frmMain
         AppHelpers.TempLabel = _currentName
 
         AppHelpers.IsReprint = False
-        AppServices.Forms.ExportItems.Show()
+        My.Forms.frmPreview.Show()
     End Sub
 
     Private Sub EnableActionButtons(ByVal sender As System.Object, ByVal e As System.EventArgs)

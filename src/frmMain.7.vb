@@ -69,7 +69,7 @@ Partial Public Class frmMain
         ' the success path set it back to DropDown.
         ComboBox5().DropDownStyle = ComboBoxStyle.DropDownList
         Try
-            AppServices.Forms().ScanTablesForm().ShowDialog()
+            My.Forms.frmQAdd.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
             ComboBox5().DropDownStyle = ComboBoxStyle.DropDown
@@ -282,7 +282,7 @@ Partial Public Class frmMain
             GetThirdGrid().DataSource = _dt
             GetThirdGrid().Columns(StringTable.GetString(609246701)).Visible = True
         Else
-            AppServices.Forms().TableImportForm().ShowDialog()
+            My.Forms.frmNickEdit.ShowDialog()
             If sender Is btnEdSet() Then
                 AppHelpers.PendingText = StringTable.GetString(609237158)
                 Dim _da As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
@@ -473,7 +473,7 @@ Partial Public Class frmMain
             AppHelpers.ReportSequence = _currentId
             AppHelpers.TempLabel = _currentName
             AppHelpers.IsReprint = True
-            AppServices.Forms().ReplaceCodeForm().Show()
+            My.Forms.frmPreview.Show()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub

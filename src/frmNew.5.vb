@@ -126,7 +126,7 @@ Partial Public Class frmNew
         ' detail form is open.
         If GetDataGridView1().CurrentRow Is Nothing Then Return
         AppHelpers.StatusText = GetDataGridView1().Item(StringTable.GetString(609249111), GetDataGridView1().CurrentRow.Index).Value
-        AppServices.GetForms().GetDetailForm().ShowDialog()
+        My.Forms.frmSMS.ShowDialog()
         AppHelpers.StatusText = String.Empty
     End Sub
 End Class

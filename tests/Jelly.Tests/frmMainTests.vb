@@ -95,7 +95,7 @@ Public Class frmMainTests
         form.cmbIsbnClipboard.Text = "after meal"
         AppHelpers.ErrorCount = 0
         Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.BrowseButton, "Click"))
-        Dim board = AppServices.Forms.NewBoardForm
+        Dim board = Jelly.My.Forms.frmMQAdd
         Assert.Equal({"Napa Extra", "Tab", "1+0+1", "after meal"}, {board.txtDNam.Text, board.txtForm.Text, board.txtDose.Text, board.txtAdv.Text})
         Assert.Equal({2, "Diçka shkoi keq."}, {said.Count, said.Last()})
     End Sub
@@ -260,7 +260,7 @@ Public Class frmMainTests
         Member("_currentId2").SetValue(form, 70)
         Member("_currentName").SetValue(form, "14/12/2026")
         Events.Raise(form.btnPreview, "Click")
-        Dim preview As Form = AppServices.Forms.ExportItems
+        Dim preview As Form = Jelly.My.Forms.frmPreview
         Assert.True(preview.Visible)
         preview.Close()
         Assert.Equal({7, 70}, {AppHelpers.ReportSequence, AppHelpers.LastSequence})
