@@ -1127,7 +1127,7 @@ Friend Module AppHelpers
     End Sub
 
     ' --------------------------------------------------------------------------
-    Public Sub FillReportSectionsWithFlag(ByVal primary As RichTextEditorForm, ByVal secondary As RichTextEditorForm, ByVal recordId As Int32, ByVal detailId As Int32, ByVal rawRtf As Boolean)
+    Public Sub FillReportSectionsWithFlag(ByVal primary As RichTextEditor, ByVal secondary As RichTextEditor, ByVal recordId As Int32, ByVal detailId As Int32, ByVal rawRtf As Boolean)
         primary.SetEditorText(String.Empty)
         secondary.SetEditorText(String.Empty)
 
@@ -1308,7 +1308,7 @@ Friend Module AppHelpers
     End Sub
 
     ' --------------------------------------------------------------------------
-    Public Sub FillReportSections(ByVal primary As RichTextEditorForm, ByVal secondary As RichTextEditorForm, ByVal recordId As Int32, ByVal detailId As Int32)
+    Public Sub FillReportSections(ByVal primary As RichTextEditor, ByVal secondary As RichTextEditor, ByVal recordId As Int32, ByVal detailId As Int32)
         primary.SetEditorText(String.Empty)
         secondary.SetEditorText(String.Empty)
 
@@ -1580,10 +1580,10 @@ Friend Module AppHelpers
 
         Reader.Close()
 
-        Dim primaryEditor As RichTextEditorForm
-        Dim secondaryEditor As RichTextEditorForm
-        primaryEditor = New RichTextEditorForm
-        secondaryEditor = New RichTextEditorForm
+        Dim primaryEditor As RichTextEditor
+        Dim secondaryEditor As RichTextEditor
+        primaryEditor = New RichTextEditor
+        secondaryEditor = New RichTextEditor
 
         primaryEditor.SetEditorText(String.Empty)
         secondaryEditor.SetEditorText(String.Empty)

@@ -1,6 +1,5 @@
 ''' <summary>
-''' A RichTextBox under a tool strip and a format bar. RichTextEditorForm is the same control
-''' under its second name.
+''' A RichTextBox under a tool strip and a format bar.
 ''' </summary>
 Public Class RichTextEditor
 
@@ -87,10 +86,6 @@ Public Class RichTextEditor
         Return RichTextBox1.Rtf
     End Function
 
-    Public Function GetMainToolStrip() As ToolStrip
-        Return EditorToolbar
-    End Function
-
     Public Function GetFormatBar() As ToolStrip
         Return ToolStrip2
     End Function
@@ -99,48 +94,8 @@ Public Class RichTextEditor
         Return RichTextBox1
     End Function
 
-    ''' <summary>
-    ''' The whole content as RTF (asRtf) or as plain text. GetDisplayText and ExportContent are
-    ''' the same.
-    ''' </summary>
-    Public Function ValueText(ByVal asRtf As Boolean) As String
-        Return GetValue(asRtf)
-    End Function
-
     ''' <summary>Replaces the whole content with RTF (asRtf) or plain text.</summary>
-    Public Sub ValueText(ByVal asRtf As Boolean, ByVal value As String)
+    Public Sub SetValue(ByVal asRtf As Boolean, ByVal value As String)
         If asRtf Then SetRtfText(False, value) Else SetEditorText(value)
     End Sub
-
-    Public Function GetDisplayText(ByVal asRtf As Boolean) As String
-        Return ValueText(asRtf)
-    End Function
-
-    Public Function ExportContent(ByVal asRtf As Boolean) As String
-        Return ValueText(asRtf)
-    End Function
-
-    Public Function GetContent() As String
-        Return GetEditorText()
-    End Function
-
-    Public Sub SetContent(ByVal text As String)
-        SetEditorText(text)
-    End Sub
-
-    ''' <summary>The tool strip above the format bar.</summary>
-    Public ReadOnly Property Body As ToolStrip
-        Get
-            Return EditorToolbar
-        End Get
-    End Property
-
-    ''' <summary>The text box itself.</summary>
-    Public ReadOnly Property DropDownList As RichTextBox
-        Get
-            Return GetEditor()
-        End Get
-    End Property
 End Class
-
-Public Class RichTextEditorForm : Inherits RichTextEditor : End Class

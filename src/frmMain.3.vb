@@ -54,8 +54,8 @@ Partial Public Class frmMain
         _ignoreComboChange = False
 
         LoadFontsAndData()
-        GetLevelGauge.Body.Visible = False
-        GetProgressGauge.Body.Visible = False
+        GetLevelGauge.EditorToolbar.Visible = False
+        GetProgressGauge.EditorToolbar.Visible = False
 
         ' Reparents the close button from its container onto the form itself.
         btnExit.Parent = Me
@@ -188,7 +188,7 @@ Partial Public Class frmMain
         GetSuggestionGrid.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
         DataGridView2.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
         GetFirstGrid.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        PreviewControl.DropDownList.Font = New Font(ReportSubtitle, LargeFontSize)
+        PreviewControl.GetEditor().Font = New Font(ReportSubtitle, LargeFontSize)
 
         Dim daData As New OleDb.OleDbDataAdapter(StringTable.GetString(609238808), ConnectionString)
         daData.Fill(_wordTable)

@@ -200,7 +200,7 @@ Partial Public Class frmMain
                 & StringTable.GetString(609236697) & SqlText(SearchTextBox.Text) _
                 & StringTable.GetString(609247691) & SqlText(GetThirteenthTextBox.Text.Replace(StringTable.GetString(609250616), String.Empty).Replace(StringTable.GetString(609242828), String.Empty)) _
                 & StringTable.GetString(609247707) & SqlText(txtMob.Text) & StringTable.GetString(609236651) & SqlText(txtMail.Text) _
-                & StringTable.GetString(609247679) & SqlText(GetSecondComboBox.Text) & StringTable.GetString(609236667) & SqlText(PreviewControl.GetDisplayText(True)) _
+                & StringTable.GetString(609247679) & SqlText(GetSecondComboBox.Text) & StringTable.GetString(609236667) & SqlText(PreviewControl.GetValue(True)) _
                 & StringTable.GetString(609236618) & _currentId)
 
             AppHelpers.ExecuteCommand(StringTable.GetString(609236583) & Val(txtTk.Text) & StringTable.GetString(609254666) _
@@ -227,8 +227,8 @@ Partial Public Class frmMain
                 & StringTable.GetString(609236815) & IIf(GetEnableCheckBox.Checked, 1, 0) & StringTable.GetString(609254666) _
                 & StringTable.GetString(609236819) & SqlText(SLink) & StringTable.GetString(609247347) _
                 & StringTable.GetString(609236824) & IIf(GetOptionCheckBox.Checked, 1, 0) & StringTable.GetString(609254666) _
-                & StringTable.GetString(609236780) & SqlText(GetLevelGauge.GetDisplayText(True)) & StringTable.GetString(609247347) _
-                & StringTable.GetString(609236799) & SqlText(GetProgressGauge.GetDisplayText(True)) _
+                & StringTable.GetString(609236780) & SqlText(GetLevelGauge.GetValue(True)) & StringTable.GetString(609247347) _
+                & StringTable.GetString(609236799) & SqlText(GetProgressGauge.GetValue(True)) _
                 & StringTable.GetString(609236738) & t1 & StringTable.GetString(609236755) & t2 _
                 & StringTable.GetString(609236197) & _currentId2)
 

@@ -104,8 +104,8 @@ Partial Public Class frmMain
             IIf(GetEnableCheckBox.Checked, 1, 0) & StringTable.GetString(609247353) &
             SqlText(VendorPNRa) & StringTable.GetString(609247347) &
             IIf(GetOptionCheckBox.Checked, 1, 0) & StringTable.GetString(609247353) &
-            SqlText(GetLevelGauge.ValueText(True)) & StringTable.GetString(609247342) &
-            SqlText(GetProgressGauge.ValueText(True)) & StringTable.GetString(609247311))
+            SqlText(GetLevelGauge.GetValue(True)) & StringTable.GetString(609247342) &
+            SqlText(GetProgressGauge.GetValue(True)) & StringTable.GetString(609247311))
 
         For Each AppHelpers.CurrentRow In _dataTable.Rows
             AppHelpers.ExecuteCommand(StringTable.GetString(609235777) & VendorLP & StringTable.GetString(609236114) & VendorLP & StringTable.GetString(609247342) &
@@ -149,8 +149,8 @@ Partial Public Class frmMain
             If AppHelpers.Reader(StringTable.GetString(609237923)) = 1 Then GetOptionCheckBox.Checked = True
             FillListBox("" & AppHelpers.Reader(StringTable.GetString(609244243)), ItemListBox)
             FillListBox("" & AppHelpers.Reader(StringTable.GetString(609237928)), GetItemsListBox)
-            GetLevelGauge.ValueText(True, "" & AppHelpers.Reader(StringTable.GetString(609237951)))
-            GetProgressGauge.ValueText(True, "" & AppHelpers.Reader(StringTable.GetString(609237892)))
+            GetLevelGauge.SetValue(True, "" & AppHelpers.Reader(StringTable.GetString(609237951)))
+            GetProgressGauge.SetValue(True, "" & AppHelpers.Reader(StringTable.GetString(609237892)))
         End If
         AppHelpers.Reader.Close()
         If _dataTable.Rows.Count > 0 Then

@@ -452,12 +452,12 @@ Partial Public Class frmMain
         ' Pending changes are confirmed first. If either section still holds text, answering No
         ' keeps it as it is.
         ConfirmSaveChanges()
-        If GetLevelGauge().GetContent() <> String.Empty Or GetProgressGauge().GetContent() <> String.Empty Then
+        If GetLevelGauge().GetEditorText() <> String.Empty Or GetProgressGauge().GetEditorText() <> String.Empty Then
             If MsgBox(StringTable.GetString(609225605), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Exit Sub
         End If
         ' Both sections are emptied before being refilled for the current pair of Ids.
-        GetLevelGauge().SetContent(String.Empty)
-        GetProgressGauge().SetContent(String.Empty)
+        GetLevelGauge().SetEditorText(String.Empty)
+        GetProgressGauge().SetEditorText(String.Empty)
         AppHelpers.FillReportSectionsWithFlag(GetLevelGauge(), GetProgressGauge(), _currentId, _currentId2, False)
     End Sub
 
@@ -467,8 +467,8 @@ Partial Public Class frmMain
             ' Both sections are exported with quotes doubled and saved against _currentId2. The
             ' Ids and name are then handed through shared fields before the form opens. On failure
             ' the message is shown and the form does not open.
-            AppHelpers.ExecuteCommand(StringTable.GetString(609225573) & GetLevelGauge().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225543) & _
-                GetProgressGauge().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225559) & _currentId2)
+            AppHelpers.ExecuteCommand(StringTable.GetString(609225573) & GetLevelGauge().GetValue(True).Replace("'", "''") & StringTable.GetString(609225543) & _
+                GetProgressGauge().GetValue(True).Replace("'", "''") & StringTable.GetString(609225559) & _currentId2)
             AppHelpers.LastSequence = _currentId2
             AppHelpers.ReportSequence = _currentId
             AppHelpers.TempLabel = _currentName

@@ -77,9 +77,8 @@ Partial Class frmMain
         Me.btnGen = New System.Windows.Forms.Button()
         Me.btnPrevFinal = New System.Windows.Forms.Button()
         Me.Label20 = New System.Windows.Forms.Label()
-        ' The panes go to AppHelpers.FillReportSectionsWithFlag, which takes RichTextEditorForm.
-        Me.GetProgressGauge = New RichTextEditorForm()
-        Me.GetLevelGauge = New RichTextEditorForm()
+        Me.GetProgressGauge = New RichTextEditor()
+        Me.GetLevelGauge = New RichTextEditor()
         Me.btnSet1 = New System.Windows.Forms.Button()
         Me.btnSet4 = New System.Windows.Forms.Button()
         Me.btnSet3 = New System.Windows.Forms.Button()

@@ -2,8 +2,8 @@ Partial Public Class frmNew
     Inherits System.Windows.Forms.Form
 
     Friend WithEvents FilterTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents RightPanInput As RichTextEditorForm
-    Friend WithEvents LeftPanInput As RichTextEditorForm
+    Friend WithEvents RightPanInput As RichTextEditor
+    Friend WithEvents LeftPanInput As RichTextEditor
 
     Dim r1 As New AutoCompleteStringCollection
 
@@ -27,8 +27,8 @@ Partial Public Class frmNew
         AppHelpers.SetupAutoComplete(TextBox5, StringTable.GetString(609247764), StringTable.GetString(609248787), _addressSuggestions)
         AppHelpers.SetupAutoComplete(TextBox4, StringTable.GetString(609248195), StringTable.GetString(609248423), _addressSuggestions)
 
-        LeftPanInput.GetMainToolStrip().Visible = False
-        RightPanInput.GetMainToolStrip().Visible = False
+        LeftPanInput.EditorToolbar.Visible = False
+        RightPanInput.EditorToolbar.Visible = False
 
         LeftPanInput.GetEditor().ReadOnly = True
         RightPanInput.GetEditor().ReadOnly = True

@@ -43,8 +43,8 @@ Partial Class frmNew
         Me.clmnEMail = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnSex1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clvID = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.LeftPanInput = New RichTextEditorForm()
-        Me.RightPanInput = New RichTextEditorForm()
+        Me.LeftPanInput = New RichTextEditor()
+        Me.RightPanInput = New RichTextEditor()
         Me.btnOpn = New System.Windows.Forms.Button()
         Me.btnExit = New System.Windows.Forms.Button()
         Me.dtpVisit = New System.Windows.Forms.DateTimePicker()
@@ -879,10 +879,10 @@ Partial Class frmNew
     Private Function GetFilterTextBox() As TextBox
         Return FilterTextBox
     End Function
-    Private Function GetLeftPanInput() As RichTextEditorForm
+    Private Function GetLeftPanInput() As RichTextEditor
         Return LeftPanInput
     End Function
-    Private Function GetRightPanInput() As RichTextEditorForm
+    Private Function GetRightPanInput() As RichTextEditor
         Return RightPanInput
     End Function
 

@@ -4,7 +4,7 @@ Public Class RichTextEditorTests
     ' regular, then each marker found in the text replaced at its index until none is left.
     <Fact>
     Public Sub AppendFormattedTextAppendsAfterNewLinesAndReplacesAtPosition()
-        Dim editor As New RichTextEditorForm
+        Dim editor As New RichTextEditor
         editor.SetEditorText(String.Empty)
         editor.AppendFormattedText("Head", 0, True, "Arial", 0)
         editor.AppendFormattedText("a #M# b", 1, False, "Arial", 0)
