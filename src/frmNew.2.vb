@@ -1,45 +1,45 @@
 Partial Public Class frmNew
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents FilterTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents RightPanInput As RichTextEditor
-    Friend WithEvents LeftPanInput As RichTextEditor
+    Friend WithEvents txtFilter As System.Windows.Forms.TextBox
+    Friend WithEvents txtRPan As RichTextEditor
+    Friend WithEvents txtLPan As RichTextEditor
 
     Dim r1 As New AutoCompleteStringCollection
 
     Private Sub ResetForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        TextBox5.Text = String.Empty
-        ComboBox1.SelectedIndex = 0
-        cmbComp.SelectedIndex = 0
+        txtNam.Text = String.Empty
+        cmbSex.SelectedIndex = 0
+        cmbAge.SelectedIndex = 0
         dtp1.Value = Today.AddDays(-365)
         dtp2.Value = Today
         dtpVisit.Value = Today
         dtpVDt.Value = Today
         cmbPresPoint.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
-        FilterTextBox.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
+        txtFilter.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
         _isInitialized = False
 
 
         ReloadGrid()
         LoadStatusGrid()
-        AppHelpers.SetupAutoComplete(TextBox8, StringTable.GetString(609247783), StringTable.GetString(609248449), r1)
-        AppHelpers.SetupAutoComplete(TextBox5, StringTable.GetString(609247764), StringTable.GetString(609248787), _addressSuggestions)
-        AppHelpers.SetupAutoComplete(TextBox4, StringTable.GetString(609248195), StringTable.GetString(609248423), _addressSuggestions)
+        AppHelpers.SetupAutoComplete(txtAddress, StringTable.GetString(609247783), StringTable.GetString(609248449), r1)
+        AppHelpers.SetupAutoComplete(txtNam, StringTable.GetString(609247764), StringTable.GetString(609248787), _addressSuggestions)
+        AppHelpers.SetupAutoComplete(txtCO, StringTable.GetString(609248195), StringTable.GetString(609248423), _addressSuggestions)
 
-        LeftPanInput.EditorToolbar.Visible = False
-        RightPanInput.EditorToolbar.Visible = False
+        txtLPan.EditorToolbar.Visible = False
+        txtRPan.EditorToolbar.Visible = False
 
-        LeftPanInput.GetEditor().ReadOnly = True
-        RightPanInput.GetEditor().ReadOnly = True
-        LeftPanInput.GetFormatBar().Visible = False
-        RightPanInput.GetFormatBar().Visible = False
+        txtLPan.GetEditor().ReadOnly = True
+        txtRPan.GetEditor().ReadOnly = True
+        txtLPan.GetFormatBar().Visible = False
+        txtRPan.GetFormatBar().Visible = False
 
-        LeftPanInput.GetEditor().BackColor = Color.LightGray
-        RightPanInput.GetEditor().BackColor = Color.LightGray
+        txtLPan.GetEditor().BackColor = Color.LightGray
+        txtRPan.GetEditor().BackColor = Color.LightGray
 
-        LeftPanInput.GetEditor().BorderStyle = BorderStyle.None
-        RightPanInput.GetEditor().BorderStyle = BorderStyle.None
+        txtLPan.GetEditor().BorderStyle = BorderStyle.None
+        txtRPan.GetEditor().BorderStyle = BorderStyle.None
 
         AppHelpers.PopulateListItems(cmbPresPoint, StringTable.GetString(609228155), String.Empty, False, False, Nothing)
         cmbPresPoint.Items.Insert(0, StringTable.GetString(609237928))
@@ -62,33 +62,33 @@ Partial Public Class frmNew
     End Sub
 
     Private Sub SaveRecord(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If TextBox5.Text = String.Empty Then
+        If txtNam.Text = String.Empty Then
             MsgBox(StringTable.GetString(609228123), MsgBoxStyle.Information)
-            TextBox5.Focus()
+            txtNam.Focus()
             Exit Sub
         End If
-        If TextBox7.Text = String.Empty Then
+        If txtAge.Text = String.Empty Then
             MsgBox(StringTable.GetString(609228082), MsgBoxStyle.Information)
-            TextBox7.Focus()
+            txtAge.Focus()
             Exit Sub
         End If
 
 
-        btnUpdate.Enabled = False
+        btnSave.Enabled = False
         AppHelpers.ReportSequence = CInt(AppHelpers.NextSequenceNumber())
 
         AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609228042) _
-                   & AppHelpers.ReportSequence & StringTable.GetString(609247353) & Replace(TextBox5.Text, "'", "''") & StringTable.GetString(609247342) & _
-                   Replace(TextBox4.Text, "'", "''") & StringTable.GetString(609247347) & _
-                   Val(TextBox7.Text) & StringTable.GetString(609247353) & Replace(cmbComp.Text, "'", "''") & StringTable.GetString(609247342) & Replace(ComboBox1.Text, "'", "''") & StringTable.GetString(609247342) & _
-                   Replace(TextBox8.Text, "'", "''") & StringTable.GetString(609247342) & Replace(TextBox6.Text, "'", "''") & StringTable.GetString(609227484) & Format(Today, StringTable.GetString(609250435)) & StringTable.GetString(609227425))
+                   & AppHelpers.ReportSequence & StringTable.GetString(609247353) & Replace(txtNam.Text, "'", "''") & StringTable.GetString(609247342) & _
+                   Replace(txtCO.Text, "'", "''") & StringTable.GetString(609247347) & _
+                   Val(txtAge.Text) & StringTable.GetString(609247353) & Replace(cmbAge.Text, "'", "''") & StringTable.GetString(609247342) & Replace(cmbSex.Text, "'", "''") & StringTable.GetString(609247342) & _
+                   Replace(txtAddress.Text, "'", "''") & StringTable.GetString(609247342) & Replace(txtMobile.Text, "'", "''") & StringTable.GetString(609227484) & Format(Today, StringTable.GetString(609250435)) & StringTable.GetString(609227425))
 
         AppHelpers.LastSequence = CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609227432) & AppHelpers.ReportSequence & StringTable.GetString(609227360) & _
                    Format(Today, StringTable.GetString(609250435)) & StringTable.GetString(609227382)))
         AppHelpers.TempLabel = Format(Today, StringTable.GetString(609250435))
 
 
-        btnUpdate.Enabled = True
+        btnSave.Enabled = True
         Me.Close()
     End Sub
 

@@ -7,35 +7,35 @@ Partial Public Class frmNew
 
     Private Sub TransferRecord(ByVal sender As Object, ByVal e As EventArgs)
 
-        If GetDataGridView1().RowCount = 0 Then Return
+        If dgv.RowCount = 0 Then Return
 
-        ReportSequence = CInt(Val(String.Empty & GetDataGridView1()(GetString(609228297), GetDataGridView1().CurrentRow.Index).Value))
+        ReportSequence = CInt(Val(String.Empty & dgv(GetString(609228297), dgv.CurrentRow.Index).Value))
         If ReportSequence = 0 Then Return
-        If MsgBox(GetString(609227332) & CallByName(sender, GetString(609237007), CallType.Get) & GetString(609227357) & GetDateTimePicker3().Text & GetString(609227298) & GetDataGridView1()(GetString(609248793), GetDataGridView1().CurrentRow.Index).Value & GetString(609240902), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Return
+        If MsgBox(GetString(609227332) & CallByName(sender, GetString(609237007), CallType.Get) & GetString(609227357) & dtpVisit.Text & GetString(609227298) & dgv(GetString(609248793), dgv.CurrentRow.Index).Value & GetString(609240902), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Return
 
-        If RecordExists(GetString(609227318) & Format(GetDateTimePicker3().Value, GetString(609250435)) & GetString(609227751) & ReportSequence) Then
-            MsgBox(GetString(609227766) & GetDateTimePicker3().Text & GetString(609236131), MsgBoxStyle.Critical)
+        If RecordExists(GetString(609227318) & Format(dtpVisit.Value, GetString(609250435)) & GetString(609227751) & ReportSequence) Then
+            MsgBox(GetString(609227766) & dtpVisit.Text & GetString(609236131), MsgBoxStyle.Critical)
             Return
         End If
         Cursor = Cursors.WaitCursor
-        GetButton5().Enabled = False
-        GetButton4().Enabled = False
+        btnFVisit.Enabled = False
+        btnNVisit.Enabled = False
 
-        If sender Is GetButton4() Then
-            LastSequence = CInt(ExecuteInsertAndGetId(GetString(609227432) & ReportSequence & GetString(609227360) & Format(GetDateTimePicker3().Value, GetString(609250435)) & GetString(609227682)))
-            TempLabel = Format(GetDateTimePicker3().Value, GetString(609250435))
+        If sender Is btnNVisit Then
+            LastSequence = CInt(ExecuteInsertAndGetId(GetString(609227432) & ReportSequence & GetString(609227360) & Format(dtpVisit.Value, GetString(609250435)) & GetString(609227682)))
+            TempLabel = Format(dtpVisit.Value, GetString(609250435))
             PauseMilliseconds(500)
-        ElseIf sender Is GetButton5() Then
-            Reader = ExecuteReader(GetString(609227696) & GetDataGridView1()(GetString(609228713), GetDataGridView1().CurrentRow.Index).Value)
+        ElseIf sender Is btnFVisit Then
+            Reader = ExecuteReader(GetString(609227696) & dgv(GetString(609228713), dgv.CurrentRow.Index).Value)
             Reader.Read()
 
-            PendingText = GetString(609227675) & ReportSequence & GetString(609227360) & Format(GetDateTimePicker3().Value, GetString(609250435)) & GetString(609226916) & EscapeQuotes(Reader(GetString(609244646))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609244656))) & GetString(609254666) & Val(String.Empty & Reader(GetString(609237535))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609237678))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237683))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237688))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237645))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237650))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237595))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237551))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237555))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237511))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237515))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237607))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237611))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237631))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237571))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237591))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237964))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609244243))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237982))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609237928))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237923))) & GetString(609226931)
+            PendingText = GetString(609227675) & ReportSequence & GetString(609227360) & Format(dtpVisit.Value, GetString(609250435)) & GetString(609226916) & EscapeQuotes(Reader(GetString(609244646))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609244656))) & GetString(609254666) & Val(String.Empty & Reader(GetString(609237535))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609237678))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237683))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237688))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237645))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237650))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237595))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237551))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237555))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237511))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237515))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237607))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237611))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237631))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237571))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237591))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237964))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609244243))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237982))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609237928))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237923))) & GetString(609226931)
 
             LastSequence = CInt(ExecuteInsertAndGetId(PendingText))
-            TempLabel = Format(GetDateTimePicker3().Value, GetString(609250435))
+            TempLabel = Format(dtpVisit.Value, GetString(609250435))
             Reader.Close()
             PauseMilliseconds(500)
-            Reader = ExecuteReader(GetString(609226936) & GetDataGridView1()(GetString(609228713), GetDataGridView1().CurrentRow.Index).Value)
+            Reader = ExecuteReader(GetString(609226936) & dgv(GetString(609228713), dgv.CurrentRow.Index).Value)
             If Reader.HasRows Then
                 While Reader.Read
                     ExecuteCommand(GetString(609236456) & LastSequence & GetString(609247353) & EscapeQuotes(Reader(GetString(609254146))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609255256))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609252666))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609253623))) & GetString(609247311))
@@ -45,8 +45,8 @@ Partial Public Class frmNew
         End If
 
         Cursor = Cursors.Default
-        GetButton5().Enabled = True
-        GetButton4().Enabled = True
+        btnFVisit.Enabled = True
+        btnNVisit.Enabled = True
 
         Close()
 
@@ -72,7 +72,7 @@ Partial Public Class frmNew
         If e.RowIndex < 1 Then Return
         If e.ColumnIndex < 0 Then Return
         If e.RowIndex > 0 Then
-            If IsValueRepeated(GetDataGridView1().Rows, e.RowIndex, e.ColumnIndex) Then
+            If IsValueRepeated(dgv.Rows, e.RowIndex, e.ColumnIndex) Then
                 e.AdvancedBorderStyle.Top = DataGridViewAdvancedCellBorderStyle.None
             Else
                 e.AdvancedBorderStyle.Top = DataGridViewAdvancedCellBorderStyle.Single
@@ -83,22 +83,22 @@ Partial Public Class frmNew
     Private Sub FormatRepeatedCell(ByVal sender As Object, ByVal e As DataGridViewCellFormattingEventArgs)
         If e.RowIndex = 0 Then Return
         If e.ColumnIndex > 0 Then Return
-        If IsValueRepeated(GetDataGridView1().Rows, e.RowIndex, e.ColumnIndex) Then
+        If IsValueRepeated(dgv.Rows, e.RowIndex, e.ColumnIndex) Then
             e.Value = String.Empty
             e.FormattingApplied = True
         End If
     End Sub
 
     Private Sub ForwardCellClick(ByVal sender As Object, ByVal e As DataGridViewCellMouseEventArgs)
-        GetButton2().PerformClick()
+        btnOpn.PerformClick()
     End Sub
 
     Private Sub CaptureSelectionAndClose(ByVal sender As Object, ByVal e As EventArgs)
-        If sender Is GetButton2() Then
-            If GetDataGridView1().RowCount = 0 Then Return
-            ReportSequence = CInt(GetDataGridView1()(GetString(609228297), GetDataGridView1().CurrentRow.Index).Value)
-            LastSequence = CInt(GetDataGridView1()(GetString(609228713), GetDataGridView1().CurrentRow.Index).Value)
-            TempLabel = Format(GetDataGridView1()(GetString(609228782), GetDataGridView1().CurrentRow.Index).Value, GetString(609250435))
+        If sender Is btnOpn Then
+            If dgv.RowCount = 0 Then Return
+            ReportSequence = CInt(dgv(GetString(609228297), dgv.CurrentRow.Index).Value)
+            LastSequence = CInt(dgv(GetString(609228713), dgv.CurrentRow.Index).Value)
+            TempLabel = Format(dgv(GetString(609228782), dgv.CurrentRow.Index).Value, GetString(609250435))
         Else
             ReportSequence = 0
             LastSequence = 0
@@ -117,11 +117,11 @@ Partial Public Class frmNew
         Dim sql As String
         Dim filters(3) As String
 
-        sql = GetString(609226851) & Format(GetDateTimePicker2().Value, GetString(609250435)) & GetString(609227180) & Format(GetDateTimePicker1().Value, GetString(609250435)) & GetString(609227198)
+        sql = GetString(609226851) & Format(dtp1.Value, GetString(609250435)) & GetString(609227180) & Format(dtp2.Value, GetString(609250435)) & GetString(609227198)
 
-        If GetTextBox3().Text.Length > 0 Then filters(0) = GetString(609227141) & Val(GetTextBox3().Text)
-        If GetTextBox2().Text.Length > 0 Then filters(1) = GetString(609227153) & GetTextBox2().Text.Replace("'", "''") & GetString(609253843)
-        If GetTextBox1().Text.Length > 0 Then filters(2) = GetString(609227125) & GetTextBox1().Text.Replace("'", "''") & GetString(609253843)
+        If txtID.Text.Length > 0 Then filters(0) = GetString(609227141) & Val(txtID.Text)
+        If txtOpNam.Text.Length > 0 Then filters(1) = GetString(609227153) & txtOpNam.Text.Replace("'", "''") & GetString(609253843)
+        If txtAddr.Text.Length > 0 Then filters(2) = GetString(609227125) & txtAddr.Text.Replace("'", "''") & GetString(609253843)
 
         sql = sql & filters(0) & filters(1) & filters(2)
 
@@ -131,42 +131,42 @@ Partial Public Class frmNew
         Dim table As New DataTable
         table.Rows.Clear()
         adapter.Fill(table)
-        GetDataGridView1().DataSource = table
-        GetLabel2().Text = GetString(609253715) & GetDataGridView1().RowCount
+        dgv.DataSource = table
+        lblRec.Text = GetString(609253715) & dgv.RowCount
 
     End Sub
 
     Private Sub OpenSelectedItem(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
         Try
 
-            ReportSequence = CInt(GetDataGridView1()(GetString(609228297), e.RowIndex).Value)
-            LastSequence = CInt(GetDataGridView1()(GetString(609228713), e.RowIndex).Value)
-            FillReportSections(GetLeftPanInput(), GetRightPanInput(), ReportSequence, LastSequence)
+            ReportSequence = CInt(dgv(GetString(609228297), e.RowIndex).Value)
+            LastSequence = CInt(dgv(GetString(609228713), e.RowIndex).Value)
+            FillReportSections(txtLPan, txtRPan, ReportSequence, LastSequence)
 
         Catch ex As Exception
         End Try
     End Sub
 
     Private Sub DeleteSelectedRecord(ByVal sender As Object, ByVal e As EventArgs)
-        If GetDataGridView1().RowCount = 0 Then Return
-        If MsgBox(GetString(609227008) & Format(GetDataGridView1()(GetString(609228782), GetDataGridView1().CurrentRow.Index).Value, GetString(609250435)) & GetString(609283827) & GetDataGridView1()(GetString(609248793), GetDataGridView1().CurrentRow.Index).Value & GetString(609240902), MsgBoxStyle.YesNo Or MsgBoxStyle.Information, GetString(609283832)) = MsgBoxResult.No Then Return
+        If dgv.RowCount = 0 Then Return
+        If MsgBox(GetString(609227008) & Format(dgv(GetString(609228782), dgv.CurrentRow.Index).Value, GetString(609250435)) & GetString(609283827) & dgv(GetString(609248793), dgv.CurrentRow.Index).Value & GetString(609240902), MsgBoxStyle.YesNo Or MsgBoxStyle.Information, GetString(609283832)) = MsgBoxResult.No Then Return
 
         ' دریافت عنوان تکمیل در کیس آخر بررسی تولید کالای تکمیل شده 
-        PassIndex = CInt(ScalarLookup(GetString(609283797), GetString(609283748), GetString(609283752) & GetDataGridView1()(GetString(609228297), GetDataGridView1().CurrentRow.Index).Value))
+        PassIndex = CInt(ScalarLookup(GetString(609283797), GetString(609283748), GetString(609283752) & dgv(GetString(609228297), dgv.CurrentRow.Index).Value))
 
         If PassIndex = 1 Then
-            If MsgBox(GetString(609283719) & GetDataGridView1()(GetString(609248793), GetDataGridView1().CurrentRow.Index).Value & GetString(609254673) & LineBreak & LineBreak & GetString(609283710), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Return
+            If MsgBox(GetString(609283719) & dgv(GetString(609248793), dgv.CurrentRow.Index).Value & GetString(609254673) & LineBreak & LineBreak & GetString(609283710), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Return
         End If
 
-        GetButton6().Enabled = False
+        btnDel.Enabled = False
 
         Try
 
-            ExecuteCommand(GetString(609283679) & GetDataGridView1()(GetString(609228713), GetDataGridView1().CurrentRow.Index).Value)
-            ExecuteCommand(GetString(609283642) & GetDataGridView1()(GetString(609228713), GetDataGridView1().CurrentRow.Index).Value)
+            ExecuteCommand(GetString(609283679) & dgv(GetString(609228713), dgv.CurrentRow.Index).Value)
+            ExecuteCommand(GetString(609283642) & dgv(GetString(609228713), dgv.CurrentRow.Index).Value)
 
             If PassIndex = 1 Then
-                ExecuteCommand(GetString(609284069) & GetDataGridView1()(GetString(609228297), GetDataGridView1().CurrentRow.Index).Value)
+                ExecuteCommand(GetString(609284069) & dgv(GetString(609228297), dgv.CurrentRow.Index).Value)
                 PauseMilliseconds(1000)
             End If
 
@@ -176,12 +176,12 @@ Partial Public Class frmNew
             MsgBox(ex.Message, MsgBoxStyle.Information)
         End Try
 
-        GetButton6().Enabled = True
+        btnDel.Enabled = True
 
     End Sub
 
     Private Sub LoadStatusGrid()
-        Dim adapter As New OleDbDataAdapter(GetString(609284033) & Format(GetDateTimePicker4().Value, GetString(609248407)) & GetString(609255112), ConnectionString)
+        Dim adapter As New OleDbDataAdapter(GetString(609284033) & Format(dtpVDt.Value, GetString(609248407)) & GetString(609255112), ConnectionString)
         Dim table As New DataTable
         table.Rows.Clear()
         adapter.Fill(table)
@@ -196,8 +196,8 @@ Partial Public Class frmNew
                     CurrentRow(GetString(609249204)) = GetString(609283936)
             End Select
         Next
-        GetDataGridView2().DataSource = table
-        GetLabel4().Text = GetString(609255060) & GetDataGridView2().RowCount
+        dgvAppn.DataSource = table
+        lblInfo.Text = GetString(609255060) & dgvAppn.RowCount
     End Sub
 
     Private Sub OnRefreshClick(ByVal sender As Object, ByVal e As EventArgs)
@@ -210,11 +210,11 @@ Partial Public Class frmNew
 
     Private Sub DeleteStatusRow(ByVal sender As Object, ByVal e As EventArgs)
 
-        If GetDataGridView2().RowCount = 0 Then Return
-        If MsgBox(GetString(609283907) & GetDataGridView2()(GetString(609228228), GetDataGridView2().CurrentRow.Index).Value & GetString(609240902), MsgBoxStyle.YesNo Or MsgBoxStyle.Information, GetString(609283888)) = MsgBoxResult.No Then Return
+        If dgvAppn.RowCount = 0 Then Return
+        If MsgBox(GetString(609283907) & dgvAppn(GetString(609228228), dgvAppn.CurrentRow.Index).Value & GetString(609240902), MsgBoxStyle.YesNo Or MsgBoxStyle.Information, GetString(609283888)) = MsgBoxResult.No Then Return
 
         Try
-            ExecuteCommand(GetString(609283863) & GetDataGridView2()(0, GetDataGridView2().CurrentRow.Index).Value)
+            ExecuteCommand(GetString(609283863) & dgvAppn(0, dgvAppn.CurrentRow.Index).Value)
             PauseMilliseconds(500)
             LoadStatusGrid()
 

@@ -2,17 +2,17 @@ Partial Public Class frmNew
     Inherits Form
 
     Private Sub ArchiveSelectedRow(ByVal sender As Object, ByVal e As EventArgs)
-        If GetGrid().RowCount = 0 Then Return
+        If dgvAppn.RowCount = 0 Then Return
 
         If MsgBox(StringTable.GetString(609283316) & _
-                  GetGrid().Item(StringTable.GetString(609228228), GetGrid().CurrentRow.Index).Value & _
+                  dgvAppn.Item(StringTable.GetString(609228228), dgvAppn.CurrentRow.Index).Value & _
                   StringTable.GetString(609240902), _
                   MsgBoxStyle.Information + MsgBoxStyle.YesNo, StringTable.GetString(609254354)) = MsgBoxResult.No Then Return
 
-        AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609283234) & GetGrid().Item(0, GetGrid().CurrentRow.Index).Value)
+        AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609283234) & dgvAppn.Item(0, dgvAppn.CurrentRow.Index).Value)
         AppHelpers.Reader.Read()
 
-        Dim action As String = IIf(Val(String.Empty & GetGrid().Item(StringTable.GetString(609249131), GetGrid().CurrentRow.Index).Value) <= 0, StringTable.GetString(609248021), StringTable.GetString(609248028))
+        Dim action As String = IIf(Val(String.Empty & dgvAppn.Item(StringTable.GetString(609249131), dgvAppn.CurrentRow.Index).Value) <= 0, StringTable.GetString(609248021), StringTable.GetString(609248028))
         If action = StringTable.GetString(609248021) Then
             AppHelpers.ReportSequence = CInt(AppHelpers.NextSequenceNumber())
             AppHelpers.PendingText = StringTable.GetString(609283215) & AppHelpers.ReportSequence & StringTable.GetString(609227360) & _
@@ -53,20 +53,20 @@ Partial Public Class frmNew
                        StringTable.GetString(609247385) & action & StringTable.GetString(609236270)))
         AppHelpers.TempLabel = Format(Date.Today, StringTable.GetString(609250435))
 
-        AppHelpers.ExecuteCommand(StringTable.GetString(609247528) & GetGrid().Item(0, GetGrid().CurrentRow.Index).Value)
+        AppHelpers.ExecuteCommand(StringTable.GetString(609247528) & dgvAppn.Item(0, dgvAppn.CurrentRow.Index).Value)
         Close()
 
     End Sub
 
     Private Sub PurgeSelectedRow(ByVal sender As Object, ByVal e As EventArgs)
-        If GetGrid().RowCount = 0 Then Return
+        If dgvAppn.RowCount = 0 Then Return
 
         If MsgBox(StringTable.GetString(609283094) & _
-                  GetGrid().Item(StringTable.GetString(609228228), GetGrid().CurrentRow.Index).Value & _
+                  dgvAppn.Item(StringTable.GetString(609228228), dgvAppn.CurrentRow.Index).Value & _
                   StringTable.GetString(609240902), _
                   MsgBoxStyle.Information + MsgBoxStyle.YesNo, StringTable.GetString(609254354)) = MsgBoxResult.No Then Return
 
-        AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609283234) & GetGrid().Item(0, GetGrid().CurrentRow.Index).Value)
+        AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609283234) & dgvAppn.Item(0, dgvAppn.CurrentRow.Index).Value)
         AppHelpers.Reader.Read()
 
         AppHelpers.ReportSequence = CInt(AppHelpers.Reader(StringTable.GetString(609249125)))
@@ -141,23 +141,23 @@ Partial Public Class frmNew
         End If
         AppHelpers.Reader.Close()
 
-        AppHelpers.ExecuteCommand(StringTable.GetString(609247528) & GetGrid().Item(0, GetGrid().CurrentRow.Index).Value)
+        AppHelpers.ExecuteCommand(StringTable.GetString(609247528) & dgvAppn.Item(0, dgvAppn.CurrentRow.Index).Value)
         Close()
 
     End Sub
 
     Private Sub HandleDeleteKey(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Delete Then
-            GetButton10().PerformClick()
+            btnDelAp.PerformClick()
         End If
     End Sub
 
     Private Sub UpdateActionButtonVisibility(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
-        If Val(String.Empty & GetGrid().Item(StringTable.GetString(609249131), e.RowIndex).Value) <= 0 Then
-            GetButton9().Visible = False
+        If Val(String.Empty & dgvAppn.Item(StringTable.GetString(609249131), e.RowIndex).Value) <= 0 Then
+            btnFAVisit.Visible = False
 
         Else
-            GetButton9().Visible = True
+            btnFAVisit.Visible = True
 
         End If
     End Sub

@@ -6,17 +6,17 @@ Partial Public Class frmNew
     ''' grid with only the matching ids.
     ''' </summary>
     Private Sub OnSearchClick(sender As Object, e As EventArgs)
-        GetFilterTextBox().Text = GetFilterTextBox().Text.Trim()
-        If GetFilterTextBox().Text.Trim() = String.Empty Then
+        txtFilter.Text = txtFilter.Text.Trim()
+        If txtFilter.Text.Trim() = String.Empty Then
             MsgBox(StringTable.GetString(609283428), MsgBoxStyle.Information)
-            GetFilterTextBox().Focus()
+            txtFilter.Focus()
             Return
         End If
         _isInitialized = True
 
-        GetTextBox3().Text = String.Empty
-        GetTextBox2().Text = String.Empty
-        GetTextBox1().Text = String.Empty
+        txtID.Text = String.Empty
+        txtOpNam.Text = String.Empty
+        txtAddr.Text = String.Empty
         _isInitialized = False
 
         Dim adp As OleDb.OleDbDataAdapter
@@ -29,12 +29,12 @@ Partial Public Class frmNew
         ' Cleared first so ids from an earlier search do not reach this query.
         _idToNameMap.Clear()
 
-        adpSrch = New OleDb.OleDbDataAdapter(StringTable.GetString(609283406) & Format(GetDateTimePicker2().Value, StringTable.GetString(609250435)) & StringTable.GetString(609227180) & Format(GetDateTimePicker1().Value, StringTable.GetString(609250435)) & StringTable.GetString(609242034), AppHelpers.ConnectionString)
+        adpSrch = New OleDb.OleDbDataAdapter(StringTable.GetString(609283406) & Format(dtp1.Value, StringTable.GetString(609250435)) & StringTable.GetString(609227180) & Format(dtp2.Value, StringTable.GetString(609250435)) & StringTable.GetString(609242034), AppHelpers.ConnectionString)
         tblSrch = New DataTable
         adpSrch.Fill(tblSrch)
 
         If tblSrch.Rows.Count > 0 Then
-            Dim txt As String = GetSearchFieldComboBox().Text.Trim()
+            Dim txt As String = cmbPresPoint.Text.Trim()
 
             ' The loop assigns AppHelpers.CurrentRow, so after the loop it still holds the last
             ' row read.
@@ -66,7 +66,7 @@ Partial Public Class frmNew
             Next
         End If
 
-        cmd = StringTable.GetString(609226851) & Format(GetDateTimePicker2().Value, StringTable.GetString(609250435)) & StringTable.GetString(609227180) & Format(GetDateTimePicker1().Value, StringTable.GetString(609250435)) & StringTable.GetString(609227198)
+        cmd = StringTable.GetString(609226851) & Format(dtp1.Value, StringTable.GetString(609250435)) & StringTable.GetString(609227180) & Format(dtp2.Value, StringTable.GetString(609250435)) & StringTable.GetString(609227198)
         If s.Length >= 2 Then
             ' Drops only the first character of s, the separator in front of the first id.
             s = s.Substring(1)
@@ -84,8 +84,8 @@ Partial Public Class frmNew
         tbl.Rows.Clear()
         adp.Fill(tbl)
 
-        GetDataGridView1().DataSource = tbl
-        GetResultCountLabel().Text = StringTable.GetString(609253715) & GetDataGridView1().RowCount
+        dgv.DataSource = tbl
+        lblRec.Text = StringTable.GetString(609253715) & dgv.RowCount
     End Sub
     ''' <summary>
     ''' The match ignores case. An empty filter would match every row, so OnSearchClick rejects it
@@ -93,7 +93,7 @@ Partial Public Class frmNew
     ''' </summary>
     Private Sub AddIfMatches(text As String, id As Integer)
         text = text.ToLower()
-        If text.IndexOf(GetFilterTextBox().Text.ToLower()) >= 0 Then
+        If text.IndexOf(txtFilter.Text.ToLower()) >= 0 Then
             Try
                 ' Add throws on a duplicate key, and the catch keeps the first entry, so each id
                 ' is listed once.
@@ -105,13 +105,13 @@ Partial Public Class frmNew
     End Sub
     Private Sub OnResetClick(sender As Object, e As EventArgs)
         _isInitialized = True
-        GetTextBox3().Text = String.Empty
-        GetTextBox2().Text = String.Empty
-        GetTextBox1().Text = String.Empty
+        txtID.Text = String.Empty
+        txtOpNam.Text = String.Empty
+        txtAddr.Text = String.Empty
 
         ' Resets the range to one year back from today.
-        GetDateTimePicker2().Value = Today.AddDays(-365)
-        GetDateTimePicker1().Value = Today
+        dtp1.Value = Today.AddDays(-365)
+        dtp2.Value = Today
         _isInitialized = False
         ReloadGrid()
     End Sub
@@ -119,13 +119,13 @@ Partial Public Class frmNew
         AppHelpers.FilterIntegerInput(e)
     End Sub
     Private Sub OnDetailsToggled(sender As Object, e As EventArgs)
-        GetSplitContainer1().Panel2Collapsed = Not GetPreviewCheckBox().Checked
+        spltCont.Panel2Collapsed = Not chkPreview.Checked
     End Sub
     Private Sub OnOpenSelectedRow(sender As Object, e As EventArgs)
         ' Does nothing without a current row. StatusText holds its value only while the modal
         ' detail form is open.
-        If GetDataGridView1().CurrentRow Is Nothing Then Return
-        AppHelpers.StatusText = GetDataGridView1().Item(StringTable.GetString(609249111), GetDataGridView1().CurrentRow.Index).Value
+        If dgv.CurrentRow Is Nothing Then Return
+        AppHelpers.StatusText = dgv.Item(StringTable.GetString(609249111), dgv.CurrentRow.Index).Value
         My.Forms.frmSMS.ShowDialog()
         AppHelpers.StatusText = String.Empty
     End Sub

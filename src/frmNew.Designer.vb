@@ -26,7 +26,7 @@ Partial Class frmNew
         Me.btnShowAll = New System.Windows.Forms.Button()
         Me.Label4 = New System.Windows.Forms.Label()
         Me.cmbPresPoint = New System.Windows.Forms.ComboBox()
-        Me.FilterTextBox = New System.Windows.Forms.TextBox()
+        Me.txtFilter = New System.Windows.Forms.TextBox()
         Me.btnFilter = New System.Windows.Forms.Button()
         Me.chkPreview = New System.Windows.Forms.CheckBox()
         Me.lblRec = New System.Windows.Forms.Label()
@@ -43,8 +43,8 @@ Partial Class frmNew
         Me.clmnEMail = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clmnSex1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.clvID = New System.Windows.Forms.DataGridViewTextBoxColumn()
-        Me.LeftPanInput = New RichTextEditor()
-        Me.RightPanInput = New RichTextEditor()
+        Me.txtLPan = New RichTextEditor()
+        Me.txtRPan = New RichTextEditor()
         Me.btnOpn = New System.Windows.Forms.Button()
         Me.btnExit = New System.Windows.Forms.Button()
         Me.dtpVisit = New System.Windows.Forms.DateTimePicker()
@@ -77,19 +77,19 @@ Partial Class frmNew
         Me.btnFAVisit = New System.Windows.Forms.Button()
         Me.btnDelAp = New System.Windows.Forms.Button()
         Me.Label10 = New System.Windows.Forms.Label()
-        Me.TextBox5 = New System.Windows.Forms.TextBox()
+        Me.txtNam = New System.Windows.Forms.TextBox()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.TextBox4 = New System.Windows.Forms.TextBox()
+        Me.txtCO = New System.Windows.Forms.TextBox()
         Me.Label14 = New System.Windows.Forms.Label()
-        Me.TextBox7 = New System.Windows.Forms.TextBox()
-        Me.cmbComp = New System.Windows.Forms.ComboBox()
+        Me.txtAge = New System.Windows.Forms.TextBox()
+        Me.cmbAge = New System.Windows.Forms.ComboBox()
         Me.lblSex = New System.Windows.Forms.Label()
-        Me.ComboBox1 = New System.Windows.Forms.ComboBox()
+        Me.cmbSex = New System.Windows.Forms.ComboBox()
         Me.Label29 = New System.Windows.Forms.Label()
-        Me.TextBox6 = New System.Windows.Forms.TextBox()
+        Me.txtMobile = New System.Windows.Forms.TextBox()
         Me.Label11 = New System.Windows.Forms.Label()
-        Me.TextBox8 = New System.Windows.Forms.TextBox()
-        Me.btnUpdate = New System.Windows.Forms.Button()
+        Me.txtAddress = New System.Windows.Forms.TextBox()
+        Me.btnSave = New System.Windows.Forms.Button()
         Me.tabControl1.SuspendLayout()
         Me.tabPage1.SuspendLayout()
         Me.tabPage2.SuspendLayout()
@@ -130,7 +130,7 @@ Partial Class frmNew
         Me.tabPage1.Controls.Add(Me.btnShowAll)
         Me.tabPage1.Controls.Add(Me.Label4)
         Me.tabPage1.Controls.Add(Me.cmbPresPoint)
-        Me.tabPage1.Controls.Add(Me.FilterTextBox)
+        Me.tabPage1.Controls.Add(Me.txtFilter)
         Me.tabPage1.Controls.Add(Me.btnFilter)
         Me.tabPage1.Controls.Add(Me.chkPreview)
         Me.tabPage1.Controls.Add(Me.lblRec)
@@ -244,12 +244,12 @@ Partial Class frmNew
         Me.cmbPresPoint.Size = New System.Drawing.Size(180, 21)
         Me.cmbPresPoint.TabIndex = 7
         '
-        'FilterTextBox
+        'txtFilter
         '
-        Me.FilterTextBox.Location = New System.Drawing.Point(256, 34)
-        Me.FilterTextBox.Name = "FilterTextBox"
-        Me.FilterTextBox.Size = New System.Drawing.Size(250, 20)
-        Me.FilterTextBox.TabIndex = 8
+        Me.txtFilter.Location = New System.Drawing.Point(256, 34)
+        Me.txtFilter.Name = "txtFilter"
+        Me.txtFilter.Size = New System.Drawing.Size(250, 20)
+        Me.txtFilter.TabIndex = 8
         '
         'btnFilter
         '
@@ -283,8 +283,8 @@ Partial Class frmNew
         Me.spltCont.Name = "spltCont"
         Me.spltCont.Orientation = System.Windows.Forms.Orientation.Horizontal
         Me.spltCont.Panel1.Controls.Add(Me.dgv)
-        Me.spltCont.Panel2.Controls.Add(Me.RightPanInput)
-        Me.spltCont.Panel2.Controls.Add(Me.LeftPanInput)
+        Me.spltCont.Panel2.Controls.Add(Me.txtRPan)
+        Me.spltCont.Panel2.Controls.Add(Me.txtLPan)
         Me.spltCont.Size = New System.Drawing.Size(976, 500)
         Me.spltCont.SplitterDistance = 280
         Me.spltCont.TabIndex = 11
@@ -357,18 +357,18 @@ Partial Class frmNew
         Me.clvID.HeaderText = "Visit ID"
         Me.clvID.Name = "clvID"
         '
-        'LeftPanInput
+        'txtLPan
         '
-        Me.LeftPanInput.Dock = System.Windows.Forms.DockStyle.Left
-        Me.LeftPanInput.Name = "LeftPanInput"
-        Me.LeftPanInput.Size = New System.Drawing.Size(488, 216)
-        Me.LeftPanInput.TabIndex = 0
+        Me.txtLPan.Dock = System.Windows.Forms.DockStyle.Left
+        Me.txtLPan.Name = "txtLPan"
+        Me.txtLPan.Size = New System.Drawing.Size(488, 216)
+        Me.txtLPan.TabIndex = 0
         '
-        'RightPanInput
+        'txtRPan
         '
-        Me.RightPanInput.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.RightPanInput.Name = "RightPanInput"
-        Me.RightPanInput.TabIndex = 1
+        Me.txtRPan.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.txtRPan.Name = "txtRPan"
+        Me.txtRPan.TabIndex = 1
         '
         'btnOpn
         '
@@ -627,19 +627,19 @@ Partial Class frmNew
         'tabPage3
         '
         Me.tabPage3.Controls.Add(Me.Label10)
-        Me.tabPage3.Controls.Add(Me.TextBox5)
+        Me.tabPage3.Controls.Add(Me.txtNam)
         Me.tabPage3.Controls.Add(Me.Label1)
-        Me.tabPage3.Controls.Add(Me.TextBox4)
+        Me.tabPage3.Controls.Add(Me.txtCO)
         Me.tabPage3.Controls.Add(Me.Label14)
-        Me.tabPage3.Controls.Add(Me.TextBox7)
-        Me.tabPage3.Controls.Add(Me.cmbComp)
+        Me.tabPage3.Controls.Add(Me.txtAge)
+        Me.tabPage3.Controls.Add(Me.cmbAge)
         Me.tabPage3.Controls.Add(Me.lblSex)
-        Me.tabPage3.Controls.Add(Me.ComboBox1)
+        Me.tabPage3.Controls.Add(Me.cmbSex)
         Me.tabPage3.Controls.Add(Me.Label29)
-        Me.tabPage3.Controls.Add(Me.TextBox6)
+        Me.tabPage3.Controls.Add(Me.txtMobile)
         Me.tabPage3.Controls.Add(Me.Label11)
-        Me.tabPage3.Controls.Add(Me.TextBox8)
-        Me.tabPage3.Controls.Add(Me.btnUpdate)
+        Me.tabPage3.Controls.Add(Me.txtAddress)
+        Me.tabPage3.Controls.Add(Me.btnSave)
         Me.tabPage3.Location = New System.Drawing.Point(4, 22)
         Me.tabPage3.Name = "tabPage3"
         Me.tabPage3.Size = New System.Drawing.Size(992, 606)
@@ -653,12 +653,12 @@ Partial Class frmNew
         Me.Label10.Name = "Label10"
         Me.Label10.Text = "Name"
         '
-        'TextBox5
+        'txtNam
         '
-        Me.TextBox5.Location = New System.Drawing.Point(100, 16)
-        Me.TextBox5.Name = "TextBox5"
-        Me.TextBox5.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox5.TabIndex = 0
+        Me.txtNam.Location = New System.Drawing.Point(100, 16)
+        Me.txtNam.Name = "txtNam"
+        Me.txtNam.Size = New System.Drawing.Size(300, 20)
+        Me.txtNam.TabIndex = 0
         '
         'Label1
         '
@@ -667,12 +667,12 @@ Partial Class frmNew
         Me.Label1.Name = "Label1"
         Me.Label1.Text = "C/O"
         '
-        'TextBox4
+        'txtCO
         '
-        Me.TextBox4.Location = New System.Drawing.Point(100, 46)
-        Me.TextBox4.Name = "TextBox4"
-        Me.TextBox4.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox4.TabIndex = 1
+        Me.txtCO.Location = New System.Drawing.Point(100, 46)
+        Me.txtCO.Name = "txtCO"
+        Me.txtCO.Size = New System.Drawing.Size(300, 20)
+        Me.txtCO.TabIndex = 1
         '
         'Label14
         '
@@ -681,21 +681,21 @@ Partial Class frmNew
         Me.Label14.Name = "Label14"
         Me.Label14.Text = "Age"
         '
-        'TextBox7
+        'txtAge
         '
-        Me.TextBox7.Location = New System.Drawing.Point(100, 76)
-        Me.TextBox7.Name = "TextBox7"
-        Me.TextBox7.Size = New System.Drawing.Size(60, 20)
-        Me.TextBox7.TabIndex = 2
+        Me.txtAge.Location = New System.Drawing.Point(100, 76)
+        Me.txtAge.Name = "txtAge"
+        Me.txtAge.Size = New System.Drawing.Size(60, 20)
+        Me.txtAge.TabIndex = 2
         '
-        'cmbComp
+        'cmbAge
         '
-        Me.cmbComp.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.cmbComp.Items.AddRange(New Object() {"Years", "Months", "Days"})
-        Me.cmbComp.Location = New System.Drawing.Point(166, 76)
-        Me.cmbComp.Name = "cmbComp"
-        Me.cmbComp.Size = New System.Drawing.Size(100, 21)
-        Me.cmbComp.TabIndex = 3
+        Me.cmbAge.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbAge.Items.AddRange(New Object() {"Years", "Months", "Days"})
+        Me.cmbAge.Location = New System.Drawing.Point(166, 76)
+        Me.cmbAge.Name = "cmbAge"
+        Me.cmbAge.Size = New System.Drawing.Size(100, 21)
+        Me.cmbAge.TabIndex = 3
         '
         'lblSex
         '
@@ -704,14 +704,14 @@ Partial Class frmNew
         Me.lblSex.Name = "lblSex"
         Me.lblSex.Text = "Sex"
         '
-        'ComboBox1
+        'cmbSex
         '
-        Me.ComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.ComboBox1.Items.AddRange(New Object() {"Male", "Female", "Common"})
-        Me.ComboBox1.Location = New System.Drawing.Point(100, 106)
-        Me.ComboBox1.Name = "ComboBox1"
-        Me.ComboBox1.Size = New System.Drawing.Size(100, 21)
-        Me.ComboBox1.TabIndex = 4
+        Me.cmbSex.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.cmbSex.Items.AddRange(New Object() {"Male", "Female", "Common"})
+        Me.cmbSex.Location = New System.Drawing.Point(100, 106)
+        Me.cmbSex.Name = "cmbSex"
+        Me.cmbSex.Size = New System.Drawing.Size(100, 21)
+        Me.cmbSex.TabIndex = 4
         '
         'Label29
         '
@@ -720,12 +720,12 @@ Partial Class frmNew
         Me.Label29.Name = "Label29"
         Me.Label29.Text = "Mobile"
         '
-        'TextBox6
+        'txtMobile
         '
-        Me.TextBox6.Location = New System.Drawing.Point(100, 136)
-        Me.TextBox6.Name = "TextBox6"
-        Me.TextBox6.Size = New System.Drawing.Size(160, 20)
-        Me.TextBox6.TabIndex = 5
+        Me.txtMobile.Location = New System.Drawing.Point(100, 136)
+        Me.txtMobile.Name = "txtMobile"
+        Me.txtMobile.Size = New System.Drawing.Size(160, 20)
+        Me.txtMobile.TabIndex = 5
         '
         'Label11
         '
@@ -734,20 +734,20 @@ Partial Class frmNew
         Me.Label11.Name = "Label11"
         Me.Label11.Text = "Address"
         '
-        'TextBox8
+        'txtAddress
         '
-        Me.TextBox8.Location = New System.Drawing.Point(100, 166)
-        Me.TextBox8.Name = "TextBox8"
-        Me.TextBox8.Size = New System.Drawing.Size(300, 20)
-        Me.TextBox8.TabIndex = 6
+        Me.txtAddress.Location = New System.Drawing.Point(100, 166)
+        Me.txtAddress.Name = "txtAddress"
+        Me.txtAddress.Size = New System.Drawing.Size(300, 20)
+        Me.txtAddress.TabIndex = 6
         '
-        'btnUpdate
+        'btnSave
         '
-        Me.btnUpdate.Location = New System.Drawing.Point(100, 200)
-        Me.btnUpdate.Name = "btnUpdate"
-        Me.btnUpdate.Size = New System.Drawing.Size(160, 28)
-        Me.btnUpdate.TabIndex = 7
-        Me.btnUpdate.Text = "Save with a first visit"
+        Me.btnSave.Location = New System.Drawing.Point(100, 200)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(160, 28)
+        Me.btnSave.TabIndex = 7
+        Me.btnSave.Text = "Save with a first visit"
         '
         'frmNew
         '
@@ -774,11 +774,11 @@ Partial Class frmNew
         CType(Me.dgvAppn, System.ComponentModel.ISupportInitialize).EndInit()
         Me.ResumeLayout(False)
 
-        ' The handlers in frmNew.2-5.vb, joined to the controls whose events they serve.
-        AddHandler TextBox5.Leave, AddressOf RefreshLists
-        AddHandler TextBox4.Leave, AddressOf RefreshLists
-        AddHandler TextBox8.Leave, AddressOf RefreshLists
-        AddHandler btnUpdate.Click, AddressOf SaveRecord
+        ' The handlers, joined to the controls whose events they serve.
+        AddHandler txtNam.Leave, AddressOf RefreshLists
+        AddHandler txtCO.Leave, AddressOf RefreshLists
+        AddHandler txtAddress.Leave, AddressOf RefreshLists
+        AddHandler btnSave.Click, AddressOf SaveRecord
         AddHandler btnNVisit.Click, AddressOf TransferRecord
         AddHandler btnFVisit.Click, AddressOf TransferRecord
         AddHandler dgv.CellPainting, AddressOf PaintCellBorder
@@ -803,91 +803,13 @@ Partial Class frmNew
         AddHandler btnFilter.Click, AddressOf OnSearchClick
         AddHandler btnShowAll.Click, AddressOf OnResetClick
         AddHandler txtID.KeyPress, AddressOf HandleKeyPress
-        AddHandler TextBox7.KeyPress, AddressOf HandleKeyPress
+        AddHandler txtAge.KeyPress, AddressOf HandleKeyPress
         AddHandler chkPreview.CheckedChanged, AddressOf OnDetailsToggled
         AddHandler btnSend.Click, AddressOf OnOpenSelectedRow
 
     End Sub
 
-    ' The names frmNew.3-5.vb use for the controls declared here.
-    Private Function GetDataGridView1() As DataGridView
-        Return dgv
-    End Function
-    Private Function GetDataGridView2() As DataGridView
-        Return dgvAppn
-    End Function
-    Private Function GetGrid() As DataGridView
-        Return dgvAppn
-    End Function
-    Private Function GetDateTimePicker1() As DateTimePicker
-        Return dtp2
-    End Function
-    Private Function GetDateTimePicker2() As DateTimePicker
-        Return dtp1
-    End Function
-    Private Function GetDateTimePicker3() As DateTimePicker
-        Return dtpVisit
-    End Function
-    Private Function GetDateTimePicker4() As DateTimePicker
-        Return dtpVDt
-    End Function
-    Private Function GetTextBox1() As TextBox
-        Return txtAddr
-    End Function
-    Private Function GetTextBox2() As TextBox
-        Return txtOpNam
-    End Function
-    Private Function GetTextBox3() As TextBox
-        Return txtID
-    End Function
-    Private Function GetButton2() As Button
-        Return btnOpn
-    End Function
-    Private Function GetButton4() As Button
-        Return btnNVisit
-    End Function
-    Private Function GetButton5() As Button
-        Return btnFVisit
-    End Function
-    Private Function GetButton6() As Button
-        Return btnDel
-    End Function
-    Private Function GetButton9() As Button
-        Return btnFAVisit
-    End Function
-    Private Function GetButton10() As Button
-        Return btnDelAp
-    End Function
-    Private Function GetLabel2() As Label
-        Return lblRec
-    End Function
-    Private Function GetResultCountLabel() As Label
-        Return lblRec
-    End Function
-    Private Function GetLabel4() As Label
-        Return lblInfo
-    End Function
-    Private Function GetSplitContainer1() As SplitContainer
-        Return spltCont
-    End Function
-    Private Function GetPreviewCheckBox() As CheckBox
-        Return chkPreview
-    End Function
-    Private Function GetSearchFieldComboBox() As ComboBox
-        Return cmbPresPoint
-    End Function
-    Private Function GetFilterTextBox() As TextBox
-        Return FilterTextBox
-    End Function
-    Private Function GetLeftPanInput() As RichTextEditor
-        Return LeftPanInput
-    End Function
-    Private Function GetRightPanInput() As RichTextEditor
-        Return RightPanInput
-    End Function
-
-
-    Friend WithEvents btnUpdate As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
     Friend WithEvents tabControl1 As System.Windows.Forms.TabControl
     Friend WithEvents tabPage1 As System.Windows.Forms.TabPage
     Friend WithEvents tabPage2 As System.Windows.Forms.TabPage
@@ -912,16 +834,16 @@ Partial Class frmNew
     Friend WithEvents btnFVisit As System.Windows.Forms.Button
     Friend WithEvents btnDel As System.Windows.Forms.Button
     Friend WithEvents tabPage3 As System.Windows.Forms.TabPage
-    Friend WithEvents TextBox4 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCO As System.Windows.Forms.TextBox
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents ComboBox1 As System.Windows.Forms.ComboBox
-    Friend WithEvents TextBox5 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbSex As System.Windows.Forms.ComboBox
+    Friend WithEvents txtNam As System.Windows.Forms.TextBox
     Friend WithEvents Label10 As System.Windows.Forms.Label
     Friend WithEvents Label14 As System.Windows.Forms.Label
-    Friend WithEvents cmbComp As System.Windows.Forms.ComboBox
-    Friend WithEvents TextBox6 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox7 As System.Windows.Forms.TextBox
-    Friend WithEvents TextBox8 As System.Windows.Forms.TextBox
+    Friend WithEvents cmbAge As System.Windows.Forms.ComboBox
+    Friend WithEvents txtMobile As System.Windows.Forms.TextBox
+    Friend WithEvents txtAge As System.Windows.Forms.TextBox
+    Friend WithEvents txtAddress As System.Windows.Forms.TextBox
     Friend WithEvents Label29 As System.Windows.Forms.Label
     Friend WithEvents Label11 As System.Windows.Forms.Label
     Friend WithEvents lblSex As System.Windows.Forms.Label

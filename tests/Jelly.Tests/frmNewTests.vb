@@ -11,8 +11,8 @@ Public Class frmNewTests
         Dim form As New frmNew
         Dim fault = Assert.ThrowsAny(Of Exception)(Sub() Events.Raise(form, "Load"))
         Assert.Contains("609284033", fault.InnerException.Message)
-        Assert.Equal("Male", form.ComboBox1.Text)
-        Assert.Equal("Years", form.cmbComp.Text)
+        Assert.Equal("Male", form.cmbSex.Text)
+        Assert.Equal("Years", form.cmbAge.Text)
         Assert.Equal(Today.AddDays(-365), form.dtp1.Value.Date)
         Assert.Equal(Today, form.dtp2.Value.Date)
     End Sub
@@ -40,21 +40,21 @@ Public Class frmNewTests
     <Fact>
     Public Sub NewPatientNeedsNameAndAge()
         Dim form As New frmNew
-        Dim said = Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnUpdate, "Click"))
+        Dim said = Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSave, "Click"))
         Assert.Equal({StringTable.GetString(609228123)}, said.ToArray())
-        form.TextBox5.Text = "Noage Patient"
-        said = Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnUpdate, "Click"))
+        form.txtNam.Text = "Noage Patient"
+        said = Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnSave, "Click"))
         Assert.Equal({StringTable.GetString(609228082)}, said.ToArray())
-        Assert.True(form.btnUpdate.Enabled)
+        Assert.True(form.btnSave.Enabled)
     End Sub
 
     <Fact>
     Public Sub SearchInPrescriptionsNeedsAText()
         Dim form As New frmNew
-        form.FilterTextBox.Text = "   "
+        form.txtFilter.Text = "   "
         Dim said = Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnFilter, "Click"))
         Assert.Equal({StringTable.GetString(609283428)}, said.ToArray())
-        Assert.Equal(String.Empty, form.FilterTextBox.Text)
+        Assert.Equal(String.Empty, form.txtFilter.Text)
     End Sub
 
     <Fact>
@@ -69,7 +69,7 @@ Public Class frmNewTests
     <Fact>
     Public Sub IdAndAgeTakeDigitsOnlyAndTheVisitListBlanksARepeatedPatient()
         Dim form As New frmNew
-        For Each box As TextBox In {form.txtID, form.TextBox7}
+        For Each box As TextBox In {form.txtID, form.txtAge}
             Dim letter As New KeyPressEventArgs("a"c), digit As New KeyPressEventArgs("7"c)
             Events.Raise(box, "KeyPress", letter)
             Events.Raise(box, "KeyPress", digit)
