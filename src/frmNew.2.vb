@@ -5,7 +5,7 @@ Partial Public Class frmNew
     Friend WithEvents txtRPan As RichTextEditor
     Friend WithEvents txtLPan As RichTextEditor
 
-    Dim r1 As New AutoCompleteStringCollection
+    Dim _addressSuggestions As New AutoCompleteStringCollection
 
     Private Sub ResetForm(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
@@ -18,14 +18,14 @@ Partial Public Class frmNew
         dtpVDt.Value = Today
         cmbPresPoint.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
         txtFilter.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
-        _isInitialized = False
+        _suppressReload = False
 
 
         ReloadGrid()
-        LoadStatusGrid()
-        AppHelpers.SetupAutoComplete(txtAddress, StringTable.GetString(609247783), StringTable.GetString(609248449), r1)
-        AppHelpers.SetupAutoComplete(txtNam, StringTable.GetString(609247764), StringTable.GetString(609248787), _addressSuggestions)
-        AppHelpers.SetupAutoComplete(txtCO, StringTable.GetString(609248195), StringTable.GetString(609248423), _addressSuggestions)
+        LoadAppointments()
+        AppHelpers.SetupAutoComplete(txtAddress, StringTable.GetString(609247783), StringTable.GetString(609248449), _addressSuggestions)
+        AppHelpers.SetupAutoComplete(txtNam, StringTable.GetString(609247764), StringTable.GetString(609248787), _nameSuggestions)
+        AppHelpers.SetupAutoComplete(txtCO, StringTable.GetString(609248195), StringTable.GetString(609248423), _nameSuggestions)
 
         txtLPan.EditorToolbar.Visible = False
         txtRPan.EditorToolbar.Visible = False
@@ -57,7 +57,7 @@ Partial Public Class frmNew
 
     End Sub
 
-    Private Sub RefreshLists(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub CapitalizeOnLeave(ByVal sender As System.Object, ByVal e As System.EventArgs)
         AppHelpers.CapitalizeWords(sender)
     End Sub
 

@@ -5,7 +5,7 @@ Imports StringTable
 Partial Public Class frmNew
     Inherits Form
 
-    Private Sub TransferRecord(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub AddVisit(ByVal sender As Object, ByVal e As EventArgs)
 
         If dgv.RowCount = 0 Then Return
 
@@ -107,8 +107,8 @@ Partial Public Class frmNew
         Close()
     End Sub
 
-    Private Sub RefreshOnLoad(ByVal sender As Object, ByVal e As EventArgs)
-        If _isInitialized Then Return
+    Private Sub OnFilterChanged(ByVal sender As Object, ByVal e As EventArgs)
+        If _suppressReload Then Return
         ReloadGrid()
     End Sub
 
@@ -136,7 +136,7 @@ Partial Public Class frmNew
 
     End Sub
 
-    Private Sub OpenSelectedItem(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
+    Private Sub ShowVisitInPanes(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
         Try
 
             ReportSequence = CInt(dgv(GetString(609228297), e.RowIndex).Value)
@@ -180,7 +180,7 @@ Partial Public Class frmNew
 
     End Sub
 
-    Private Sub LoadStatusGrid()
+    Private Sub LoadAppointments()
         Dim adapter As New OleDbDataAdapter(GetString(609284033) & Format(dtpVDt.Value, GetString(609248407)) & GetString(609255112), ConnectionString)
         Dim table As New DataTable
         table.Rows.Clear()
@@ -201,14 +201,14 @@ Partial Public Class frmNew
     End Sub
 
     Private Sub OnRefreshClick(ByVal sender As Object, ByVal e As EventArgs)
-        LoadStatusGrid()
+        LoadAppointments()
     End Sub
 
-    Private Sub OnSearchChanged(ByVal sender As Object, ByVal e As EventArgs)
-        LoadStatusGrid()
+    Private Sub OnAppointmentDateChanged(ByVal sender As Object, ByVal e As EventArgs)
+        LoadAppointments()
     End Sub
 
-    Private Sub DeleteStatusRow(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub DeleteAppointment(ByVal sender As Object, ByVal e As EventArgs)
 
         If dgvAppn.RowCount = 0 Then Return
         If MsgBox(GetString(609283907) & dgvAppn(GetString(609228228), dgvAppn.CurrentRow.Index).Value & GetString(609240902), MsgBoxStyle.YesNo Or MsgBoxStyle.Information, GetString(609283888)) = MsgBoxResult.No Then Return
@@ -216,7 +216,7 @@ Partial Public Class frmNew
         Try
             ExecuteCommand(GetString(609283863) & dgvAppn(0, dgvAppn.CurrentRow.Index).Value)
             PauseMilliseconds(500)
-            LoadStatusGrid()
+            LoadAppointments()
 
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)

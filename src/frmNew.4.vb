@@ -1,7 +1,7 @@
 Partial Public Class frmNew
     Inherits Form
 
-    Private Sub ArchiveSelectedRow(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub NewVisitFromAppointment(ByVal sender As Object, ByVal e As EventArgs)
         If dgvAppn.RowCount = 0 Then Return
 
         If MsgBox(StringTable.GetString(609283316) & _
@@ -58,7 +58,7 @@ Partial Public Class frmNew
 
     End Sub
 
-    Private Sub PurgeSelectedRow(ByVal sender As Object, ByVal e As EventArgs)
+    Private Sub FollowUpFromAppointment(ByVal sender As Object, ByVal e As EventArgs)
         If dgvAppn.RowCount = 0 Then Return
 
         If MsgBox(StringTable.GetString(609283094) & _

@@ -12,12 +12,12 @@ Partial Public Class frmNew
             txtFilter.Focus()
             Return
         End If
-        _isInitialized = True
+        _suppressReload = True
 
         txtID.Text = String.Empty
         txtOpNam.Text = String.Empty
         txtAddr.Text = String.Empty
-        _isInitialized = False
+        _suppressReload = False
 
         Dim adp As OleDb.OleDbDataAdapter
         Dim cmd As String
@@ -27,7 +27,7 @@ Partial Public Class frmNew
 
         s = String.Empty
         ' Cleared first so ids from an earlier search do not reach this query.
-        _idToNameMap.Clear()
+        _matchingIds.Clear()
 
         adpSrch = New OleDb.OleDbDataAdapter(StringTable.GetString(609283406) & Format(dtp1.Value, StringTable.GetString(609250435)) & StringTable.GetString(609227180) & Format(dtp2.Value, StringTable.GetString(609250435)) & StringTable.GetString(609242034), AppHelpers.ConnectionString)
         tblSrch = New DataTable
@@ -60,8 +60,8 @@ Partial Public Class frmNew
         End If
         ' For ids 4 and 9, s becomes separator & "4" & separator & "9", with the separator always
         ' placed before each id.
-        If _idToNameMap.Keys.Count > 0 Then
-            For Each AppHelpers.PassIndex In _idToNameMap.Keys
+        If _matchingIds.Keys.Count > 0 Then
+            For Each AppHelpers.PassIndex In _matchingIds.Keys
                 s = s & StringTable.GetString(609236179) & AppHelpers.PassIndex
             Next
         End If
@@ -97,14 +97,14 @@ Partial Public Class frmNew
             Try
                 ' Add throws on a duplicate key, and the catch keeps the first entry, so each id
                 ' is listed once.
-                _idToNameMap.Add(id, CStr(0))
+                _matchingIds.Add(id, CStr(0))
             Catch ex As Exception
 
             End Try
         End If
     End Sub
     Private Sub OnResetClick(sender As Object, e As EventArgs)
-        _isInitialized = True
+        _suppressReload = True
         txtID.Text = String.Empty
         txtOpNam.Text = String.Empty
         txtAddr.Text = String.Empty
@@ -112,7 +112,7 @@ Partial Public Class frmNew
         ' Resets the range to one year back from today.
         dtp1.Value = Today.AddDays(-365)
         dtp2.Value = Today
-        _isInitialized = False
+        _suppressReload = False
         ReloadGrid()
     End Sub
     Private Sub HandleKeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
@@ -121,7 +121,7 @@ Partial Public Class frmNew
     Private Sub OnDetailsToggled(sender As Object, e As EventArgs)
         spltCont.Panel2Collapsed = Not chkPreview.Checked
     End Sub
-    Private Sub OnOpenSelectedRow(sender As Object, e As EventArgs)
+    Private Sub OpenSmsForSelected(sender As Object, e As EventArgs)
         ' Does nothing without a current row. StatusText holds its value only while the modal
         ' detail form is open.
         If dgv.CurrentRow Is Nothing Then Return

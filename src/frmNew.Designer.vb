@@ -775,29 +775,29 @@ Partial Class frmNew
         Me.ResumeLayout(False)
 
         ' The handlers, joined to the controls whose events they serve.
-        AddHandler txtNam.Leave, AddressOf RefreshLists
-        AddHandler txtCO.Leave, AddressOf RefreshLists
-        AddHandler txtAddress.Leave, AddressOf RefreshLists
+        AddHandler txtNam.Leave, AddressOf CapitalizeOnLeave
+        AddHandler txtCO.Leave, AddressOf CapitalizeOnLeave
+        AddHandler txtAddress.Leave, AddressOf CapitalizeOnLeave
         AddHandler btnSave.Click, AddressOf SaveRecord
-        AddHandler btnNVisit.Click, AddressOf TransferRecord
-        AddHandler btnFVisit.Click, AddressOf TransferRecord
+        AddHandler btnNVisit.Click, AddressOf AddVisit
+        AddHandler btnFVisit.Click, AddressOf AddVisit
         AddHandler dgv.CellPainting, AddressOf PaintCellBorder
         AddHandler dgv.CellFormatting, AddressOf FormatRepeatedCell
         AddHandler dgv.CellMouseDoubleClick, AddressOf ForwardCellClick
         AddHandler btnOpn.Click, AddressOf CaptureSelectionAndClose
         AddHandler btnExit.Click, AddressOf CaptureSelectionAndClose
-        AddHandler dtp1.ValueChanged, AddressOf RefreshOnLoad
-        AddHandler dtp2.ValueChanged, AddressOf RefreshOnLoad
-        AddHandler txtID.TextChanged, AddressOf RefreshOnLoad
-        AddHandler txtOpNam.TextChanged, AddressOf RefreshOnLoad
-        AddHandler txtAddr.TextChanged, AddressOf RefreshOnLoad
-        AddHandler dgv.RowEnter, AddressOf OpenSelectedItem
+        AddHandler dtp1.ValueChanged, AddressOf OnFilterChanged
+        AddHandler dtp2.ValueChanged, AddressOf OnFilterChanged
+        AddHandler txtID.TextChanged, AddressOf OnFilterChanged
+        AddHandler txtOpNam.TextChanged, AddressOf OnFilterChanged
+        AddHandler txtAddr.TextChanged, AddressOf OnFilterChanged
+        AddHandler dgv.RowEnter, AddressOf ShowVisitInPanes
         AddHandler btnDel.Click, AddressOf DeleteSelectedRecord
         AddHandler btnDFind.Click, AddressOf OnRefreshClick
-        AddHandler dtpVDt.ValueChanged, AddressOf OnSearchChanged
-        AddHandler btnDelAp.Click, AddressOf DeleteStatusRow
-        AddHandler btnNAVisit.Click, AddressOf ArchiveSelectedRow
-        AddHandler btnFAVisit.Click, AddressOf PurgeSelectedRow
+        AddHandler dtpVDt.ValueChanged, AddressOf OnAppointmentDateChanged
+        AddHandler btnDelAp.Click, AddressOf DeleteAppointment
+        AddHandler btnNAVisit.Click, AddressOf NewVisitFromAppointment
+        AddHandler btnFAVisit.Click, AddressOf FollowUpFromAppointment
         AddHandler dgvAppn.KeyDown, AddressOf HandleDeleteKey
         AddHandler dgvAppn.RowEnter, AddressOf UpdateActionButtonVisibility
         AddHandler btnFilter.Click, AddressOf OnSearchClick
@@ -805,7 +805,7 @@ Partial Class frmNew
         AddHandler txtID.KeyPress, AddressOf HandleKeyPress
         AddHandler txtAge.KeyPress, AddressOf HandleKeyPress
         AddHandler chkPreview.CheckedChanged, AddressOf OnDetailsToggled
-        AddHandler btnSend.Click, AddressOf OnOpenSelectedRow
+        AddHandler btnSend.Click, AddressOf OpenSmsForSelected
 
     End Sub
 

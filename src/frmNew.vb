@@ -54,18 +54,18 @@ Partial Public Class frmNew
     ''' This starts as True before the constructor body runs, so any event handler fired while
     ''' InitializeComponent builds the controls already sees True.
     ''' </summary>
-    Dim _isInitialized As Boolean = True
+    Dim _suppressReload As Boolean = True
     ''' <summary>
     ''' Field initializers run before the constructor body, so these collections already exist when
     ''' InitializeComponent runs and can be assigned as auto-complete sources for text boxes.
     ''' </summary>
     Dim acFilter As New AutoCompleteStringCollection
-    Dim _addressSuggestions As New AutoCompleteStringCollection
+    Dim _nameSuggestions As New AutoCompleteStringCollection
     ''' <summary>
     ''' Keyed by integer, so adding an ID that is already present with Add throws, while assigning
-    ''' through the indexer replaces the stored name.
+    ''' through the indexer replaces the stored value.
     ''' </summary>
-    Private _idToNameMap As Dictionary(Of Integer, String) = New Dictionary(Of Integer, String)
+    Private _matchingIds As Dictionary(Of Integer, String) = New Dictionary(Of Integer, String)
 
 
     ''' <summary>
