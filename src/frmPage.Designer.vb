@@ -24,73 +24,73 @@ Partial Class frmPage
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me._components = New System.ComponentModel.Container
-        Me.GetLabel1 = New System.Windows.Forms.Label
-        Me.GetTextBox1 = New System.Windows.Forms.TextBox
-        Me.GetLabel2 = New System.Windows.Forms.Label
-        Me.GetTextBox2 = New System.Windows.Forms.TextBox
-        Me.GetLabel3 = New System.Windows.Forms.Label
-        Me.GetTextBox3 = New System.Windows.Forms.TextBox
-        Me.GetLabel4 = New System.Windows.Forms.Label
-        Me.GetTextBox4 = New System.Windows.Forms.TextBox
-        Me.GetGroupBox1 = New System.Windows.Forms.GroupBox
+        Me.label1 = New System.Windows.Forms.Label
+        Me.topTextBox = New System.Windows.Forms.TextBox
+        Me.label2 = New System.Windows.Forms.Label
+        Me.leftTextBox = New System.Windows.Forms.TextBox
+        Me.label3 = New System.Windows.Forms.Label
+        Me.bottomTextBox = New System.Windows.Forms.TextBox
+        Me.label4 = New System.Windows.Forms.Label
+        Me.rightTextBox = New System.Windows.Forms.TextBox
+        Me.groupBox1 = New System.Windows.Forms.GroupBox
         Me.MarginLabelF = New System.Windows.Forms.Label
         Me.MarginLabelG = New System.Windows.Forms.Label
         Me.MarginLabelH = New System.Windows.Forms.Label
         Me.MarginLabelI = New System.Windows.Forms.Label
-        Me.GetLabel5 = New System.Windows.Forms.Label
-        Me.GetCheckBox1 = New System.Windows.Forms.CheckBox
-        Me.GetCheckBox2 = New System.Windows.Forms.CheckBox
-        Me.SetFontDialog1 = New System.Windows.Forms.FontDialog
-        Me.GetGroupBox2 = New System.Windows.Forms.GroupBox
-        Me.GetTextBox6 = New System.Windows.Forms.TextBox
+        Me.label5 = New System.Windows.Forms.Label
+        Me.leftCheckBox = New System.Windows.Forms.CheckBox
+        Me.rightCheckBox = New System.Windows.Forms.CheckBox
+        Me.fontDialog = New System.Windows.Forms.FontDialog
+        Me.groupBox2 = New System.Windows.Forms.GroupBox
+        Me.nameTopTextBox = New System.Windows.Forms.TextBox
         Me.ColorLabelA = New System.Windows.Forms.Label
         Me.ColorLabelB = New System.Windows.Forms.Label
-        Me.GetCheckBox3 = New System.Windows.Forms.CheckBox
-        Me.GetTextBox5 = New System.Windows.Forms.TextBox
-        Me.GetLabel7 = New System.Windows.Forms.Label
-        Me.GetLabel6 = New System.Windows.Forms.Label
-        Me.GetGroupBox3 = New System.Windows.Forms.GroupBox
+        Me.nameCheckBox = New System.Windows.Forms.CheckBox
+        Me.nameLeftTextBox = New System.Windows.Forms.TextBox
+        Me.label7 = New System.Windows.Forms.Label
+        Me.label6 = New System.Windows.Forms.Label
+        Me.groupBox3 = New System.Windows.Forms.GroupBox
         Me.MarginLabelB = New System.Windows.Forms.Label
         Me.MarginLabelC = New System.Windows.Forms.Label
-        Me.GetTextBox7 = New System.Windows.Forms.TextBox
-        Me.GetTextBox8 = New System.Windows.Forms.TextBox
-        Me.GetCheckBox4 = New System.Windows.Forms.CheckBox
-        Me.GetLabel8 = New System.Windows.Forms.Label
-        Me.GetLabel9 = New System.Windows.Forms.Label
-        Me.GetGroupBox4 = New System.Windows.Forms.GroupBox
-        Me.GetTextBox10 = New System.Windows.Forms.TextBox
-        Me.GetTextBox9 = New System.Windows.Forms.TextBox
+        Me.ageLeftTextBox = New System.Windows.Forms.TextBox
+        Me.ageTopTextBox = New System.Windows.Forms.TextBox
+        Me.ageCheckBox = New System.Windows.Forms.CheckBox
+        Me.label8 = New System.Windows.Forms.Label
+        Me.label9 = New System.Windows.Forms.Label
+        Me.groupBox4 = New System.Windows.Forms.GroupBox
+        Me.sexTopTextBox = New System.Windows.Forms.TextBox
+        Me.sexLeftTextBox = New System.Windows.Forms.TextBox
         Me.MarginLabelD = New System.Windows.Forms.Label
         Me.MarginLabelE = New System.Windows.Forms.Label
-        Me.SetCheckBox6 = New System.Windows.Forms.CheckBox
-        Me.GetLabel10 = New System.Windows.Forms.Label
-        Me.GetLabel11 = New System.Windows.Forms.Label
-        Me.GetCheckBox5 = New System.Windows.Forms.CheckBox
-        Me.GetGroupBox5 = New System.Windows.Forms.GroupBox
-        Me.SetTextBox12 = New System.Windows.Forms.TextBox
-        Me.GetTextBox11 = New System.Windows.Forms.TextBox
+        Me.sexCheckBox = New System.Windows.Forms.CheckBox
+        Me.label10 = New System.Windows.Forms.Label
+        Me.label11 = New System.Windows.Forms.Label
+        Me.sexSCheckBox = New System.Windows.Forms.CheckBox
+        Me.groupBox5 = New System.Windows.Forms.GroupBox
+        Me.dateTopTextBox = New System.Windows.Forms.TextBox
+        Me.dateLeftTextBox = New System.Windows.Forms.TextBox
         Me.MarginLabelJ = New System.Windows.Forms.Label
         Me.MarginLabelK = New System.Windows.Forms.Label
-        Me.GetCheckBox7 = New System.Windows.Forms.CheckBox
-        Me.GetLabel12 = New System.Windows.Forms.Label
-        Me.GetLabel13 = New System.Windows.Forms.Label
-        Me.GetLabel14 = New System.Windows.Forms.Label
-        Me.GetButton1 = New System.Windows.Forms.Button
-        Me.GetButton2 = New System.Windows.Forms.Button
-        Me.SetGroupBox6 = New System.Windows.Forms.GroupBox
-        Me.SetTextBox14 = New System.Windows.Forms.TextBox
+        Me.dateCheckBox = New System.Windows.Forms.CheckBox
+        Me.label12 = New System.Windows.Forms.Label
+        Me.label13 = New System.Windows.Forms.Label
+        Me.label14 = New System.Windows.Forms.Label
+        Me.exitButton = New System.Windows.Forms.Button
+        Me.saveButton = New System.Windows.Forms.Button
+        Me.groupBox6 = New System.Windows.Forms.GroupBox
+        Me.addressTopTextBox = New System.Windows.Forms.TextBox
         Me.MarginLabelL = New System.Windows.Forms.Label
         Me.MarginLabelM = New System.Windows.Forms.Label
-        Me.GetCheckBox8 = New System.Windows.Forms.CheckBox
-        Me.GetCheckBox9 = New System.Windows.Forms.CheckBox
-        Me.GetTextBox13 = New System.Windows.Forms.TextBox
-        Me.GetLabel16 = New System.Windows.Forms.Label
-        Me.GetLabel15 = New System.Windows.Forms.Label
-        Me.GetCheckBox10 = New System.Windows.Forms.CheckBox
-        Me.GetLabel17 = New System.Windows.Forms.Label
-        Me.GetComboBox1 = New System.Windows.Forms.ComboBox
-        Me.GetLabel18 = New System.Windows.Forms.Label
-        Me.SetCheckBox11 = New System.Windows.Forms.CheckBox
+        Me.addressSCheckBox = New System.Windows.Forms.CheckBox
+        Me.addressCheckBox = New System.Windows.Forms.CheckBox
+        Me.addressLeftTextBox = New System.Windows.Forms.TextBox
+        Me.label16 = New System.Windows.Forms.Label
+        Me.label15 = New System.Windows.Forms.Label
+        Me.footerCheckBox = New System.Windows.Forms.CheckBox
+        Me.label17 = New System.Windows.Forms.Label
+        Me.paperComboBox = New System.Windows.Forms.ComboBox
+        Me.label18 = New System.Windows.Forms.Label
+        Me.line1CheckBox = New System.Windows.Forms.CheckBox
         Me.DefaultCheckBox = New System.Windows.Forms.CheckBox
         Me.LastCheckBox = New System.Windows.Forms.CheckBox
         Me.TitleLabel = New System.Windows.Forms.Label
@@ -121,119 +121,119 @@ Partial Class frmPage
         Me.LeftValueEditor = New RichTextEditor
         Me.TopValueEditor = New RichTextEditor
         Me.ColorGroupBox = New System.Windows.Forms.GroupBox
-        Me.GetGroupBox1.SuspendLayout()
-        Me.GetGroupBox2.SuspendLayout()
-        Me.GetGroupBox3.SuspendLayout()
-        Me.GetGroupBox4.SuspendLayout()
-        Me.GetGroupBox5.SuspendLayout()
-        Me.SetGroupBox6.SuspendLayout()
+        Me.groupBox1.SuspendLayout()
+        Me.groupBox2.SuspendLayout()
+        Me.groupBox3.SuspendLayout()
+        Me.groupBox4.SuspendLayout()
+        Me.groupBox5.SuspendLayout()
+        Me.groupBox6.SuspendLayout()
         Me.PaperGroupBox.SuspendLayout()
         Me.MarginGroupBox.SuspendLayout()
         Me.OptionsGroupBox.SuspendLayout()
         Me.ColorGroupBox.SuspendLayout()
         Me.SuspendLayout()
         '
-        'GetLabel1
+        'label1
         '
-        Me.GetLabel1.AutoSize = True
-        Me.GetLabel1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel1.Location = New System.Drawing.Point(5, 25)
-        Me.GetLabel1.Name = StringTable.GetString(609250091)
-        Me.GetLabel1.Size = New System.Drawing.Size(26, 13)
-        Me.GetLabel1.TabIndex = 51
-        Me.GetLabel1.Text = "Links"
+        Me.label1.AutoSize = True
+        Me.label1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label1.Location = New System.Drawing.Point(5, 25)
+        Me.label1.Name = StringTable.GetString(609250091)
+        Me.label1.Size = New System.Drawing.Size(26, 13)
+        Me.label1.TabIndex = 51
+        Me.label1.Text = "Links"
         '
-        'GetTextBox1
+        'topTextBox
         '
-        Me.GetTextBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox1.Location = New System.Drawing.Point(34, 22)
-        Me.GetTextBox1.Name = "txtGrafikPosX"
-        Me.GetTextBox1.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox1.TabIndex = 0
-        Me.GetTextBox1.Text = "0"
-        Me.GetTextBox1.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.topTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.topTextBox.Location = New System.Drawing.Point(34, 22)
+        Me.topTextBox.Name = "txtGrafikPosX"
+        Me.topTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.topTextBox.TabIndex = 0
+        Me.topTextBox.Text = "0"
+        Me.topTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetLabel2
+        'label2
         '
-        Me.GetLabel2.AutoSize = True
-        Me.GetLabel2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel2.Location = New System.Drawing.Point(5, 56)
-        Me.GetLabel2.Name = StringTable.GetString(609252607)
-        Me.GetLabel2.Size = New System.Drawing.Size(25, 13)
-        Me.GetLabel2.TabIndex = 57
-        Me.GetLabel2.Text = StringTable.GetString(609243749)
+        Me.label2.AutoSize = True
+        Me.label2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label2.Location = New System.Drawing.Point(5, 56)
+        Me.label2.Name = StringTable.GetString(609252607)
+        Me.label2.Size = New System.Drawing.Size(25, 13)
+        Me.label2.TabIndex = 57
+        Me.label2.Text = StringTable.GetString(609243749)
         '
-        'GetTextBox2
+        'leftTextBox
         '
-        Me.GetTextBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox2.Location = New System.Drawing.Point(34, 53)
-        Me.GetTextBox2.Name = "txtGrafikPosY"
-        Me.GetTextBox2.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox2.TabIndex = 1
-        Me.GetTextBox2.Text = "0"
-        Me.GetTextBox2.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.leftTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.leftTextBox.Location = New System.Drawing.Point(34, 53)
+        Me.leftTextBox.Name = "txtGrafikPosY"
+        Me.leftTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.leftTextBox.TabIndex = 1
+        Me.leftTextBox.Text = "0"
+        Me.leftTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetLabel3
+        'label3
         '
-        Me.GetLabel3.AutoSize = True
-        Me.GetLabel3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel3.Location = New System.Drawing.Point(86, 25)
-        Me.GetLabel3.Name = StringTable.GetString(609249849)
-        Me.GetLabel3.Size = New System.Drawing.Size(40, 13)
-        Me.GetLabel3.TabIndex = 59
-        Me.GetLabel3.Text = StringTable.GetString(609288036)
+        Me.label3.AutoSize = True
+        Me.label3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label3.Location = New System.Drawing.Point(86, 25)
+        Me.label3.Name = StringTable.GetString(609249849)
+        Me.label3.Size = New System.Drawing.Size(40, 13)
+        Me.label3.TabIndex = 59
+        Me.label3.Text = StringTable.GetString(609288036)
         '
-        'GetTextBox3
+        'bottomTextBox
         '
-        Me.GetTextBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox3.Location = New System.Drawing.Point(126, 22)
-        Me.GetTextBox3.Name = "txtGrafikBreedte"
-        Me.GetTextBox3.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox3.TabIndex = 2
-        Me.GetTextBox3.Text = "0"
-        Me.GetTextBox3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.bottomTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.bottomTextBox.Location = New System.Drawing.Point(126, 22)
+        Me.bottomTextBox.Name = "txtGrafikBreedte"
+        Me.bottomTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.bottomTextBox.TabIndex = 2
+        Me.bottomTextBox.Text = "0"
+        Me.bottomTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetLabel4
+        'label4
         '
-        Me.GetLabel4.AutoSize = True
-        Me.GetLabel4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel4.Location = New System.Drawing.Point(94, 55)
-        Me.GetLabel4.Name = StringTable.GetString(609248918)
-        Me.GetLabel4.Size = New System.Drawing.Size(32, 13)
-        Me.GetLabel4.TabIndex = 61
-        Me.GetLabel4.Text = StringTable.GetString(609243770)
+        Me.label4.AutoSize = True
+        Me.label4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label4.Location = New System.Drawing.Point(94, 55)
+        Me.label4.Name = StringTable.GetString(609248918)
+        Me.label4.Size = New System.Drawing.Size(32, 13)
+        Me.label4.TabIndex = 61
+        Me.label4.Text = StringTable.GetString(609243770)
         '
-        'GetTextBox4
+        'rightTextBox
         '
-        Me.GetTextBox4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox4.Location = New System.Drawing.Point(126, 52)
-        Me.GetTextBox4.Name = "txtGrafikHoogte"
-        Me.GetTextBox4.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox4.TabIndex = 3
-        Me.GetTextBox4.Text = "0"
-        Me.GetTextBox4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.rightTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.rightTextBox.Location = New System.Drawing.Point(126, 52)
+        Me.rightTextBox.Name = "txtGrafikHoogte"
+        Me.rightTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.rightTextBox.TabIndex = 3
+        Me.rightTextBox.Text = "0"
+        Me.rightTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetGroupBox1
+        'groupBox1
         '
-        Me.GetGroupBox1.Controls.Add(Me.GetTextBox4)
-        Me.GetGroupBox1.Controls.Add(Me.MarginLabelF)
-        Me.GetGroupBox1.Controls.Add(Me.MarginLabelG)
-        Me.GetGroupBox1.Controls.Add(Me.GetTextBox3)
-        Me.GetGroupBox1.Controls.Add(Me.MarginLabelH)
-        Me.GetGroupBox1.Controls.Add(Me.MarginLabelI)
-        Me.GetGroupBox1.Controls.Add(Me.GetLabel4)
-        Me.GetGroupBox1.Controls.Add(Me.GetLabel3)
-        Me.GetGroupBox1.Controls.Add(Me.GetLabel2)
-        Me.GetGroupBox1.Controls.Add(Me.GetTextBox2)
-        Me.GetGroupBox1.Controls.Add(Me.GetLabel1)
-        Me.GetGroupBox1.Controls.Add(Me.GetTextBox1)
-        Me.GetGroupBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetGroupBox1.Location = New System.Drawing.Point(709, 205)
-        Me.GetGroupBox1.Name = "GroupBox1"
-        Me.GetGroupBox1.Size = New System.Drawing.Size(178, 79)
-        Me.GetGroupBox1.TabIndex = 62
-        Me.GetGroupBox1.TabStop = False
-        Me.GetGroupBox1.Text = "Tekst"
+        Me.groupBox1.Controls.Add(Me.rightTextBox)
+        Me.groupBox1.Controls.Add(Me.MarginLabelF)
+        Me.groupBox1.Controls.Add(Me.MarginLabelG)
+        Me.groupBox1.Controls.Add(Me.bottomTextBox)
+        Me.groupBox1.Controls.Add(Me.MarginLabelH)
+        Me.groupBox1.Controls.Add(Me.MarginLabelI)
+        Me.groupBox1.Controls.Add(Me.label4)
+        Me.groupBox1.Controls.Add(Me.label3)
+        Me.groupBox1.Controls.Add(Me.label2)
+        Me.groupBox1.Controls.Add(Me.leftTextBox)
+        Me.groupBox1.Controls.Add(Me.label1)
+        Me.groupBox1.Controls.Add(Me.topTextBox)
+        Me.groupBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.groupBox1.Location = New System.Drawing.Point(709, 205)
+        Me.groupBox1.Name = "GroupBox1"
+        Me.groupBox1.Size = New System.Drawing.Size(178, 79)
+        Me.groupBox1.TabIndex = 62
+        Me.groupBox1.TabStop = False
+        Me.groupBox1.Text = "Tekst"
         '
         'MarginLabelF
         '
@@ -275,68 +275,68 @@ Partial Class frmPage
         Me.MarginLabelI.TabIndex = 62
         Me.MarginLabelI.Text = "%"
         '
-        'GetLabel5
+        'label5
         '
-        Me.GetLabel5.AutoSize = True
-        Me.GetLabel5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel5.Location = New System.Drawing.Point(11, 4)
-        Me.GetLabel5.Name = StringTable.GetString(609255300)
-        Me.GetLabel5.Size = New System.Drawing.Size(131, 13)
-        Me.GetLabel5.TabIndex = 64
-        Me.GetLabel5.Text = StringTable.GetString(609287953)
+        Me.label5.AutoSize = True
+        Me.label5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label5.Location = New System.Drawing.Point(11, 4)
+        Me.label5.Name = StringTable.GetString(609255300)
+        Me.label5.Size = New System.Drawing.Size(131, 13)
+        Me.label5.TabIndex = 64
+        Me.label5.Text = StringTable.GetString(609287953)
         '
-        'GetCheckBox1
+        'leftCheckBox
         '
-        Me.GetCheckBox1.AutoSize = True
-        Me.GetCheckBox1.Checked = True
-        Me.GetCheckBox1.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.GetCheckBox1.Location = New System.Drawing.Point(240, 3)
-        Me.GetCheckBox1.Name = "chkGrafikBreedte"
-        Me.GetCheckBox1.Size = New System.Drawing.Size(95, 17)
-        Me.GetCheckBox1.TabIndex = 1
-        Me.GetCheckBox1.Text = StringTable.GetString(609287367)
-        Me.GetCheckBox1.UseVisualStyleBackColor = True
+        Me.leftCheckBox.AutoSize = True
+        Me.leftCheckBox.Checked = True
+        Me.leftCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.leftCheckBox.Location = New System.Drawing.Point(240, 3)
+        Me.leftCheckBox.Name = "chkGrafikBreedte"
+        Me.leftCheckBox.Size = New System.Drawing.Size(95, 17)
+        Me.leftCheckBox.TabIndex = 1
+        Me.leftCheckBox.Text = StringTable.GetString(609287367)
+        Me.leftCheckBox.UseVisualStyleBackColor = True
         '
-        'GetCheckBox2
+        'rightCheckBox
         '
-        Me.GetCheckBox2.AutoSize = True
-        Me.GetCheckBox2.Checked = True
-        Me.GetCheckBox2.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.GetCheckBox2.Location = New System.Drawing.Point(578, 3)
-        Me.GetCheckBox2.Name = "chkGrafikWeekNummers"
-        Me.GetCheckBox2.Size = New System.Drawing.Size(95, 17)
-        Me.GetCheckBox2.TabIndex = 4
-        Me.GetCheckBox2.Text = StringTable.GetString(609287367)
-        Me.GetCheckBox2.UseVisualStyleBackColor = True
+        Me.rightCheckBox.AutoSize = True
+        Me.rightCheckBox.Checked = True
+        Me.rightCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.rightCheckBox.Location = New System.Drawing.Point(578, 3)
+        Me.rightCheckBox.Name = "chkGrafikWeekNummers"
+        Me.rightCheckBox.Size = New System.Drawing.Size(95, 17)
+        Me.rightCheckBox.TabIndex = 4
+        Me.rightCheckBox.Text = StringTable.GetString(609287367)
+        Me.rightCheckBox.UseVisualStyleBackColor = True
         '
-        'GetGroupBox2
+        'groupBox2
         '
-        Me.GetGroupBox2.Controls.Add(Me.GetTextBox6)
-        Me.GetGroupBox2.Controls.Add(Me.ColorLabelA)
-        Me.GetGroupBox2.Controls.Add(Me.ColorLabelB)
-        Me.GetGroupBox2.Controls.Add(Me.GetCheckBox3)
-        Me.GetGroupBox2.Controls.Add(Me.GetTextBox5)
-        Me.GetGroupBox2.Controls.Add(Me.GetLabel7)
-        Me.GetGroupBox2.Controls.Add(Me.GetLabel6)
-        Me.GetGroupBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetGroupBox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.GetGroupBox2.Location = New System.Drawing.Point(5, 297)
-        Me.GetGroupBox2.Name = "GroupBox6"
-        Me.GetGroupBox2.Size = New System.Drawing.Size(178, 74)
-        Me.GetGroupBox2.TabIndex = 73
-        Me.GetGroupBox2.TabStop = False
-        Me.GetGroupBox2.Text = "Marges"
+        Me.groupBox2.Controls.Add(Me.nameTopTextBox)
+        Me.groupBox2.Controls.Add(Me.ColorLabelA)
+        Me.groupBox2.Controls.Add(Me.ColorLabelB)
+        Me.groupBox2.Controls.Add(Me.nameCheckBox)
+        Me.groupBox2.Controls.Add(Me.nameLeftTextBox)
+        Me.groupBox2.Controls.Add(Me.label7)
+        Me.groupBox2.Controls.Add(Me.label6)
+        Me.groupBox2.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.groupBox2.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.groupBox2.Location = New System.Drawing.Point(5, 297)
+        Me.groupBox2.Name = "GroupBox6"
+        Me.groupBox2.Size = New System.Drawing.Size(178, 74)
+        Me.groupBox2.TabIndex = 73
+        Me.groupBox2.TabStop = False
+        Me.groupBox2.Text = "Marges"
         '
-        'GetTextBox6
+        'nameTopTextBox
         '
-        Me.GetTextBox6.Enabled = False
-        Me.GetTextBox6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox6.Location = New System.Drawing.Point(34, 44)
-        Me.GetTextBox6.Name = "txtGrafikHoogte2"
-        Me.GetTextBox6.Size = New System.Drawing.Size(32, 20)
-        Me.GetTextBox6.TabIndex = 0
-        Me.GetTextBox6.Text = "0"
-        Me.GetTextBox6.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.nameTopTextBox.Enabled = False
+        Me.nameTopTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.nameTopTextBox.Location = New System.Drawing.Point(34, 44)
+        Me.nameTopTextBox.Name = "txtGrafikHoogte2"
+        Me.nameTopTextBox.Size = New System.Drawing.Size(32, 20)
+        Me.nameTopTextBox.TabIndex = 0
+        Me.nameTopTextBox.Text = "0"
+        Me.nameTopTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'ColorLabelA
         '
@@ -358,65 +358,65 @@ Partial Class frmPage
         Me.ColorLabelB.TabIndex = 58
         Me.ColorLabelB.Text = "%"
         '
-        'GetCheckBox3
+        'nameCheckBox
         '
-        Me.GetCheckBox3.AutoSize = True
-        Me.GetCheckBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetCheckBox3.Location = New System.Drawing.Point(10, 18)
-        Me.GetCheckBox3.Name = "Label44"
-        Me.GetCheckBox3.Size = New System.Drawing.Size(159, 17)
-        Me.GetCheckBox3.TabIndex = 2
-        Me.GetCheckBox3.Text = "Marges gelijk houden"
-        Me.GetCheckBox3.UseVisualStyleBackColor = True
+        Me.nameCheckBox.AutoSize = True
+        Me.nameCheckBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.nameCheckBox.Location = New System.Drawing.Point(10, 18)
+        Me.nameCheckBox.Name = "Label44"
+        Me.nameCheckBox.Size = New System.Drawing.Size(159, 17)
+        Me.nameCheckBox.TabIndex = 2
+        Me.nameCheckBox.Text = "Marges gelijk houden"
+        Me.nameCheckBox.UseVisualStyleBackColor = True
         '
-        'GetTextBox5
+        'nameLeftTextBox
         '
-        Me.GetTextBox5.Enabled = False
-        Me.GetTextBox5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox5.Location = New System.Drawing.Point(122, 44)
-        Me.GetTextBox5.Name = "Label47"
-        Me.GetTextBox5.Size = New System.Drawing.Size(32, 20)
-        Me.GetTextBox5.TabIndex = 1
-        Me.GetTextBox5.Text = "0"
-        Me.GetTextBox5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.nameLeftTextBox.Enabled = False
+        Me.nameLeftTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.nameLeftTextBox.Location = New System.Drawing.Point(122, 44)
+        Me.nameLeftTextBox.Name = "Label47"
+        Me.nameLeftTextBox.Size = New System.Drawing.Size(32, 20)
+        Me.nameLeftTextBox.TabIndex = 1
+        Me.nameLeftTextBox.Text = "0"
+        Me.nameLeftTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetLabel7
+        'label7
         '
-        Me.GetLabel7.AutoSize = True
-        Me.GetLabel7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel7.Location = New System.Drawing.Point(8, 47)
-        Me.GetLabel7.Name = "Label51"
-        Me.GetLabel7.Size = New System.Drawing.Size(26, 13)
-        Me.GetLabel7.TabIndex = 51
-        Me.GetLabel7.Text = "Links"
+        Me.label7.AutoSize = True
+        Me.label7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label7.Location = New System.Drawing.Point(8, 47)
+        Me.label7.Name = "Label51"
+        Me.label7.Size = New System.Drawing.Size(26, 13)
+        Me.label7.TabIndex = 51
+        Me.label7.Text = "Links"
         '
-        'GetLabel6
+        'label6
         '
-        Me.GetLabel6.AutoSize = True
-        Me.GetLabel6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel6.Location = New System.Drawing.Point(98, 47)
-        Me.GetLabel6.Name = "chkGlobalMargins"
-        Me.GetLabel6.Size = New System.Drawing.Size(25, 13)
-        Me.GetLabel6.TabIndex = 57
-        Me.GetLabel6.Text = StringTable.GetString(609243749)
+        Me.label6.AutoSize = True
+        Me.label6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label6.Location = New System.Drawing.Point(98, 47)
+        Me.label6.Name = "chkGlobalMargins"
+        Me.label6.Size = New System.Drawing.Size(25, 13)
+        Me.label6.TabIndex = 57
+        Me.label6.Text = StringTable.GetString(609243749)
         '
-        'GetGroupBox3
+        'groupBox3
         '
-        Me.GetGroupBox3.Controls.Add(Me.MarginLabelB)
-        Me.GetGroupBox3.Controls.Add(Me.MarginLabelC)
-        Me.GetGroupBox3.Controls.Add(Me.GetTextBox7)
-        Me.GetGroupBox3.Controls.Add(Me.GetTextBox8)
-        Me.GetGroupBox3.Controls.Add(Me.GetCheckBox4)
-        Me.GetGroupBox3.Controls.Add(Me.GetLabel8)
-        Me.GetGroupBox3.Controls.Add(Me.GetLabel9)
-        Me.GetGroupBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetGroupBox3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.GetGroupBox3.Location = New System.Drawing.Point(188, 297)
-        Me.GetGroupBox3.Name = "GroupBox30"
-        Me.GetGroupBox3.Size = New System.Drawing.Size(178, 74)
-        Me.GetGroupBox3.TabIndex = 74
-        Me.GetGroupBox3.TabStop = False
-        Me.GetGroupBox3.Text = "Andere"
+        Me.groupBox3.Controls.Add(Me.MarginLabelB)
+        Me.groupBox3.Controls.Add(Me.MarginLabelC)
+        Me.groupBox3.Controls.Add(Me.ageLeftTextBox)
+        Me.groupBox3.Controls.Add(Me.ageTopTextBox)
+        Me.groupBox3.Controls.Add(Me.ageCheckBox)
+        Me.groupBox3.Controls.Add(Me.label8)
+        Me.groupBox3.Controls.Add(Me.label9)
+        Me.groupBox3.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.groupBox3.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.groupBox3.Location = New System.Drawing.Point(188, 297)
+        Me.groupBox3.Name = "GroupBox30"
+        Me.groupBox3.Size = New System.Drawing.Size(178, 74)
+        Me.groupBox3.TabIndex = 74
+        Me.groupBox3.TabStop = False
+        Me.groupBox3.Text = "Andere"
         '
         'MarginLabelB
         '
@@ -438,98 +438,98 @@ Partial Class frmPage
         Me.MarginLabelC.TabIndex = 59
         Me.MarginLabelC.Text = "%"
         '
-        'GetTextBox7
+        'ageLeftTextBox
         '
-        Me.GetTextBox7.Enabled = False
-        Me.GetTextBox7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox7.Location = New System.Drawing.Point(122, 44)
-        Me.GetTextBox7.Name = StringTable.GetString(609287246)
-        Me.GetTextBox7.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox7.TabIndex = 1
-        Me.GetTextBox7.Text = "100%"
-        Me.GetTextBox7.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ageLeftTextBox.Enabled = False
+        Me.ageLeftTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ageLeftTextBox.Location = New System.Drawing.Point(122, 44)
+        Me.ageLeftTextBox.Name = StringTable.GetString(609287246)
+        Me.ageLeftTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.ageLeftTextBox.TabIndex = 1
+        Me.ageLeftTextBox.Text = "100%"
+        Me.ageLeftTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetTextBox8
+        'ageTopTextBox
         '
-        Me.GetTextBox8.Enabled = False
-        Me.GetTextBox8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox8.Location = New System.Drawing.Point(34, 44)
-        Me.GetTextBox8.Name = StringTable.GetString(609287258)
-        Me.GetTextBox8.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox8.TabIndex = 0
-        Me.GetTextBox8.Text = "0"
-        Me.GetTextBox8.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.ageTopTextBox.Enabled = False
+        Me.ageTopTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ageTopTextBox.Location = New System.Drawing.Point(34, 44)
+        Me.ageTopTextBox.Name = StringTable.GetString(609287258)
+        Me.ageTopTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.ageTopTextBox.TabIndex = 0
+        Me.ageTopTextBox.Text = "0"
+        Me.ageTopTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetCheckBox4
+        'ageCheckBox
         '
-        Me.GetCheckBox4.AutoSize = True
-        Me.GetCheckBox4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetCheckBox4.Location = New System.Drawing.Point(15, 18)
-        Me.GetCheckBox4.Name = StringTable.GetString(609287214)
-        Me.GetCheckBox4.Size = New System.Drawing.Size(150, 17)
-        Me.GetCheckBox4.TabIndex = 2
-        Me.GetCheckBox4.Text = StringTable.GetString(609287217)
-        Me.GetCheckBox4.UseVisualStyleBackColor = True
+        Me.ageCheckBox.AutoSize = True
+        Me.ageCheckBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.ageCheckBox.Location = New System.Drawing.Point(15, 18)
+        Me.ageCheckBox.Name = StringTable.GetString(609287214)
+        Me.ageCheckBox.Size = New System.Drawing.Size(150, 17)
+        Me.ageCheckBox.TabIndex = 2
+        Me.ageCheckBox.Text = StringTable.GetString(609287217)
+        Me.ageCheckBox.UseVisualStyleBackColor = True
         '
-        'GetLabel8
+        'label8
         '
-        Me.GetLabel8.AutoSize = True
-        Me.GetLabel8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel8.Location = New System.Drawing.Point(98, 47)
-        Me.GetLabel8.Name = StringTable.GetString(609244179)
-        Me.GetLabel8.Size = New System.Drawing.Size(25, 13)
-        Me.GetLabel8.TabIndex = 57
-        Me.GetLabel8.Text = StringTable.GetString(609243749)
+        Me.label8.AutoSize = True
+        Me.label8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label8.Location = New System.Drawing.Point(98, 47)
+        Me.label8.Name = StringTable.GetString(609244179)
+        Me.label8.Size = New System.Drawing.Size(25, 13)
+        Me.label8.TabIndex = 57
+        Me.label8.Text = StringTable.GetString(609243749)
         '
-        'GetLabel9
+        'label9
         '
-        Me.GetLabel9.AutoSize = True
-        Me.GetLabel9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel9.Location = New System.Drawing.Point(9, 47)
-        Me.GetLabel9.Name = StringTable.GetString(609244523)
-        Me.GetLabel9.Size = New System.Drawing.Size(26, 13)
-        Me.GetLabel9.TabIndex = 51
-        Me.GetLabel9.Text = "Links"
+        Me.label9.AutoSize = True
+        Me.label9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label9.Location = New System.Drawing.Point(9, 47)
+        Me.label9.Name = StringTable.GetString(609244523)
+        Me.label9.Size = New System.Drawing.Size(26, 13)
+        Me.label9.TabIndex = 51
+        Me.label9.Text = "Links"
         '
-        'GetGroupBox4
+        'groupBox4
         '
-        Me.GetGroupBox4.Controls.Add(Me.GetTextBox10)
-        Me.GetGroupBox4.Controls.Add(Me.GetTextBox9)
-        Me.GetGroupBox4.Controls.Add(Me.MarginLabelD)
-        Me.GetGroupBox4.Controls.Add(Me.MarginLabelE)
-        Me.GetGroupBox4.Controls.Add(Me.SetCheckBox6)
-        Me.GetGroupBox4.Controls.Add(Me.GetLabel10)
-        Me.GetGroupBox4.Controls.Add(Me.GetLabel11)
-        Me.GetGroupBox4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetGroupBox4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
-        Me.GetGroupBox4.Location = New System.Drawing.Point(371, 297)
-        Me.GetGroupBox4.Name = "GroupBox18"
-        Me.GetGroupBox4.Size = New System.Drawing.Size(178, 74)
-        Me.GetGroupBox4.TabIndex = 75
-        Me.GetGroupBox4.TabStop = False
-        Me.GetGroupBox4.Text = "Verdelingen"
+        Me.groupBox4.Controls.Add(Me.sexTopTextBox)
+        Me.groupBox4.Controls.Add(Me.sexLeftTextBox)
+        Me.groupBox4.Controls.Add(Me.MarginLabelD)
+        Me.groupBox4.Controls.Add(Me.MarginLabelE)
+        Me.groupBox4.Controls.Add(Me.sexCheckBox)
+        Me.groupBox4.Controls.Add(Me.label10)
+        Me.groupBox4.Controls.Add(Me.label11)
+        Me.groupBox4.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.groupBox4.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer))
+        Me.groupBox4.Location = New System.Drawing.Point(371, 297)
+        Me.groupBox4.Name = "GroupBox18"
+        Me.groupBox4.Size = New System.Drawing.Size(178, 74)
+        Me.groupBox4.TabIndex = 75
+        Me.groupBox4.TabStop = False
+        Me.groupBox4.Text = "Verdelingen"
         '
-        'GetTextBox10
+        'sexTopTextBox
         '
-        Me.GetTextBox10.Enabled = False
-        Me.GetTextBox10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox10.Location = New System.Drawing.Point(34, 44)
-        Me.GetTextBox10.Name = "txtGrafikHoogte4"
-        Me.GetTextBox10.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox10.TabIndex = 0
-        Me.GetTextBox10.Text = "0"
-        Me.GetTextBox10.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.sexTopTextBox.Enabled = False
+        Me.sexTopTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.sexTopTextBox.Location = New System.Drawing.Point(34, 44)
+        Me.sexTopTextBox.Name = "txtGrafikHoogte4"
+        Me.sexTopTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.sexTopTextBox.TabIndex = 0
+        Me.sexTopTextBox.Text = "0"
+        Me.sexTopTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetTextBox9
+        'sexLeftTextBox
         '
-        Me.GetTextBox9.Enabled = False
-        Me.GetTextBox9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox9.Location = New System.Drawing.Point(122, 44)
-        Me.GetTextBox9.Name = "txtGrafikBreedte4"
-        Me.GetTextBox9.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox9.TabIndex = 1
-        Me.GetTextBox9.Text = "100"
-        Me.GetTextBox9.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.sexLeftTextBox.Enabled = False
+        Me.sexLeftTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.sexLeftTextBox.Location = New System.Drawing.Point(122, 44)
+        Me.sexLeftTextBox.Name = "txtGrafikBreedte4"
+        Me.sexLeftTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.sexLeftTextBox.TabIndex = 1
+        Me.sexLeftTextBox.Text = "100"
+        Me.sexLeftTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'MarginLabelD
         '
@@ -551,86 +551,86 @@ Partial Class frmPage
         Me.MarginLabelE.TabIndex = 60
         Me.MarginLabelE.Text = "%"
         '
-        'SetCheckBox6
+        'sexCheckBox
         '
-        Me.SetCheckBox6.AutoSize = True
-        Me.SetCheckBox6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SetCheckBox6.Location = New System.Drawing.Point(17, 18)
-        Me.SetCheckBox6.Name = "Label64"
-        Me.SetCheckBox6.Size = New System.Drawing.Size(149, 17)
-        Me.SetCheckBox6.TabIndex = 2
-        Me.SetCheckBox6.Text = "Verdelingen gelijk houden"
-        Me.SetCheckBox6.UseVisualStyleBackColor = True
+        Me.sexCheckBox.AutoSize = True
+        Me.sexCheckBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.sexCheckBox.Location = New System.Drawing.Point(17, 18)
+        Me.sexCheckBox.Name = "Label64"
+        Me.sexCheckBox.Size = New System.Drawing.Size(149, 17)
+        Me.sexCheckBox.TabIndex = 2
+        Me.sexCheckBox.Text = "Verdelingen gelijk houden"
+        Me.sexCheckBox.UseVisualStyleBackColor = True
         '
-        'GetLabel10
+        'label10
         '
-        Me.GetLabel10.AutoSize = True
-        Me.GetLabel10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel10.Location = New System.Drawing.Point(98, 47)
-        Me.GetLabel10.Name = "Label65"
-        Me.GetLabel10.Size = New System.Drawing.Size(25, 13)
-        Me.GetLabel10.TabIndex = 57
-        Me.GetLabel10.Text = StringTable.GetString(609243749)
+        Me.label10.AutoSize = True
+        Me.label10.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label10.Location = New System.Drawing.Point(98, 47)
+        Me.label10.Name = "Label65"
+        Me.label10.Size = New System.Drawing.Size(25, 13)
+        Me.label10.TabIndex = 57
+        Me.label10.Text = StringTable.GetString(609243749)
         '
-        'GetLabel11
+        'label11
         '
-        Me.GetLabel11.AutoSize = True
-        Me.GetLabel11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel11.Location = New System.Drawing.Point(9, 47)
-        Me.GetLabel11.Name = "Label66"
-        Me.GetLabel11.Size = New System.Drawing.Size(26, 13)
-        Me.GetLabel11.TabIndex = 51
-        Me.GetLabel11.Text = "Links"
+        Me.label11.AutoSize = True
+        Me.label11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label11.Location = New System.Drawing.Point(9, 47)
+        Me.label11.Name = "Label66"
+        Me.label11.Size = New System.Drawing.Size(26, 13)
+        Me.label11.TabIndex = 51
+        Me.label11.Text = "Links"
         '
-        'GetCheckBox5
+        'sexSCheckBox
         '
-        Me.GetCheckBox5.AutoSize = True
-        Me.GetCheckBox5.Location = New System.Drawing.Point(409, 296)
-        Me.GetCheckBox5.Name = "chkGrafikHoogte"
-        Me.GetCheckBox5.Size = New System.Drawing.Size(87, 17)
-        Me.GetCheckBox5.TabIndex = 3
-        Me.GetCheckBox5.Text = "Alle Gedeeld"
-        Me.GetCheckBox5.UseVisualStyleBackColor = True
+        Me.sexSCheckBox.AutoSize = True
+        Me.sexSCheckBox.Location = New System.Drawing.Point(409, 296)
+        Me.sexSCheckBox.Name = "chkGrafikHoogte"
+        Me.sexSCheckBox.Size = New System.Drawing.Size(87, 17)
+        Me.sexSCheckBox.TabIndex = 3
+        Me.sexSCheckBox.Text = "Alle Gedeeld"
+        Me.sexSCheckBox.UseVisualStyleBackColor = True
         '
-        'GetGroupBox5
+        'groupBox5
         '
-        Me.GetGroupBox5.Controls.Add(Me.SetTextBox12)
-        Me.GetGroupBox5.Controls.Add(Me.GetTextBox11)
-        Me.GetGroupBox5.Controls.Add(Me.MarginLabelJ)
-        Me.GetGroupBox5.Controls.Add(Me.MarginLabelK)
-        Me.GetGroupBox5.Controls.Add(Me.GetCheckBox7)
-        Me.GetGroupBox5.Controls.Add(Me.GetLabel12)
-        Me.GetGroupBox5.Controls.Add(Me.GetLabel13)
-        Me.GetGroupBox5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetGroupBox5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.GetGroupBox5.Location = New System.Drawing.Point(554, 297)
-        Me.GetGroupBox5.Name = "GroupBox25"
-        Me.GetGroupBox5.Size = New System.Drawing.Size(178, 74)
-        Me.GetGroupBox5.TabIndex = 76
-        Me.GetGroupBox5.TabStop = False
-        Me.GetGroupBox5.Text = "Achtergrondfiguur"
+        Me.groupBox5.Controls.Add(Me.dateTopTextBox)
+        Me.groupBox5.Controls.Add(Me.dateLeftTextBox)
+        Me.groupBox5.Controls.Add(Me.MarginLabelJ)
+        Me.groupBox5.Controls.Add(Me.MarginLabelK)
+        Me.groupBox5.Controls.Add(Me.dateCheckBox)
+        Me.groupBox5.Controls.Add(Me.label12)
+        Me.groupBox5.Controls.Add(Me.label13)
+        Me.groupBox5.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.groupBox5.ForeColor = System.Drawing.Color.FromArgb(CType(CType(0, Byte), Integer), CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.groupBox5.Location = New System.Drawing.Point(554, 297)
+        Me.groupBox5.Name = "GroupBox25"
+        Me.groupBox5.Size = New System.Drawing.Size(178, 74)
+        Me.groupBox5.TabIndex = 76
+        Me.groupBox5.TabStop = False
+        Me.groupBox5.Text = "Achtergrondfiguur"
         '
-        'SetTextBox12
+        'dateTopTextBox
         '
-        Me.SetTextBox12.Enabled = False
-        Me.SetTextBox12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SetTextBox12.Location = New System.Drawing.Point(34, 44)
-        Me.SetTextBox12.Name = "txtGrafikHoogte1"
-        Me.SetTextBox12.Size = New System.Drawing.Size(31, 20)
-        Me.SetTextBox12.TabIndex = 0
-        Me.SetTextBox12.Text = "0"
-        Me.SetTextBox12.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.dateTopTextBox.Enabled = False
+        Me.dateTopTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dateTopTextBox.Location = New System.Drawing.Point(34, 44)
+        Me.dateTopTextBox.Name = "txtGrafikHoogte1"
+        Me.dateTopTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.dateTopTextBox.TabIndex = 0
+        Me.dateTopTextBox.Text = "0"
+        Me.dateTopTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetTextBox11
+        'dateLeftTextBox
         '
-        Me.GetTextBox11.Enabled = False
-        Me.GetTextBox11.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox11.Location = New System.Drawing.Point(122, 44)
-        Me.GetTextBox11.Name = "txtGrafikBreedte1"
-        Me.GetTextBox11.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox11.TabIndex = 1
-        Me.GetTextBox11.Text = "10"
-        Me.GetTextBox11.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.dateLeftTextBox.Enabled = False
+        Me.dateLeftTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dateLeftTextBox.Location = New System.Drawing.Point(122, 44)
+        Me.dateLeftTextBox.Name = "txtGrafikBreedte1"
+        Me.dateLeftTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.dateLeftTextBox.TabIndex = 1
+        Me.dateLeftTextBox.Text = "10"
+        Me.dateLeftTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'MarginLabelJ
         '
@@ -652,98 +652,98 @@ Partial Class frmPage
         Me.MarginLabelK.TabIndex = 60
         Me.MarginLabelK.Text = "%"
         '
-        'GetCheckBox7
+        'dateCheckBox
         '
-        Me.GetCheckBox7.AutoSize = True
-        Me.GetCheckBox7.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetCheckBox7.Location = New System.Drawing.Point(13, 18)
-        Me.GetCheckBox7.Name = StringTable.GetString(609287492)
-        Me.GetCheckBox7.Size = New System.Drawing.Size(154, 17)
-        Me.GetCheckBox7.TabIndex = 2
-        Me.GetCheckBox7.Text = StringTable.GetString(609287496)
-        Me.GetCheckBox7.UseVisualStyleBackColor = True
+        Me.dateCheckBox.AutoSize = True
+        Me.dateCheckBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.dateCheckBox.Location = New System.Drawing.Point(13, 18)
+        Me.dateCheckBox.Name = StringTable.GetString(609287492)
+        Me.dateCheckBox.Size = New System.Drawing.Size(154, 17)
+        Me.dateCheckBox.TabIndex = 2
+        Me.dateCheckBox.Text = StringTable.GetString(609287496)
+        Me.dateCheckBox.UseVisualStyleBackColor = True
         '
-        'GetLabel12
+        'label12
         '
-        Me.GetLabel12.AutoSize = True
-        Me.GetLabel12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel12.Location = New System.Drawing.Point(98, 47)
-        Me.GetLabel12.Name = "Label74"
-        Me.GetLabel12.Size = New System.Drawing.Size(25, 13)
-        Me.GetLabel12.TabIndex = 57
-        Me.GetLabel12.Text = StringTable.GetString(609243749)
+        Me.label12.AutoSize = True
+        Me.label12.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label12.Location = New System.Drawing.Point(98, 47)
+        Me.label12.Name = "Label74"
+        Me.label12.Size = New System.Drawing.Size(25, 13)
+        Me.label12.TabIndex = 57
+        Me.label12.Text = StringTable.GetString(609243749)
         '
-        'GetLabel13
+        'label13
         '
-        Me.GetLabel13.AutoSize = True
-        Me.GetLabel13.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel13.Location = New System.Drawing.Point(9, 47)
-        Me.GetLabel13.Name = "Label13"
-        Me.GetLabel13.Size = New System.Drawing.Size(26, 13)
-        Me.GetLabel13.TabIndex = 51
-        Me.GetLabel13.Text = "Links"
+        Me.label13.AutoSize = True
+        Me.label13.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label13.Location = New System.Drawing.Point(9, 47)
+        Me.label13.Name = "Label13"
+        Me.label13.Size = New System.Drawing.Size(26, 13)
+        Me.label13.TabIndex = 51
+        Me.label13.Text = "Links"
         '
-        'GetLabel14
+        'label14
         '
-        Me.GetLabel14.AutoSize = True
-        Me.GetLabel14.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel14.Location = New System.Drawing.Point(347, 4)
-        Me.GetLabel14.Name = "Label67"
-        Me.GetLabel14.Size = New System.Drawing.Size(139, 13)
-        Me.GetLabel14.TabIndex = 81
-        Me.GetLabel14.Text = "Gelijkmatige verdeling van"
+        Me.label14.AutoSize = True
+        Me.label14.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label14.Location = New System.Drawing.Point(347, 4)
+        Me.label14.Name = "Label67"
+        Me.label14.Size = New System.Drawing.Size(139, 13)
+        Me.label14.TabIndex = 81
+        Me.label14.Text = "Gelijkmatige verdeling van"
         '
-        'GetButton1
+        'exitButton
         '
-        Me.GetButton1.Image = ImageResources.Image02()
-        Me.GetButton1.Location = New System.Drawing.Point(838, 391)
-        Me.GetButton1.Name = StringTable.GetString(609248580)
-        Me.GetButton1.Size = New System.Drawing.Size(76, 26)
-        Me.GetButton1.TabIndex = 15
-        Me.GetButton1.Text = StringTable.GetString(609252154)
-        Me.GetButton1.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.GetButton1.UseVisualStyleBackColor = True
+        Me.exitButton.Image = ImageResources.Image02()
+        Me.exitButton.Location = New System.Drawing.Point(838, 391)
+        Me.exitButton.Name = StringTable.GetString(609248580)
+        Me.exitButton.Size = New System.Drawing.Size(76, 26)
+        Me.exitButton.TabIndex = 15
+        Me.exitButton.Text = StringTable.GetString(609252154)
+        Me.exitButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.exitButton.UseVisualStyleBackColor = True
         '
-        'GetButton2
+        'saveButton
         '
-        Me.GetButton2.Image = ImageResources.Image40()
-        Me.GetButton2.Location = New System.Drawing.Point(756, 391)
-        Me.GetButton2.Name = StringTable.GetString(609248674)
-        Me.GetButton2.Size = New System.Drawing.Size(76, 26)
-        Me.GetButton2.TabIndex = 14
-        Me.GetButton2.Text = StringTable.GetString(609287446)
-        Me.GetButton2.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        Me.GetButton2.UseVisualStyleBackColor = True
+        Me.saveButton.Image = ImageResources.Image40()
+        Me.saveButton.Location = New System.Drawing.Point(756, 391)
+        Me.saveButton.Name = StringTable.GetString(609248674)
+        Me.saveButton.Size = New System.Drawing.Size(76, 26)
+        Me.saveButton.TabIndex = 14
+        Me.saveButton.Text = StringTable.GetString(609287446)
+        Me.saveButton.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
+        Me.saveButton.UseVisualStyleBackColor = True
         '
-        'SetGroupBox6
+        'groupBox6
         '
-        Me.SetGroupBox6.Controls.Add(Me.SetTextBox14)
-        Me.SetGroupBox6.Controls.Add(Me.MarginLabelL)
-        Me.SetGroupBox6.Controls.Add(Me.MarginLabelM)
-        Me.SetGroupBox6.Controls.Add(Me.GetCheckBox8)
-        Me.SetGroupBox6.Controls.Add(Me.GetCheckBox9)
-        Me.SetGroupBox6.Controls.Add(Me.GetTextBox13)
-        Me.SetGroupBox6.Controls.Add(Me.GetLabel16)
-        Me.SetGroupBox6.Controls.Add(Me.GetLabel15)
-        Me.SetGroupBox6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SetGroupBox6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
-        Me.SetGroupBox6.Location = New System.Drawing.Point(737, 297)
-        Me.SetGroupBox6.Name = "GroupBox5"
-        Me.SetGroupBox6.Size = New System.Drawing.Size(178, 74)
-        Me.SetGroupBox6.TabIndex = 86
-        Me.SetGroupBox6.TabStop = False
-        Me.SetGroupBox6.Text = "Elementen van de tijdreeksgrafiek"
+        Me.groupBox6.Controls.Add(Me.addressTopTextBox)
+        Me.groupBox6.Controls.Add(Me.MarginLabelL)
+        Me.groupBox6.Controls.Add(Me.MarginLabelM)
+        Me.groupBox6.Controls.Add(Me.addressSCheckBox)
+        Me.groupBox6.Controls.Add(Me.addressCheckBox)
+        Me.groupBox6.Controls.Add(Me.addressLeftTextBox)
+        Me.groupBox6.Controls.Add(Me.label16)
+        Me.groupBox6.Controls.Add(Me.label15)
+        Me.groupBox6.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.groupBox6.ForeColor = System.Drawing.Color.FromArgb(CType(CType(64, Byte), Integer), CType(CType(0, Byte), Integer), CType(CType(0, Byte), Integer))
+        Me.groupBox6.Location = New System.Drawing.Point(737, 297)
+        Me.groupBox6.Name = "GroupBox5"
+        Me.groupBox6.Size = New System.Drawing.Size(178, 74)
+        Me.groupBox6.TabIndex = 86
+        Me.groupBox6.TabStop = False
+        Me.groupBox6.Text = "Elementen van de tijdreeksgrafiek"
         '
-        'SetTextBox14
+        'addressTopTextBox
         '
-        Me.SetTextBox14.Enabled = False
-        Me.SetTextBox14.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.SetTextBox14.Location = New System.Drawing.Point(32, 45)
-        Me.SetTextBox14.Name = "txtGrafikBreedte2"
-        Me.SetTextBox14.Size = New System.Drawing.Size(31, 20)
-        Me.SetTextBox14.TabIndex = 0
-        Me.SetTextBox14.Text = "15000"
-        Me.SetTextBox14.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.addressTopTextBox.Enabled = False
+        Me.addressTopTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.addressTopTextBox.Location = New System.Drawing.Point(32, 45)
+        Me.addressTopTextBox.Name = "txtGrafikBreedte2"
+        Me.addressTopTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.addressTopTextBox.TabIndex = 0
+        Me.addressTopTextBox.Text = "15000"
+        Me.addressTopTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
         'MarginLabelL
         '
@@ -765,109 +765,109 @@ Partial Class frmPage
         Me.MarginLabelM.TabIndex = 60
         Me.MarginLabelM.Text = "%"
         '
-        'GetCheckBox8
+        'addressSCheckBox
         '
-        Me.GetCheckBox8.AutoSize = True
-        Me.GetCheckBox8.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetCheckBox8.Location = New System.Drawing.Point(61, 0)
-        Me.GetCheckBox8.Name = "Label40"
-        Me.GetCheckBox8.Size = New System.Drawing.Size(87, 17)
-        Me.GetCheckBox8.TabIndex = 3
-        Me.GetCheckBox8.Text = "Alle Gedeeld"
-        Me.GetCheckBox8.UseVisualStyleBackColor = True
+        Me.addressSCheckBox.AutoSize = True
+        Me.addressSCheckBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.addressSCheckBox.Location = New System.Drawing.Point(61, 0)
+        Me.addressSCheckBox.Name = "Label40"
+        Me.addressSCheckBox.Size = New System.Drawing.Size(87, 17)
+        Me.addressSCheckBox.TabIndex = 3
+        Me.addressSCheckBox.Text = "Alle Gedeeld"
+        Me.addressSCheckBox.UseVisualStyleBackColor = True
         '
-        'GetCheckBox9
+        'addressCheckBox
         '
-        Me.GetCheckBox9.AutoSize = True
-        Me.GetCheckBox9.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetCheckBox9.Location = New System.Drawing.Point(7, 19)
-        Me.GetCheckBox9.Name = "Label41"
-        Me.GetCheckBox9.Size = New System.Drawing.Size(169, 17)
-        Me.GetCheckBox9.TabIndex = 2
-        Me.GetCheckBox9.Text = "Tijdreeks corrigeren t.o.v. trend"
-        Me.GetCheckBox9.UseVisualStyleBackColor = True
+        Me.addressCheckBox.AutoSize = True
+        Me.addressCheckBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.addressCheckBox.Location = New System.Drawing.Point(7, 19)
+        Me.addressCheckBox.Name = "Label41"
+        Me.addressCheckBox.Size = New System.Drawing.Size(169, 17)
+        Me.addressCheckBox.TabIndex = 2
+        Me.addressCheckBox.Text = "Tijdreeks corrigeren t.o.v. trend"
+        Me.addressCheckBox.UseVisualStyleBackColor = True
         '
-        'GetTextBox13
+        'addressLeftTextBox
         '
-        Me.GetTextBox13.Enabled = False
-        Me.GetTextBox13.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetTextBox13.Location = New System.Drawing.Point(120, 45)
-        Me.GetTextBox13.Name = "txtDurboven"
-        Me.GetTextBox13.Size = New System.Drawing.Size(31, 20)
-        Me.GetTextBox13.TabIndex = 1
-        Me.GetTextBox13.Text = "0"
-        Me.GetTextBox13.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.addressLeftTextBox.Enabled = False
+        Me.addressLeftTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.addressLeftTextBox.Location = New System.Drawing.Point(120, 45)
+        Me.addressLeftTextBox.Name = "txtDurboven"
+        Me.addressLeftTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.addressLeftTextBox.TabIndex = 1
+        Me.addressLeftTextBox.Text = "0"
+        Me.addressLeftTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'GetLabel16
+        'label16
         '
-        Me.GetLabel16.AutoSize = True
-        Me.GetLabel16.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel16.Location = New System.Drawing.Point(7, 48)
-        Me.GetLabel16.Name = "chkVPConstanteSprong"
-        Me.GetLabel16.Size = New System.Drawing.Size(26, 13)
-        Me.GetLabel16.TabIndex = 51
-        Me.GetLabel16.Text = "Links"
+        Me.label16.AutoSize = True
+        Me.label16.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label16.Location = New System.Drawing.Point(7, 48)
+        Me.label16.Name = "chkVPConstanteSprong"
+        Me.label16.Size = New System.Drawing.Size(26, 13)
+        Me.label16.TabIndex = 51
+        Me.label16.Text = "Links"
         '
-        'GetLabel15
+        'label15
         '
-        Me.GetLabel15.AutoSize = True
-        Me.GetLabel15.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel15.Location = New System.Drawing.Point(95, 48)
-        Me.GetLabel15.Name = StringTable.GetString(609244225)
-        Me.GetLabel15.Size = New System.Drawing.Size(25, 13)
-        Me.GetLabel15.TabIndex = 57
-        Me.GetLabel15.Text = StringTable.GetString(609243749)
+        Me.label15.AutoSize = True
+        Me.label15.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label15.Location = New System.Drawing.Point(95, 48)
+        Me.label15.Name = StringTable.GetString(609244225)
+        Me.label15.Size = New System.Drawing.Size(25, 13)
+        Me.label15.TabIndex = 57
+        Me.label15.Text = StringTable.GetString(609243749)
         '
-        'GetCheckBox10
+        'footerCheckBox
         '
-        Me.GetCheckBox10.AutoSize = True
-        Me.GetCheckBox10.Checked = True
-        Me.GetCheckBox10.CheckState = System.Windows.Forms.CheckState.Checked
-        Me.GetCheckBox10.Location = New System.Drawing.Point(110, 158)
-        Me.GetCheckBox10.Name = StringTable.GetString(609286799)
-        Me.GetCheckBox10.Size = New System.Drawing.Size(95, 17)
-        Me.GetCheckBox10.TabIndex = 7
-        Me.GetCheckBox10.Text = StringTable.GetString(609287367)
-        Me.GetCheckBox10.UseVisualStyleBackColor = True
+        Me.footerCheckBox.AutoSize = True
+        Me.footerCheckBox.Checked = True
+        Me.footerCheckBox.CheckState = System.Windows.Forms.CheckState.Checked
+        Me.footerCheckBox.Location = New System.Drawing.Point(110, 158)
+        Me.footerCheckBox.Name = StringTable.GetString(609286799)
+        Me.footerCheckBox.Size = New System.Drawing.Size(95, 17)
+        Me.footerCheckBox.TabIndex = 7
+        Me.footerCheckBox.Text = StringTable.GetString(609287367)
+        Me.footerCheckBox.UseVisualStyleBackColor = True
         '
-        'GetLabel17
+        'label17
         '
-        Me.GetLabel17.AutoSize = True
-        Me.GetLabel17.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel17.Location = New System.Drawing.Point(11, 159)
-        Me.GetLabel17.Name = StringTable.GetString(609244636)
-        Me.GetLabel17.Size = New System.Drawing.Size(85, 13)
-        Me.GetLabel17.TabIndex = 91
-        Me.GetLabel17.Text = StringTable.GetString(609286801)
+        Me.label17.AutoSize = True
+        Me.label17.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label17.Location = New System.Drawing.Point(11, 159)
+        Me.label17.Name = StringTable.GetString(609244636)
+        Me.label17.Size = New System.Drawing.Size(85, 13)
+        Me.label17.TabIndex = 91
+        Me.label17.Text = StringTable.GetString(609286801)
         '
-        'GetComboBox1
+        'paperComboBox
         '
-        Me.GetComboBox1.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.GetComboBox1.FormattingEnabled = True
-        Me.GetComboBox1.Location = New System.Drawing.Point(79, 254)
-        Me.GetComboBox1.Name = StringTable.GetString(609286765)
-        Me.GetComboBox1.Size = New System.Drawing.Size(286, 21)
-        Me.GetComboBox1.TabIndex = 9
+        Me.paperComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.paperComboBox.FormattingEnabled = True
+        Me.paperComboBox.Location = New System.Drawing.Point(79, 254)
+        Me.paperComboBox.Name = StringTable.GetString(609286765)
+        Me.paperComboBox.Size = New System.Drawing.Size(286, 21)
+        Me.paperComboBox.TabIndex = 9
         '
-        'GetLabel18
+        'label18
         '
-        Me.GetLabel18.AutoSize = True
-        Me.GetLabel18.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.GetLabel18.Location = New System.Drawing.Point(11, 258)
-        Me.GetLabel18.Name = StringTable.GetString(609245026)
-        Me.GetLabel18.Size = New System.Drawing.Size(68, 13)
-        Me.GetLabel18.TabIndex = 93
-        Me.GetLabel18.Text = StringTable.GetString(609286768)
+        Me.label18.AutoSize = True
+        Me.label18.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.label18.Location = New System.Drawing.Point(11, 258)
+        Me.label18.Name = StringTable.GetString(609245026)
+        Me.label18.Size = New System.Drawing.Size(68, 13)
+        Me.label18.TabIndex = 93
+        Me.label18.Text = StringTable.GetString(609286768)
         '
-        'SetCheckBox11
+        'line1CheckBox
         '
-        Me.SetCheckBox11.AutoSize = True
-        Me.SetCheckBox11.Location = New System.Drawing.Point(500, 395)
-        Me.SetCheckBox11.Name = "cmdStandaardWaarden"
-        Me.SetCheckBox11.Size = New System.Drawing.Size(77, 17)
-        Me.SetCheckBox11.TabIndex = 11
-        Me.SetCheckBox11.Text = "Standaard"
-        Me.SetCheckBox11.UseVisualStyleBackColor = True
+        Me.line1CheckBox.AutoSize = True
+        Me.line1CheckBox.Location = New System.Drawing.Point(500, 395)
+        Me.line1CheckBox.Name = "cmdStandaardWaarden"
+        Me.line1CheckBox.Size = New System.Drawing.Size(77, 17)
+        Me.line1CheckBox.TabIndex = 11
+        Me.line1CheckBox.Text = "Standaard"
+        Me.line1CheckBox.UseVisualStyleBackColor = True
         '
         'DefaultCheckBox
         '
@@ -1194,10 +1194,10 @@ Partial Class frmPage
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.ClientSize = New System.Drawing.Size(921, 426)
         Me.Controls.Add(Me.ColorGroupBox)
-        Me.Controls.Add(Me.GetGroupBox1)
+        Me.Controls.Add(Me.groupBox1)
         Me.Controls.Add(Me.OptionsGroupBox)
         Me.Controls.Add(Me.MarginGroupBox)
-        Me.Controls.Add(Me.GetCheckBox5)
+        Me.Controls.Add(Me.sexSCheckBox)
         Me.Controls.Add(Me.RightValueEditor)
         Me.Controls.Add(Me.LeftValueEditor)
         Me.Controls.Add(Me.TopValueEditor)
@@ -1206,40 +1206,40 @@ Partial Class frmPage
         Me.Controls.Add(Me.DescriptionTextBox)
         Me.Controls.Add(Me.LastCheckBox)
         Me.Controls.Add(Me.DefaultCheckBox)
-        Me.Controls.Add(Me.SetCheckBox11)
-        Me.Controls.Add(Me.GetLabel18)
-        Me.Controls.Add(Me.GetComboBox1)
-        Me.Controls.Add(Me.GetLabel17)
-        Me.Controls.Add(Me.GetCheckBox10)
-        Me.Controls.Add(Me.SetGroupBox6)
-        Me.Controls.Add(Me.GetLabel14)
-        Me.Controls.Add(Me.GetGroupBox5)
-        Me.Controls.Add(Me.GetGroupBox4)
-        Me.Controls.Add(Me.GetGroupBox3)
-        Me.Controls.Add(Me.GetGroupBox2)
-        Me.Controls.Add(Me.GetCheckBox2)
-        Me.Controls.Add(Me.GetCheckBox1)
-        Me.Controls.Add(Me.GetLabel5)
-        Me.Controls.Add(Me.GetButton1)
-        Me.Controls.Add(Me.GetButton2)
+        Me.Controls.Add(Me.line1CheckBox)
+        Me.Controls.Add(Me.label18)
+        Me.Controls.Add(Me.paperComboBox)
+        Me.Controls.Add(Me.label17)
+        Me.Controls.Add(Me.footerCheckBox)
+        Me.Controls.Add(Me.groupBox6)
+        Me.Controls.Add(Me.label14)
+        Me.Controls.Add(Me.groupBox5)
+        Me.Controls.Add(Me.groupBox4)
+        Me.Controls.Add(Me.groupBox3)
+        Me.Controls.Add(Me.groupBox2)
+        Me.Controls.Add(Me.rightCheckBox)
+        Me.Controls.Add(Me.leftCheckBox)
+        Me.Controls.Add(Me.label5)
+        Me.Controls.Add(Me.exitButton)
+        Me.Controls.Add(Me.saveButton)
         Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
         Me.MaximizeBox = False
         Me.MinimizeBox = False
         Me.Name = "frmPage"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Pagina aanpassen"
-        Me.GetGroupBox1.ResumeLayout(False)
-        Me.GetGroupBox1.PerformLayout()
-        Me.GetGroupBox2.ResumeLayout(False)
-        Me.GetGroupBox2.PerformLayout()
-        Me.GetGroupBox3.ResumeLayout(False)
-        Me.GetGroupBox3.PerformLayout()
-        Me.GetGroupBox4.ResumeLayout(False)
-        Me.GetGroupBox4.PerformLayout()
-        Me.GetGroupBox5.ResumeLayout(False)
-        Me.GetGroupBox5.PerformLayout()
-        Me.SetGroupBox6.ResumeLayout(False)
-        Me.SetGroupBox6.PerformLayout()
+        Me.groupBox1.ResumeLayout(False)
+        Me.groupBox1.PerformLayout()
+        Me.groupBox2.ResumeLayout(False)
+        Me.groupBox2.PerformLayout()
+        Me.groupBox3.ResumeLayout(False)
+        Me.groupBox3.PerformLayout()
+        Me.groupBox4.ResumeLayout(False)
+        Me.groupBox4.PerformLayout()
+        Me.groupBox5.ResumeLayout(False)
+        Me.groupBox5.PerformLayout()
+        Me.groupBox6.ResumeLayout(False)
+        Me.groupBox6.PerformLayout()
         Me.PaperGroupBox.ResumeLayout(False)
         Me.PaperGroupBox.PerformLayout()
         Me.MarginGroupBox.ResumeLayout(False)

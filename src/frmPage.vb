@@ -55,7 +55,7 @@ Partial Public Class frmPage
 
             ' PaperSize values are in hundredths of an inch, so 850 by 1100 shows as 8.5 and 11.
             ' Height comes before width in the text. RawKind is stored with the item.
-            Me.GetComboBox1.Items.Add(New ComboItem(aps.RawKind, aps.PaperName & StringTable.GetString(609286443) & aps.Height / 100 & StringTable.GetString(609286450) _
+            Me.paperComboBox.Items.Add(New ComboItem(aps.RawKind, aps.PaperName & StringTable.GetString(609286443) & aps.Height / 100 & StringTable.GetString(609286450) _
             & aps.Width / 100 & StringTable.GetString(609286405)))
 
         Next
@@ -81,7 +81,7 @@ Partial Public Class frmPage
 
         ' This needs at least one paper size in the list. It runs before errors are suppressed, so
         ' with an empty list the load stops here.
-        GetComboBox1.SelectedIndex = 0
+        paperComboBox.SelectedIndex = 0
 
 
         AppHelpers.ReportData = AppHelpers.ReadConfigEntry(StringTable.GetString(609251043), StringTable.GetString(609251048))
@@ -98,43 +98,43 @@ Partial Public Class frmPage
         ' value without stopping the load.
         On Error Resume Next
 
-        GetTextBox1.Text = AppHelpers.ReportFields(0)
-        GetTextBox2.Text = AppHelpers.ReportFields(1)
-        GetTextBox3.Text = AppHelpers.ReportFields(2)
-        GetTextBox4.Text = AppHelpers.ReportFields(3)
+        topTextBox.Text = AppHelpers.ReportFields(0)
+        leftTextBox.Text = AppHelpers.ReportFields(1)
+        bottomTextBox.Text = AppHelpers.ReportFields(2)
+        rightTextBox.Text = AppHelpers.ReportFields(3)
 
-        GetTextBox6.Text = AppHelpers.ReportFields(4)
-        GetTextBox5.Text = AppHelpers.ReportFields(5)
-        GetTextBox8.Text = AppHelpers.ReportFields(6)
-        GetTextBox7.Text = AppHelpers.ReportFields(7)
-        GetTextBox10.Text = AppHelpers.ReportFields(8)
-        GetTextBox9.Text = AppHelpers.ReportFields(9)
-        SetTextBox12.Text = AppHelpers.ReportFields(10)
+        nameTopTextBox.Text = AppHelpers.ReportFields(4)
+        nameLeftTextBox.Text = AppHelpers.ReportFields(5)
+        ageTopTextBox.Text = AppHelpers.ReportFields(6)
+        ageLeftTextBox.Text = AppHelpers.ReportFields(7)
+        sexTopTextBox.Text = AppHelpers.ReportFields(8)
+        sexLeftTextBox.Text = AppHelpers.ReportFields(9)
+        dateTopTextBox.Text = AppHelpers.ReportFields(10)
 
-        GetTextBox11.Text = AppHelpers.ReportFields(11)
-        SetTextBox14.Text = AppHelpers.ReportFields(12)
-        GetTextBox13.Text = AppHelpers.ReportFields(13)
+        dateLeftTextBox.Text = AppHelpers.ReportFields(11)
+        addressTopTextBox.Text = AppHelpers.ReportFields(12)
+        addressLeftTextBox.Text = AppHelpers.ReportFields(13)
         WidthTextBox.Text = AppHelpers.ReportFields(14)
         HeightTextBox.Text = AppHelpers.ReportFields(15)
 
         ' Val reads the leading number, so "3abc" selects index 3. An index beyond the list is
         ' skipped, which keeps the first paper size selected.
-        GetComboBox1.SelectedIndex = CInt(Val(AppHelpers.ReportFields(16)))
+        paperComboBox.SelectedIndex = CInt(Val(AppHelpers.ReportFields(16)))
 
 
         ' Any nonzero number checks the box. "0", an empty field or non-numeric text leaves it
         ' unchecked.
-        GetCheckBox1.Checked = Not Val(AppHelpers.ReportFields(18)) = 0
-        GetCheckBox2.Checked = Not Val(AppHelpers.ReportFields(19)) = 0
-        GetCheckBox10.Checked = Not Val(AppHelpers.ReportFields(20)) = 0
-        GetCheckBox3.Checked = Not Val(AppHelpers.ReportFields(21)) = 0
-        GetCheckBox4.Checked = Not Val(AppHelpers.ReportFields(22)) = 0
-        SetCheckBox6.Checked = Not Val(AppHelpers.ReportFields(23)) = 0
-        GetCheckBox5.Checked = Not Val(AppHelpers.ReportFields(24)) = 0
-        GetCheckBox7.Checked = Not Val(AppHelpers.ReportFields(25)) = 0
-        GetCheckBox9.Checked = Not Val(AppHelpers.ReportFields(26)) = 0
-        GetCheckBox8.Checked = Not Val(AppHelpers.ReportFields(27)) = 0
-        SetCheckBox11.Checked = Not Val(AppHelpers.ReportFields(28)) = 0
+        leftCheckBox.Checked = Not Val(AppHelpers.ReportFields(18)) = 0
+        rightCheckBox.Checked = Not Val(AppHelpers.ReportFields(19)) = 0
+        footerCheckBox.Checked = Not Val(AppHelpers.ReportFields(20)) = 0
+        nameCheckBox.Checked = Not Val(AppHelpers.ReportFields(21)) = 0
+        ageCheckBox.Checked = Not Val(AppHelpers.ReportFields(22)) = 0
+        sexCheckBox.Checked = Not Val(AppHelpers.ReportFields(23)) = 0
+        sexSCheckBox.Checked = Not Val(AppHelpers.ReportFields(24)) = 0
+        dateCheckBox.Checked = Not Val(AppHelpers.ReportFields(25)) = 0
+        addressCheckBox.Checked = Not Val(AppHelpers.ReportFields(26)) = 0
+        addressSCheckBox.Checked = Not Val(AppHelpers.ReportFields(27)) = 0
+        line1CheckBox.Checked = Not Val(AppHelpers.ReportFields(28)) = 0
         DefaultCheckBox.Checked = Not Val(AppHelpers.ReportFields(29)) = 0
         LastCheckBox.Checked = Not Val(AppHelpers.ReportFields(30)) = 0
 

@@ -8,23 +8,23 @@ Public Class PageTests
     Public Sub LoadListsThePrintersPapersAndPositionBoxesFollowTheirCheckBoxes()
         Using page As New frmPage
             page.Show()
-            Assert.True(page.GetComboBox1.Items.Count > 0)
-            Assert.Equal(0, page.GetComboBox1.SelectedIndex)
+            Assert.True(page.paperComboBox.Items.Count > 0)
+            Assert.Equal(0, page.paperComboBox.SelectedIndex)
 
-            page.GetCheckBox3.Checked = True
-            Assert.True(page.GetTextBox6.Enabled AndAlso page.GetTextBox5.Enabled)
-            page.GetCheckBox3.Checked = False
-            Assert.False(page.GetTextBox6.Enabled OrElse page.GetTextBox5.Enabled)
+            page.nameCheckBox.Checked = True
+            Assert.True(page.nameTopTextBox.Enabled AndAlso page.nameLeftTextBox.Enabled)
+            page.nameCheckBox.Checked = False
+            Assert.False(page.nameTopTextBox.Enabled OrElse page.nameLeftTextBox.Enabled)
 
-            page.SetCheckBox6.Checked = True
-            page.GetCheckBox5.Checked = True
-            Assert.False(page.SetCheckBox6.Checked OrElse page.SetCheckBox6.Enabled)
-            page.GetCheckBox5.Checked = False
-            Assert.True(page.SetCheckBox6.Enabled)
+            page.sexCheckBox.Checked = True
+            page.sexSCheckBox.Checked = True
+            Assert.False(page.sexCheckBox.Checked OrElse page.sexCheckBox.Enabled)
+            page.sexSCheckBox.Checked = False
+            Assert.True(page.sexCheckBox.Enabled)
 
             Dim letter As New KeyPressEventArgs("x"c), digit As New KeyPressEventArgs("7"c)
-            Events.Raise(page.SetTextBox12, "KeyPress", letter)
-            Events.Raise(page.SetTextBox12, "KeyPress", digit)
+            Events.Raise(page.dateTopTextBox, "KeyPress", letter)
+            Events.Raise(page.dateTopTextBox, "KeyPress", digit)
             Assert.True(letter.Handled)
             Assert.False(digit.Handled)
         End Using
@@ -36,16 +36,16 @@ Public Class PageTests
     Public Sub SaveWritesTheSettingsInTheOrderTheReportReadsThem()
         Using page As New frmPage
             page.Show()
-            Dim positions() As TextBox = {page.GetTextBox1, page.GetTextBox2, page.GetTextBox3, page.GetTextBox4,
-                page.GetTextBox6, page.GetTextBox5, page.GetTextBox8, page.GetTextBox7, page.GetTextBox10, page.GetTextBox9,
-                page.SetTextBox12, page.GetTextBox11, page.SetTextBox14, page.GetTextBox13}
+            Dim positions() As TextBox = {page.topTextBox, page.leftTextBox, page.bottomTextBox, page.rightTextBox,
+                page.nameTopTextBox, page.nameLeftTextBox, page.ageTopTextBox, page.ageLeftTextBox, page.sexTopTextBox, page.sexLeftTextBox,
+                page.dateTopTextBox, page.dateLeftTextBox, page.addressTopTextBox, page.addressLeftTextBox}
             For index As Integer = 0 To positions.Length - 1
                 positions(index).Text = CStr(index + 1)
             Next
             page.OrientationComboBox.Text = "12" : page.UnitComboBox.Text = "11" : page.OptionComboBox.Text = "10"
-            page.SetCheckBox11.Checked = True
+            page.line1CheckBox.Checked = True
 
-            Assert.ThrowsAny(Of Exception)(Sub() Events.Raise(page.GetButton2, "Click"))
+            Assert.ThrowsAny(Of Exception)(Sub() Events.Raise(page.saveButton, "Click"))
 
             Dim fields() As String = Split(AppHelpers.ReportData, StringTable.GetString(609242828))
             Assert.Equal(Enumerable.Range(1, 14).Select(Function(n) CStr(n)), fields.Take(14))
