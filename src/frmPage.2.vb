@@ -10,31 +10,31 @@ Partial Public Class frmPage
         & Val(sexTopTextBox.Text) & StringTable.GetString(609242828) & Val(sexLeftTextBox.Text) & StringTable.GetString(609242828) _
         & Val(dateTopTextBox.Text) & StringTable.GetString(609242828) & Val(dateLeftTextBox.Text) & StringTable.GetString(609242828) _
         & Val(addressTopTextBox.Text) & StringTable.GetString(609242828) & Val(addressLeftTextBox.Text) & StringTable.GetString(609242828) _
-        & Val(WidthTextBox.Text) & StringTable.GetString(609242828) & Val(HeightTextBox.Text) & StringTable.GetString(609242828) _
+        & Val(footerLeftTextBox.Text) & StringTable.GetString(609242828) & Val(footerTopTextBox.Text) & StringTable.GetString(609242828) _
         & paperComboBox.SelectedIndex & StringTable.GetString(609242828) & CType(paperComboBox.SelectedItem, ComboItem).Id & StringTable.GetString(609242828) _
         & Val(leftCheckBox.Checked) & StringTable.GetString(609242828) & Val(rightCheckBox.Checked) & StringTable.GetString(609242828) _
         & Val(footerCheckBox.Checked) & StringTable.GetString(609242828) & Val(nameCheckBox.Checked) & StringTable.GetString(609242828) _
         & Val(ageCheckBox.Checked) & StringTable.GetString(609242828) & Val(sexCheckBox.Checked) & StringTable.GetString(609242828) _
         & Val(sexSCheckBox.Checked) & StringTable.GetString(609242828) & Val(dateCheckBox.Checked) & StringTable.GetString(609242828) _
         & Val(addressCheckBox.Checked) & StringTable.GetString(609242828) & Val(addressSCheckBox.Checked) & StringTable.GetString(609242828) _
-        & Val(line1CheckBox.Checked) & StringTable.GetString(609242828) & Val(DefaultCheckBox.Checked) & StringTable.GetString(609242828) _
-        & Val(LastCheckBox.Checked) & StringTable.GetString(609242828) _
-        & PaperSizeList.Text & StringTable.GetString(609242828) & OrientationList.Text & StringTable.GetString(609242828) _
-        & OrientationComboBox.Text & StringTable.GetString(609242828) & UnitComboBox.Text & StringTable.GetString(609242828) _
-        & OptionComboBox.Text & StringTable.GetString(609242828) _
+        & Val(line1CheckBox.Checked) & StringTable.GetString(609242828) & Val(line2CheckBox.Checked) & StringTable.GetString(609242828) _
+        & Val(line3CheckBox.Checked) & StringTable.GetString(609242828) _
+        & entryFontList.Text & StringTable.GetString(609242828) & reportFontList.Text & StringTable.GetString(609242828) _
+        & entryFontSizeComboBox.Text & StringTable.GetString(609242828) & mediumFontSizeComboBox.Text & StringTable.GetString(609242828) _
+        & reportFontSizeComboBox.Text & StringTable.GetString(609242828) _
         & ForeColorLabel.BackColor.ToArgb & StringTable.GetString(609242828) & BackColorLabel.BackColor.ToArgb & StringTable.GetString(609242828) _
         & TextColorLabel.BackColor.ToArgb & StringTable.GetString(609242828) & paperComboBox.SelectedIndex
 
-        AppHelpers.ReportSubtitle = PaperSizeList.Text
-        AppHelpers.ReportFontName = OrientationList.Text
-        AppHelpers.LargeFontSize = CInt(OrientationComboBox.Text)
-        AppHelpers.MediumFontSize = CInt(UnitComboBox.Text)
-        AppHelpers.ReportFontSize = CInt(OptionComboBox.Text)
-        LeftValueEditor.Text = LeftValueEditor.Text.Replace(StringTable.GetString(609250616), String.Empty)
-        TopValueEditor.Text = TopValueEditor.Text.Replace(StringTable.GetString(609250616), String.Empty)
-        RightValueEditor.Text = RightValueEditor.Text.Replace(StringTable.GetString(609250616), String.Empty)
+        AppHelpers.ReportSubtitle = entryFontList.Text
+        AppHelpers.ReportFontName = reportFontList.Text
+        AppHelpers.LargeFontSize = CInt(entryFontSizeComboBox.Text)
+        AppHelpers.MediumFontSize = CInt(mediumFontSizeComboBox.Text)
+        AppHelpers.ReportFontSize = CInt(reportFontSizeComboBox.Text)
+        leftEditor.Text = leftEditor.Text.Replace(StringTable.GetString(609250616), String.Empty)
+        rightEditor.Text = rightEditor.Text.Replace(StringTable.GetString(609250616), String.Empty)
+        footerEditor.Text = footerEditor.Text.Replace(StringTable.GetString(609250616), String.Empty)
         DescriptionTextBox.Text = DescriptionTextBox.Text.Replace(StringTable.GetString(609250616), String.Empty)
-        AppHelpers.ExecuteCommand(StringTable.GetString(609285797) & LeftValueEditor.GetValue(True) & StringTable.GetString(609285763) & TopValueEditor.GetValue(True) & StringTable.GetString(609285778) & RightValueEditor.GetValue(True) & StringTable.GetString(609285730) & DescriptionTextBox.Text & StringTable.GetString(609250616))
+        AppHelpers.ExecuteCommand(StringTable.GetString(609285797) & leftEditor.GetValue(True) & StringTable.GetString(609285763) & rightEditor.GetValue(True) & StringTable.GetString(609285778) & footerEditor.GetValue(True) & StringTable.GetString(609285730) & DescriptionTextBox.Text & StringTable.GetString(609250616))
         AppHelpers.UpdateConfigEntry(StringTable.GetString(609251043), AppHelpers.ReportData)
         MsgBox(StringTable.GetString(609285748), MsgBoxStyle.Information)
     End Sub
@@ -43,44 +43,44 @@ Partial Public Class frmPage
         Me.Close()
     End Sub
 
-    Private Sub OnFormKeyPress(sender As Object, e As KeyPressEventArgs) Handles topTextBox.KeyPress, leftTextBox.KeyPress, bottomTextBox.KeyPress, rightTextBox.KeyPress, _
+    Private Sub OnPositionKeyPress(sender As Object, e As KeyPressEventArgs) Handles topTextBox.KeyPress, leftTextBox.KeyPress, bottomTextBox.KeyPress, rightTextBox.KeyPress, _
         nameLeftTextBox.KeyPress, nameTopTextBox.KeyPress, ageLeftTextBox.KeyPress, ageTopTextBox.KeyPress, sexLeftTextBox.KeyPress, sexTopTextBox.KeyPress, _
-        dateLeftTextBox.KeyPress, dateTopTextBox.KeyPress, addressLeftTextBox.KeyPress, addressTopTextBox.KeyPress, WidthTextBox.KeyPress, HeightTextBox.KeyPress
+        dateLeftTextBox.KeyPress, dateTopTextBox.KeyPress, addressLeftTextBox.KeyPress, addressTopTextBox.KeyPress, footerLeftTextBox.KeyPress, footerTopTextBox.KeyPress
 
         AppHelpers.FilterDecimalInput(e)
 
     End Sub
 
-    Private Sub OnFirstGroupToggled(sender As Object, e As EventArgs) Handles nameCheckBox.CheckedChanged
+    Private Sub OnNameToggled(sender As Object, e As EventArgs) Handles nameCheckBox.CheckedChanged
         nameTopTextBox.Enabled = nameCheckBox.Checked
         nameLeftTextBox.Enabled = nameCheckBox.Checked
     End Sub
 
-    Private Sub OnSecondGroupToggled(sender As Object, e As EventArgs) Handles ageCheckBox.CheckedChanged
+    Private Sub OnAgeToggled(sender As Object, e As EventArgs) Handles ageCheckBox.CheckedChanged
         ageTopTextBox.Enabled = ageCheckBox.Checked
         ageLeftTextBox.Enabled = ageCheckBox.Checked
     End Sub
 
-    Private Sub OnThirdGroupToggled(sender As Object, e As EventArgs) Handles sexCheckBox.CheckedChanged
+    Private Sub OnSexToggled(sender As Object, e As EventArgs) Handles sexCheckBox.CheckedChanged
         sexTopTextBox.Enabled = sexCheckBox.Checked
         sexLeftTextBox.Enabled = sexCheckBox.Checked
     End Sub
 
-    Private Sub OnFourthGroupToggled(sender As Object, e As EventArgs) Handles dateCheckBox.CheckedChanged
+    Private Sub OnDateToggled(sender As Object, e As EventArgs) Handles dateCheckBox.CheckedChanged
         dateTopTextBox.Enabled = dateCheckBox.Checked
         dateLeftTextBox.Enabled = dateCheckBox.Checked
     End Sub
 
-    Private Sub OnFifthGroupToggled(sender As Object, e As EventArgs) Handles addressCheckBox.CheckedChanged
+    Private Sub OnAddressToggled(sender As Object, e As EventArgs) Handles addressCheckBox.CheckedChanged
         addressTopTextBox.Enabled = addressCheckBox.Checked
         addressLeftTextBox.Enabled = addressCheckBox.Checked
     End Sub
 
-    Private Sub OnMutualOptionOneChanged(sender As Object, e As EventArgs) Handles sexSCheckBox.CheckedChanged
+    Private Sub OnSexSToggled(sender As Object, e As EventArgs) Handles sexSCheckBox.CheckedChanged
         sexCheckBox.Checked = False
         sexCheckBox.Enabled = Not sexSCheckBox.Checked
     End Sub
-    Private Sub OnMutualOptionTwoChanged(sender As Object, e As EventArgs) Handles addressSCheckBox.CheckedChanged
+    Private Sub OnAddressSToggled(sender As Object, e As EventArgs) Handles addressSCheckBox.CheckedChanged
         addressCheckBox.Checked = False
         addressCheckBox.Enabled = Not addressSCheckBox.Checked
     End Sub

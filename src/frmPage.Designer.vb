@@ -91,35 +91,35 @@ Partial Class frmPage
         Me.paperComboBox = New System.Windows.Forms.ComboBox
         Me.label18 = New System.Windows.Forms.Label
         Me.line1CheckBox = New System.Windows.Forms.CheckBox
-        Me.DefaultCheckBox = New System.Windows.Forms.CheckBox
-        Me.LastCheckBox = New System.Windows.Forms.CheckBox
+        Me.line2CheckBox = New System.Windows.Forms.CheckBox
+        Me.line3CheckBox = New System.Windows.Forms.CheckBox
         Me.TitleLabel = New System.Windows.Forms.Label
         Me.DescriptionTextBox = New System.Windows.Forms.TextBox
-        Me.PaperGroupBox = New System.Windows.Forms.GroupBox
+        Me.footerGroupBox = New System.Windows.Forms.GroupBox
         Me.MarginLabelN = New System.Windows.Forms.Label
         Me.MarginLabelO = New System.Windows.Forms.Label
-        Me.WidthLabel = New System.Windows.Forms.Label
-        Me.WidthTextBox = New System.Windows.Forms.TextBox
-        Me.HeightLabel = New System.Windows.Forms.Label
-        Me.HeightTextBox = New System.Windows.Forms.TextBox
-        Me.UnitComboBox = New System.Windows.Forms.ComboBox
-        Me.OrientationComboBox = New System.Windows.Forms.ComboBox
+        Me.footerLeftLabel = New System.Windows.Forms.Label
+        Me.footerLeftTextBox = New System.Windows.Forms.TextBox
+        Me.footerTopLabel = New System.Windows.Forms.Label
+        Me.footerTopTextBox = New System.Windows.Forms.TextBox
+        Me.mediumFontSizeComboBox = New System.Windows.Forms.ComboBox
+        Me.entryFontSizeComboBox = New System.Windows.Forms.ComboBox
         Me.MarginLabelP = New System.Windows.Forms.Label
-        Me.MarginGroupBox = New System.Windows.Forms.GroupBox
+        Me.entryFontGroupBox = New System.Windows.Forms.GroupBox
         Me.MarginLabelQ = New System.Windows.Forms.Label
-        Me.OptionsGroupBox = New System.Windows.Forms.GroupBox
+        Me.reportFontGroupBox = New System.Windows.Forms.GroupBox
         Me.OptionLabelA = New System.Windows.Forms.Label
-        Me.OptionComboBox = New System.Windows.Forms.ComboBox
+        Me.reportFontSizeComboBox = New System.Windows.Forms.ComboBox
         Me.ColorPicker = New System.Windows.Forms.ColorDialog
         Me.ForeColorLabel = New System.Windows.Forms.Label
         Me.BackColorLabel = New System.Windows.Forms.Label
         Me.TextColorLabel = New System.Windows.Forms.Label
         Me.HintToolTip = New System.Windows.Forms.ToolTip(Me._components)
-        Me.OrientationList = New ImageComboBox
-        Me.PaperSizeList = New ImageComboBox
-        Me.RightValueEditor = New RichTextEditor
-        Me.LeftValueEditor = New RichTextEditor
-        Me.TopValueEditor = New RichTextEditor
+        Me.reportFontList = New ImageComboBox
+        Me.entryFontList = New ImageComboBox
+        Me.footerEditor = New RichTextEditor
+        Me.leftEditor = New RichTextEditor
+        Me.rightEditor = New RichTextEditor
         Me.ColorGroupBox = New System.Windows.Forms.GroupBox
         Me.groupBox1.SuspendLayout()
         Me.groupBox2.SuspendLayout()
@@ -127,9 +127,9 @@ Partial Class frmPage
         Me.groupBox4.SuspendLayout()
         Me.groupBox5.SuspendLayout()
         Me.groupBox6.SuspendLayout()
-        Me.PaperGroupBox.SuspendLayout()
-        Me.MarginGroupBox.SuspendLayout()
-        Me.OptionsGroupBox.SuspendLayout()
+        Me.footerGroupBox.SuspendLayout()
+        Me.entryFontGroupBox.SuspendLayout()
+        Me.reportFontGroupBox.SuspendLayout()
         Me.ColorGroupBox.SuspendLayout()
         Me.SuspendLayout()
         '
@@ -869,25 +869,25 @@ Partial Class frmPage
         Me.line1CheckBox.Text = "Standaard"
         Me.line1CheckBox.UseVisualStyleBackColor = True
         '
-        'DefaultCheckBox
+        'line2CheckBox
         '
-        Me.DefaultCheckBox.AutoSize = True
-        Me.DefaultCheckBox.Location = New System.Drawing.Point(587, 395)
-        Me.DefaultCheckBox.Name = "cmdOk"
-        Me.DefaultCheckBox.Size = New System.Drawing.Size(77, 17)
-        Me.DefaultCheckBox.TabIndex = 12
-        Me.DefaultCheckBox.Text = "OK"
-        Me.DefaultCheckBox.UseVisualStyleBackColor = True
+        Me.line2CheckBox.AutoSize = True
+        Me.line2CheckBox.Location = New System.Drawing.Point(587, 395)
+        Me.line2CheckBox.Name = "cmdOk"
+        Me.line2CheckBox.Size = New System.Drawing.Size(77, 17)
+        Me.line2CheckBox.TabIndex = 12
+        Me.line2CheckBox.Text = "OK"
+        Me.line2CheckBox.UseVisualStyleBackColor = True
         '
-        'LastCheckBox
+        'line3CheckBox
         '
-        Me.LastCheckBox.AutoSize = True
-        Me.LastCheckBox.Location = New System.Drawing.Point(674, 395)
-        Me.LastCheckBox.Name = StringTable.GetString(609286659)
-        Me.LastCheckBox.Size = New System.Drawing.Size(77, 17)
-        Me.LastCheckBox.TabIndex = 13
-        Me.LastCheckBox.Text = StringTable.GetString(609286678)
-        Me.LastCheckBox.UseVisualStyleBackColor = True
+        Me.line3CheckBox.AutoSize = True
+        Me.line3CheckBox.Location = New System.Drawing.Point(674, 395)
+        Me.line3CheckBox.Name = StringTable.GetString(609286659)
+        Me.line3CheckBox.Size = New System.Drawing.Size(77, 17)
+        Me.line3CheckBox.TabIndex = 13
+        Me.line3CheckBox.Text = StringTable.GetString(609286678)
+        Me.line3CheckBox.UseVisualStyleBackColor = True
         '
         'TitleLabel
         '
@@ -909,21 +909,21 @@ Partial Class frmPage
         Me.DescriptionTextBox.TabIndex = 10
         Me.DescriptionTextBox.Text = StringTable.GetString(609287121)
         '
-        'PaperGroupBox
+        'footerGroupBox
         '
-        Me.PaperGroupBox.Controls.Add(Me.MarginLabelN)
-        Me.PaperGroupBox.Controls.Add(Me.MarginLabelO)
-        Me.PaperGroupBox.Controls.Add(Me.WidthLabel)
-        Me.PaperGroupBox.Controls.Add(Me.WidthTextBox)
-        Me.PaperGroupBox.Controls.Add(Me.HeightLabel)
-        Me.PaperGroupBox.Controls.Add(Me.HeightTextBox)
-        Me.PaperGroupBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.PaperGroupBox.Location = New System.Drawing.Point(306, 377)
-        Me.PaperGroupBox.Name = "GroupBox29"
-        Me.PaperGroupBox.Size = New System.Drawing.Size(178, 46)
-        Me.PaperGroupBox.TabIndex = 100
-        Me.PaperGroupBox.TabStop = False
-        Me.PaperGroupBox.Text = "Grootte"
+        Me.footerGroupBox.Controls.Add(Me.MarginLabelN)
+        Me.footerGroupBox.Controls.Add(Me.MarginLabelO)
+        Me.footerGroupBox.Controls.Add(Me.footerLeftLabel)
+        Me.footerGroupBox.Controls.Add(Me.footerLeftTextBox)
+        Me.footerGroupBox.Controls.Add(Me.footerTopLabel)
+        Me.footerGroupBox.Controls.Add(Me.footerTopTextBox)
+        Me.footerGroupBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.footerGroupBox.Location = New System.Drawing.Point(306, 377)
+        Me.footerGroupBox.Name = "GroupBox29"
+        Me.footerGroupBox.Size = New System.Drawing.Size(178, 46)
+        Me.footerGroupBox.TabIndex = 100
+        Me.footerGroupBox.TabStop = False
+        Me.footerGroupBox.Text = "Grootte"
         '
         'MarginLabelN
         '
@@ -945,67 +945,67 @@ Partial Class frmPage
         Me.MarginLabelO.TabIndex = 60
         Me.MarginLabelO.Text = "%"
         '
-        'WidthLabel
+        'footerLeftLabel
         '
-        Me.WidthLabel.AutoSize = True
-        Me.WidthLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.WidthLabel.Location = New System.Drawing.Point(95, 22)
-        Me.WidthLabel.Name = StringTable.GetString(609249020)
-        Me.WidthLabel.Size = New System.Drawing.Size(25, 13)
-        Me.WidthLabel.TabIndex = 57
-        Me.WidthLabel.Text = StringTable.GetString(609243749)
+        Me.footerLeftLabel.AutoSize = True
+        Me.footerLeftLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.footerLeftLabel.Location = New System.Drawing.Point(95, 22)
+        Me.footerLeftLabel.Name = StringTable.GetString(609249020)
+        Me.footerLeftLabel.Size = New System.Drawing.Size(25, 13)
+        Me.footerLeftLabel.TabIndex = 57
+        Me.footerLeftLabel.Text = StringTable.GetString(609243749)
         '
-        'WidthTextBox
+        'footerLeftTextBox
         '
-        Me.WidthTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.WidthTextBox.Location = New System.Drawing.Point(121, 19)
-        Me.WidthTextBox.Name = "txtGrafikGrafiekHoogte"
-        Me.WidthTextBox.Size = New System.Drawing.Size(31, 20)
-        Me.WidthTextBox.TabIndex = 1
-        Me.WidthTextBox.Text = "100%"
-        Me.WidthTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.footerLeftTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.footerLeftTextBox.Location = New System.Drawing.Point(121, 19)
+        Me.footerLeftTextBox.Name = "txtGrafikGrafiekHoogte"
+        Me.footerLeftTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.footerLeftTextBox.TabIndex = 1
+        Me.footerLeftTextBox.Text = "100%"
+        Me.footerLeftTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'HeightLabel
+        'footerTopLabel
         '
-        Me.HeightLabel.AutoSize = True
-        Me.HeightLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.HeightLabel.Location = New System.Drawing.Point(5, 22)
-        Me.HeightLabel.Name = StringTable.GetString(609250115)
-        Me.HeightLabel.Size = New System.Drawing.Size(26, 13)
-        Me.HeightLabel.TabIndex = 51
-        Me.HeightLabel.Text = "Links"
+        Me.footerTopLabel.AutoSize = True
+        Me.footerTopLabel.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.footerTopLabel.Location = New System.Drawing.Point(5, 22)
+        Me.footerTopLabel.Name = StringTable.GetString(609250115)
+        Me.footerTopLabel.Size = New System.Drawing.Size(26, 13)
+        Me.footerTopLabel.TabIndex = 51
+        Me.footerTopLabel.Text = "Links"
         '
-        'HeightTextBox
+        'footerTopTextBox
         '
-        Me.HeightTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.HeightTextBox.Location = New System.Drawing.Point(33, 19)
-        Me.HeightTextBox.Name = "txtGrafikGrafiekBreedte"
-        Me.HeightTextBox.Size = New System.Drawing.Size(31, 20)
-        Me.HeightTextBox.TabIndex = 0
-        Me.HeightTextBox.Text = "100%"
-        Me.HeightTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
+        Me.footerTopTextBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.footerTopTextBox.Location = New System.Drawing.Point(33, 19)
+        Me.footerTopTextBox.Name = "txtGrafikGrafiekBreedte"
+        Me.footerTopTextBox.Size = New System.Drawing.Size(31, 20)
+        Me.footerTopTextBox.TabIndex = 0
+        Me.footerTopTextBox.Text = "100%"
+        Me.footerTopTextBox.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         '
-        'UnitComboBox
+        'mediumFontSizeComboBox
         '
-        Me.UnitComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.UnitComboBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.UnitComboBox.FormattingEnabled = True
-        Me.UnitComboBox.Items.AddRange(New Object() {"Januari", "Februari", "Maart", "April", "Mei", "Juni", "Juli", "Augustus", "September", "Oktober", "November", "December"})
-        Me.UnitComboBox.Location = New System.Drawing.Point(168, 67)
-        Me.UnitComboBox.Name = "ComboBox3"
-        Me.UnitComboBox.Size = New System.Drawing.Size(56, 21)
-        Me.UnitComboBox.TabIndex = 107
+        Me.mediumFontSizeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.mediumFontSizeComboBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.mediumFontSizeComboBox.FormattingEnabled = True
+        Me.mediumFontSizeComboBox.Items.AddRange(New Object() {"Januari", "Februari", "Maart", "April", "Mei", "Juni", "Juli", "Augustus", "September", "Oktober", "November", "December"})
+        Me.mediumFontSizeComboBox.Location = New System.Drawing.Point(168, 67)
+        Me.mediumFontSizeComboBox.Name = "ComboBox3"
+        Me.mediumFontSizeComboBox.Size = New System.Drawing.Size(56, 21)
+        Me.mediumFontSizeComboBox.TabIndex = 107
         '
-        'OrientationComboBox
+        'entryFontSizeComboBox
         '
-        Me.OrientationComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.OrientationComboBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.OrientationComboBox.FormattingEnabled = True
-        Me.OrientationComboBox.Items.AddRange(New Object() {"Januari", "Februari", "Maart", "April", "Mei", "Juni", "Juli", "Augustus", "September", "Oktober", "November", "December"})
-        Me.OrientationComboBox.Location = New System.Drawing.Point(168, 42)
-        Me.OrientationComboBox.Name = StringTable.GetString(609286374)
-        Me.OrientationComboBox.Size = New System.Drawing.Size(56, 21)
-        Me.OrientationComboBox.TabIndex = 106
+        Me.entryFontSizeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.entryFontSizeComboBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.entryFontSizeComboBox.FormattingEnabled = True
+        Me.entryFontSizeComboBox.Items.AddRange(New Object() {"Januari", "Februari", "Maart", "April", "Mei", "Juni", "Juli", "Augustus", "September", "Oktober", "November", "December"})
+        Me.entryFontSizeComboBox.Location = New System.Drawing.Point(168, 42)
+        Me.entryFontSizeComboBox.Name = StringTable.GetString(609286374)
+        Me.entryFontSizeComboBox.Size = New System.Drawing.Size(56, 21)
+        Me.entryFontSizeComboBox.TabIndex = 106
         '
         'MarginLabelP
         '
@@ -1017,20 +1017,20 @@ Partial Class frmPage
         Me.MarginLabelP.TabIndex = 110
         Me.MarginLabelP.Text = "Boren uit gegevens overnemen"
         '
-        'MarginGroupBox
+        'entryFontGroupBox
         '
-        Me.MarginGroupBox.Controls.Add(Me.PaperSizeList)
-        Me.MarginGroupBox.Controls.Add(Me.MarginLabelQ)
-        Me.MarginGroupBox.Controls.Add(Me.OrientationComboBox)
-        Me.MarginGroupBox.Controls.Add(Me.UnitComboBox)
-        Me.MarginGroupBox.Controls.Add(Me.MarginLabelP)
-        Me.MarginGroupBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.MarginGroupBox.Location = New System.Drawing.Point(686, 22)
-        Me.MarginGroupBox.Name = "GroupBox20"
-        Me.MarginGroupBox.Size = New System.Drawing.Size(230, 96)
-        Me.MarginGroupBox.TabIndex = 117
-        Me.MarginGroupBox.TabStop = False
-        Me.MarginGroupBox.Text = "Traditionele Boortechniek"
+        Me.entryFontGroupBox.Controls.Add(Me.entryFontList)
+        Me.entryFontGroupBox.Controls.Add(Me.MarginLabelQ)
+        Me.entryFontGroupBox.Controls.Add(Me.entryFontSizeComboBox)
+        Me.entryFontGroupBox.Controls.Add(Me.mediumFontSizeComboBox)
+        Me.entryFontGroupBox.Controls.Add(Me.MarginLabelP)
+        Me.entryFontGroupBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.entryFontGroupBox.Location = New System.Drawing.Point(686, 22)
+        Me.entryFontGroupBox.Name = "GroupBox20"
+        Me.entryFontGroupBox.Size = New System.Drawing.Size(230, 96)
+        Me.entryFontGroupBox.TabIndex = 117
+        Me.entryFontGroupBox.TabStop = False
+        Me.entryFontGroupBox.Text = "Traditionele Boortechniek"
         '
         'MarginLabelQ
         '
@@ -1042,18 +1042,18 @@ Partial Class frmPage
         Me.MarginLabelQ.TabIndex = 117
         Me.MarginLabelQ.Text = "Uickstaande Westerlijn"
         '
-        'OptionsGroupBox
+        'reportFontGroupBox
         '
-        Me.OptionsGroupBox.Controls.Add(Me.OrientationList)
-        Me.OptionsGroupBox.Controls.Add(Me.OptionLabelA)
-        Me.OptionsGroupBox.Controls.Add(Me.OptionComboBox)
-        Me.OptionsGroupBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.OptionsGroupBox.Location = New System.Drawing.Point(686, 126)
-        Me.OptionsGroupBox.Name = "GroupBox2"
-        Me.OptionsGroupBox.Size = New System.Drawing.Size(230, 72)
-        Me.OptionsGroupBox.TabIndex = 118
-        Me.OptionsGroupBox.TabStop = False
-        Me.OptionsGroupBox.Text = "Assen"
+        Me.reportFontGroupBox.Controls.Add(Me.reportFontList)
+        Me.reportFontGroupBox.Controls.Add(Me.OptionLabelA)
+        Me.reportFontGroupBox.Controls.Add(Me.reportFontSizeComboBox)
+        Me.reportFontGroupBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.reportFontGroupBox.Location = New System.Drawing.Point(686, 126)
+        Me.reportFontGroupBox.Name = "GroupBox2"
+        Me.reportFontGroupBox.Size = New System.Drawing.Size(230, 72)
+        Me.reportFontGroupBox.TabIndex = 118
+        Me.reportFontGroupBox.TabStop = False
+        Me.reportFontGroupBox.Text = "Assen"
         '
         'OptionLabelA
         '
@@ -1065,16 +1065,16 @@ Partial Class frmPage
         Me.OptionLabelA.TabIndex = 117
         Me.OptionLabelA.Text = "Uickstaande Westerlijn"
         '
-        'OptionComboBox
+        'reportFontSizeComboBox
         '
-        Me.OptionComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.OptionComboBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.OptionComboBox.FormattingEnabled = True
-        Me.OptionComboBox.Items.AddRange(New Object() {"Januari", "Februari", "Maart", "April", "Mei", "Juni", "Juli", "Augustus", "September", "Oktober", "November", "December"})
-        Me.OptionComboBox.Location = New System.Drawing.Point(168, 43)
-        Me.OptionComboBox.Name = "chkGrafikHorzAssen"
-        Me.OptionComboBox.Size = New System.Drawing.Size(56, 21)
-        Me.OptionComboBox.TabIndex = 107
+        Me.reportFontSizeComboBox.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.reportFontSizeComboBox.Font = New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.reportFontSizeComboBox.FormattingEnabled = True
+        Me.reportFontSizeComboBox.Items.AddRange(New Object() {"Januari", "Februari", "Maart", "April", "Mei", "Juni", "Juli", "Augustus", "September", "Oktober", "November", "December"})
+        Me.reportFontSizeComboBox.Location = New System.Drawing.Point(168, 43)
+        Me.reportFontSizeComboBox.Name = "chkGrafikHorzAssen"
+        Me.reportFontSizeComboBox.Size = New System.Drawing.Size(56, 21)
+        Me.reportFontSizeComboBox.TabIndex = 107
         '
         'ForeColorLabel
         '
@@ -1115,65 +1115,65 @@ Partial Class frmPage
         Me.TextColorLabel.TextAlign = System.Drawing.ContentAlignment.MiddleCenter
         Me.HintToolTip.SetToolTip(Me.TextColorLabel, StringTable.GetString(609286203))
         '
-        'OrientationList
+        'reportFontList
         '
-        Me.OrientationList.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
-        Me.OrientationList.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.OrientationList.FormattingEnabled = True
-        Me.OrientationList.IntegralHeight = False
-        Me.OrientationList.Location = New System.Drawing.Point(11, 16)
-        Me.OrientationList.MaxDropDownItems = 20
-        Me.OrientationList.Name = "ComboBox1"
-        Me.OrientationList.Size = New System.Drawing.Size(212, 21)
-        Me.OrientationList.TabIndex = 119
+        Me.reportFontList.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
+        Me.reportFontList.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.reportFontList.FormattingEnabled = True
+        Me.reportFontList.IntegralHeight = False
+        Me.reportFontList.Location = New System.Drawing.Point(11, 16)
+        Me.reportFontList.MaxDropDownItems = 20
+        Me.reportFontList.Name = "ComboBox1"
+        Me.reportFontList.Size = New System.Drawing.Size(212, 21)
+        Me.reportFontList.TabIndex = 119
         '
-        'PaperSizeList
+        'entryFontList
         '
-        Me.PaperSizeList.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
-        Me.PaperSizeList.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
-        Me.PaperSizeList.FormattingEnabled = True
-        Me.PaperSizeList.IntegralHeight = False
-        Me.PaperSizeList.Location = New System.Drawing.Point(11, 16)
-        Me.PaperSizeList.MaxDropDownItems = 20
-        Me.PaperSizeList.Name = "ComboBox2"
-        Me.PaperSizeList.Size = New System.Drawing.Size(212, 21)
-        Me.PaperSizeList.TabIndex = 118
+        Me.entryFontList.DrawMode = System.Windows.Forms.DrawMode.OwnerDrawVariable
+        Me.entryFontList.DropDownStyle = System.Windows.Forms.ComboBoxStyle.DropDownList
+        Me.entryFontList.FormattingEnabled = True
+        Me.entryFontList.IntegralHeight = False
+        Me.entryFontList.Location = New System.Drawing.Point(11, 16)
+        Me.entryFontList.MaxDropDownItems = 20
+        Me.entryFontList.Name = "ComboBox2"
+        Me.entryFontList.Size = New System.Drawing.Size(212, 21)
+        Me.entryFontList.TabIndex = 118
         '
-        'RightValueEditor
+        'footerEditor
         '
-        Me.RightValueEditor.SetSelectionBold(False)
-        Me.RightValueEditor.ApplyFontToSelection(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
-        Me.RightValueEditor.Location = New System.Drawing.Point(11, 175)
-        Me.RightValueEditor.Name = "ListBox3"
-        Me.RightValueEditor.SetEditorFont(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
-        Me.RightValueEditor.Size = New System.Drawing.Size(662, 73)
-        Me.RightValueEditor.SetSelectedText(String.Empty)
-        Me.RightValueEditor.TabIndex = 103
-        Me.RightValueEditor.SetEditorText(String.Empty)
+        Me.footerEditor.SetSelectionBold(False)
+        Me.footerEditor.ApplyFontToSelection(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.footerEditor.Location = New System.Drawing.Point(11, 175)
+        Me.footerEditor.Name = "ListBox3"
+        Me.footerEditor.SetEditorFont(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.footerEditor.Size = New System.Drawing.Size(662, 73)
+        Me.footerEditor.SetSelectedText(String.Empty)
+        Me.footerEditor.TabIndex = 103
+        Me.footerEditor.SetEditorText(String.Empty)
         '
-        'LeftValueEditor
+        'leftEditor
         '
-        Me.LeftValueEditor.SetSelectionBold(False)
-        Me.LeftValueEditor.ApplyFontToSelection(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
-        Me.LeftValueEditor.Location = New System.Drawing.Point(11, 22)
-        Me.LeftValueEditor.Name = "ListBox2"
-        Me.LeftValueEditor.SetEditorFont(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
-        Me.LeftValueEditor.Size = New System.Drawing.Size(324, 130)
-        Me.LeftValueEditor.SetSelectedText(String.Empty)
-        Me.LeftValueEditor.TabIndex = 102
-        Me.LeftValueEditor.SetEditorText(String.Empty)
+        Me.leftEditor.SetSelectionBold(False)
+        Me.leftEditor.ApplyFontToSelection(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.leftEditor.Location = New System.Drawing.Point(11, 22)
+        Me.leftEditor.Name = "ListBox2"
+        Me.leftEditor.SetEditorFont(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.leftEditor.Size = New System.Drawing.Size(324, 130)
+        Me.leftEditor.SetSelectedText(String.Empty)
+        Me.leftEditor.TabIndex = 102
+        Me.leftEditor.SetEditorText(String.Empty)
         '
-        'TopValueEditor
+        'rightEditor
         '
-        Me.TopValueEditor.SetSelectionBold(False)
-        Me.TopValueEditor.ApplyFontToSelection(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
-        Me.TopValueEditor.Location = New System.Drawing.Point(349, 22)
-        Me.TopValueEditor.Name = "ListBox1"
-        Me.TopValueEditor.SetEditorFont(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
-        Me.TopValueEditor.Size = New System.Drawing.Size(324, 130)
-        Me.TopValueEditor.SetSelectedText(String.Empty)
-        Me.TopValueEditor.TabIndex = 101
-        Me.TopValueEditor.SetEditorText(String.Empty)
+        Me.rightEditor.SetSelectionBold(False)
+        Me.rightEditor.ApplyFontToSelection(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.rightEditor.Location = New System.Drawing.Point(349, 22)
+        Me.rightEditor.Name = "ListBox1"
+        Me.rightEditor.SetEditorFont(New System.Drawing.Font("Microsoft Sans Serif", 8.25!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte)))
+        Me.rightEditor.Size = New System.Drawing.Size(324, 130)
+        Me.rightEditor.SetSelectedText(String.Empty)
+        Me.rightEditor.TabIndex = 101
+        Me.rightEditor.SetEditorText(String.Empty)
         '
         'ColorGroupBox
         '
@@ -1195,17 +1195,17 @@ Partial Class frmPage
         Me.ClientSize = New System.Drawing.Size(921, 426)
         Me.Controls.Add(Me.ColorGroupBox)
         Me.Controls.Add(Me.groupBox1)
-        Me.Controls.Add(Me.OptionsGroupBox)
-        Me.Controls.Add(Me.MarginGroupBox)
+        Me.Controls.Add(Me.reportFontGroupBox)
+        Me.Controls.Add(Me.entryFontGroupBox)
         Me.Controls.Add(Me.sexSCheckBox)
-        Me.Controls.Add(Me.RightValueEditor)
-        Me.Controls.Add(Me.LeftValueEditor)
-        Me.Controls.Add(Me.TopValueEditor)
-        Me.Controls.Add(Me.PaperGroupBox)
+        Me.Controls.Add(Me.footerEditor)
+        Me.Controls.Add(Me.leftEditor)
+        Me.Controls.Add(Me.rightEditor)
+        Me.Controls.Add(Me.footerGroupBox)
         Me.Controls.Add(Me.TitleLabel)
         Me.Controls.Add(Me.DescriptionTextBox)
-        Me.Controls.Add(Me.LastCheckBox)
-        Me.Controls.Add(Me.DefaultCheckBox)
+        Me.Controls.Add(Me.line3CheckBox)
+        Me.Controls.Add(Me.line2CheckBox)
         Me.Controls.Add(Me.line1CheckBox)
         Me.Controls.Add(Me.label18)
         Me.Controls.Add(Me.paperComboBox)
@@ -1240,12 +1240,12 @@ Partial Class frmPage
         Me.groupBox5.PerformLayout()
         Me.groupBox6.ResumeLayout(False)
         Me.groupBox6.PerformLayout()
-        Me.PaperGroupBox.ResumeLayout(False)
-        Me.PaperGroupBox.PerformLayout()
-        Me.MarginGroupBox.ResumeLayout(False)
-        Me.MarginGroupBox.PerformLayout()
-        Me.OptionsGroupBox.ResumeLayout(False)
-        Me.OptionsGroupBox.PerformLayout()
+        Me.footerGroupBox.ResumeLayout(False)
+        Me.footerGroupBox.PerformLayout()
+        Me.entryFontGroupBox.ResumeLayout(False)
+        Me.entryFontGroupBox.PerformLayout()
+        Me.reportFontGroupBox.ResumeLayout(False)
+        Me.reportFontGroupBox.PerformLayout()
         Me.ColorGroupBox.ResumeLayout(False)
         Me.ResumeLayout(False)
         Me.PerformLayout()

@@ -1,18 +1,18 @@
 Partial Public Class frmPage
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents DefaultCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents LastCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents line2CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents line3CheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents DescriptionTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents PaperGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents WidthLabel As System.Windows.Forms.Label
-    Friend WithEvents WidthTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents HeightLabel As System.Windows.Forms.Label
-    Friend WithEvents HeightTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents TopValueEditor As RichTextEditor
-    Friend WithEvents LeftValueEditor As RichTextEditor
-    Friend WithEvents RightValueEditor As RichTextEditor
+    Friend WithEvents footerGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents footerLeftLabel As System.Windows.Forms.Label
+    Friend WithEvents footerLeftTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents footerTopLabel As System.Windows.Forms.Label
+    Friend WithEvents footerTopTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents rightEditor As RichTextEditor
+    Friend WithEvents leftEditor As RichTextEditor
+    Friend WithEvents footerEditor As RichTextEditor
     Friend WithEvents MarginLabelA As System.Windows.Forms.Label
     Friend WithEvents ColorLabelA As System.Windows.Forms.Label
     Friend WithEvents MarginLabelB As System.Windows.Forms.Label
@@ -29,16 +29,16 @@ Partial Public Class frmPage
     Friend WithEvents MarginLabelM As System.Windows.Forms.Label
     Friend WithEvents MarginLabelN As System.Windows.Forms.Label
     Friend WithEvents MarginLabelO As System.Windows.Forms.Label
-    Friend WithEvents UnitComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents OrientationComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents mediumFontSizeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents entryFontSizeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents MarginLabelP As System.Windows.Forms.Label
-    Friend WithEvents MarginGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents entryFontGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents MarginLabelQ As System.Windows.Forms.Label
-    Friend WithEvents OptionsGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents reportFontGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents OptionLabelA As System.Windows.Forms.Label
-    Friend WithEvents OptionComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents PaperSizeList As ImageComboBox
-    Friend WithEvents OrientationList As ImageComboBox
+    Friend WithEvents reportFontSizeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents entryFontList As ImageComboBox
+    Friend WithEvents reportFontList As ImageComboBox
     Friend WithEvents ColorPicker As System.Windows.Forms.ColorDialog
     Friend WithEvents ForeColorLabel As System.Windows.Forms.Label
     Friend WithEvents BackColorLabel As System.Windows.Forms.Label
@@ -48,10 +48,10 @@ Partial Public Class frmPage
 
     Private Sub LoadPageSettings(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim SystemCodes As New System.Drawing.Printing.PrintDocument
+        Dim printDocument As New System.Drawing.Printing.PrintDocument
 
-        For AppHelpers.PassIndex = 0 To SystemCodes.PrinterSettings.PaperSizes.Count - 1
-            Dim aps As Printing.PaperSize = SystemCodes.PrinterSettings.PaperSizes(AppHelpers.PassIndex)
+        For AppHelpers.PassIndex = 0 To printDocument.PrinterSettings.PaperSizes.Count - 1
+            Dim aps As Printing.PaperSize = printDocument.PrinterSettings.PaperSizes(AppHelpers.PassIndex)
 
             ' PaperSize values are in hundredths of an inch, so 850 by 1100 shows as 8.5 and 11.
             ' Height comes before width in the text. RawKind is stored with the item.
@@ -61,23 +61,23 @@ Partial Public Class frmPage
         Next
 
 
-        PaperSizeList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
-        PaperSizeList.SetScrollAlwaysVisible(True)
-        Me.Controls.Add(PaperSizeList)
+        entryFontList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
+        entryFontList.SetScrollAlwaysVisible(True)
+        Me.Controls.Add(entryFontList)
         ' Setting Parent moves the list into the group box, so Left and Top below are relative to
         ' the group box.
-        PaperSizeList.Parent = Me.MarginGroupBox
-        PaperSizeList.Left = 11
-        PaperSizeList.Top = 17
-        PaperSizeList.Width = 212
+        entryFontList.Parent = Me.entryFontGroupBox
+        entryFontList.Left = 11
+        entryFontList.Top = 17
+        entryFontList.Width = 212
 
-        OrientationList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
-        OrientationList.SetScrollAlwaysVisible(False)
-        Me.Controls.Add(OrientationList)
-        OrientationList.Parent = Me.OptionsGroupBox
-        OrientationList.Left = 11
-        OrientationList.Top = 17
-        OrientationList.Width = 212
+        reportFontList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
+        reportFontList.SetScrollAlwaysVisible(False)
+        Me.Controls.Add(reportFontList)
+        reportFontList.Parent = Me.reportFontGroupBox
+        reportFontList.Left = 11
+        reportFontList.Top = 17
+        reportFontList.Width = 212
 
         ' This needs at least one paper size in the list. It runs before errors are suppressed, so
         ' with an empty list the load stops here.
@@ -114,8 +114,8 @@ Partial Public Class frmPage
         dateLeftTextBox.Text = AppHelpers.ReportFields(11)
         addressTopTextBox.Text = AppHelpers.ReportFields(12)
         addressLeftTextBox.Text = AppHelpers.ReportFields(13)
-        WidthTextBox.Text = AppHelpers.ReportFields(14)
-        HeightTextBox.Text = AppHelpers.ReportFields(15)
+        footerLeftTextBox.Text = AppHelpers.ReportFields(14)
+        footerTopTextBox.Text = AppHelpers.ReportFields(15)
 
         ' Val reads the leading number, so "3abc" selects index 3. An index beyond the list is
         ' skipped, which keeps the first paper size selected.
@@ -135,24 +135,24 @@ Partial Public Class frmPage
         addressCheckBox.Checked = Not Val(AppHelpers.ReportFields(26)) = 0
         addressSCheckBox.Checked = Not Val(AppHelpers.ReportFields(27)) = 0
         line1CheckBox.Checked = Not Val(AppHelpers.ReportFields(28)) = 0
-        DefaultCheckBox.Checked = Not Val(AppHelpers.ReportFields(29)) = 0
-        LastCheckBox.Checked = Not Val(AppHelpers.ReportFields(30)) = 0
+        line2CheckBox.Checked = Not Val(AppHelpers.ReportFields(29)) = 0
+        line3CheckBox.Checked = Not Val(AppHelpers.ReportFields(30)) = 0
 
-        PaperSizeList.Text = AppHelpers.ReportFields(31)
-        OrientationList.Text = AppHelpers.ReportFields(32)
-        OrientationComboBox.Text = AppHelpers.ReportFields(33)
-        UnitComboBox.Text = AppHelpers.ReportFields(34)
-        OptionComboBox.Text = AppHelpers.ReportFields(35)
+        entryFontList.Text = AppHelpers.ReportFields(31)
+        reportFontList.Text = AppHelpers.ReportFields(32)
+        entryFontSizeComboBox.Text = AppHelpers.ReportFields(33)
+        mediumFontSizeComboBox.Text = AppHelpers.ReportFields(34)
+        reportFontSizeComboBox.Text = AppHelpers.ReportFields(35)
 
         ' Colours are stored as signed ARGB integers. For example, -1 gives opaque white.
         ForeColorLabel.BackColor = Color.FromArgb(CInt(AppHelpers.ReportFields(36)))
         BackColorLabel.BackColor = Color.FromArgb(CInt(AppHelpers.ReportFields(37)))
         TextColorLabel.BackColor = Color.FromArgb(CInt(AppHelpers.ReportFields(38)))
 
-        ' The margin editors are shown without their toolbars on this screen.
-        RightValueEditor.EditorToolbar.Visible = False
-        LeftValueEditor.EditorToolbar.Visible = False
-        TopValueEditor.EditorToolbar.Visible = False
+        ' The header and footer editors are shown without their toolbars on this screen.
+        footerEditor.EditorToolbar.Visible = False
+        leftEditor.EditorToolbar.Visible = False
+        rightEditor.EditorToolbar.Visible = False
 
         AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609286410))
 
@@ -160,9 +160,9 @@ Partial Public Class frmPage
         AppHelpers.Reader.Read()
 
         ' Concatenating with String.Empty passes the field to SetRtfText as a String.
-        LeftValueEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285880)))
-        TopValueEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285836)))
-        RightValueEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285840)))
+        leftEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285880)))
+        rightEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285836)))
+        footerEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285840)))
         Me.DescriptionTextBox.Text = String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609287121))
 
         ' The reader is closed once the four fields have been read.

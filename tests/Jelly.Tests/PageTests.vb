@@ -42,7 +42,7 @@ Public Class PageTests
             For index As Integer = 0 To positions.Length - 1
                 positions(index).Text = CStr(index + 1)
             Next
-            page.OrientationComboBox.Text = "12" : page.UnitComboBox.Text = "11" : page.OptionComboBox.Text = "10"
+            page.entryFontSizeComboBox.Text = "12" : page.mediumFontSizeComboBox.Text = "11" : page.reportFontSizeComboBox.Text = "10"
             page.line1CheckBox.Checked = True
 
             Assert.ThrowsAny(Of Exception)(Sub() Events.Raise(page.saveButton, "Click"))
