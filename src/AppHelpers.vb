@@ -5,7 +5,7 @@ Imports System.Drawing.Printing
 
 Friend Module AppHelpers
     Public Adapter As OleDbDataAdapter
-    Public UploadRootPath As String = My.Application.Info.DirectoryPath & StringTable.GetString(609282388)
+    Public DataFolder As String = My.Application.Info.DirectoryPath & StringTable.GetString(609282388)
     Public ConnectionString As String = StringTable.GetString(609276097)
     Public RemoteServiceUrl As String = StringTable.GetString(609276024)
     Public BackupFolder As String = StringTable.GetString(609275941)
@@ -30,20 +30,20 @@ Friend Module AppHelpers
     Public FieldBuffer(3) As String
     Public IsOnline As Boolean
     Public IsDirty As Boolean
-    Public Attempts As Int32
-    Public Retries As Integer
-    Public ErrorCount As Integer = 0
-    Public ReportSequence As Integer
-    Public LastSequence As Integer
-    Public TempLabel As String
+    Public ActiveBoxNumber As Int32
+    Public LookupTableNumber As Integer
+    Public PassedValue As Integer = 0
+    Public PatientId As Integer
+    Public VisitId As Integer
+    Public VisitDate As String
     Public IsReprint As Boolean = False
     Public ClientName As String
     Public ClientKey As String
     Public ClientVersion As Single
-    Public ReportTitle As String = StringTable.GetString(609230503)
-    Public ReportSubtitle As String = StringTable.GetString(609246223)
+    Public CurrentUserName As String = StringTable.GetString(609230503)
+    Public EntryFontName As String = StringTable.GetString(609246223)
     Public ReportFontName As String = StringTable.GetString(609245064)
-    Public LargeFontSize As Integer = 12
+    Public EntryFontSize As Integer = 12
     Public MediumFontSize As Integer = 11
     Public ReportFontSize As Integer = 10
     Public IsLoaded As Boolean = False
@@ -838,7 +838,7 @@ Friend Module AppHelpers
             userName = ExtractBetween(settings, 0, StringTable.GetString(609266783), StringTable.GetString(609266724), String.Empty, False, False, False)
             password = ExtractBetween(settings, 0, StringTable.GetString(609266728), StringTable.GetString(609266749), String.Empty, False, False, False)
 
-            My.Computer.Network.UploadFile(UploadRootPath & fileName, StringTable.GetString(609266689) & fileName,
+            My.Computer.Network.UploadFile(DataFolder & fileName, StringTable.GetString(609266689) & fileName,
             userName, password, True, 100000)
         Catch ex As Exception
             MsgBox(StringTable.GetString(609224820) & LineBreak & StringTable.GetString(609224790))
@@ -1510,7 +1510,7 @@ Friend Module AppHelpers
         field.ApplyFont(New Font(ReportFontName, ReportFontSize))
         caption.ApplyFont(New Font(ReportFontName, ReportFontSize, FontStyle.Bold))
 
-        report.SetParameterValue(StringTable.GetString(609248787), Reader(StringTable.GetString(609248787)) & StringTable.GetString(609265695) & ReportSequence & StringTable.GetString(609254673))
+        report.SetParameterValue(StringTable.GetString(609248787), Reader(StringTable.GetString(609248787)) & StringTable.GetString(609265695) & PatientId & StringTable.GetString(609254673))
 
         caption = report.GetSection1().ReportObjects(StringTable.GetString(609250185))
         field = report.GetSection1().ReportObjects(StringTable.GetString(609249086))

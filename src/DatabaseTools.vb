@@ -12,22 +12,22 @@ Module DatabaseTools
             Dim engine As DBEngine = New DBEngine
             ' Writes a compacted copy to patient.~df, leaving patient.mdb untouched until the
             ' replace below.
-            engine.CompactDatabase(AppHelpers.UploadRootPath & "patient.mdb", _
-                                   AppHelpers.UploadRootPath & "patient.~df", Missing.Value, _
+            engine.CompactDatabase(AppHelpers.DataFolder & "patient.mdb", _
+                                   AppHelpers.DataFolder & "patient.~df", Missing.Value, _
                                    Missing.Value, ";pwd=YOUR_DB_PASSWORD")
 
             ' //For some reason, unable to control when the application thinks
             ' //the .mdb is compacted... so check if the file exists, if it doesn't,
             ' //then keep checking... if the file exists, then stop waiting and continue...
-            Do Until File.Exists(AppHelpers.UploadRootPath & "patient.~df")
+            Do Until File.Exists(AppHelpers.DataFolder & "patient.~df")
                 Call AppHelpers.PauseMilliseconds(3)
             Loop
 
             ' The copy must be openable with an exclusive lock before it can replace the original.
-            WaitUntilUnlocked(AppHelpers.UploadRootPath & "patient.~df", 1000, 1000)
+            WaitUntilUnlocked(AppHelpers.DataFolder & "patient.~df", 1000, 1000)
 
             ' The previous patient.mdb is kept as patient.temp.
-            File.Replace(AppHelpers.UploadRootPath & "patient.~df", AppHelpers.UploadRootPath & "patient.mdb", AppHelpers.UploadRootPath & "patient.temp")
+            File.Replace(AppHelpers.DataFolder & "patient.~df", AppHelpers.DataFolder & "patient.mdb", AppHelpers.DataFolder & "patient.temp")
         Catch ex As Exception
             MsgBox("Compact Error: " & ex.Message)
             ' The connection is reopened only on failure, so this assumes it was closed before the
@@ -46,7 +46,7 @@ Module DatabaseTools
 
             Using zip As New ZipFile()
                 ' An empty archive path puts patient.mdb at the root of the zip.
-                zip.AddFile(AppHelpers.UploadRootPath & "patient.mdb", String.Empty)
+                zip.AddFile(AppHelpers.DataFolder & "patient.mdb", String.Empty)
                 zip.Save(BkupFile)
             End Using
 

@@ -76,7 +76,7 @@ Public Class frmAbout
         If Reader.HasRows Then
             Reader.Read()
             If Reader("UserPass") = PasswordBox.Text Then
-                ReportTitle = Reader("UserName")
+                CurrentUserName = Reader("UserName")
                 frmMain.Show()
                 Me.Close()
             Else

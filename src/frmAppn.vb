@@ -21,8 +21,8 @@ Public Class frmAppn
     End Sub
     Private Sub FindButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles FindButton.Click
         frmPtFind.ShowDialog() : newrec = True
-        If AppHelpers.ReportSequence = 0 Then Exit Sub
-        PidCombo.Text = AppHelpers.ReportSequence : newrec = False : fall(PidCombo.Text)
+        If AppHelpers.PatientId = 0 Then Exit Sub
+        PidCombo.Text = AppHelpers.PatientId : newrec = False : fall(PidCombo.Text)
     End Sub
     Private Sub crc(ByVal edit As Boolean, ByVal isNew As Boolean)
         For Each ctl As Object In Me.Controls

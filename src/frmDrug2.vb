@@ -37,12 +37,12 @@ Public Class frmDrug2
     RecordGrid.DataSource = dt
     StatusLabel.Text = "الأدوية المسجلة " & RecordGrid.Rows.Count
     Try
-      If (AppHelpers.ErrorCount > 0) Then
-        ' ErrorCount is used as a row index; an index outside the grid throws, and the empty Catch
+      If (AppHelpers.PassedValue > 0) Then
+        ' PassedValue is used as a row index; an index outside the grid throws, and the empty Catch
         ' ignores it.
-        RecordGrid.CurrentCell = RecordGrid(1, AppHelpers.ErrorCount)
-        RecordGrid(1, AppHelpers.ErrorCount).Selected = True
-        RecordGrid.FirstDisplayedScrollingRowIndex = AppHelpers.ErrorCount
+        RecordGrid.CurrentCell = RecordGrid(1, AppHelpers.PassedValue)
+        RecordGrid(1, AppHelpers.PassedValue).Selected = True
+        RecordGrid.FirstDisplayedScrollingRowIndex = AppHelpers.PassedValue
       End If
     Catch ex As Exception
     End Try
@@ -293,7 +293,7 @@ Public Class frmDrug2
 #End Region
 
   Private Sub CompanyBrowseButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CompanyBrowseButton.Click
-    AppHelpers.Retries = 4
+    AppHelpers.LookupTableNumber = 4
     Dim frm As New frmSingle
     frm.MdiParent = frmMDI
     frm.Show()

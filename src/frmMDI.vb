@@ -19,9 +19,9 @@ Public Class frmMDI
         child.Activate()
     End Sub
 
-    ' frmSingle shows the lookup table that AppHelpers.Retries names, as frmDrug2 opens it.
+    ' frmSingle shows the lookup table that AppHelpers.LookupTableNumber names, as frmDrug2 opens it.
     Private Sub OpenLookupList(ByVal table As Integer)
-        AppHelpers.Retries = table
+        AppHelpers.LookupTableNumber = table
         ShowChild(New frmSingle)
     End Sub
 

@@ -21,10 +21,10 @@ Partial Public Class frmMQAdd
         AppHelpers.PopulateNamedValues(cmbGen, StringTable.GetString(609251528), String.Empty, False)
         AppHelpers.PopulateNamedValues(cmbTh1, StringTable.GetString(609251425), String.Empty, False)
         AppHelpers.PopulateNamedValues(cmbCNam, StringTable.GetString(609229727), String.Empty, False)
-        AppHelpers.ErrorCount = 0
+        AppHelpers.PassedValue = 0
         cmbCNam.Text = "Ostali"
         cmbTh1.Text = "Ostali"
-        txtAdv.Font = New Font(AppHelpers.ReportSubtitle, CSng(AppHelpers.LargeFontSize))
+        txtAdv.Font = New Font(AppHelpers.EntryFontName, CSng(AppHelpers.EntryFontSize))
         logUI21 = False
     End Sub
 #End Region
@@ -52,7 +52,7 @@ Partial Public Class frmMQAdd
 #Region "- btnExit_Click -"
 
     Private Sub btnExit_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExit.Click
-        AppHelpers.ErrorCount = 0
+        AppHelpers.PassedValue = 0
         Close()
     End Sub
 #End Region
@@ -65,7 +65,7 @@ Partial Public Class frmMQAdd
         ' no id returned.
         If txtDNam.Text.Length < 2 Then
             MsgBox("Ime lijeka ne sme ostati prazno. Nema dodavanja. Obavezan unos!", MsgBoxStyle.Critical)
-            AppHelpers.ErrorCount = 0
+            AppHelpers.PassedValue = 0
             Close()
             Exit Sub
         End If
@@ -157,9 +157,9 @@ Partial Public Class frmMQAdd
             Exit Sub
         End Try
 
-        ' ErrorCount carries the generic group id back to the calling screen. Cancel, the
+        ' PassedValue carries the generic group id back to the calling screen. Cancel, the
         ' empty-name close and Load all leave it at 0, so the caller gets no id.
-        AppHelpers.ErrorCount = GenID
+        AppHelpers.PassedValue = GenID
         MsgBox("Unos novog šifarnika obavljen!", MsgBoxStyle.Information)
         ' Guarded as in Load while the fields are reset.
         logUI21 = True

@@ -7,14 +7,14 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' A pointer more than 58 pixels from the left edge sets ErrorCount to 1. Anywhere else resets
+    ''' A pointer more than 58 pixels from the left edge sets PassedValue to 1. Anywhere else resets
     ''' it to 0, so the value follows the last mouse move only.
     ''' </summary>
     Private Sub OnSplitterMouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
         If e.X > 58 Then
-            ErrorCount = 1
+            PassedValue = 1
         Else
-            ErrorCount = 0
+            PassedValue = 0
         End If
     End Sub
 
@@ -82,11 +82,11 @@ Partial Public Class frmMain
 
             frmNew.ShowDialog()
 
-            ' A ReportSequence of 0 means nothing was chosen, so the current record stays loaded.
-            If ReportSequence <> 0 Then
-                _currentId = ReportSequence
-                _currentId2 = LastSequence
-                _currentName = TempLabel
+            ' A PatientId of 0 means nothing was chosen, so the current record stays loaded.
+            If PatientId <> 0 Then
+                _currentId = PatientId
+                _currentId2 = VisitId
+                _currentName = VisitDate
                 LoadRecord(sender, e)
             Else
                 Exit Sub
@@ -169,26 +169,26 @@ Partial Public Class frmMain
         SetupAutoComplete(GetThirteenthTextBox, StringTable.GetString(609247783), StringTable.GetString(609248449), _autoCompleteItems)
         SetupAutoComplete(SearchTextBox, StringTable.GetString(609247764), StringTable.GetString(609248787), _autoCompleteHistory)
 
-        CommentTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        PathTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        DescriptionTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        ValueTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        NameTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFourthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFifteenthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetThirdTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFifthTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetSecondTextBox.Font = New Font(ReportSubtitle, LargeFontSize)
-        cmbIsbnClipboard.Font = New Font(ReportSubtitle, LargeFontSize)
+        CommentTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        PathTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        DescriptionTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        ValueTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        NameTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        GetFourthTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        GetFifteenthTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        GetThirdTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        GetFifthTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        GetSecondTextBox.Font = New Font(EntryFontName, EntryFontSize)
+        cmbIsbnClipboard.Font = New Font(EntryFontName, EntryFontSize)
 
-        ' The filter list uses a fixed size of 10, not LargeFontSize.
-        GetFilterListBox.Font = New Font(ReportSubtitle, 10)
+        ' The filter list uses a fixed size of 10, not EntryFontSize.
+        GetFilterListBox.Font = New Font(EntryFontName, 10)
         ' Columns are looked up by name. An unknown name throws and stops the rest of the load.
-        GetThirdGrid.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetSuggestionGrid.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        DataGridView2.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        GetFirstGrid.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        PreviewControl.GetEditor().Font = New Font(ReportSubtitle, LargeFontSize)
+        GetThirdGrid.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(EntryFontName, EntryFontSize)
+        GetSuggestionGrid.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(EntryFontName, EntryFontSize)
+        DataGridView2.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(EntryFontName, EntryFontSize)
+        GetFirstGrid.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(EntryFontName, EntryFontSize)
+        PreviewControl.GetEditor().Font = New Font(EntryFontName, EntryFontSize)
 
         Dim daData As New OleDb.OleDbDataAdapter(StringTable.GetString(609238808), ConnectionString)
         daData.Fill(_wordTable)

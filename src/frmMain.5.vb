@@ -44,9 +44,9 @@ Partial Public Class frmMain
             My.Forms.frmMQAdd.txtAdv.Text = cmbIsbnClipboard.Text
 
             My.Forms.frmMQAdd.ShowDialog()
-            ' The value left in AppHelpers.ErrorCount after the dialog closes is used as the board
+            ' The value left in AppHelpers.PassedValue after the dialog closes is used as the board
             ' id, and zero or less counts as failure.
-            value = AppHelpers.ErrorCount
+            value = AppHelpers.PassedValue
             Me.Cursor = Cursors.Default
 
             If value <= 0 Then
@@ -204,7 +204,7 @@ SKIPBILINSERT:
             My.Forms.frmMQAdd.txtAdv.Text = cmbIsbnClipboard.Text
 
             My.Forms.frmMQAdd.ShowDialog()
-            value = AppHelpers.ErrorCount
+            value = AppHelpers.PassedValue
             Me.Cursor = Cursors.Default
 
             If value <= 0 Then

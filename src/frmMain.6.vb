@@ -212,9 +212,9 @@ Partial Public Class frmMain
 
         ConfirmSaveChanges()
 
-        AppHelpers.LastSequence = _currentId2
-        AppHelpers.ReportSequence = _currentId
-        AppHelpers.TempLabel = _currentName
+        AppHelpers.VisitId = _currentId2
+        AppHelpers.PatientId = _currentId
+        AppHelpers.VisitDate = _currentName
 
         AppHelpers.IsReprint = False
         My.Forms.frmPreview.Show()

@@ -311,9 +311,9 @@ Partial Public Class frmMain
         If dr = Windows.Forms.DialogResult.OK Then
             If GetFileDialog().FileName = String.Empty Then Exit Sub
             ' The upload folder is created on first use so File.Copy has a target.
-            If Not Directory.Exists(AppHelpers.UploadRootPath & StringTable.GetString(609225401)) Then Directory.CreateDirectory(AppHelpers.UploadRootPath & StringTable.GetString(609225401))
+            If Not Directory.Exists(AppHelpers.DataFolder & StringTable.GetString(609225401)) Then Directory.CreateDirectory(AppHelpers.DataFolder & StringTable.GetString(609225401))
             Try
-                _strin = AppHelpers.UploadRootPath & StringTable.GetString(609225352) & _currentId & StringTable.GetString(609236114) &
+                _strin = AppHelpers.DataFolder & StringTable.GetString(609225352) & _currentId & StringTable.GetString(609236114) &
                 GetFileDialog().SafeFileName
                 ' Overwrite is on, so adding the same file name again for this record replaces the
                 ' copy on disk.
@@ -469,9 +469,9 @@ Partial Public Class frmMain
             ' the message is shown and the form does not open.
             AppHelpers.ExecuteCommand(StringTable.GetString(609225573) & GetLevelGauge().GetValue(True).Replace("'", "''") & StringTable.GetString(609225543) & _
                 GetProgressGauge().GetValue(True).Replace("'", "''") & StringTable.GetString(609225559) & _currentId2)
-            AppHelpers.LastSequence = _currentId2
-            AppHelpers.ReportSequence = _currentId
-            AppHelpers.TempLabel = _currentName
+            AppHelpers.VisitId = _currentId2
+            AppHelpers.PatientId = _currentId
+            AppHelpers.VisitDate = _currentName
             AppHelpers.IsReprint = True
             My.Forms.frmPreview.Show()
         Catch ex As Exception

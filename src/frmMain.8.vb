@@ -139,7 +139,7 @@ Partial Public Class frmMain
 
         Dim htb As TextBox
 
-        Select Case AppHelpers.Attempts
+        Select Case AppHelpers.ActiveBoxNumber
             Case 7
                 htb = GetFourthTextBox()
             Case 8
@@ -247,7 +247,7 @@ Partial Public Class frmMain
 
             Dim htb As TextBox
 
-            Select Case AppHelpers.Attempts
+            Select Case AppHelpers.ActiveBoxNumber
                 Case 7
                     htb = GetFourthTextBox()
                 Case 8
@@ -324,7 +324,7 @@ Partial Public Class frmMain
 
         ''出来上がりファイル名生成 → ファイル出力
         Dim tWrite As String = AppHelpers.ClientName & StringTable.GetString(609224947)
-        File.WriteAllText(AppHelpers.UploadRootPath & tWrite, strOut)
+        File.WriteAllText(AppHelpers.DataFolder & tWrite, strOut)
 
         Try
             ''状態確認

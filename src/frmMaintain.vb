@@ -13,7 +13,7 @@ Public Class frmMaintain
         NextButton.Enabled = False
         Select Case viPage
             Case 0
-                Dim vsBackup As String = AppHelpers.UploadRootPath & "\Backup\BAK" & Format(Today, "ddMMyy") & ".mdb"
+                Dim vsBackup As String = AppHelpers.DataFolder & "\Backup\BAK" & Format(Today, "ddMMyy") & ".mdb"
                 DatabaseTools.BackupDatabase()
                 Me.Text = "File Maintenance"
                 MainLabel.Text = "The database has been backed up to the file " & AppHelpers.LineBreak & vsBackup & AppHelpers.LineBreak & AppHelpers.LineBreak & _

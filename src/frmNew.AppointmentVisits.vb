@@ -14,8 +14,8 @@ Partial Public Class frmNew
 
         Dim action As String = IIf(Val(String.Empty & dgvAppn.Item(StringTable.GetString(609249131), dgvAppn.CurrentRow.Index).Value) <= 0, StringTable.GetString(609248021), StringTable.GetString(609248028))
         If action = StringTable.GetString(609248021) Then
-            AppHelpers.ReportSequence = CInt(AppHelpers.NextSequenceNumber())
-            AppHelpers.PendingText = StringTable.GetString(609283215) & AppHelpers.ReportSequence & StringTable.GetString(609227360) & _
+            AppHelpers.PatientId = CInt(AppHelpers.NextSequenceNumber())
+            AppHelpers.PendingText = StringTable.GetString(609283215) & AppHelpers.PatientId & StringTable.GetString(609227360) & _
                        Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609247385) & _
                        EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248787))) & StringTable.GetString(609247342) & _
                        EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248423))) & StringTable.GetString(609247342) & _
@@ -27,7 +27,7 @@ Partial Public Class frmNew
                        EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248491))) & StringTable.GetString(609247342) & _
                        EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248433))) & StringTable.GetString(609247311)
         Else
-            AppHelpers.ReportSequence = CInt(AppHelpers.Reader(StringTable.GetString(609249125)))
+            AppHelpers.PatientId = CInt(AppHelpers.Reader(StringTable.GetString(609249125)))
             AppHelpers.PendingText = StringTable.GetString(609283109) & EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248787))) & StringTable.GetString(609236697) & _
                        EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248423))) & StringTable.GetString(609247716) & _
                        EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249557))) & StringTable.GetString(609236695) & _
@@ -36,22 +36,22 @@ Partial Public Class frmNew
                        EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248449))) & StringTable.GetString(609247707) & _
                        EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249149))) & StringTable.GetString(609236651) & _
                        EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248491))) & StringTable.GetString(609247679) & _
-                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248433))) & StringTable.GetString(609283129) & AppHelpers.ReportSequence
+                       EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248433))) & StringTable.GetString(609283129) & AppHelpers.PatientId
         End If
         AppHelpers.Reader.Close()
 
         AppHelpers.PauseMilliseconds(500)
 
-        If AppHelpers.RecordExists(StringTable.GetString(609227318) & Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609227751) & AppHelpers.ReportSequence) Then
+        If AppHelpers.RecordExists(StringTable.GetString(609227318) & Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609227751) & AppHelpers.PatientId) Then
             MsgBox(StringTable.GetString(609227766) & Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609236131), MsgBoxStyle.Critical)
             Return
         End If
         AppHelpers.ExecuteCommand(AppHelpers.PendingText)
 
-        AppHelpers.LastSequence = CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609227432) & AppHelpers.ReportSequence & _
+        AppHelpers.VisitId = CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609227432) & AppHelpers.PatientId & _
                        StringTable.GetString(609227360) & Format(Date.Today, StringTable.GetString(609250435)) & _
                        StringTable.GetString(609247385) & action & StringTable.GetString(609236270)))
-        AppHelpers.TempLabel = Format(Date.Today, StringTable.GetString(609250435))
+        AppHelpers.VisitDate = Format(Date.Today, StringTable.GetString(609250435))
 
         AppHelpers.ExecuteCommand(StringTable.GetString(609247528) & dgvAppn.Item(0, dgvAppn.CurrentRow.Index).Value)
         Close()
@@ -69,9 +69,9 @@ Partial Public Class frmNew
         AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609283234) & dgvAppn.Item(0, dgvAppn.CurrentRow.Index).Value)
         AppHelpers.Reader.Read()
 
-        AppHelpers.ReportSequence = CInt(AppHelpers.Reader(StringTable.GetString(609249125)))
+        AppHelpers.PatientId = CInt(AppHelpers.Reader(StringTable.GetString(609249125)))
 
-        If AppHelpers.RecordExists(StringTable.GetString(609227318) & Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609227751) & AppHelpers.ReportSequence) Then
+        If AppHelpers.RecordExists(StringTable.GetString(609227318) & Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609227751) & AppHelpers.PatientId) Then
             MsgBox(StringTable.GetString(609227766) & Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609236131), MsgBoxStyle.Critical)
             AppHelpers.Reader.Close()
             Return
@@ -85,7 +85,7 @@ Partial Public Class frmNew
                    EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248449))) & StringTable.GetString(609247707) & _
                    EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609249149))) & StringTable.GetString(609236651) & _
                    EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248491))) & StringTable.GetString(609247679) & _
-                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248433))) & StringTable.GetString(609283129) & AppHelpers.ReportSequence
+                   EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609248433))) & StringTable.GetString(609283129) & AppHelpers.PatientId
         AppHelpers.ExecuteCommand(AppHelpers.PendingText)
 
         AppHelpers.Reader.Close()
@@ -93,12 +93,12 @@ Partial Public Class frmNew
         AppHelpers.PauseMilliseconds(500)
 
         Dim sourceId As Integer
-        AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609283535) & AppHelpers.ReportSequence & _
-                   StringTable.GetString(609283498) & AppHelpers.ReportSequence & StringTable.GetString(609254673))
+        AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609283535) & AppHelpers.PatientId & _
+                   StringTable.GetString(609283498) & AppHelpers.PatientId & StringTable.GetString(609254673))
         AppHelpers.Reader.Read()
         sourceId = CInt(AppHelpers.Reader(StringTable.GetString(609246182)))
 
-        AppHelpers.PendingText = StringTable.GetString(609227675) & AppHelpers.ReportSequence & StringTable.GetString(609227360) & _
+        AppHelpers.PendingText = StringTable.GetString(609227675) & AppHelpers.PatientId & StringTable.GetString(609227360) & _
                    Format(Date.Today, StringTable.GetString(609250435)) & StringTable.GetString(609226916) & _
                    EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609244646))) & StringTable.GetString(609247347) & _
                    Val(String.Empty & AppHelpers.Reader(StringTable.GetString(609244656))) & StringTable.GetString(609254666) & _
@@ -123,8 +123,8 @@ Partial Public Class frmNew
                    Val(String.Empty & AppHelpers.Reader(StringTable.GetString(609237982))) & StringTable.GetString(609247353) & _
                    EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609237928))) & StringTable.GetString(609247347) & _
                    Val(String.Empty & AppHelpers.Reader(StringTable.GetString(609237923))) & StringTable.GetString(609226931)
-        AppHelpers.LastSequence = CInt(AppHelpers.ExecuteInsertAndGetId(AppHelpers.PendingText))
-        AppHelpers.TempLabel = Format(Date.Today, StringTable.GetString(609250435))
+        AppHelpers.VisitId = CInt(AppHelpers.ExecuteInsertAndGetId(AppHelpers.PendingText))
+        AppHelpers.VisitDate = Format(Date.Today, StringTable.GetString(609250435))
         AppHelpers.Reader.Close()
 
         AppHelpers.PauseMilliseconds(500)
@@ -132,7 +132,7 @@ Partial Public Class frmNew
         AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609226936) & sourceId)
         If AppHelpers.Reader.HasRows Then
             While AppHelpers.Reader.Read()
-                AppHelpers.ExecuteCommand(StringTable.GetString(609236456) & AppHelpers.LastSequence & StringTable.GetString(609247353) & _
+                AppHelpers.ExecuteCommand(StringTable.GetString(609236456) & AppHelpers.VisitId & StringTable.GetString(609247353) & _
                            EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609254146))) & StringTable.GetString(609247342) & _
                            EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609255256))) & StringTable.GetString(609247342) & _
                            EscapeQuotes(AppHelpers.Reader(StringTable.GetString(609252666))) & StringTable.GetString(609247342) & _

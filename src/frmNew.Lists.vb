@@ -9,11 +9,11 @@ Partial Public Class frmNew
 
         If dgv.RowCount = 0 Then Return
 
-        ReportSequence = CInt(Val(String.Empty & dgv(GetString(609228297), dgv.CurrentRow.Index).Value))
-        If ReportSequence = 0 Then Return
+        PatientId = CInt(Val(String.Empty & dgv(GetString(609228297), dgv.CurrentRow.Index).Value))
+        If PatientId = 0 Then Return
         If MsgBox(GetString(609227332) & CallByName(sender, GetString(609237007), CallType.Get) & GetString(609227357) & dtpVisit.Text & GetString(609227298) & dgv(GetString(609248793), dgv.CurrentRow.Index).Value & GetString(609240902), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Return
 
-        If RecordExists(GetString(609227318) & Format(dtpVisit.Value, GetString(609250435)) & GetString(609227751) & ReportSequence) Then
+        If RecordExists(GetString(609227318) & Format(dtpVisit.Value, GetString(609250435)) & GetString(609227751) & PatientId) Then
             MsgBox(GetString(609227766) & dtpVisit.Text & GetString(609236131), MsgBoxStyle.Critical)
             Return
         End If
@@ -22,23 +22,23 @@ Partial Public Class frmNew
         btnNVisit.Enabled = False
 
         If sender Is btnNVisit Then
-            LastSequence = CInt(ExecuteInsertAndGetId(GetString(609227432) & ReportSequence & GetString(609227360) & Format(dtpVisit.Value, GetString(609250435)) & GetString(609227682)))
-            TempLabel = Format(dtpVisit.Value, GetString(609250435))
+            VisitId = CInt(ExecuteInsertAndGetId(GetString(609227432) & PatientId & GetString(609227360) & Format(dtpVisit.Value, GetString(609250435)) & GetString(609227682)))
+            VisitDate = Format(dtpVisit.Value, GetString(609250435))
             PauseMilliseconds(500)
         ElseIf sender Is btnFVisit Then
             Reader = ExecuteReader(GetString(609227696) & dgv(GetString(609228713), dgv.CurrentRow.Index).Value)
             Reader.Read()
 
-            PendingText = GetString(609227675) & ReportSequence & GetString(609227360) & Format(dtpVisit.Value, GetString(609250435)) & GetString(609226916) & EscapeQuotes(Reader(GetString(609244646))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609244656))) & GetString(609254666) & Val(String.Empty & Reader(GetString(609237535))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609237678))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237683))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237688))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237645))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237650))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237595))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237551))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237555))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237511))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237515))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237607))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237611))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237631))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237571))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237591))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237964))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609244243))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237982))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609237928))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237923))) & GetString(609226931)
+            PendingText = GetString(609227675) & PatientId & GetString(609227360) & Format(dtpVisit.Value, GetString(609250435)) & GetString(609226916) & EscapeQuotes(Reader(GetString(609244646))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609244656))) & GetString(609254666) & Val(String.Empty & Reader(GetString(609237535))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609237678))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237683))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237688))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237645))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237650))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237595))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237551))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237555))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237511))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237515))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237607))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237611))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237631))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237571))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609237591))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237964))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609244243))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237982))) & GetString(609247353) & EscapeQuotes(Reader(GetString(609237928))) & GetString(609247347) & Val(String.Empty & Reader(GetString(609237923))) & GetString(609226931)
 
-            LastSequence = CInt(ExecuteInsertAndGetId(PendingText))
-            TempLabel = Format(dtpVisit.Value, GetString(609250435))
+            VisitId = CInt(ExecuteInsertAndGetId(PendingText))
+            VisitDate = Format(dtpVisit.Value, GetString(609250435))
             Reader.Close()
             PauseMilliseconds(500)
             Reader = ExecuteReader(GetString(609226936) & dgv(GetString(609228713), dgv.CurrentRow.Index).Value)
             If Reader.HasRows Then
                 While Reader.Read
-                    ExecuteCommand(GetString(609236456) & LastSequence & GetString(609247353) & EscapeQuotes(Reader(GetString(609254146))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609255256))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609252666))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609253623))) & GetString(609247311))
+                    ExecuteCommand(GetString(609236456) & VisitId & GetString(609247353) & EscapeQuotes(Reader(GetString(609254146))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609255256))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609252666))) & GetString(609247342) & EscapeQuotes(Reader(GetString(609253623))) & GetString(609247311))
                 End While
             End If
             Reader.Close()
@@ -96,13 +96,13 @@ Partial Public Class frmNew
     Private Sub CaptureSelectionAndClose(ByVal sender As Object, ByVal e As EventArgs)
         If sender Is btnOpn Then
             If dgv.RowCount = 0 Then Return
-            ReportSequence = CInt(dgv(GetString(609228297), dgv.CurrentRow.Index).Value)
-            LastSequence = CInt(dgv(GetString(609228713), dgv.CurrentRow.Index).Value)
-            TempLabel = Format(dgv(GetString(609228782), dgv.CurrentRow.Index).Value, GetString(609250435))
+            PatientId = CInt(dgv(GetString(609228297), dgv.CurrentRow.Index).Value)
+            VisitId = CInt(dgv(GetString(609228713), dgv.CurrentRow.Index).Value)
+            VisitDate = Format(dgv(GetString(609228782), dgv.CurrentRow.Index).Value, GetString(609250435))
         Else
-            ReportSequence = 0
-            LastSequence = 0
-            TempLabel = String.Empty
+            PatientId = 0
+            VisitId = 0
+            VisitDate = String.Empty
         End If
         Close()
     End Sub
@@ -139,9 +139,9 @@ Partial Public Class frmNew
     Private Sub ShowVisitInPanes(ByVal sender As Object, ByVal e As DataGridViewCellEventArgs)
         Try
 
-            ReportSequence = CInt(dgv(GetString(609228297), e.RowIndex).Value)
-            LastSequence = CInt(dgv(GetString(609228713), e.RowIndex).Value)
-            FillReportSections(txtLPan, txtRPan, ReportSequence, LastSequence)
+            PatientId = CInt(dgv(GetString(609228297), e.RowIndex).Value)
+            VisitId = CInt(dgv(GetString(609228713), e.RowIndex).Value)
+            FillReportSections(txtLPan, txtRPan, PatientId, VisitId)
 
         Catch ex As Exception
         End Try

@@ -16,8 +16,8 @@ Partial Public Class frmNew
         dtp2.Value = Today
         dtpVisit.Value = Today
         dtpVDt.Value = Today
-        cmbPresPoint.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
-        txtFilter.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
+        cmbPresPoint.Font = New Font(AppHelpers.EntryFontName, AppHelpers.EntryFontSize)
+        txtFilter.Font = New Font(AppHelpers.EntryFontName, AppHelpers.EntryFontSize)
         _suppressReload = False
 
 
@@ -52,8 +52,8 @@ Partial Public Class frmNew
         Me.Height = My.Computer.Screen.WorkingArea.Height
         Me.Width = My.Computer.Screen.WorkingArea.Width
 
-        If AppHelpers.ErrorCount < 0 Or AppHelpers.ErrorCount > 1 Then AppHelpers.ErrorCount = 0
-        TabControl1.SelectedIndex = AppHelpers.ErrorCount
+        If AppHelpers.PassedValue < 0 Or AppHelpers.PassedValue > 1 Then AppHelpers.PassedValue = 0
+        TabControl1.SelectedIndex = AppHelpers.PassedValue
 
     End Sub
 
@@ -75,17 +75,17 @@ Partial Public Class frmNew
 
 
         btnSave.Enabled = False
-        AppHelpers.ReportSequence = CInt(AppHelpers.NextSequenceNumber())
+        AppHelpers.PatientId = CInt(AppHelpers.NextSequenceNumber())
 
         AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609228042) _
-                   & AppHelpers.ReportSequence & StringTable.GetString(609247353) & Replace(txtNam.Text, "'", "''") & StringTable.GetString(609247342) & _
+                   & AppHelpers.PatientId & StringTable.GetString(609247353) & Replace(txtNam.Text, "'", "''") & StringTable.GetString(609247342) & _
                    Replace(txtCO.Text, "'", "''") & StringTable.GetString(609247347) & _
                    Val(txtAge.Text) & StringTable.GetString(609247353) & Replace(cmbAge.Text, "'", "''") & StringTable.GetString(609247342) & Replace(cmbSex.Text, "'", "''") & StringTable.GetString(609247342) & _
                    Replace(txtAddress.Text, "'", "''") & StringTable.GetString(609247342) & Replace(txtMobile.Text, "'", "''") & StringTable.GetString(609227484) & Format(Today, StringTable.GetString(609250435)) & StringTable.GetString(609227425))
 
-        AppHelpers.LastSequence = CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609227432) & AppHelpers.ReportSequence & StringTable.GetString(609227360) & _
+        AppHelpers.VisitId = CInt(AppHelpers.ExecuteInsertAndGetId(StringTable.GetString(609227432) & AppHelpers.PatientId & StringTable.GetString(609227360) & _
                    Format(Today, StringTable.GetString(609250435)) & StringTable.GetString(609227382)))
-        AppHelpers.TempLabel = Format(Today, StringTable.GetString(609250435))
+        AppHelpers.VisitDate = Format(Today, StringTable.GetString(609250435))
 
 
         btnSave.Enabled = True

@@ -13,11 +13,11 @@ Public Class frmNickEdit
     End Sub
 
     Private Sub frmNickEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        txtDet.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
-        cmbPoint.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
+        txtDet.Font = New Font(AppHelpers.EntryFontName, AppHelpers.EntryFontSize)
+        cmbPoint.Font = New Font(AppHelpers.EntryFontName, AppHelpers.EntryFontSize)
 
-        DGV.Columns("clmnDet").DefaultCellStyle.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
-        DGV.Columns("clmnpDet").DefaultCellStyle.Font = New Font(AppHelpers.ReportSubtitle, AppHelpers.LargeFontSize)
+        DGV.Columns("clmnDet").DefaultCellStyle.Font = New Font(AppHelpers.EntryFontName, AppHelpers.EntryFontSize)
+        DGV.Columns("clmnpDet").DefaultCellStyle.Font = New Font(AppHelpers.EntryFontName, AppHelpers.EntryFontSize)
 
         AppHelpers.PopulateNamedValues(cmbPoint, StringTable.GetString(609280560), String.Empty, False)
 

@@ -25,9 +25,9 @@ Partial Public Class frmPage
         & ForeColorLabel.BackColor.ToArgb & StringTable.GetString(609242828) & BackColorLabel.BackColor.ToArgb & StringTable.GetString(609242828) _
         & TextColorLabel.BackColor.ToArgb & StringTable.GetString(609242828) & paperComboBox.SelectedIndex
 
-        AppHelpers.ReportSubtitle = entryFontList.Text
+        AppHelpers.EntryFontName = entryFontList.Text
         AppHelpers.ReportFontName = reportFontList.Text
-        AppHelpers.LargeFontSize = CInt(entryFontSizeComboBox.Text)
+        AppHelpers.EntryFontSize = CInt(entryFontSizeComboBox.Text)
         AppHelpers.MediumFontSize = CInt(mediumFontSizeComboBox.Text)
         AppHelpers.ReportFontSize = CInt(reportFontSizeComboBox.Text)
         leftEditor.Text = leftEditor.Text.Replace(StringTable.GetString(609250616), String.Empty)

@@ -4,6 +4,6 @@
 Public Class frmPreview
 
     Private Sub frmPreview_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
-        ReportViewer.ReportSource = AppHelpers.BuildReport(AppHelpers.ReportSequence, AppHelpers.LastSequence, AppHelpers.TempLabel)
+        ReportViewer.ReportSource = AppHelpers.BuildReport(AppHelpers.PatientId, AppHelpers.VisitId, AppHelpers.VisitDate)
     End Sub
 End Class

@@ -20,10 +20,10 @@ Public Class frmPtFind
     Private Sub btnOpn_Click(sender As Object, e As EventArgs) Handles btnExit.Click, _
 btnOpn.Click
         If sender Is btnOpn AndAlso DGV.CurrentRow IsNot Nothing Then
-            AppHelpers.ReportSequence = CInt(DGV.Item(0, DGV.CurrentRow.Index).Value)
+            AppHelpers.PatientId = CInt(DGV.Item(0, DGV.CurrentRow.Index).Value)
         Else
             ' Exit, or no selected row, returns 0.
-            AppHelpers.ReportSequence = CInt("0")
+            AppHelpers.PatientId = CInt("0")
         End If
         Me.Close()
     End Sub

@@ -16,7 +16,7 @@ Public Class frmSingle
 
     Private Sub me_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Load
 
-        Select Case AppHelpers.Retries
+        Select Case AppHelpers.LookupTableNumber
             Case 2 'sbu
                 myTabTH = "สบู่"
                 myAccCol = "TabSabu"
@@ -213,7 +213,7 @@ Public Class frmSingle
             AppHelpers.CellColumnIndex = CInt(Me.DGV.Item(0, Me.DGV.CurrentRow.Index).Value)
 
             '----- ยังมีการใช้อยู่ ห้ามลบ
-            Select Case AppHelpers.Retries
+            Select Case AppHelpers.LookupTableNumber
                 Case 3
                     AppHelpers.PassIndex = CInt(Val("" & AppHelpers.ScalarLookup(StringTable.GetString(609243014), StringTable.GetString(609243028), _
                         StringTable.GetString(609279137) & AppHelpers.CellColumnIndex)))
@@ -244,7 +244,7 @@ Public Class frmSingle
             AppHelpers.CurrentRow.Delete()
             dt.AcceptChanges()
 
-            If AppHelpers.Retries = 2 Then
+            If AppHelpers.LookupTableNumber = 2 Then
                 Try
                     AppHelpers.ExecuteCommand(StringTable.GetString(609279266) & AppHelpers.CellColumnIndex)
                 Catch ex As Exception

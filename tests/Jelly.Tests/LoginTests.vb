@@ -30,7 +30,7 @@ Public Class LoginTests
         form.UserNameBox.Text = "doctor"
         form.PasswordBox.Text = "secret"
         Assert.Empty(Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.LogButton, "Click")))
-        Assert.Equal("Dr Who", AppHelpers.ReportTitle)
+        Assert.Equal("Dr Who", AppHelpers.CurrentUserName)
         Jelly.My.MyProject.Forms.frmMain.Dispose()
     End Sub
 

@@ -109,9 +109,9 @@ Public Class LookupFormsTests
 
     <Fact>
     Public Sub GenericNameDialogCancelReturnsNoId()
-        AppHelpers.ErrorCount = 5
+        AppHelpers.PassedValue = 5
         Events.Raise(New frmMQAdd().btnExit, "Click")
-        Assert.Equal(0, AppHelpers.ErrorCount)
+        Assert.Equal(0, AppHelpers.PassedValue)
     End Sub
 
     ' Confirmed, a typed generic group is looked up through ExecuteInsertAndGetId, whose id query
@@ -123,12 +123,12 @@ Public Class LookupFormsTests
         form.cmbGen.Text = "Propionic"
         form.cmbTh1.Text = "NSAID"
         form.cmbCNam.Text = "Pain"
-        AppHelpers.ErrorCount = 5
+        AppHelpers.PassedValue = 5
         Dim said = Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.btnAdd, "Click"))
         Assert.Equal(2, said.Count)
         Assert.Contains("Propionic", said(0))
         Assert.Equal("Није могуће наћи или креирати ИД за унешену генерички облик лека!", said(1))
-        Assert.Equal(5, AppHelpers.ErrorCount)
+        Assert.Equal(5, AppHelpers.PassedValue)
     End Sub
 
     Private Shared Sub Choose(ByVal combo As ComboBox, ByVal item As ComboItem)
@@ -146,12 +146,12 @@ Public Class LookupFormsTests
         Choose(form.cmbGen, New ComboItem(8101, "Propionic"))
         Choose(form.cmbCNam, New ComboItem(8202, "Pain"))
         Choose(form.cmbTh1, New ComboItem(8303, "NSAID"))
-        AppHelpers.ErrorCount = 0
+        AppHelpers.PassedValue = 0
         Dim said = Dialogs.Answering(DialogResult.Yes, Sub() Events.Raise(form.btnAdd, "Click"))
         Assert.True(AppHelpers.RecordExists("SELECT COUNT(*) FROM SifCNTG WHERE TGrpID = 8202 AND TGrID = 8303"))
         Assert.Equal(2, said.Count)
         Assert.Contains("[609254750]", said(1))
-        Assert.Equal(0, AppHelpers.ErrorCount)
+        Assert.Equal(0, AppHelpers.PassedValue)
     End Sub
 
     ' A name shorter than two characters closes with no id; a group shorter than three keeps the
@@ -166,9 +166,9 @@ Public Class LookupFormsTests
         Assert.False(form.IsDisposed)
 
         form.txtDNam.Text = "I"
-        AppHelpers.ErrorCount = 5
+        AppHelpers.PassedValue = 5
         Assert.Equal({"Ime lijeka ne sme ostati prazno. Nema dodavanja. Obavezan unos!"}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.btnAdd, "Click")))
-        Assert.Equal(0, AppHelpers.ErrorCount)
+        Assert.Equal(0, AppHelpers.PassedValue)
     End Sub
 
     <Fact>

@@ -50,7 +50,7 @@ Public Class PageTests
             Dim fields() As String = Split(AppHelpers.ReportData, StringTable.GetString(609242828))
             Assert.Equal(Enumerable.Range(1, 14).Select(Function(n) CStr(n)), fields.Take(14))
             Assert.Equal("-1", fields(28))
-            Assert.Equal(12, AppHelpers.LargeFontSize)
+            Assert.Equal(12, AppHelpers.EntryFontSize)
         End Using
     End Sub
 End Class

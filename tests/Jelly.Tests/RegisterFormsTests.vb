@@ -173,9 +173,9 @@ Public Class RegisterFormsTests
         Events.Raise(form, "Load")
         form.txtNam.Text = "Open Me"
         Events.Raise(form.btnOpn, "Click")
-        Assert.Equal(7301, AppHelpers.ReportSequence)
+        Assert.Equal(7301, AppHelpers.PatientId)
         Events.Raise(New frmPtFind().btnExit, "Click")
-        Assert.Equal(0, AppHelpers.ReportSequence)
+        Assert.Equal(0, AppHelpers.PatientId)
     End Sub
 
     Private Shared Function Item(ByVal combo As ComboBox, ByVal text As String) As ComboItem
@@ -221,7 +221,7 @@ Public Class RegisterFormsTests
         Events.Raise(New frmDrug2().CompanyBrowseButton, "Click")
         Events.Raise(New frmDrug2().GenericBrowseButton, "Click")
         Dim children As Form() = Jelly.My.MyProject.Forms.frmMDI.MdiChildren
-        Assert.Equal(4, AppHelpers.Retries)
+        Assert.Equal(4, AppHelpers.LookupTableNumber)
         Assert.Single(children.OfType(Of frmSingle)())
         ' Their Load runs when frmMDI is shown; here it is raised as that would.
         Dim generics As frmGenericConnect = children.OfType(Of frmGenericConnect)().Single()
@@ -236,7 +236,7 @@ Public Class RegisterFormsTests
     Public Sub SingleListsTheTableChosenByRetries()
         For Each table As String() In {({"2", "TabSabu", "Sabu"}), ({"3", "TabBrandCategory", "BrandCat"}), ({"4", "TabGMType", "GMType"}), ({"5", "TabOfferName", "OfferNam"})}
             AppHelpers.ExecuteCommand("INSERT INTO " & table(1) & " (" & table(2) & ") VALUES ('Listed in " & table(1) & "')")
-            AppHelpers.Retries = table(0)
+            AppHelpers.LookupTableNumber = table(0)
             Dim form As New frmSingle
             Events.Raise(form, "Load")
             Assert.Contains("Listed in " & table(1), Names(form.DGV))
@@ -247,7 +247,7 @@ Public Class RegisterFormsTests
         For Each name As String In names
             AppHelpers.ExecuteCommand("INSERT INTO TabOfferName (OfferNam) VALUES ('" & name & "')")
         Next
-        AppHelpers.Retries = 5
+        AppHelpers.LookupTableNumber = 5
         Dim form As New frmSingle
         Events.Raise(form, "Load")
         Return form

@@ -54,12 +54,12 @@ Public Class UpdateMaintainFormsTests
         Assert.Equal({"You have the latest version"}, Dialogs.Answering(DialogResult.OK, Sub() Events.Raise(form.UpdateButton, "Click")))
     End Sub
 
-    ' The backup and the compaction both work on the data file under AppHelpers.UploadRootPath,
+    ' The backup and the compaction both work on the data file under AppHelpers.DataFolder,
     ' a path built from a hidden string: each stops there with its error box.
     <Fact>
     Public Sub MaintainWizardStepsRunBackupThenCompactionOnTheDataFilePath()
         Dim form As New frmMaintain
-        Dim missing As String = "Could not find file '" & AppHelpers.UploadRootPath & "patient.mdb'."
+        Dim missing As String = "Could not find file '" & AppHelpers.DataFolder & "patient.mdb'."
         Events.Raise(form, "Load")
         Assert.Equal(ConnectionState.Closed, AppHelpers.Connection.State)
         Assert.Equal("File Maintenance", form.Text)

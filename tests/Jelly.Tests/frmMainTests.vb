@@ -93,7 +93,7 @@ Public Class frmMainTests
         form.ComboBox4.Text = "Tab"
         form.TextBox2.Text = "1+0+1"
         form.cmbIsbnClipboard.Text = "after meal"
-        AppHelpers.ErrorCount = 0
+        AppHelpers.PassedValue = 0
         Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.BrowseButton, "Click"))
         Dim board = Jelly.My.Forms.frmMQAdd
         Assert.Equal({"Napa Extra", "Tab", "1+0+1", "after meal"}, {board.txtDNam.Text, board.txtForm.Text, board.txtDose.Text, board.txtAdv.Text})
@@ -237,9 +237,9 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub OpenShowsFrmNewAndTakesTheVisitChosenThere()
-        AppHelpers.ReportSequence = 7
-        AppHelpers.LastSequence = 70
-        AppHelpers.TempLabel = "14/12/2026"
+        AppHelpers.PatientId = 7
+        AppHelpers.VisitId = 70
+        AppHelpers.VisitDate = "14/12/2026"
         ' frmNew, then the profile list LoadRecord opens for the visit (frmSOpt).
         Assert.Equal(2, Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnOpen, "Click")).Count)
         Assert.Equal({7, 70}, {Member("_currentId").GetValue(form), Member("_currentId2").GetValue(form)})
@@ -263,7 +263,7 @@ Public Class frmMainTests
         Dim preview As Form = Jelly.My.Forms.frmPreview
         Assert.True(preview.Visible)
         preview.Close()
-        Assert.Equal({7, 70}, {AppHelpers.ReportSequence, AppHelpers.LastSequence})
-        Assert.Equal("14/12/2026", AppHelpers.TempLabel)
+        Assert.Equal({7, 70}, {AppHelpers.PatientId, AppHelpers.VisitId})
+        Assert.Equal("14/12/2026", AppHelpers.VisitDate)
     End Sub
 End Class

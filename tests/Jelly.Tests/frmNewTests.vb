@@ -20,13 +20,13 @@ Public Class frmNewTests
     <Fact>
     Public Sub ExitReturnsNoVisitAndOpenWithAnEmptyListKeepsTheValues()
         Dim form As New frmNew
-        AppHelpers.ReportSequence = 5 : AppHelpers.LastSequence = 6 : AppHelpers.TempLabel = "x"
+        AppHelpers.PatientId = 5 : AppHelpers.VisitId = 6 : AppHelpers.VisitDate = "x"
         Events.Raise(form.btnOpn, "Click")
-        Assert.Equal(5, AppHelpers.ReportSequence)
+        Assert.Equal(5, AppHelpers.PatientId)
         Events.Raise(form.btnExit, "Click")
-        Assert.Equal(0, AppHelpers.ReportSequence)
-        Assert.Equal(0, AppHelpers.LastSequence)
-        Assert.Equal(String.Empty, AppHelpers.TempLabel)
+        Assert.Equal(0, AppHelpers.PatientId)
+        Assert.Equal(0, AppHelpers.VisitId)
+        Assert.Equal(String.Empty, AppHelpers.VisitDate)
     End Sub
 
     <Fact>
