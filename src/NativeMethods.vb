@@ -29,15 +29,15 @@ Public NotInheritable Class NativeMethods
     Private Const KeyboardWindow As String = "Keyboard"
 
     ''' <summary>
-    ''' The keyboard switch: StartMonitor tells the keyboard program to type English, StopMonitor
-    ''' to type its own script (the mode goes in ExtraData of a WM_COPYDATA message). Where
-    ''' User32.dll is absent (as here) the calls fail and nothing is switched.
+    ''' The keyboard switch: SwitchToEnglish tells the keyboard program to type English,
+    ''' SwitchFromEnglish to type its own script (the mode goes in ExtraData of a WM_COPYDATA
+    ''' message). Where User32.dll is absent (as here) the calls fail and nothing is switched.
     ''' </summary>
-    Public Shared Sub StartMonitor()
+    Public Shared Sub SwitchToEnglish()
         SwitchKeyboard(1)
     End Sub
 
-    Public Shared Sub StopMonitor()
+    Public Shared Sub SwitchFromEnglish()
         SwitchKeyboard(0)
     End Sub
 

@@ -446,14 +446,14 @@ Partial Public Class frmMain
 
     Private Sub OnStartClick(ByVal e As System.Object, ByVal s As System.EventArgs)
 
-        NativeMethods.StartMonitor()
+        NativeMethods.SwitchToEnglish()
         GetAnimationTimer().Enabled = False
 
     End Sub
 
     Private Sub OnStopClick(ByVal e As System.Object, ByVal s As System.EventArgs)
 
-        NativeMethods.StopMonitor()
+        NativeMethods.SwitchFromEnglish()
         tmrEtoB().Enabled = False
 
     End Sub
