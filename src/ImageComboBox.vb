@@ -7,9 +7,9 @@ Public NotInheritable Class ImageComboBox
     Inherits ComboBox
 
     Private mfont As System.Drawing.Font
-    Private Pfont As Boolean = False
+    Private sampleTextVisible As Boolean = False
     Private maxItemWidth As Integer = 0
-    Private maxText As String = "09/03/2549 00:00:00"
+    Private sampleText As String = "09/03/2549 00:00:00"
     Private image As Image
 
     Public Sub New()
@@ -39,20 +39,20 @@ Public NotInheritable Class ImageComboBox
                 e.ItemHeight = CInt(g.MeasureString(txt, New System.Drawing.Font(txt, 10)).Height)
                 w = CInt(g.MeasureString(txt, New System.Drawing.Font(txt, 10)).Width)
 
-                ' In this mode the item is shown in Courier New, followed by maxText in the item's
-                ' own font. Width is the sum of both, height is the taller.
-                If Pfont = True Then
-                    Dim pv As Integer = CInt(g.MeasureString(maxText, New System.Drawing.Font(txt, 10)).Height)
+                ' In this mode the item is shown in Courier New, followed by sampleText in the
+                ' item's own font. Width is the sum of both, height is the taller.
+                If sampleTextVisible = True Then
+                    Dim pv As Integer = CInt(g.MeasureString(sampleText, New System.Drawing.Font(txt, 10)).Height)
                     Dim tv As Integer = CInt(g.MeasureString(Me.Items.Item(e.Index).ToString, _
                      New System.Drawing.Font("Courier New", 10)).Height)
-                    Dim pw As Integer = CInt(g.MeasureString(maxText, New System.Drawing.Font(txt, 10)).Width)
+                    Dim pw As Integer = CInt(g.MeasureString(sampleText, New System.Drawing.Font(txt, 10)).Width)
                     Dim pt As Integer = CInt(g.MeasureString(Me.Items.Item(e.Index).ToString, _
                      New System.Drawing.Font("Courier New", 10)).Width) '//Text width
                     If pv > tv Then
                         tv = pv
                     End If
-                    e.ItemHeight = tv '//Add height equal to max text, maxText.
-                    w = pw + pt '//Add the width of maxText.
+                    e.ItemHeight = tv '//Add height equal to max text, sampleText.
+                    w = pw + pt '//Add the width of sampleText.
                 End If
 
                 '//Get the largest width amongst all items
@@ -85,7 +85,7 @@ Public NotInheritable Class ImageComboBox
             Dim font1 As System.Drawing.Font
             font1 = New System.Drawing.Font("Courier New", 10) '//Font with which change occurs.
 
-            If Pfont = True Then '//Draw only if maxText is visible.
+            If sampleTextVisible = True Then '//Draw only if sampleText is visible.
                 Dim g As Graphics '//Dimension the Graphics Object.
                 g = CreateGraphics() '//Create Graphics Object.
 
@@ -98,13 +98,13 @@ Public NotInheritable Class ImageComboBox
                     ' below.
                     e.Graphics.FillRectangle(New SolidBrush(SystemColors.Window), e.Bounds.X + image.Width, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height)
                     e.Graphics.DrawString(txt, font1, New SolidBrush(SystemColors.WindowText), e.Bounds.X + (image.Width * 2), e.Bounds.Y)
-                    ' maxText is placed just after the item text, offset by that text's measured
+                    ' sampleText is placed just after the item text, offset by that text's measured
                     ' width.
-                    e.Graphics.DrawString(maxText, mfont, New SolidBrush(SystemColors.WindowText), e.Bounds.X + w + (image.Width * 2), e.Bounds.Y)
+                    e.Graphics.DrawString(sampleText, mfont, New SolidBrush(SystemColors.WindowText), e.Bounds.X + w + (image.Width * 2), e.Bounds.Y)
                 Else '//Focus item.
                     e.Graphics.FillRectangle(New SolidBrush(SystemColors.Highlight), e.Bounds.X + image.Width, e.Bounds.Y, e.Bounds.Width, e.Bounds.Height)
                     e.Graphics.DrawString(txt, font1, New SolidBrush(SystemColors.HighlightText), e.Bounds.X + (image.Width * 2), e.Bounds.Y)
-                    e.Graphics.DrawString(maxText, mfont, New SolidBrush(SystemColors.HighlightText), e.Bounds.X + w + (image.Width * 2), e.Bounds.Y)
+                    e.Graphics.DrawString(sampleText, mfont, New SolidBrush(SystemColors.HighlightText), e.Bounds.X + w + (image.Width * 2), e.Bounds.Y)
                 End If
             Else
                 If (e.State And DrawItemState.Focus) = 0 Then
@@ -122,10 +122,10 @@ Public NotInheritable Class ImageComboBox
     End Sub
 
     ''' <summary>
-    ''' Shows maxText after each item (the mode OnMeasureItem and OnDrawItem call Pfont).
+    ''' Shows sampleText, in each item's own font, after the item's name.
     ''' </summary>
-    Public Sub SetScrollAlwaysVisible(ByVal value As Boolean)
-        Pfont = value
+    Public Sub SetSampleTextVisible(ByVal value As Boolean)
+        sampleTextVisible = value
     End Sub
 
     ''' <summary>

@@ -62,7 +62,7 @@ Partial Public Class frmPage
 
 
         entryFontList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
-        entryFontList.SetScrollAlwaysVisible(True)
+        entryFontList.SetSampleTextVisible(True)
         Me.Controls.Add(entryFontList)
         ' Setting Parent moves the list into the group box, so Left and Top below are relative to
         ' the group box.
@@ -72,7 +72,7 @@ Partial Public Class frmPage
         entryFontList.Width = 212
 
         reportFontList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
-        reportFontList.SetScrollAlwaysVisible(False)
+        reportFontList.SetSampleTextVisible(False)
         Me.Controls.Add(reportFontList)
         reportFontList.Parent = Me.reportFontGroupBox
         reportFontList.Left = 11
