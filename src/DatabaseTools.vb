@@ -105,12 +105,12 @@ Module DatabaseTools
     End Function
     '//If file locked, will halt app... if compact db,
     '//it needs 7s just to get to the point where the file is released...
-    Public Sub WaitUntilUnlocked(ByVal sFile As String, ByVal nSleep As Long, ByVal nRetries As Long)
+    Public Sub WaitUntilUnlocked(ByVal sFile As String, ByVal nSleep As Long, ByVal nUnlockedSleep As Long)
         Dim nLoopCount As Int64 = 0
         Do While True
             ' Pump messages so the window stays responsive while waiting.
             My.Application.DoEvents()
-            If Not IsFileLocked(sFile, nRetries) Then
+            If Not IsFileLocked(sFile, nUnlockedSleep) Then
                 Exit Do
             End If
             nLoopCount += 1
