@@ -303,19 +303,19 @@ CREATE TABLE ADNx (
     name TEXT
 );
 
--- frmSingle.vb, AppHelpers.Retries = 2 (names must be unique, the form reads "duplicate")
+-- frmSingle.vb, AppHelpers.LookupTableNumber = 2 (names must be unique, the form reads "duplicate")
 CREATE TABLE TabSabu (
     ID INTEGER PRIMARY KEY AUTOINCREMENT,
     Sabu TEXT UNIQUE
 );
 
--- frmSingle.vb, Retries = 3
+-- frmSingle.vb, LookupTableNumber = 3
 CREATE TABLE TabBrandCategory (
     ID INTEGER PRIMARY KEY AUTOINCREMENT,
     BrandCat TEXT UNIQUE
 );
 
--- frmSingle.vb, Retries = 4 (opened from frmDrug2.vb)
+-- frmSingle.vb, LookupTableNumber = 4 (opened from frmDrug2.vb)
 CREATE TABLE TabGMType (
     ID INTEGER PRIMARY KEY AUTOINCREMENT,
     GMType TEXT UNIQUE

@@ -77,9 +77,8 @@ Partial Class frmMain
         Me.btnGen = New System.Windows.Forms.Button()
         Me.btnPrevFinal = New System.Windows.Forms.Button()
         Me.Label20 = New System.Windows.Forms.Label()
-        ' The panes go to AppHelpers.FillReportSectionsWithFlag, which takes RichTextEditorForm.
-        Me.txtRPan = New RichTextEditorForm()
-        Me.txtLPan = New RichTextEditorForm()
+        Me.txtRPan = New RichTextEditor()
+        Me.txtLPan = New RichTextEditor()
         Me.btnSet1 = New System.Windows.Forms.Button()
         Me.btnSet4 = New System.Windows.Forms.Button()
         Me.btnSet3 = New System.Windows.Forms.Button()

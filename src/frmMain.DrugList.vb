@@ -38,15 +38,15 @@ Partial Public Class frmMain
         If cmbDrug.SelectedIndex < 0 And cmbDrug.Text.Trim.Length > 1 Then
 
             Me.Cursor = Cursors.WaitCursor
-            AppServices.Forms.NewBoardForm.txtDNam.Text = cmbDrug.Text
-            AppServices.Forms.NewBoardForm.txtForm.Text = cmbForm.Text
-            AppServices.Forms.NewBoardForm.txtDose.Text = txtDose.Text
-            AppServices.Forms.NewBoardForm.txtAdv.Text = txtDAdv.Text
+            My.Forms.frmMQAdd.txtDNam.Text = cmbDrug.Text
+            My.Forms.frmMQAdd.txtForm.Text = cmbForm.Text
+            My.Forms.frmMQAdd.txtDose.Text = txtDose.Text
+            My.Forms.frmMQAdd.txtAdv.Text = txtDAdv.Text
 
-            AppServices.Forms.NewBoardForm.ShowDialog()
-            ' The value left in AppHelpers.ErrorCount after the dialog closes is used as the board
+            My.Forms.frmMQAdd.ShowDialog()
+            ' The value left in AppHelpers.PassedValue after the dialog closes is used as the board
             ' id, and zero or less counts as failure.
-            value = AppHelpers.ErrorCount
+            value = AppHelpers.PassedValue
             Me.Cursor = Cursors.Default
 
             If value <= 0 Then
@@ -197,13 +197,13 @@ SKIPBILINSERT:
         If cmbDrug.SelectedIndex < 0 And cmbDrug.Text.Trim.Length > 1 Then
 
             Me.Cursor = Cursors.WaitCursor
-            AppServices.Forms.NewBoardForm.txtDNam.Text = cmbDrug.Text
-            AppServices.Forms.NewBoardForm.txtForm.Text = cmbForm.Text
-            AppServices.Forms.NewBoardForm.txtDose.Text = txtDose.Text
-            AppServices.Forms.NewBoardForm.txtAdv.Text = txtDAdv.Text
+            My.Forms.frmMQAdd.txtDNam.Text = cmbDrug.Text
+            My.Forms.frmMQAdd.txtForm.Text = cmbForm.Text
+            My.Forms.frmMQAdd.txtDose.Text = txtDose.Text
+            My.Forms.frmMQAdd.txtAdv.Text = txtDAdv.Text
 
-            AppServices.Forms.NewBoardForm.ShowDialog()
-            value = AppHelpers.ErrorCount
+            My.Forms.frmMQAdd.ShowDialog()
+            value = AppHelpers.PassedValue
             Me.Cursor = Cursors.Default
 
             If value <= 0 Then

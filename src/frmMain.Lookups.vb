@@ -69,7 +69,7 @@ Partial Public Class frmMain
         ' the success path set it back to DropDown.
         cmbDrug().DropDownStyle = ComboBoxStyle.DropDownList
         Try
-            AppServices.Forms().ScanTablesForm().ShowDialog()
+            My.Forms.frmQAdd.ShowDialog()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Information)
             cmbDrug().DropDownStyle = ComboBoxStyle.DropDown
@@ -282,7 +282,7 @@ Partial Public Class frmMain
             dgvNick().DataSource = sets
             dgvNick().Columns(StringTable.GetString(609246701)).Visible = True
         Else
-            AppServices.Forms().TableImportForm().ShowDialog()
+            My.Forms.frmNickEdit.ShowDialog()
             If sender Is btnEdSet() Then
                 AppHelpers.PendingText = StringTable.GetString(609237158)
                 Dim adapter As New OleDbDataAdapter(AppHelpers.PendingText, AppHelpers.ConnectionString)
@@ -311,9 +311,9 @@ Partial Public Class frmMain
         If dr = Windows.Forms.DialogResult.OK Then
             If dlgOpen().FileName = String.Empty Then Exit Sub
             ' The upload folder is created on first use so File.Copy has a target.
-            If Not Directory.Exists(AppHelpers.UploadRootPath & StringTable.GetString(609225401)) Then Directory.CreateDirectory(AppHelpers.UploadRootPath & StringTable.GetString(609225401))
+            If Not Directory.Exists(AppHelpers.DataFolder & StringTable.GetString(609225401)) Then Directory.CreateDirectory(AppHelpers.DataFolder & StringTable.GetString(609225401))
             Try
-                copyPath = AppHelpers.UploadRootPath & StringTable.GetString(609225352) & _patientId & StringTable.GetString(609236114) &
+                copyPath = AppHelpers.DataFolder & StringTable.GetString(609225352) & _patientId & StringTable.GetString(609236114) &
                 dlgOpen().SafeFileName
                 ' Overwrite is on, so adding the same file name again for this record replaces the
                 ' copy on disk.
@@ -452,12 +452,12 @@ Partial Public Class frmMain
         ' Pending changes are confirmed first. If either section still holds text, answering No
         ' keeps it as it is.
         ConfirmSaveChanges()
-        If txtLPan().GetContent() <> String.Empty Or txtRPan().GetContent() <> String.Empty Then
+        If txtLPan().GetEditorText() <> String.Empty Or txtRPan().GetEditorText() <> String.Empty Then
             If MsgBox(StringTable.GetString(609225605), MsgBoxStyle.YesNo Or MsgBoxStyle.Information) = MsgBoxResult.No Then Exit Sub
         End If
         ' Both sections are emptied before being refilled for the current pair of Ids.
-        txtLPan().SetContent(String.Empty)
-        txtRPan().SetContent(String.Empty)
+        txtLPan().SetEditorText(String.Empty)
+        txtRPan().SetEditorText(String.Empty)
         AppHelpers.FillReportSectionsWithFlag(txtLPan(), txtRPan(), _patientId, _visitId, False)
     End Sub
 
@@ -467,13 +467,13 @@ Partial Public Class frmMain
             ' Both sections are exported with quotes doubled and saved against _visitId. The
             ' Ids and name are then handed through shared fields before the form opens. On failure
             ' the message is shown and the form does not open.
-            AppHelpers.ExecuteCommand(StringTable.GetString(609225573) & txtLPan().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225543) & _
-                txtRPan().ExportContent(True).Replace("'", "''") & StringTable.GetString(609225559) & _visitId)
-            AppHelpers.LastSequence = _visitId
-            AppHelpers.ReportSequence = _patientId
-            AppHelpers.TempLabel = _visitDate
+            AppHelpers.ExecuteCommand(StringTable.GetString(609225573) & txtLPan().GetValue(True).Replace("'", "''") & StringTable.GetString(609225543) & _
+                txtRPan().GetValue(True).Replace("'", "''") & StringTable.GetString(609225559) & _visitId)
+            AppHelpers.VisitId = _visitId
+            AppHelpers.PatientId = _patientId
+            AppHelpers.VisitDate = _visitDate
             AppHelpers.IsReprint = True
-            AppServices.Forms().ReplaceCodeForm().Show()
+            My.Forms.frmPreview.Show()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
             Exit Sub

@@ -43,7 +43,7 @@ Partial Public Class frmMain
     Private Sub OpenDrugList(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _patientId = 0 Then Return
         AppHelpers.StatusText = String.Empty
-        AppServices.Forms.AddVendor.ShowDialog()
+        My.Forms.frmNickDList.ShowDialog()
         If AppHelpers.StatusText = String.Empty Then Return
         If _dataTable.Rows.Count > 0 Then
             If MsgBox(StringTable.GetString(609235173), MsgBoxStyle.Information + MsgBoxStyle.YesNo) = MsgBoxResult.No Then AppHelpers.ExecuteCommand(StringTable.GetString(609235156) & CStr(_visitId))
@@ -104,8 +104,8 @@ Partial Public Class frmMain
             IIf(chkDx.Checked, 1, 0) & StringTable.GetString(609247353) &
             SqlText(ddText) & StringTable.GetString(609247347) &
             IIf(chkDD.Checked, 1, 0) & StringTable.GetString(609247353) &
-            SqlText(txtLPan.ValueText(True)) & StringTable.GetString(609247342) &
-            SqlText(txtRPan.ValueText(True)) & StringTable.GetString(609247311))
+            SqlText(txtLPan.GetValue(True)) & StringTable.GetString(609247342) &
+            SqlText(txtRPan.GetValue(True)) & StringTable.GetString(609247311))
 
         For Each AppHelpers.CurrentRow In _dataTable.Rows
             AppHelpers.ExecuteCommand(StringTable.GetString(609235777) & profileName & StringTable.GetString(609236114) & profileName & StringTable.GetString(609247342) &
@@ -120,7 +120,7 @@ Partial Public Class frmMain
     Private Sub LoadProfile(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If _patientId = 0 Then Return
         AppHelpers.StatusText = String.Empty
-        AppServices.Forms.LoadVendor.ShowDialog()
+        My.Forms.frmSOpt.ShowDialog()
         If AppHelpers.StatusText = String.Empty Then Return
         Me.Cursor = Cursors.WaitCursor
         AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609226433) & AppHelpers.StatusText & StringTable.GetString(609250616))
@@ -149,8 +149,8 @@ Partial Public Class frmMain
             If AppHelpers.Reader(StringTable.GetString(609237923)) = 1 Then chkDD.Checked = True
             FillListBox("" & AppHelpers.Reader(StringTable.GetString(609244243)), lstDx)
             FillListBox("" & AppHelpers.Reader(StringTable.GetString(609237928)), lstDD)
-            txtLPan.ValueText(True, "" & AppHelpers.Reader(StringTable.GetString(609237951)))
-            txtRPan.ValueText(True, "" & AppHelpers.Reader(StringTable.GetString(609237892)))
+            txtLPan.SetValue(True, "" & AppHelpers.Reader(StringTable.GetString(609237951)))
+            txtRPan.SetValue(True, "" & AppHelpers.Reader(StringTable.GetString(609237892)))
         End If
         AppHelpers.Reader.Close()
         If _dataTable.Rows.Count > 0 Then
@@ -212,12 +212,12 @@ Partial Public Class frmMain
 
         ConfirmSaveChanges()
 
-        AppHelpers.LastSequence = _visitId
-        AppHelpers.ReportSequence = _patientId
-        AppHelpers.TempLabel = _visitDate
+        AppHelpers.VisitId = _visitId
+        AppHelpers.PatientId = _patientId
+        AppHelpers.VisitDate = _visitDate
 
         AppHelpers.IsReprint = False
-        AppServices.Forms.ExportItems.Show()
+        My.Forms.frmPreview.Show()
     End Sub
 
     Private Sub OnFormOrDoseEnter(ByVal sender As System.Object, ByVal e As System.EventArgs)

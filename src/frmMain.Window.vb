@@ -7,15 +7,15 @@ Partial Public Class frmMain
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' A pointer more than 58 pixels from the left edge sets ErrorCount to 1. Anywhere else resets
+    ''' A pointer more than 58 pixels from the left edge sets PassedValue to 1. Anywhere else resets
     ''' it to 0, so the value follows the last mouse move only.
     ''' frmNew, which a click on the button opens, shows the tab of that index on its Load.
     ''' </summary>
     Private Sub OnOpenButtonMouseMove(sender As Object, e As System.Windows.Forms.MouseEventArgs)
         If e.X > 58 Then
-            ErrorCount = 1
+            PassedValue = 1
         Else
-            ErrorCount = 0
+            PassedValue = 0
         End If
     End Sub
 
@@ -55,8 +55,8 @@ Partial Public Class frmMain
         _ignoreComboChange = False
 
         LoadFontsAndData()
-        txtLPan.Body.Visible = False
-        txtRPan.Body.Visible = False
+        txtLPan.EditorToolbar.Visible = False
+        txtRPan.EditorToolbar.Visible = False
 
         ' Reparents the close button from its container onto the form itself.
         btnExit.Parent = Me
@@ -83,11 +83,11 @@ Partial Public Class frmMain
 
             frmNew.ShowDialog()
 
-            ' A ReportSequence of 0 means nothing was chosen, so the current record stays loaded.
-            If ReportSequence <> 0 Then
-                _patientId = ReportSequence
-                _visitId = LastSequence
-                _visitDate = TempLabel
+            ' A PatientId of 0 means nothing was chosen, so the current record stays loaded.
+            If PatientId <> 0 Then
+                _patientId = PatientId
+                _visitId = VisitId
+                _visitDate = VisitDate
                 LoadProfile(sender, e)
             Else
                 Exit Sub
@@ -170,26 +170,26 @@ Partial Public Class frmMain
         SetupAutoComplete(txtAddress, StringTable.GetString(609247783), StringTable.GetString(609248449), _addressSource)
         SetupAutoComplete(txtCO, StringTable.GetString(609247764), StringTable.GetString(609248787), _complaintSource)
 
-        cmbPnt1.Font = New Font(ReportSubtitle, LargeFontSize)
-        cmbPnt2.Font = New Font(ReportSubtitle, LargeFontSize)
-        cmbPnt3.Font = New Font(ReportSubtitle, LargeFontSize)
-        cmbPnt4.Font = New Font(ReportSubtitle, LargeFontSize)
-        cmbPnt5.Font = New Font(ReportSubtitle, LargeFontSize)
-        txtPnt1.Font = New Font(ReportSubtitle, LargeFontSize)
-        txtPnt2.Font = New Font(ReportSubtitle, LargeFontSize)
-        txtPnt3.Font = New Font(ReportSubtitle, LargeFontSize)
-        txtPnt4.Font = New Font(ReportSubtitle, LargeFontSize)
-        txtPnt5.Font = New Font(ReportSubtitle, LargeFontSize)
-        txtDAdv.Font = New Font(ReportSubtitle, LargeFontSize)
+        cmbPnt1.Font = New Font(EntryFontName, EntryFontSize)
+        cmbPnt2.Font = New Font(EntryFontName, EntryFontSize)
+        cmbPnt3.Font = New Font(EntryFontName, EntryFontSize)
+        cmbPnt4.Font = New Font(EntryFontName, EntryFontSize)
+        cmbPnt5.Font = New Font(EntryFontName, EntryFontSize)
+        txtPnt1.Font = New Font(EntryFontName, EntryFontSize)
+        txtPnt2.Font = New Font(EntryFontName, EntryFontSize)
+        txtPnt3.Font = New Font(EntryFontName, EntryFontSize)
+        txtPnt4.Font = New Font(EntryFontName, EntryFontSize)
+        txtPnt5.Font = New Font(EntryFontName, EntryFontSize)
+        txtDAdv.Font = New Font(EntryFontName, EntryFontSize)
 
-        ' The filter list uses a fixed size of 10, not LargeFontSize.
-        lstWord.Font = New Font(ReportSubtitle, 10)
+        ' The filter list uses a fixed size of 10, not EntryFontSize.
+        lstWord.Font = New Font(EntryFontName, 10)
         ' Columns are looked up by name. An unknown name throws and stops the rest of the load.
-        dgvNick.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        DGVNick2.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        DGV.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        DGVForm.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(ReportSubtitle, LargeFontSize)
-        txtNote.DropDownList.Font = New Font(ReportSubtitle, LargeFontSize)
+        dgvNick.Columns(StringTable.GetString(609246239)).DefaultCellStyle.Font = New Font(EntryFontName, EntryFontSize)
+        DGVNick2.Columns(StringTable.GetString(609245338)).DefaultCellStyle.Font = New Font(EntryFontName, EntryFontSize)
+        DGV.Columns(StringTable.GetString(609246172)).DefaultCellStyle.Font = New Font(EntryFontName, EntryFontSize)
+        DGVForm.Columns(StringTable.GetString(609244746)).DefaultCellStyle.Font = New Font(EntryFontName, EntryFontSize)
+        txtNote.GetEditor().Font = New Font(EntryFontName, EntryFontSize)
 
         Dim daData As New OleDb.OleDbDataAdapter(StringTable.GetString(609238808), ConnectionString)
         daData.Fill(_wordTable)

@@ -139,7 +139,7 @@ Partial Public Class frmMain
 
         Dim htb As TextBox
 
-        Select Case AppHelpers.Attempts
+        Select Case AppHelpers.ActiveBoxNumber
             Case 7
                 htb = txtPnt1()
             Case 8
@@ -247,7 +247,7 @@ Partial Public Class frmMain
 
             Dim htb As TextBox
 
-            Select Case AppHelpers.Attempts
+            Select Case AppHelpers.ActiveBoxNumber
                 Case 7
                     htb = txtPnt1()
                 Case 8
@@ -324,7 +324,7 @@ Partial Public Class frmMain
 
         ''出来上がりファイル名生成 → ファイル出力
         Dim tWrite As String = AppHelpers.ClientName & StringTable.GetString(609224947)
-        File.WriteAllText(AppHelpers.UploadRootPath & tWrite, strOut)
+        File.WriteAllText(AppHelpers.DataFolder & tWrite, strOut)
 
         Try
             ''状態確認
@@ -446,14 +446,14 @@ Partial Public Class frmMain
 
     Private Sub SwitchToEnglishKeyboard(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        NativeMethods.StartMonitor()
+        NativeMethods.SwitchToEnglish()
         tmrBtoE().Enabled = False
 
     End Sub
 
     Private Sub SwitchBackKeyboard(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
-        NativeMethods.StopMonitor()
+        NativeMethods.SwitchFromEnglish()
         tmrEtoB().Enabled = False
 
     End Sub

@@ -1,18 +1,18 @@
 Partial Public Class frmPage
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents DefaultCheckBox As System.Windows.Forms.CheckBox
-    Friend WithEvents LastCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents line2CheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents line3CheckBox As System.Windows.Forms.CheckBox
     Friend WithEvents TitleLabel As System.Windows.Forms.Label
     Friend WithEvents DescriptionTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents PaperGroupBox As System.Windows.Forms.GroupBox
-    Friend WithEvents WidthLabel As System.Windows.Forms.Label
-    Friend WithEvents WidthTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents HeightLabel As System.Windows.Forms.Label
-    Friend WithEvents HeightTextBox As System.Windows.Forms.TextBox
-    Friend WithEvents TopValueEditor As RichTextEditor
-    Friend WithEvents LeftValueEditor As RichTextEditor
-    Friend WithEvents RightValueEditor As RichTextEditor
+    Friend WithEvents footerGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents footerLeftLabel As System.Windows.Forms.Label
+    Friend WithEvents footerLeftTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents footerTopLabel As System.Windows.Forms.Label
+    Friend WithEvents footerTopTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents rightEditor As RichTextEditor
+    Friend WithEvents leftEditor As RichTextEditor
+    Friend WithEvents footerEditor As RichTextEditor
     Friend WithEvents MarginLabelA As System.Windows.Forms.Label
     Friend WithEvents ColorLabelA As System.Windows.Forms.Label
     Friend WithEvents MarginLabelB As System.Windows.Forms.Label
@@ -29,16 +29,16 @@ Partial Public Class frmPage
     Friend WithEvents MarginLabelM As System.Windows.Forms.Label
     Friend WithEvents MarginLabelN As System.Windows.Forms.Label
     Friend WithEvents MarginLabelO As System.Windows.Forms.Label
-    Friend WithEvents UnitComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents OrientationComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents mediumFontSizeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents entryFontSizeComboBox As System.Windows.Forms.ComboBox
     Friend WithEvents MarginLabelP As System.Windows.Forms.Label
-    Friend WithEvents MarginGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents entryFontGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents MarginLabelQ As System.Windows.Forms.Label
-    Friend WithEvents OptionsGroupBox As System.Windows.Forms.GroupBox
+    Friend WithEvents reportFontGroupBox As System.Windows.Forms.GroupBox
     Friend WithEvents OptionLabelA As System.Windows.Forms.Label
-    Friend WithEvents OptionComboBox As System.Windows.Forms.ComboBox
-    Friend WithEvents PaperSizeList As ImageComboBox
-    Friend WithEvents OrientationList As ImageComboBox
+    Friend WithEvents reportFontSizeComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents entryFontList As ImageComboBox
+    Friend WithEvents reportFontList As ImageComboBox
     Friend WithEvents ColorPicker As System.Windows.Forms.ColorDialog
     Friend WithEvents ForeColorLabel As System.Windows.Forms.Label
     Friend WithEvents BackColorLabel As System.Windows.Forms.Label
@@ -48,40 +48,40 @@ Partial Public Class frmPage
 
     Private Sub LoadPageSettings(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
-        Dim SystemCodes As New System.Drawing.Printing.PrintDocument
+        Dim printDocument As New System.Drawing.Printing.PrintDocument
 
-        For AppHelpers.PassIndex = 0 To SystemCodes.PrinterSettings.PaperSizes.Count - 1
-            Dim aps As Printing.PaperSize = SystemCodes.PrinterSettings.PaperSizes(AppHelpers.PassIndex)
+        For AppHelpers.PassIndex = 0 To printDocument.PrinterSettings.PaperSizes.Count - 1
+            Dim aps As Printing.PaperSize = printDocument.PrinterSettings.PaperSizes(AppHelpers.PassIndex)
 
             ' PaperSize values are in hundredths of an inch, so 850 by 1100 shows as 8.5 and 11.
             ' Height comes before width in the text. RawKind is stored with the item.
-            Me.GetComboBox1.Items.Add(New ComboItem(aps.RawKind, aps.PaperName & StringTable.GetString(609286443) & aps.Height / 100 & StringTable.GetString(609286450) _
+            Me.paperComboBox.Items.Add(New ComboItem(aps.RawKind, aps.PaperName & StringTable.GetString(609286443) & aps.Height / 100 & StringTable.GetString(609286450) _
             & aps.Width / 100 & StringTable.GetString(609286405)))
 
         Next
 
 
-        PaperSizeList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
-        PaperSizeList.SetScrollAlwaysVisible(True)
-        Me.Controls.Add(PaperSizeList)
+        entryFontList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
+        entryFontList.SetSampleTextVisible(True)
+        Me.Controls.Add(entryFontList)
         ' Setting Parent moves the list into the group box, so Left and Top below are relative to
         ' the group box.
-        PaperSizeList.Parent = Me.MarginGroupBox
-        PaperSizeList.Left = 11
-        PaperSizeList.Top = 17
-        PaperSizeList.Width = 212
+        entryFontList.Parent = Me.entryFontGroupBox
+        entryFontList.Left = 11
+        entryFontList.Top = 17
+        entryFontList.Width = 212
 
-        OrientationList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
-        OrientationList.SetScrollAlwaysVisible(False)
-        Me.Controls.Add(OrientationList)
-        OrientationList.Parent = Me.OptionsGroupBox
-        OrientationList.Left = 11
-        OrientationList.Top = 17
-        OrientationList.Width = 212
+        reportFontList.Font = New Font(StringTable.GetString(609251265), 8, FontStyle.Regular, GraphicsUnit.Point)
+        reportFontList.SetSampleTextVisible(False)
+        Me.Controls.Add(reportFontList)
+        reportFontList.Parent = Me.reportFontGroupBox
+        reportFontList.Left = 11
+        reportFontList.Top = 17
+        reportFontList.Width = 212
 
         ' This needs at least one paper size in the list. It runs before errors are suppressed, so
         ' with an empty list the load stops here.
-        GetComboBox1.SelectedIndex = 0
+        paperComboBox.SelectedIndex = 0
 
 
         AppHelpers.ReportData = AppHelpers.ReadConfigEntry(StringTable.GetString(609251043), StringTable.GetString(609251048))
@@ -98,61 +98,61 @@ Partial Public Class frmPage
         ' value without stopping the load.
         On Error Resume Next
 
-        GetTextBox1.Text = AppHelpers.ReportFields(0)
-        GetTextBox2.Text = AppHelpers.ReportFields(1)
-        GetTextBox3.Text = AppHelpers.ReportFields(2)
-        GetTextBox4.Text = AppHelpers.ReportFields(3)
+        topTextBox.Text = AppHelpers.ReportFields(0)
+        leftTextBox.Text = AppHelpers.ReportFields(1)
+        bottomTextBox.Text = AppHelpers.ReportFields(2)
+        rightTextBox.Text = AppHelpers.ReportFields(3)
 
-        GetTextBox6.Text = AppHelpers.ReportFields(4)
-        GetTextBox5.Text = AppHelpers.ReportFields(5)
-        GetTextBox8.Text = AppHelpers.ReportFields(6)
-        GetTextBox7.Text = AppHelpers.ReportFields(7)
-        GetTextBox10.Text = AppHelpers.ReportFields(8)
-        GetTextBox9.Text = AppHelpers.ReportFields(9)
-        SetTextBox12.Text = AppHelpers.ReportFields(10)
+        nameTopTextBox.Text = AppHelpers.ReportFields(4)
+        nameLeftTextBox.Text = AppHelpers.ReportFields(5)
+        ageTopTextBox.Text = AppHelpers.ReportFields(6)
+        ageLeftTextBox.Text = AppHelpers.ReportFields(7)
+        sexTopTextBox.Text = AppHelpers.ReportFields(8)
+        sexLeftTextBox.Text = AppHelpers.ReportFields(9)
+        dateTopTextBox.Text = AppHelpers.ReportFields(10)
 
-        GetTextBox11.Text = AppHelpers.ReportFields(11)
-        SetTextBox14.Text = AppHelpers.ReportFields(12)
-        GetTextBox13.Text = AppHelpers.ReportFields(13)
-        WidthTextBox.Text = AppHelpers.ReportFields(14)
-        HeightTextBox.Text = AppHelpers.ReportFields(15)
+        dateLeftTextBox.Text = AppHelpers.ReportFields(11)
+        addressTopTextBox.Text = AppHelpers.ReportFields(12)
+        addressLeftTextBox.Text = AppHelpers.ReportFields(13)
+        footerLeftTextBox.Text = AppHelpers.ReportFields(14)
+        footerTopTextBox.Text = AppHelpers.ReportFields(15)
 
         ' Val reads the leading number, so "3abc" selects index 3. An index beyond the list is
         ' skipped, which keeps the first paper size selected.
-        GetComboBox1.SelectedIndex = CInt(Val(AppHelpers.ReportFields(16)))
+        paperComboBox.SelectedIndex = CInt(Val(AppHelpers.ReportFields(16)))
 
 
         ' Any nonzero number checks the box. "0", an empty field or non-numeric text leaves it
         ' unchecked.
-        GetCheckBox1.Checked = Not Val(AppHelpers.ReportFields(18)) = 0
-        GetCheckBox2.Checked = Not Val(AppHelpers.ReportFields(19)) = 0
-        GetCheckBox10.Checked = Not Val(AppHelpers.ReportFields(20)) = 0
-        GetCheckBox3.Checked = Not Val(AppHelpers.ReportFields(21)) = 0
-        GetCheckBox4.Checked = Not Val(AppHelpers.ReportFields(22)) = 0
-        SetCheckBox6.Checked = Not Val(AppHelpers.ReportFields(23)) = 0
-        GetCheckBox5.Checked = Not Val(AppHelpers.ReportFields(24)) = 0
-        GetCheckBox7.Checked = Not Val(AppHelpers.ReportFields(25)) = 0
-        GetCheckBox9.Checked = Not Val(AppHelpers.ReportFields(26)) = 0
-        GetCheckBox8.Checked = Not Val(AppHelpers.ReportFields(27)) = 0
-        SetCheckBox11.Checked = Not Val(AppHelpers.ReportFields(28)) = 0
-        DefaultCheckBox.Checked = Not Val(AppHelpers.ReportFields(29)) = 0
-        LastCheckBox.Checked = Not Val(AppHelpers.ReportFields(30)) = 0
+        leftCheckBox.Checked = Not Val(AppHelpers.ReportFields(18)) = 0
+        rightCheckBox.Checked = Not Val(AppHelpers.ReportFields(19)) = 0
+        footerCheckBox.Checked = Not Val(AppHelpers.ReportFields(20)) = 0
+        nameCheckBox.Checked = Not Val(AppHelpers.ReportFields(21)) = 0
+        ageCheckBox.Checked = Not Val(AppHelpers.ReportFields(22)) = 0
+        sexCheckBox.Checked = Not Val(AppHelpers.ReportFields(23)) = 0
+        sexSCheckBox.Checked = Not Val(AppHelpers.ReportFields(24)) = 0
+        dateCheckBox.Checked = Not Val(AppHelpers.ReportFields(25)) = 0
+        addressCheckBox.Checked = Not Val(AppHelpers.ReportFields(26)) = 0
+        addressSCheckBox.Checked = Not Val(AppHelpers.ReportFields(27)) = 0
+        line1CheckBox.Checked = Not Val(AppHelpers.ReportFields(28)) = 0
+        line2CheckBox.Checked = Not Val(AppHelpers.ReportFields(29)) = 0
+        line3CheckBox.Checked = Not Val(AppHelpers.ReportFields(30)) = 0
 
-        PaperSizeList.Text = AppHelpers.ReportFields(31)
-        OrientationList.Text = AppHelpers.ReportFields(32)
-        OrientationComboBox.Text = AppHelpers.ReportFields(33)
-        UnitComboBox.Text = AppHelpers.ReportFields(34)
-        OptionComboBox.Text = AppHelpers.ReportFields(35)
+        entryFontList.Text = AppHelpers.ReportFields(31)
+        reportFontList.Text = AppHelpers.ReportFields(32)
+        entryFontSizeComboBox.Text = AppHelpers.ReportFields(33)
+        mediumFontSizeComboBox.Text = AppHelpers.ReportFields(34)
+        reportFontSizeComboBox.Text = AppHelpers.ReportFields(35)
 
         ' Colours are stored as signed ARGB integers. For example, -1 gives opaque white.
         ForeColorLabel.BackColor = Color.FromArgb(CInt(AppHelpers.ReportFields(36)))
         BackColorLabel.BackColor = Color.FromArgb(CInt(AppHelpers.ReportFields(37)))
         TextColorLabel.BackColor = Color.FromArgb(CInt(AppHelpers.ReportFields(38)))
 
-        ' The margin editors are shown without their toolbars on this screen.
-        RightValueEditor.EditorToolbar.Visible = False
-        LeftValueEditor.EditorToolbar.Visible = False
-        TopValueEditor.EditorToolbar.Visible = False
+        ' The header and footer editors are shown without their toolbars on this screen.
+        footerEditor.EditorToolbar.Visible = False
+        leftEditor.EditorToolbar.Visible = False
+        rightEditor.EditorToolbar.Visible = False
 
         AppHelpers.Reader = AppHelpers.ExecuteReader(StringTable.GetString(609286410))
 
@@ -160,9 +160,9 @@ Partial Public Class frmPage
         AppHelpers.Reader.Read()
 
         ' Concatenating with String.Empty passes the field to SetRtfText as a String.
-        LeftValueEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285880)))
-        TopValueEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285836)))
-        RightValueEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285840)))
+        leftEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285880)))
+        rightEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285836)))
+        footerEditor.SetRtfText(True, String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609285840)))
         Me.DescriptionTextBox.Text = String.Empty & AppHelpers.Reader.Item(StringTable.GetString(609287121))
 
         ' The reader is closed once the four fields have been read.

@@ -93,9 +93,9 @@ Public Class frmMainTests
         form.cmbForm.Text = "Tab"
         form.txtDose.Text = "1+0+1"
         form.txtDAdv.Text = "after meal"
-        AppHelpers.ErrorCount = 0
+        AppHelpers.PassedValue = 0
         Dim said = Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnAdd, "Click"))
-        Dim board = AppServices.Forms.NewBoardForm
+        Dim board = Jelly.My.Forms.frmMQAdd
         Assert.Equal({"Napa Extra", "Tab", "1+0+1", "after meal"}, {board.txtDNam.Text, board.txtForm.Text, board.txtDose.Text, board.txtAdv.Text})
         Assert.Equal({2, "Diçka shkoi keq."}, {said.Count, said.Last()})
     End Sub
@@ -237,9 +237,9 @@ Public Class frmMainTests
 
     <Fact>
     Public Sub OpenShowsFrmNewAndTakesTheVisitChosenThere()
-        AppHelpers.ReportSequence = 7
-        AppHelpers.LastSequence = 70
-        AppHelpers.TempLabel = "14/12/2026"
+        AppHelpers.PatientId = 7
+        AppHelpers.VisitId = 70
+        AppHelpers.VisitDate = "14/12/2026"
         ' frmNew, then the profile list LoadProfile opens for the visit (frmSOpt).
         Assert.Equal(2, Dialogs.Answering(DialogResult.Cancel, Sub() Events.Raise(form.btnOpen, "Click")).Count)
         Assert.Equal({7, 70}, {Member("_patientId").GetValue(form), Member("_visitId").GetValue(form)})
@@ -260,10 +260,10 @@ Public Class frmMainTests
         Member("_visitId").SetValue(form, 70)
         Member("_visitDate").SetValue(form, "14/12/2026")
         Events.Raise(form.btnPreview, "Click")
-        Dim preview As Form = AppServices.Forms.ExportItems
+        Dim preview As Form = Jelly.My.Forms.frmPreview
         Assert.True(preview.Visible)
         preview.Close()
-        Assert.Equal({7, 70}, {AppHelpers.ReportSequence, AppHelpers.LastSequence})
-        Assert.Equal("14/12/2026", AppHelpers.TempLabel)
+        Assert.Equal({7, 70}, {AppHelpers.PatientId, AppHelpers.VisitId})
+        Assert.Equal("14/12/2026", AppHelpers.VisitDate)
     End Sub
 End Class

@@ -1,0 +1,57 @@
+Partial Class frmPage
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents exitButton As System.Windows.Forms.Button
+    Friend WithEvents label1 As System.Windows.Forms.Label
+    Friend WithEvents saveButton As System.Windows.Forms.Button
+    Friend WithEvents topTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label2 As System.Windows.Forms.Label
+    Friend WithEvents leftTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label3 As System.Windows.Forms.Label
+    Friend WithEvents bottomTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label4 As System.Windows.Forms.Label
+    Friend WithEvents rightTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents groupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents label5 As System.Windows.Forms.Label
+    Friend WithEvents leftCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents rightCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents fontDialog As System.Windows.Forms.FontDialog
+    Friend WithEvents groupBox2 As System.Windows.Forms.GroupBox
+    Friend WithEvents nameCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents label10 As System.Windows.Forms.Label
+    Friend WithEvents nameLeftTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label11 As System.Windows.Forms.Label
+    Friend WithEvents nameTopTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents groupBox3 As System.Windows.Forms.GroupBox
+    Friend WithEvents ageCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents label7 As System.Windows.Forms.Label
+    Friend WithEvents ageLeftTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label8 As System.Windows.Forms.Label
+    Friend WithEvents ageTopTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents groupBox4 As System.Windows.Forms.GroupBox
+    Friend WithEvents sexSCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents sexCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents label9 As System.Windows.Forms.Label
+    Friend WithEvents sexLeftTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label12 As System.Windows.Forms.Label
+    Friend WithEvents sexTopTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents groupBox5 As System.Windows.Forms.GroupBox
+    Friend WithEvents dateCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents label13 As System.Windows.Forms.Label
+    Friend WithEvents dateLeftTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label14 As System.Windows.Forms.Label
+    Friend WithEvents dateTopTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label6 As System.Windows.Forms.Label
+    Friend WithEvents groupBox6 As System.Windows.Forms.GroupBox
+    Friend WithEvents addressSCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents addressCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents label15 As System.Windows.Forms.Label
+    Friend WithEvents addressLeftTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents label16 As System.Windows.Forms.Label
+    Friend WithEvents addressTopTextBox As System.Windows.Forms.TextBox
+    Friend WithEvents footerCheckBox As System.Windows.Forms.CheckBox
+    Friend WithEvents label17 As System.Windows.Forms.Label
+    Friend WithEvents paperComboBox As System.Windows.Forms.ComboBox
+    Friend WithEvents label18 As System.Windows.Forms.Label
+    Friend WithEvents line1CheckBox As System.Windows.Forms.CheckBox
+End Class
