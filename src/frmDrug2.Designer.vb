@@ -164,7 +164,7 @@ Partial Class frmDrug2
     '
     'AddButton
     '
-    Me.AddButton.Image = CType(ImageResources.Image40, System.Drawing.Image)
+    Me.AddButton.Image = ImageResources.Image40
     Me.AddButton.Location = New System.Drawing.Point(252, 60)
     Me.AddButton.Name = "AddButton"
     Me.AddButton.Size = New System.Drawing.Size(75, 26)
@@ -177,7 +177,7 @@ Partial Class frmDrug2
     '
     'CancelEditButton
     '
-    Me.CancelEditButton.Image = CType(ImageResources.Image48, System.Drawing.Image)
+    Me.CancelEditButton.Image = ImageResources.Image48
     Me.CancelEditButton.Location = New System.Drawing.Point(402, 60)
     Me.CancelEditButton.Name = "CancelEditButton"
     Me.CancelEditButton.Size = New System.Drawing.Size(75, 26)
@@ -190,7 +190,7 @@ Partial Class frmDrug2
     '
     'SaveButton
     '
-    Me.SaveButton.Image = CType(ImageResources.Image22, System.Drawing.Image)
+    Me.SaveButton.Image = ImageResources.Image22
     Me.SaveButton.Location = New System.Drawing.Point(327, 60)
     Me.SaveButton.Name = "SaveButton"
     Me.SaveButton.Size = New System.Drawing.Size(75, 26)
@@ -203,7 +203,7 @@ Partial Class frmDrug2
     '
     'EditButton
     '
-    Me.EditButton.Image = CType(ImageResources.Image18, System.Drawing.Image)
+    Me.EditButton.Image = ImageResources.Image18
     Me.EditButton.Location = New System.Drawing.Point(327, 60)
     Me.EditButton.Name = "EditButton"
     Me.EditButton.Size = New System.Drawing.Size(75, 26)

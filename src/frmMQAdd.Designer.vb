@@ -153,7 +153,7 @@ Partial Class frmMQAdd
         '
         Me.btnAdd.Font = New System.Drawing.Font("Arial", 15.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.btnAdd.ForeColor = System.Drawing.Color.Purple
-        Me.btnAdd.Image = CType(ImageResources.Image03(), System.Drawing.Image)
+        Me.btnAdd.Image = ImageResources.Image03()
         Me.btnAdd.Location = New System.Drawing.Point(28, 405)
         Me.btnAdd.Name = "btnAdd"
         Me.btnAdd.Size = New System.Drawing.Size(118, 41)
@@ -167,7 +167,7 @@ Partial Class frmMQAdd
         '
         Me.btnExit.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnExit.Font = New System.Drawing.Font("Arial", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.btnExit.Image = CType(ImageResources.Image48(), System.Drawing.Image)
+        Me.btnExit.Image = ImageResources.Image48()
         Me.btnExit.Location = New System.Drawing.Point(160, 405)
         Me.btnExit.Name = "btnExit"
         Me.btnExit.Size = New System.Drawing.Size(118, 41)

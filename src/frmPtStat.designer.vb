@@ -442,7 +442,7 @@ Partial Class frmPtStat
         '
         'FilterButton
         '
-        Me.FilterButton.Image = CType(ImageResources.Image22, System.Drawing.Image)
+        Me.FilterButton.Image = ImageResources.Image22
         Me.FilterButton.Location = New System.Drawing.Point(337, 6)
         Me.FilterButton.Name = "FilterButton"
         Me.FilterButton.Size = New System.Drawing.Size(75, 24)

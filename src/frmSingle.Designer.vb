@@ -162,7 +162,7 @@ Partial Class frmSingle
         '
         'btnEdit
         '
-        Me.btnEdit.Image = CType(ImageResources.Image18, System.Drawing.Image)
+        Me.btnEdit.Image = ImageResources.Image18
         Me.btnEdit.Location = New System.Drawing.Point(84, 49)
         Me.btnEdit.Name = "btnEdit"
         Me.btnEdit.Size = New System.Drawing.Size(75, 27)
@@ -221,7 +221,7 @@ Partial Class frmSingle
         '
         'btnSave
         '
-        Me.btnSave.Image = CType(ImageResources.Image22, System.Drawing.Image)
+        Me.btnSave.Image = ImageResources.Image22
         Me.btnSave.Location = New System.Drawing.Point(84, 49)
         Me.btnSave.Name = "btnSave"
         Me.btnSave.Size = New System.Drawing.Size(75, 27)
@@ -234,7 +234,7 @@ Partial Class frmSingle
         '
         'btnCancel
         '
-        Me.btnCancel.Image = CType(ImageResources.Image48, System.Drawing.Image)
+        Me.btnCancel.Image = ImageResources.Image48
         Me.btnCancel.Location = New System.Drawing.Point(159, 49)
         Me.btnCancel.Name = "btnCancel"
         Me.btnCancel.Size = New System.Drawing.Size(75, 27)
@@ -247,7 +247,7 @@ Partial Class frmSingle
         '
         'btnAdd
         '
-        Me.btnAdd.Image = CType(ImageResources.Image40, System.Drawing.Image)
+        Me.btnAdd.Image = ImageResources.Image40
         Me.btnAdd.Location = New System.Drawing.Point(9, 49)
         Me.btnAdd.Name = "btnAdd"
         Me.btnAdd.Size = New System.Drawing.Size(75, 27)
