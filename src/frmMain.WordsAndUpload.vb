@@ -78,13 +78,13 @@ Partial Public Class frmMain
             If itmLast >= 0 Then
                 box.SelectionStart = itmLast
                 box.SelectionLength = cAfter - itmLast
-                box.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
+                box.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord.Text) & StringTable.GetString(609250616))
                 Exit Sub
             End If
 
             Try
-                If lstWord().Text.Substring(0, 1) = StringTable.GetString(609242034) Then
-                    box.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
+                If lstWord.Text.Substring(0, 1) = StringTable.GetString(609242034) Then
+                    box.SelectedText = String.Empty & AppHelpers.ScalarLookup(StringTable.GetString(609252829), StringTable.GetString(609241195), StringTable.GetString(609241215) & SqlText(lstWord.Text) & StringTable.GetString(609250616))
                     Exit Sub
                 End If
             Catch ex As Exception
@@ -124,7 +124,7 @@ Partial Public Class frmMain
                 box.SelectionStart = 0
             End If
             box.SelectionLength = eTelm - box.SelectionStart
-            box.SelectedText = lstWord().Text
+            box.SelectedText = lstWord.Text
 
         Catch ex As Exception
             '１つも指定文字列が見つからない
@@ -141,17 +141,17 @@ Partial Public Class frmMain
 
         Select Case AppHelpers.ActiveBoxNumber
             Case 7
-                htb = txtPnt1()
+                htb = txtPnt1
             Case 8
-                htb = txtPnt2()
+                htb = txtPnt2
             Case 9
-                htb = txtPnt3()
+                htb = txtPnt3
             Case 10
-                htb = txtPnt4()
+                htb = txtPnt4
             Case 11
-                htb = txtPnt5()
+                htb = txtPnt5
             Case 100
-                htb = txtDAdv()
+                htb = txtDAdv
         End Select
 
         Try
@@ -178,23 +178,23 @@ Partial Public Class frmMain
         _idleTicks = 0
 
         ''リスト表示 ON
-        panAuto().Visible = True
+        panAuto.Visible = True
 
         ''テキストボックス 編集
-        txtWord().Text = GetCurrentLine(sender)
+        txtWord.Text = GetCurrentLine(sender)
 
         ''ENTER除去
-        If txtWord().Text.IndexOf(ControlChars.Cr) >= 0 Then
-            txtWord().Text = String.Empty
+        If txtWord.Text.IndexOf(ControlChars.Cr) >= 0 Then
+            txtWord.Text = String.Empty
         End If
 
-        If txtWord().Text.IndexOf(ControlChars.Lf) >= 0 Then
-            txtWord().Text = String.Empty
+        If txtWord.Text.IndexOf(ControlChars.Lf) >= 0 Then
+            txtWord.Text = String.Empty
         End If
 
         ''区切り文字除去
-        If txtWord().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
-            txtWord().Text = String.Empty
+        If txtWord.Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
+            txtWord.Text = String.Empty
         End If
 
     End Sub
@@ -207,10 +207,10 @@ Partial Public Class frmMain
         If _idleTicks > 3 Then
 
             ''ラベル 非表示
-            lblMsg().Visible = False
+            lblMsg.Visible = False
 
             ''リスト 非表示
-            panAuto().Visible = False
+            panAuto.Visible = False
 
         End If
 
@@ -219,14 +219,14 @@ Partial Public Class frmMain
     Private Sub OnCompletionBoxLeave(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ''タイマ 停止
-        tmrAuto().Enabled = False
+        tmrAuto.Enabled = False
 
     End Sub
 
     Private Sub OnCompletionBoxEnter(ByVal sender As Object, ByVal e As System.EventArgs)
 
         ''タイマ 動作
-        tmrAuto().Enabled = True
+        tmrAuto.Enabled = True
 
     End Sub
 
@@ -235,10 +235,10 @@ Partial Public Class frmMain
 
         If e.KeyCode = Keys.Delete Then
 
-            AppHelpers.ExecuteCommand(StringTable.GetString(609225523) & SqlText(lstWord().Text) & StringTable.GetString(609250616))
+            AppHelpers.ExecuteCommand(StringTable.GetString(609225523) & SqlText(lstWord.Text) & StringTable.GetString(609250616))
 
-            Dim dTbl As DataTable = lstWord().DataSource
-            AppHelpers.CurrentRow = dTbl.DefaultView.Item(lstWord().SelectedIndex).Row
+            Dim dTbl As DataTable = lstWord.DataSource
+            AppHelpers.CurrentRow = dTbl.DefaultView.Item(lstWord.SelectedIndex).Row
             AppHelpers.CurrentRow.Delete()
 
         ElseIf e.KeyCode = Keys.Enter Then
@@ -249,17 +249,17 @@ Partial Public Class frmMain
 
             Select Case AppHelpers.ActiveBoxNumber
                 Case 7
-                    htb = txtPnt1()
+                    htb = txtPnt1
                 Case 8
-                    htb = txtPnt2()
+                    htb = txtPnt2
                 Case 9
-                    htb = txtPnt3()
+                    htb = txtPnt3
                 Case 10
-                    htb = txtPnt4()
+                    htb = txtPnt4
                 Case 11
-                    htb = txtPnt5()
+                    htb = txtPnt5
                 Case 100
-                    htb = txtDAdv()
+                    htb = txtDAdv
             End Select
 
             Try
@@ -285,23 +285,23 @@ Partial Public Class frmMain
         _idleTicks = 0
 
         ''リスト表示 ON
-        panAuto().Visible = True
+        panAuto.Visible = True
 
         ''テキストボックス 編集
-        txtWord().Text = GetCurrentLine(txtDAdv())
+        txtWord.Text = GetCurrentLine(txtDAdv)
 
         ''ENTER除去
-        If txtWord().Text.IndexOf(ControlChars.Cr) >= 0 Then
-            txtWord().Text = String.Empty
+        If txtWord.Text.IndexOf(ControlChars.Cr) >= 0 Then
+            txtWord.Text = String.Empty
         End If
 
-        If txtWord().Text.IndexOf(ControlChars.Lf) >= 0 Then
-            txtWord().Text = String.Empty
+        If txtWord.Text.IndexOf(ControlChars.Lf) >= 0 Then
+            txtWord.Text = String.Empty
         End If
 
         ''区切り文字除去
-        If txtWord().Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
-            txtWord().Text = String.Empty
+        If txtWord.Text.IndexOf(StringTable.GetString(609250638)) >= 0 Then
+            txtWord.Text = String.Empty
         End If
 
     End Sub
@@ -313,14 +313,14 @@ Partial Public Class frmMain
         End If
 
         Me.Cursor = Cursors.WaitCursor
-        btnUpload().Enabled = False
+        btnUpload.Enabled = False
 
         Dim strOut As String = String.Empty
-        AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609225501))
+        AppHelpers.AssignTextAndRefresh(btnUpload, StringTable.GetString(609225501))
 
         ''レポート文字列生成
         strOut = BuildReportText()
-        AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609224928))
+        AppHelpers.AssignTextAndRefresh(btnUpload, StringTable.GetString(609224928))
 
         ''出来上がりファイル名生成 → ファイル出力
         Dim tWrite As String = AppHelpers.ClientName & StringTable.GetString(609224947)
@@ -332,11 +332,11 @@ Partial Public Class frmMain
             If Not (hcret = StringTable.GetString(609239878)) Then
                 Throw New Exception(hcret)
             End If
-            AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609224904))
+            AppHelpers.AssignTextAndRefresh(btnUpload, StringTable.GetString(609224904))
 
             ''ﾌｧｲﾙ転送
             AppHelpers.UploadArchive(tWrite)
-            AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609224923))
+            AppHelpers.AssignTextAndRefresh(btnUpload, StringTable.GetString(609224923))
             AppHelpers.PauseMilliseconds(3)
 
             ''HPから Check用HTML 取得
@@ -352,8 +352,8 @@ Partial Public Class frmMain
         End Try
 
         Me.Cursor = Cursors.Default
-        btnUpload().Enabled = True
-        AppHelpers.AssignTextAndRefresh(btnUpload(), StringTable.GetString(609225210))
+        btnUpload.Enabled = True
+        AppHelpers.AssignTextAndRefresh(btnUpload, StringTable.GetString(609225210))
 
     End Sub
 
@@ -447,14 +447,14 @@ Partial Public Class frmMain
     Private Sub SwitchToEnglishKeyboard(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         NativeMethods.SwitchToEnglish()
-        tmrBtoE().Enabled = False
+        tmrBtoE.Enabled = False
 
     End Sub
 
     Private Sub SwitchBackKeyboard(ByVal sender As System.Object, ByVal e As System.EventArgs)
 
         NativeMethods.SwitchFromEnglish()
-        tmrEtoB().Enabled = False
+        tmrEtoB.Enabled = False
 
     End Sub
 
@@ -462,10 +462,10 @@ Partial Public Class frmMain
 
         If e.KeyCode = Keys.Delete Then
 
-            If DGVForm().Rows.Count = 0 Then Exit Sub
+            If DGVForm.Rows.Count = 0 Then Exit Sub
 
             If MsgBox(StringTable.GetString(609224321), vbYesNo + vbInformation) = vbNo Then Exit Sub
-            AppHelpers.ExecuteCommand(StringTable.GetString(609241810) & DGVForm().Item(0, DGVForm().CurrentRow.Index).Value)
+            AppHelpers.ExecuteCommand(StringTable.GetString(609241810) & DGVForm.Item(0, DGVForm.CurrentRow.Index).Value)
 
             MsgBox(StringTable.GetString(609241786), MsgBoxStyle.Information)
 
@@ -475,7 +475,7 @@ Partial Public Class frmMain
             Dim tAto As DataTable = New DataTable()
 
             APData.Fill(tAto)
-            DGVForm().DataSource = tAto
+            DGVForm.DataSource = tAto
         End If
 
     End Sub
